@@ -1,0 +1,740 @@
+Namespace DalreliaGeneral
+    Public Enum eBoundary As Integer
+        LeftEdge
+        RightEdge
+        TopEdge
+        BottomEdge
+    End Enum
+    Public Enum eRowType As Integer
+        Undefined
+        Band
+        BandRow
+    End Enum
+    ''' <summary>
+    ''' Start codes for project file records. Values count up from 1 by declaration order:
+    ''' recProject is 1, recTask 9 and recSearchWBSCriteria 90. Zero is never a start code. Each
+    ''' value depends only on position, so inserting or moving a member renumbers every later one.
+    ''' Adding members at the end keeps existing numbers.
+    ''' </summary>
+    Public Enum eRecordType As Integer
+        recProject = &H1
+        recProperties
+        recRow
+        recRowCollection
+        recPropertiesRow
+        recBand
+        recBandCollection
+        recPropertiesBand
+        recTask
+        recTaskCollection
+        recPropertiesTask
+        recPropertiesMileStone
+        recLink
+        recLinkCollection
+        recPropertiesLink
+        recMarkerLine
+        recMarkerLineCollection
+        recPropertiesMarkerLine
+        recTextBox
+        recTextBoxCollection
+        recPropertiesTextBox
+        recPropertiesRichText
+        recPropertiesChart
+        recPropertiesCollection
+        recLineStyle
+        recCalendarDay
+        recPropertiesDay
+        recProjectSpan
+        recPropertiesCalendar
+        recCalendarCollection
+        recHiddenDays
+        recString
+        recHoliday
+        recHolidayCollection
+        recWorkTimeBlock
+        recWorkTimeBlockCollection
+        recWorkDayTimes
+        recWorkDayTimesCollection
+        recNoWorkDay
+        recNoWorkDayCollection
+        recToolBar
+        recPropertiesToolBars
+        recToolBarCollection
+        recPrintZone
+        recPrintZoneCollection
+        recHeaderFooter
+        recPrinterSettings
+        recPrinterPageSettings
+        recResource
+        recResourceCollection
+        recResourceCategory
+        recResourceCategoryCollection
+        recDimensionTime
+        recChartColor
+        recPrintColor
+        recResourceAssignedDay
+        recResourceAssignedDaysCollection
+        recResourceAssignedTask
+        recResourceAssignedTaskCollection
+        recUserForProject
+        recUserForProjectCollection
+        recUserOfBand
+        recUserOfBandCollection
+        recCalendar
+        recCalendars
+        recImage
+        recImages
+        recActivitySearchCode
+        recActivitySearchCodes
+        recDalreliaProjectSettings
+        recProjectSpanSettings
+        recPropertiesAccounting
+        recActualCost
+        recActualCostCollection
+        recDataGridViewSettings
+        recDialogSettings
+        recPlannedValue
+        recPlannedValueCollection
+        recSplitContainerSettings
+        recResourceAssignment
+        recResourceAssignmentCollection
+        recSearchCriteriaCollection
+        recSearchActNumberCriteria
+        recSearchActNameCriteria
+        recSearchActClassCriteria
+        recSearchActIDCriteria
+        recSearchActCodeCriteria
+        recSearchBandNameCriteria
+        recSearchResourceNameCriteria
+        recSearchWBSCriteria
+    End Enum
+
+    ''' <summary>
+    ''' Mirrors eRecordType member for member from 1000, so an end code is its start code plus 999.
+    ''' For example, recTask 9 ends with 1008 and recSearchWBSCriteria 90 with 1089. The two lists
+    ''' stay paired only if they are edited together. Start codes stay below 1000 only while the
+    ''' list has at most 999 members.
+    ''' </summary>
+    Public Enum eEndRecordType As Integer
+        recProject = 1000
+        recProperties
+        recRow
+        recRowCollection
+        recPropertiesRow
+        recBand
+        recBandCollection
+        recPropertiesBand
+        recTask
+        recTaskCollection
+        recPropertiesTask
+        recPropertiesMileStone
+        recLink
+        recLinkCollection
+        recPropertiesLink
+        recMarkerLine
+        recMarkerLineCollection
+        recPropertiesMarkerLine
+        recTextBox
+        recTextBoxCollection
+        recPropertiesTextBox
+        recPropertiesRichText
+        recPropertiesChart
+        recPropertiesCollection
+        recLineStyle
+        recCalendarDay
+        recPropertiesDay
+        recProjectSpan
+        recPropertiesCalendar
+        recCalendarCollection
+        recHiddenDays
+        recString
+        recHoliday
+        recHolidayCollection
+        recWorkTimeBlock
+        recWorkTimeBlockCollection
+        recWorkDayTimes
+        recWorkDayTimesCollection
+        recNoWorkDay
+        recNoWorkDayCollection
+        recToolBar
+        recPropertiesToolBars
+        recToolBarCollection
+        recPrintZone
+        recPrintZoneCollection
+        recHeaderFooter
+        recPrinterSettings
+        recPrinterPageSettings
+        recResource
+        recResourceCollection
+        recResourceCategory
+        recResourceCategoryCollection
+        recDimensionTime
+        recChartColor
+        recPrintColor
+        recResourceAssignedDay
+        recResourceAssignedDaysCollection
+        recResourceAssignedTask
+        recResourceAssignedTaskCollection
+        recUserForProject
+        recUserForProjectCollection
+        recUserOfBand
+        recUserOfBandCollection
+        recCalendar
+        recCalendars
+        recImage
+        recImages
+        recActivitySearchCode
+        recActivitySearchCodes
+        recDalreliaProjectSettings
+        recProjectSpanSettings
+        recPropertiesAccounting
+        recActualCost
+        recActualCostCollection
+        recDataGridViewSettings
+        recDialogSettings
+        recPlannedValue
+        recPlannedValueCollection
+        recSplitContainerSettings
+        recResourceAssignment
+        recResourceAssignmentCollection
+        recSearchCriteriaCollection
+        recSearchActNumberCriteria
+        recSearchActNameCriteria
+        recSearchActClassCriteria
+        recSearchActIDCriteria
+        recSearchActCodeCriteria
+        recSearchBandNameCriteria
+        recSearchResourceNameCriteria
+        recSearchWBSCriteria
+    End Enum
+    ''' <summary>
+    ''' Dalrelia is 0, so an unset field of this type reads as the native format.
+    ''' </summary>
+    Public Enum eFileType As Integer
+        Dalrelia
+        MSPmpp
+        P3Win
+        MSPmdb
+        ExcelSht
+    End Enum
+    Public Enum eAccountingMethod As Integer
+        Task
+        Band
+    End Enum
+    ''' <summary>
+    ''' AsSoonAsPossible is 0 and so is the default constraint.
+    ''' </summary>
+    Public Enum eConstrainType As Integer
+        AsSoonAsPossible
+        AsLateAsPossible
+        MustStartOn
+        MustFinishOn
+        StartNoEarlierThan
+        StartNoLaterThan
+        FinishNoEarlierThan
+        FinishNoLaterThan
+    End Enum
+    Public Enum eDayType As Integer
+        Day
+        FirstDayOfWeek
+        FirstDayOfMonth
+        FirstDayOfQuarter
+        FirstDayOfYear
+    End Enum
+    ''' <summary>
+    ''' NoSort sits at -1 so that DateSort keeps 0 and is the default. The other sorts count on from
+    ''' 1.
+    ''' </summary>
+    Public Enum eSortOrder As Integer
+        NoSort = -1
+        DateSort = 0
+        IdSort
+        CriticalSort
+        OutlineLevelSort
+        OutlineNumberSort
+        ActivityCodeSort
+        BandIDSort
+    End Enum
+    Public Enum eDimension As Integer
+        TypeInteger
+        TypeSingle
+        TypeDouble
+    End Enum
+    Public Enum eDrawingCalendar As Integer
+        SpanFromImportFile
+        SpanSpecified
+    End Enum
+    Public Enum eDurationType As Integer
+        WorkTime
+        SpanTime
+    End Enum
+    ''' <summary>
+    ''' Starts at 1, so a zero value, such as an unset field, matches no member.
+    ''' </summary>
+    Public Enum eTaskDisplayAccountingValue As Integer
+        PlannedValue = 1
+        EarnedValue
+        ActualCost
+    End Enum
+    Public Enum ePropertyPage As Integer
+        General
+        DisplayCalendar
+        DisplayChart
+        DisplayBand
+        DisplayTask
+        DisplayLink
+        DisplayNotes
+        DisplayResource
+    End Enum
+    Public Enum eUnitsLinear As Integer
+        inches
+        mm
+        pixels
+    End Enum
+    ''' <summary>
+    ''' Plain and work units alternate in pairs, from Seconds 0 and WorkSeconds 1 to Days 6 and
+    ''' WorkDays 7. From Weeks5d on the pairing stops.
+    ''' </summary>
+    Public Enum eUnitsTime As Integer
+        Seconds
+        WorkSeconds
+        Minutes
+        WorkMinutes
+        Hours
+        WorkHours
+        Days
+        WorkDays
+        Weeks5d
+        Weeks7d
+        Months
+        Years
+    End Enum
+    Public Enum eTaskBarStyle As Integer
+        Rectangle
+        LineSquare
+        LineCircle
+        LineSquareCircle
+        LineVertLine
+    End Enum
+    Public Enum eTaskNumberFormat As Integer
+        Dalrelia
+        Primavera
+        MSProject
+    End Enum
+    ''' <summary>
+    ''' Values run by position. The first three are 0 to 2, then the Bottom group is 3 to 5, Center
+    ''' 6 to 8 and Top 9 to 11, so AlignLeft and AlignTopLeft are different values.
+    ''' </summary>
+    Public Enum eTextAlignment As Integer
+        AlignLeft
+        AlignCenter
+        AlignRight
+
+        AlignBottomLeft
+        AlignBottomCenter
+        AlignBottomRight
+
+        AlignCenterLeft
+        AlignCenterCenter
+        AlignCenterRight
+
+        AlignTopLeft
+        AlignTopCenter
+        AlignTopRight
+    End Enum
+
+    Public Enum eLineStyleType As Integer
+        Solid
+        Dash
+        Dot
+        DashDot
+        DashDotDot
+        Custom
+        Hatch
+    End Enum
+    Public Enum ePathStatus As Integer
+        Available
+        TaskLine
+        PredLine
+        TestLine
+    End Enum
+    ''' <summary>
+    ''' The eight directions run clockwise from straight up, 1 to 8. Opposite directions therefore
+    ''' differ by 4, as with UpRight 2 and DownLeft 6. Zero is not a direction.
+    ''' </summary>
+    Public Enum ePathDirection As Integer
+        UpStraight = 1
+        UpRight
+        LevelRight
+        DownRight
+        DownStraight
+        DownLeft
+        LevelLeft
+        UpLeft
+    End Enum
+    ''' <summary>
+    ''' Powers of two, so hit results can be combined with Or and tested with And: TaskBar Or
+    ''' EndHandle is 5. Without the Flags attribute, ToString of a combination gives its number.
+    ''' </summary>
+    Public Enum eContainsType As Integer
+        None = 0
+        TaskBar = 1
+        StartHandle = 2
+        EndHandle = 4
+        TaskName = 8
+        Link = 16
+    End Enum
+    ''' <summary>
+    ''' Modes above zero are distinct powers of two from 2 to 64, so they can be combined; 1 is not
+    ''' used. AllLinks is 0 and so the default. Remove is -1, which has every bit set.
+    ''' </summary>
+    Public Enum eDisplayLinkMode As Integer
+        Remove = -1
+        AllLinks = 0
+        AllLinksForBand = 2
+        AllLinksInBand = 4
+        AllLinksExitingBand = 8
+        AllLinksFreeSlackLT = 16
+        AllLinksFreeSlackGT = 32
+        AllLinksForTask = 64
+    End Enum
+    ''' <summary>
+    ''' LinkTypeError is -1 so that FinishToFinish takes 0. An unset link therefore reads as
+    ''' FinishToFinish, not as an error. Unknown is 4.
+    ''' </summary>
+    Public Enum eRelationType As Integer
+        LinkTypeError = -1
+        FinishToFinish
+        FinishToStart
+        StartToFinish
+        StartToStart
+        Unknown
+    End Enum
+    Public Enum eRelationUnits As Integer
+        Minutes
+        Days
+    End Enum
+    Public Enum eLinkEditType As Integer
+        Predecessor
+        Successor
+    End Enum
+    Public Enum eLinkLagDurationUnits As Integer
+        Days
+        Hours
+        Minutes
+    End Enum
+    Public Enum eMileStoneDayLocation As Integer
+        DayStart
+        DayCenter
+        DayEnd
+    End Enum
+
+    Public Enum eMileStoneRowLocation As Integer
+        RowBottom
+        RowCenter
+        RowTop
+    End Enum
+
+    Public Enum eMileStoneSymbolType As Integer
+        Triangle
+        Square
+        Diamond
+        Arrow
+    End Enum
+    ''' <summary>
+    ''' Same members in the same order as eP6GroupItem and eP3GroupItem, so members of equal name
+    ''' have equal values. None is 0 in each.
+    ''' </summary>
+    Public Enum eMSP07GroupItem
+        None
+        ActivityIDSubField1
+        ActivityIDSubField2
+        ActivityIDSubField3
+        ActivityIDSubField4
+        Description
+        Code1
+        Code2
+        Code3
+        Code4
+        Code5
+        Code6
+    End Enum
+    ''' <summary>
+    ''' Values are explicit and not contiguous. Seconds to None run 1 to 21, each Elapsed member
+    ''' being its plain unit plus 1, as with Minutes 3 and ElapsedMinutes 4. Zero matches no member.
+    ''' </summary>
+    Public Enum eMSP07DurationUnits
+        estimated = -2
+        Invalid = -1
+        Seconds = 1
+        ElapsedSeconds
+        Minutes
+        ElapsedMinutes
+        Hours
+        ElapsedHours
+        Days
+        ElapsedDays
+        Weeks
+        ElapsedWeeks
+        Months
+        ElapsedMonths
+        Quarters
+        ElapsedQuarters
+        Years
+        ElapsedYears
+        Decades
+        ElapsedDecades
+        Percent
+        ElapsedPercent
+        None
+        ''' <summary>
+        ''' From EstimatedMinutes to EstimatedElapsedMonths the values run 35 to 44, each the plain
+        ''' unit plus 32. Minutes 3 gives 35 and Days 7 gives 39. None 21 likewise gives
+        ''' NoneEstimated 53.
+        ''' </summary>
+        EstimatedMinutes = 35
+        EstimatedElapsedMinutes
+        EstimatedHours
+        EstimatedElapsedHours
+        EstimatedDays
+        EstimatedElapsedDays
+        EstimatedWeeks
+        EstimatedElapsedWeeks
+        EstimatedMonths
+        EstimatedElapsedMonths
+
+        EstimatedPercent = 35
+        EstimatedElapsedPercent
+
+        NoneEstimated = 53
+    End Enum
+    Public Enum eMSP07XMLDataLocation As Integer
+        None
+        EmbeddedInActivitiesXMLFile
+        SeparateXMLFile
+    End Enum
+    Public Enum eP6GroupItem
+        None
+        ActivityIDSubField1
+        ActivityIDSubField2
+        ActivityIDSubField3
+        ActivityIDSubField4
+        Description
+        Code1
+        Code2
+        Code3
+        Code4
+        Code5
+        Code6
+    End Enum
+    ''' <summary>
+    ''' Same members in the same order as eP3ImportMapAccountID, so equal names have equal values.
+    ''' </summary>
+    Public Enum eP6ImportMapAccountID
+        Variable
+        FixedRight
+        FixedLeft
+        FromRight
+        FromLeft
+    End Enum
+    Public Enum eP6XMLDataLocation As Integer
+        None
+        EmbeddedInActivitiesXMLFile
+        SeparateXMLFile
+    End Enum
+    Public Enum eP6ActivityIDFromField
+        CompleteP6ActivityIDField
+        SubField1
+        SubField2
+        SubField3
+        SubField4
+    End Enum
+    Public Enum eP3GroupItem
+        None
+        ActivityIDSubField1
+        ActivityIDSubField2
+        ActivityIDSubField3
+        ActivityIDSubField4
+        Description
+        Code1
+        Code2
+        Code3
+        Code4
+        Code5
+        Code6
+    End Enum
+
+    Public Enum eP3ImportBandGroupMethod
+        None
+        P3SearchCodes
+        P3WbsCodes
+    End Enum
+    Public Enum eP3ImportMapAccountID
+        Variable
+        FixedRight
+        FixedLeft
+        FromRight
+        FromLeft
+    End Enum
+    Public Enum eP3ExportWbsMethod As Integer
+        None
+        UseDalreliaBandWbsField
+        GenerateWBSFromBands
+    End Enum
+    Public Enum eP3ActivityIDFromField
+        CompleteP3ActivityIDField
+        SubField1
+        SubField2
+        SubField3
+        SubField4
+    End Enum
+    Public Enum ePrintRowMode As Integer
+        AllRows
+        VisibleRows
+    End Enum
+    ''' <summary>
+    ''' Span-based intervals take 0 to 7 and band-based ones take 8 to 13. The values depend on
+    ''' declaration order.
+    ''' </summary>
+    Public Enum eResourceCostInterval As Integer
+        perSpanWorkHour
+        perSpanWorkDay
+        perSpanWorkWeek
+        perSpanHour
+        perSpanDay
+        perSpan7dWeek
+        perSpan30dMonth
+        perActivity
+        perBandWorkHour
+        perBandWorkDay
+        perBand5dWorkWeek
+        perBand6dWorkWeek
+        perBand7dWorkWeek
+        perBand30dWorkMonth
+    End Enum
+    ''' <summary>
+    ''' Starts at 1, so zero matches neither location.
+    ''' </summary>
+    Public Enum eResourceDisplayLocation As Integer
+        Under = 1
+        Right
+    End Enum
+    Public Enum eResourceMessaging As Integer
+        None
+        Email
+    End Enum
+    Public Enum eResourceType As Integer
+        Material
+        Labor
+        Equipment
+        Cost
+    End Enum
+    Public Enum eResourceWorkAmountPerDayUnits As Integer
+        Minutes
+        Hours
+    End Enum
+    Public Enum eActivityDurationUnits
+        Days
+        Hours
+        Minutes
+    End Enum
+    Public Enum eFixedWorkAmountUnits
+        WorkAmountMinutes
+        WorkAmountHours
+        WorkAmountDays
+        WorkAmountWeeks
+        WorkAmountMonths
+    End Enum
+    Public Enum eDalreliaLicenseType As Integer
+        Node
+        Network
+    End Enum
+
+    Public Enum eTrendDataType
+        Milestone
+        Task
+        Band
+        ProjectDateLine
+        MilestoneBaseLine
+        TaskBaseLine
+        BandBaseLine
+        MilestoneProjection
+        TaskProjection
+        BandProjection
+    End Enum
+
+    Public Enum eResourceAssignmentType
+        Task
+        Band
+    End Enum
+    Public Enum eResourceAssignmentCollectionType
+        ResourceAssignmentsForTask
+        ResourceAssignmentsForBand
+        ResourceAssignmentsForResource
+    End Enum
+    Public Enum eDataSetTableType
+        All
+        Impacted
+        Modified
+        Added
+        Deleted
+    End Enum
+    Public Enum eGanttViewMode
+        Outline
+        Dalrelia
+    End Enum
+    Public Enum eUserRoles
+        ViewOnly
+        ViewOnlyCanCopy
+        EditAssignedBands
+        EditAll
+    End Enum
+    Public Enum eWorkType
+        WorkAmountFromDuration
+        WorkAmountFixed
+    End Enum
+    Public Enum eResourceDisplayMode
+        AssignmentSetting
+        ResourceSetting
+        DisplaySetting
+    End Enum
+    Public Enum eToolStripPanelLocation
+        Top
+        Bottom
+        Left
+        Right
+    End Enum
+    ''' <summary>
+    ''' OnComplete is 0 and so is the default accrual method.
+    ''' </summary>
+    Public Enum eAccrualMethod
+        OnComplete
+        OnStart
+        OnHalfComplete
+        OnPercentWorkComplete
+        OnSpecifiedDate
+    End Enum
+    Public Enum eAccountingRecordType
+        Task
+        Band
+    End Enum
+    ''' <summary>
+    ''' Sunday 0 to Saturday 6 is the same numbering as System.DayOfWeek, so a cast between the two
+    ''' keeps the day.
+    ''' </summary>
+    Public Enum eScaleDay As Integer
+        Sunday
+        Monday
+        Tuesday
+        Wednesday
+        Thursday
+        Friday
+        Saturday
+    End Enum
+    Public Enum eShadowTaskDisplayLocation As Integer
+        RowTop
+        RowBottom
+        ShadowRow
+    End Enum
+
+End Namespace

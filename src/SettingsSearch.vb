@@ -1,0 +1,5 @@
+Imports System.CodeDom.Compiler
+
+Partial Friend NotInheritable Class SettingsSearch
+
+End Class

@@ -1,0 +1,7 @@
+''' <summary>
+''' Form with nothing beyond what the designer generates.
+''' </summary>
+Public Class Formdata
+
+
+End Class

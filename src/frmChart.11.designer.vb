@@ -1,0 +1,55 @@
+Partial Class frmChart
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents cmuChart As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents cmuChartCreateTask As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmuChartSeparatorProperties As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents cmuChartProperties As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmuCalendar As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents cmuCalendarWorkDay As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmuCalendarHoliday As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmuBand As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents cmuBandCopy As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmuBandSeparatorDelete As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents cmuBandDelete As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmuBandSeperatorProperties As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents cmuTask As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents cmuTaskLinkToPredecessor As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmuTaskLinkToSuccessor As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmuTaskSeparatorCut As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents cmuTaskCut As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmuTaskCopy As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmuTaskPaste As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmuTaskDelete As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmuTaskSeparatorProperties As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents cmuLink As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents cmuLinkDelete As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmuLinkSeparatorProperties As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents cmuLinkProperties As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmuPasteTasks As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents cmuPasteTasksBtn As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents errProvider As System.Windows.Forms.ErrorProvider
+    Friend WithEvents prtScreen As System.Drawing.Printing.PrintDocument
+    Friend WithEvents ToolStripSeparator14 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tspLink As System.Windows.Forms.ToolStripPanel
+    Friend WithEvents tsLinkType As System.Windows.Forms.ToolStrip
+    Friend WithEvents tsbLinkFF As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbLinkFS As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbLinkSF As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbLinkSS As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsFence As System.Windows.Forms.ToolStrip
+    Friend WithEvents tsbFence As System.Windows.Forms.ToolStripButton
+    Friend WithEvents cmuFence As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents tsiFenceSelectAllInside As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsiFenceSelectAllOutside As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator12 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsiFenceZoom As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsbViewPrevious As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbViewNext As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbViewDelete As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbViewFit As System.Windows.Forms.ToolStripButton
+    Friend WithEvents mnuChartDisplayBandSummaryTaskBackgroundColor As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsPrintZones As System.Windows.Forms.ToolStrip
+    Friend WithEvents tsbPrintZoneNew As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbPrintZoneHide As System.Windows.Forms.ToolStripButton
+End Class

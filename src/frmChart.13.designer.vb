@@ -1,0 +1,52 @@
+Partial Class frmChart
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ToolStripSeparator29 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tbrBold As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tbrItalic As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tbrUnderline As System.Windows.Forms.ToolStripButton
+    Friend WithEvents FontDialog1 As System.Windows.Forms.FontDialog
+    Friend WithEvents mnuViewToolbars As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsChartRows As System.Windows.Forms.ToolStrip
+    Friend WithEvents tsbChartRowBackgroundStripes As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbDisplayBandRowNumbers As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbBandSummaryTaskBackground As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator36 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tbrFontColor As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbScalePlus As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbScaleMinus As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbZoomScale As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents tsiZoomScale100 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsiZoomScale90 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsiZoomScale80 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsiZoomScale70 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsiZoomScale60 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsiZoomScale50 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsiZoomScale35 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsiZoomScale25 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsiZoomScale500 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsiZoomScale250 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsiZoomScale200 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsiZoomScale175 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsiZoomScale150 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsiZoomScale120 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsiZoomScale110 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tssScaleSep01 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents cmuChartSeparatorPasteBand As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents vsBarChart As System.Windows.Forms.VScrollBar
+    Friend WithEvents cmuBandExpandCollapse As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsBands As System.Windows.Forms.ToolStrip
+    Friend WithEvents tsbDalreliaAllTasks As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbDalreliaBandTasks As System.Windows.Forms.ToolStripButton
+    Friend WithEvents cmuChartSeparatorCreateBand As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents cmuChartCreateBand As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents hsBarChart As System.Windows.Forms.HScrollBar
+    Friend WithEvents tsbDisplayBandNamesOnRows As System.Windows.Forms.ToolStripButton
+    Friend WithEvents cmuChartAddSubBand As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsExpandCollapseBands As System.Windows.Forms.ToolStrip
+    Friend WithEvents tsbExpandAll As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbCollapseAll As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsTaskDefault As System.Windows.Forms.ToolStrip
+    Friend WithEvents tslNewActivity As System.Windows.Forms.ToolStripLabel
+End Class

@@ -1,0 +1,51 @@
+Partial Class frmChart
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents mnuHelpLogFilesErrorMessages As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuHelpLogFilesCriticalPath As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuEditProjectProperties As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuEditAutoSaveSettings As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFilePrint As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator50 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents cmuBandPropertiesRestrictionsSeparator As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents cmuBandPropertiesUserRestrictions As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmuChartRestricted As System.Windows.Forms.ToolStripTextBox
+    Friend WithEvents cmuBandRestricted As System.Windows.Forms.ToolStripTextBox
+    Friend WithEvents cmuTaskRestricted As System.Windows.Forms.ToolStripTextBox
+    Friend WithEvents cmuLinkRestricted As System.Windows.Forms.ToolStripTextBox
+    Friend WithEvents ToolStripStatusLabel31 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents sslBandSpanDays As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents tsCboActiveBand As System.Windows.Forms.ToolStripComboBox
+    Friend WithEvents tsbActiveBandGo As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbBandCheckOut As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbBandCheckIn As System.Windows.Forms.ToolStripButton
+    Friend WithEvents cmuBandCheckout As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmuBandCheckin As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator17 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripStatusLabel34 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents sslCalendar As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents cmuChartCreate As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmuChartPaste As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmuChartInsert As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmuChartCreateChartNote As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmuChartCreateRichNote As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmuChartCreateMarkerLine As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmuChartCreateClassLegend As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmuChartCreateResourceLegend As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmuChartPasteBand As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmuChartPasteAsSubBand As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmuChartPasteTask As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmuChartPasteNote As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmuChartCalendarRow As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmuChartInsertRow As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmuChartInsertRow1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmuChartInsertRow2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmuChartInsertRow3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmuChartInsertRow4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmuChartInsertRow5 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmuChartInsetDalreliaFile As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmuTaskEnforceSuccessorIntegrityZeroFreeSlack As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmuMarkerLineAcceptEarlyStart As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmuMarkerLineUpdateSeparator As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents cmuMarkerLineAcceptLateStart As System.Windows.Forms.ToolStripMenuItem
+End Class

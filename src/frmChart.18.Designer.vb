@@ -1,0 +1,52 @@
+Partial Class frmChart
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents mnuSearchActivitiesByNumber As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmuChartRemoveCalendarRow As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsbTaskDisplayActivityID As System.Windows.Forms.ToolStripButton
+    Friend WithEvents mnuViewChartActivityID As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSearchActivitiesByActivityID As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsbBandDisplayLineToParent As System.Windows.Forms.ToolStripButton
+    Friend WithEvents mnuViewChartBandLineToParent As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuViewGoToActivityID As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmuChartHidePrintZones As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmuChartShowPrintZones As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmuPrintZoneShowPrintZones As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmuPrintZoneHidePrintZones As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFilePrintBatchPrint As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFilePrintBatchPreview As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFilePrintBatchChangeBatchPrinter As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsbTaskShadowDisplay As System.Windows.Forms.ToolStripButton
+    Friend WithEvents mnuFileOpenShadowProject As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFileCloseShadowProject As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator32 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ReportsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuViewReportShadow As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmuChartDeleteAllEmptyRowsBelow As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ssSelectedNote As System.Windows.Forms.StatusStrip
+    Friend WithEvents ToolStripStatusLabel38 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ssNoteID As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ToolStripStatusLabel42 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ToolStripStatusLabel59 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ssNoteType As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ToolStripStatusLabel47 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ToolStripStatusLabel49 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ssNoteOwnerID As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ToolStripStatusLabel51 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ToolStripStatusLabel52 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ssNoteGUID As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ToolStripStatusLabel44 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents sslTaskNotes As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ToolStripStatusLabel50 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents sslBandNotes As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents mnuViewTableImpactedActivities As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuViewTableTasksModified As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuViewActivityReport As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmuBandSelectAllTasks As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuViewTableShadowProject As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ActivitiesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BandsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsbQuickEditNoteOnKeyPress As System.Windows.Forms.ToolStripButton
+    Friend WithEvents mnuChartActivityNoteQuickEdit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmuEditModNote As System.Windows.Forms.ToolStripMenuItem
+End Class

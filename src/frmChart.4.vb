@@ -1,0 +1,4 @@
+Partial Public Class frmChart
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,50 @@
+Partial Class frmImportP3Map
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents rbnSub1ActivityIDLevel3 As System.Windows.Forms.RadioButton
+    Friend WithEvents gbxLevel4 As System.Windows.Forms.Panel
+    Friend WithEvents rbnCode6Level4 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbnCode5Level4 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbnCode4Level4 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbnCode3Level4 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbnCode2Level4 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbnCode1Level4 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbnNameLevel4 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbnSub1ActivityIDLevel4 As System.Windows.Forms.RadioButton
+    Friend WithEvents gbxLevel5 As System.Windows.Forms.Panel
+    Friend WithEvents rbnCode6Level5 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbnCode5Level5 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbnCode4Level5 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbnCode3Level5 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbnCode2Level5 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbnCode1Level5 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbnNameLevel5 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbnSub1ActivityIDLevel5 As System.Windows.Forms.RadioButton
+    Friend WithEvents gbxLevel6 As System.Windows.Forms.Panel
+    Friend WithEvents rbnCode6Level6 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbnCode5Level6 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbnCode4Level6 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbnCode3Level6 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbnCode2Level6 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbnCode1Level6 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbnNameLevel6 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbnSub1ActivityIDLevel6 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbnNoLevel1 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbnNoLevel2 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbnNoLevel3 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbnNoLevel4 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbnNoLevel5 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbnNoLevel6 As System.Windows.Forms.RadioButton
+    Friend WithEvents Label52 As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents chkUseActivitySubFields As System.Windows.Forms.CheckBox
+    Friend WithEvents Label57 As System.Windows.Forms.Label
+    Friend WithEvents Label58 As System.Windows.Forms.Label
+    Friend WithEvents gbxSubFieldforActivityID As System.Windows.Forms.Panel
+    Friend WithEvents rbnUseCompleteFieldForActivityID As System.Windows.Forms.RadioButton
+    Friend WithEvents rbnSubField4ForActivityID As System.Windows.Forms.RadioButton
+    Friend WithEvents rbnSubField3ForActivityID As System.Windows.Forms.RadioButton
+    Friend WithEvents rbnSubField2ForActivityID As System.Windows.Forms.RadioButton
+    Friend WithEvents rbnSubField1ForActivityID As System.Windows.Forms.RadioButton
+    Friend WithEvents Label59 As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,53 @@
+Partial Class frmImportP3Map
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents btnSaveClose As System.Windows.Forms.Button
+    Friend WithEvents chkBreakActivityIDInto3SubFields As System.Windows.Forms.CheckBox
+    Friend WithEvents chkBreakActivityIDInto4SubFields As System.Windows.Forms.CheckBox
+    Friend WithEvents rbnSub4ActivityIDLevel1 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbnSub3ActivityIDLevel1 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbnSub2ActivityIDLevel1 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbnSub4ActivityIDLevel2 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbnSub3ActivityIDLevel2 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbnSub2ActivityIDLevel2 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbnSub4ActivityIDLevel3 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbnSub3ActivityIDLevel3 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbnSub2ActivityIDLevel3 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbnSub4ActivityIDLevel4 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbnSub3ActivityIDLevel4 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbnSub2ActivityIDLevel4 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbnSub4ActivityIDLevel5 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbnSub3ActivityIDLevel5 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbnSub2ActivityIDLevel5 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbnSub4ActivityIDLevel6 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbnSub3ActivityIDLevel6 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbnSub2ActivityIDLevel6 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbnNameLevel3 As System.Windows.Forms.RadioButton
+    Friend WithEvents btnImportWithMap As System.Windows.Forms.Button
+    Friend WithEvents nudActivityField1End As System.Windows.Forms.NumericUpDown
+    Friend WithEvents nudActivityField2End As System.Windows.Forms.NumericUpDown
+    Friend WithEvents nudActivityField3End As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label53 As System.Windows.Forms.Label
+    Friend WithEvents LineShape17 As Microsoft.VisualBasic.PowerPacks.LineShape
+    Friend WithEvents LineShape18 As Microsoft.VisualBasic.PowerPacks.LineShape
+    Friend WithEvents chkUseDescriptionField As System.Windows.Forms.CheckBox
+    Friend WithEvents nudDescriptionCharacters As System.Windows.Forms.NumericUpDown
+    Friend WithEvents LineShape22 As Microsoft.VisualBasic.PowerPacks.LineShape
+    Friend WithEvents LineShape21 As Microsoft.VisualBasic.PowerPacks.LineShape
+    Friend WithEvents LineShape20 As Microsoft.VisualBasic.PowerPacks.LineShape
+    Friend WithEvents LineShape19 As Microsoft.VisualBasic.PowerPacks.LineShape
+    Friend WithEvents txtDescription As System.Windows.Forms.TextBox
+    Friend WithEvents txtOD As System.Windows.Forms.TextBox
+    Friend WithEvents txtID As System.Windows.Forms.TextBox
+    Friend WithEvents txtRD As System.Windows.Forms.TextBox
+    Friend WithEvents txtES As System.Windows.Forms.TextBox
+    Friend WithEvents txtAS As System.Windows.Forms.TextBox
+    Friend WithEvents txtEF As System.Windows.Forms.TextBox
+    Friend WithEvents txtAF As System.Windows.Forms.TextBox
+    Friend WithEvents txtCode1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCode2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCode3 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCode4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCode5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCode6 As System.Windows.Forms.TextBox
+End Class

@@ -1,0 +1,55 @@
+Partial Class frmImportP6MapGrouping
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents rbnSubField3ForActivityID As System.Windows.Forms.RadioButton
+    Friend WithEvents rbnCode6Level2 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbnSubField4ForActivityID As System.Windows.Forms.RadioButton
+    Friend WithEvents rbnSubField2ForActivityID As System.Windows.Forms.RadioButton
+    Friend WithEvents rbnUseCompleteFieldForActivityID As System.Windows.Forms.RadioButton
+    Friend WithEvents rbnCode5Level2 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbnSubField1ForActivityID As System.Windows.Forms.RadioButton
+    Friend WithEvents rbnCode4Level2 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbnCode3Level3 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbnCode1Level2 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbnCode2Level3 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbnCode2Level2 As System.Windows.Forms.RadioButton
+    Friend WithEvents OpenFileDialog As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents rbnCode6Level1 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbnCode1Level3 As System.Windows.Forms.RadioButton
+    Friend WithEvents gbxLevel6 As Panel
+    Friend WithEvents rbnNoLevel6 As RadioButton
+    Friend WithEvents rbnCode6Level6 As RadioButton
+    Friend WithEvents rbnCode4Level6 As RadioButton
+    Friend WithEvents rbnCode3Level6 As RadioButton
+    Friend WithEvents rbnCode2Level6 As RadioButton
+    Friend WithEvents rbnCode1Level6 As RadioButton
+    Friend WithEvents rbnNameLevel6 As RadioButton
+    Friend WithEvents rbnSub1ActivityIDLevel6 As RadioButton
+    Friend WithEvents rbnSub2ActivityIDLevel6 As RadioButton
+    Friend WithEvents rbnSub3ActivityIDLevel6 As RadioButton
+    Friend WithEvents rbnSub4ActivityIDLevel6 As RadioButton
+    Friend WithEvents rbnCode5Level6 As RadioButton
+    Friend WithEvents rbnCode5Level1 As RadioButton
+    Friend WithEvents rbnNoLevel2 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbnCode3Level2 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbnCode2Level4 As RadioButton
+    Friend WithEvents rbnNameLevel2 As RadioButton
+    Friend WithEvents rbnCode3Level4 As RadioButton
+    Friend WithEvents rbnCode6Level3 As RadioButton
+    Friend WithEvents gbxLevel4 As Panel
+    Friend WithEvents rbnNoLevel4 As RadioButton
+    Friend WithEvents rbnCode6Level4 As RadioButton
+    Friend WithEvents rbnCode5Level4 As RadioButton
+    Friend WithEvents rbnCode4Level4 As RadioButton
+    Friend WithEvents rbnCode1Level4 As RadioButton
+    Friend WithEvents rbnNameLevel4 As RadioButton
+    Friend WithEvents rbnSub1ActivityIDLevel4 As RadioButton
+    Friend WithEvents rbnSub2ActivityIDLevel4 As RadioButton
+    Friend WithEvents rbnSub3ActivityIDLevel4 As RadioButton
+    Friend WithEvents rbnSub4ActivityIDLevel4 As RadioButton
+    Friend WithEvents rbnSub3ActivityIDLevel2 As RadioButton
+    Friend WithEvents rbnNoLevel3 As RadioButton
+    Friend WithEvents gbxLevel5 As Panel
+    Friend WithEvents rbnNoLevel5 As RadioButton
+    Friend WithEvents rbnCode6Level5 As RadioButton
+End Class

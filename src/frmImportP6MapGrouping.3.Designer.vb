@@ -1,0 +1,51 @@
+Partial Class frmImportP6MapGrouping
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents rbnCode5Level5 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbnCode4Level5 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbnCode3Level5 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbnCode2Level5 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbnCode1Level5 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbnNameLevel5 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbnSub1ActivityIDLevel5 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbnSub2ActivityIDLevel5 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbnSub3ActivityIDLevel5 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbnSub4ActivityIDLevel5 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbnCode4Level3 As System.Windows.Forms.RadioButton
+    Friend WithEvents nudActivityField1Start As System.Windows.Forms.NumericUpDown
+    Friend WithEvents nudActivityField2Start As System.Windows.Forms.NumericUpDown
+    Friend WithEvents nudActivityField3Start As System.Windows.Forms.NumericUpDown
+    Friend WithEvents rbnCode5Level3 As System.Windows.Forms.RadioButton
+    Friend WithEvents TableLayoutPanel1 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents Label35 As System.Windows.Forms.Label
+    Friend WithEvents Label36 As System.Windows.Forms.Label
+    Friend WithEvents Label37 As System.Windows.Forms.Label
+    Friend WithEvents txtCode1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCode2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCode3 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCode4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCode5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCode6 As System.Windows.Forms.TextBox
+    Friend WithEvents rbnNoLevel1 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbnCode2Level1 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbnCode1Level1 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbnSub3ActivityIDLevel3 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbnSub4ActivityIDLevel2 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbnCode4Level1 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbnCode3Level1 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbnNameLevel1 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbnSub2ActivityIDLevel2 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbnSub1ActivityIDLevel1 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbnSub2ActivityIDLevel1 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbnSub4ActivityIDLevel3 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbnSub1ActivityIDLevel3 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbnSub1ActivityIDLevel2 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbnSub3ActivityIDLevel1 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbnSub2ActivityIDLevel3 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbnSub4ActivityIDLevel1 As System.Windows.Forms.RadioButton
+End Class

@@ -1,0 +1,56 @@
+Partial Class frmPrintZone
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents txtInchesPerDay As System.Windows.Forms.TextBox
+    Friend WithEvents txtTotalDays As System.Windows.Forms.TextBox
+    Friend WithEvents txtEndDay As System.Windows.Forms.TextBox
+    Friend WithEvents txtStartDay As System.Windows.Forms.TextBox
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents txtInchesPerRow As System.Windows.Forms.TextBox
+    Friend WithEvents txtTotalRows As System.Windows.Forms.TextBox
+    Friend WithEvents txtEndRow As System.Windows.Forms.TextBox
+    Friend WithEvents txtStartRow As System.Windows.Forms.TextBox
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
+    Friend WithEvents btnPrint As System.Windows.Forms.Button
+    Friend WithEvents cboPrinter As System.Windows.Forms.ComboBox
+    Friend WithEvents cboOrientation As System.Windows.Forms.ComboBox
+    Friend WithEvents cboPageSize As System.Windows.Forms.ComboBox
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox5 As System.Windows.Forms.GroupBox
+    Friend WithEvents rbnLockScaleXDay As System.Windows.Forms.RadioButton
+    Friend WithEvents rbnLockScaleYRow As System.Windows.Forms.RadioButton
+    Friend WithEvents txtPrintMarginRight As System.Windows.Forms.TextBox
+    Friend WithEvents txtPrintMarginBottom As System.Windows.Forms.TextBox
+    Friend WithEvents txtPrintMarginTop As System.Windows.Forms.TextBox
+    Friend WithEvents txtPrintMarginLeft As System.Windows.Forms.TextBox
+    Friend WithEvents btnClose As System.Windows.Forms.Button
+    Friend WithEvents errProvider As System.Windows.Forms.ErrorProvider
+    Friend WithEvents chkPrintBatch As System.Windows.Forms.CheckBox
+    Friend WithEvents chkMarginDisplay As System.Windows.Forms.CheckBox
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents cboPrintQuality As System.Windows.Forms.ComboBox
+    Friend WithEvents cboPaperSource As System.Windows.Forms.ComboBox
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents chkPrintColor As System.Windows.Forms.CheckBox
+    Friend WithEvents prtProjectPreViewDialog As System.Windows.Forms.PrintPreviewDialog
+    Friend WithEvents btnDelete As System.Windows.Forms.Button
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents txtZoneID As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox6 As System.Windows.Forms.GroupBox
+    Friend WithEvents chkPrintCalendarOnRows As System.Windows.Forms.CheckBox
+    Friend WithEvents chkPrintCalendarAtBottom As System.Windows.Forms.CheckBox
+    Friend WithEvents chkPrintCalendarAtTop As System.Windows.Forms.CheckBox
+    Friend WithEvents GroupBox7 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox8 As System.Windows.Forms.GroupBox
+End Class

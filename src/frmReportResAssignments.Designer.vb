@@ -1,0 +1,74 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class frmReportResAssignments
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container
+        Dim ReportDataSource1 As Microsoft.Reporting.WinForms.ReportDataSource = New Microsoft.Reporting.WinForms.ReportDataSource
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmReportResAssignments))
+        Me.AssignmentsBindingSource = New System.Windows.Forms.BindingSource(Me.components)
+        Me.dsResourceAssignments = New Dalrelia.dsResourceAssignments
+        Me.ReportViewer1 = New Microsoft.Reporting.WinForms.ReportViewer
+        CType(Me.AssignmentsBindingSource, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.dsResourceAssignments, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'AssignmentsBindingSource
+        '
+        Me.AssignmentsBindingSource.DataMember = "Assignments"
+        Me.AssignmentsBindingSource.DataSource = Me.dsResourceAssignments
+        '
+        'dsResourceAssignments
+        '
+        Me.dsResourceAssignments.DataSetName = "dsResourceAssignments"
+        Me.dsResourceAssignments.SchemaSerializationMode = System.Data.SchemaSerializationMode.IncludeSchema
+        '
+        'ReportViewer1
+        '
+        Me.ReportViewer1.Dock = System.Windows.Forms.DockStyle.Fill
+        ReportDataSource1.Name = "dsResourceAssignments_Assignments"
+        ReportDataSource1.Value = Me.AssignmentsBindingSource
+        Me.ReportViewer1.LocalReport.DataSources.Add(ReportDataSource1)
+        Me.ReportViewer1.LocalReport.ReportEmbeddedResource = "Dalrelia.rptResAssignments.rdlc"
+        Me.ReportViewer1.Location = New System.Drawing.Point(0, 0)
+        Me.ReportViewer1.Name = "ReportViewer1"
+        Me.ReportViewer1.Size = New System.Drawing.Size(925, 536)
+        Me.ReportViewer1.TabIndex = 0
+        '
+        'frmReportResAssignments
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(925, 536)
+        Me.Controls.Add(Me.ReportViewer1)
+        Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.Name = "frmReportResAssignments"
+        Me.Text = "Report - Resource Assignments"
+        CType(Me.AssignmentsBindingSource, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.dsResourceAssignments, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents ReportViewer1 As Microsoft.Reporting.WinForms.ReportViewer
+    Friend WithEvents AssignmentsBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents dsResourceAssignments As Dalrelia.dsResourceAssignments
+End Class

@@ -1,0 +1,56 @@
+Partial Class frmTableAccountingBands
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents SplitContainer1 As System.Windows.Forms.SplitContainer
+    Friend WithEvents dgvBands As System.Windows.Forms.DataGridView
+    Friend WithEvents AccountingMethodBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents AccrualMethodTasksBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents SplitContainer2 As System.Windows.Forms.SplitContainer
+    Friend WithEvents dgvTasks As System.Windows.Forms.DataGridView
+    Friend WithEvents tvwBands As System.Windows.Forms.TreeView
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents btnGotoBand As System.Windows.Forms.Button
+    Friend WithEvents btnSaveSchema As System.Windows.Forms.Button
+    Friend WithEvents btnGotoActivity As System.Windows.Forms.Button
+    Friend WithEvents chkIncludeLinkInfo As System.Windows.Forms.CheckBox
+    Friend WithEvents btnSaveCSV As System.Windows.Forms.Button
+    Friend WithEvents btnClose As System.Windows.Forms.Button
+    Friend WithEvents btnSaveXML As System.Windows.Forms.Button
+    Friend WithEvents cmuTvwBands As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents cmuTvwBandsExpandAll As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tvwBandsCollapseAll As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SaveCSVFileDialog As System.Windows.Forms.SaveFileDialog
+    Friend WithEvents SaveXMLFileDialog As System.Windows.Forms.SaveFileDialog
+    Friend WithEvents TaskIDDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents NameDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents StartDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents FinishDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DurationDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents PlannedValueDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents EarnedValueDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ActualCostDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents AccrualMethodDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents AccrualDateDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TotalSlackDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TotalFloatDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents UpdatedStartDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents UpdatedFinishDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents BandSpanStartDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents BandSpanEndDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents EarlyStartDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents EarlyFinishDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents LateStartDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents LateFinishDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ActualStartDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ActualFinishDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ActivityIDDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ModifiedDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ModifiedNoteDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DurationTypeDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DurationCompleteDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DurationRemainingDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents CriticalDataGridViewCheckBoxColumn As System.Windows.Forms.DataGridViewCheckBoxColumn
+    Friend WithEvents ImpactedDataGridViewCheckBoxColumn As System.Windows.Forms.DataGridViewCheckBoxColumn
+    Friend WithEvents RestrictedDataGridViewCheckBoxColumn As System.Windows.Forms.DataGridViewCheckBoxColumn
+    Friend WithEvents FrozenDataGridViewCheckBoxColumn As System.Windows.Forms.DataGridViewCheckBoxColumn
+End Class

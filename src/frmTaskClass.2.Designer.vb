@@ -1,0 +1,57 @@
+Partial Class frmTaskClass
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents txtMileStoneNameColor As System.Windows.Forms.TextBox
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox6 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents Label187 As System.Windows.Forms.Label
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents Label186 As System.Windows.Forms.Label
+    Friend WithEvents txtMileStoneCompleteColor As System.Windows.Forms.TextBox
+    Friend WithEvents tbarMileStoneFillTransparency As System.Windows.Forms.TrackBar
+    Friend WithEvents txtMileStoneFillColor As System.Windows.Forms.TextBox
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox7 As System.Windows.Forms.GroupBox
+    Friend WithEvents rbnMileStoneLocationDayEnd As System.Windows.Forms.RadioButton
+    Friend WithEvents rbnMileStoneLocationDayCenter As System.Windows.Forms.RadioButton
+    Friend WithEvents rbnMileStoneLocationDayStart As System.Windows.Forms.RadioButton
+    Friend WithEvents cboTaskLineStyle As System.Windows.Forms.ComboBox
+    Friend WithEvents cboTaskProgressLineStyle As System.Windows.Forms.ComboBox
+    Friend WithEvents txtTaskNameBorderColor As System.Windows.Forms.TextBox
+    Friend WithEvents Label180 As System.Windows.Forms.Label
+    Friend WithEvents txtTaskNameBackColor As System.Windows.Forms.TextBox
+    Friend WithEvents Label181 As System.Windows.Forms.Label
+    Friend WithEvents chkTaskNameShowBorder As System.Windows.Forms.CheckBox
+    Friend WithEvents chkMileStoneNameShowBorder As System.Windows.Forms.CheckBox
+    Friend WithEvents txtMileStoneNameBorderColor As System.Windows.Forms.TextBox
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents txtMileStoneNameBackColor As System.Windows.Forms.TextBox
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents tbarTaskNameBackTransparency As System.Windows.Forms.TrackBar
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents tbarMileStoneNameBackTransparency As System.Windows.Forms.TrackBar
+    Friend WithEvents nudTaskNameBorderWidth As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label26 As System.Windows.Forms.Label
+    Friend WithEvents nudMileStoneNameBorderWidth As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents pbxTaskName As System.Windows.Forms.PictureBox
+    Friend WithEvents pbxMileStoneName As System.Windows.Forms.PictureBox
+    Friend WithEvents nudTaskNameMinLength As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents nudMileStoneNameMinLength As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents gbxNormalTaskStyle As System.Windows.Forms.GroupBox
+    Friend WithEvents rbnTaskStyleRectangle As System.Windows.Forms.RadioButton
+    Friend WithEvents rbnTaskStyleLineSqRnd As System.Windows.Forms.RadioButton
+    Friend WithEvents rbnTaskStyleLineRound As System.Windows.Forms.RadioButton
+    Friend WithEvents rbnTaskStyleLineSquare As System.Windows.Forms.RadioButton
+    Friend WithEvents btnCancel As System.Windows.Forms.Button
+    Friend WithEvents Label30 As System.Windows.Forms.Label
+End Class
