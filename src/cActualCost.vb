@@ -879,3 +879,6 @@ End Class
         End Try
     End Function
 End Class
+
+<Serializable()> Public Class cActualCost
+End Class

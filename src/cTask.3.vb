@@ -71,9 +71,7 @@ Partial Public Class cTask
 
     Dim mDelete As Boolean 'Flag for deletion of an activity
     Dim mToolTip As ToolTip
-    Dim mHiddenWorkDays As New colCalendarDays
 
-    Dim mcolHiddenWorkDays As New ArrayList
 
     Dim mTaskSpanChange As Boolean = True
     Dim mTaskCalendarChange As Boolean 'Used in Task start & finish date property changes

@@ -51,8 +51,8 @@ Imports Dalrelia.DalreliaGeneral
     <NonSerialized()> Private mDisplayProperties As cProperties
 
     <System.NonSerialized()> Private mCalSpan As cCalendarSpan
-    <System.NonSerialized()> Private mHiddenWorkDays As colCalendarDays
-    <System.NonSerialized()> Private mcolHiddenWorkDays As ArrayList
+    <System.NonSerialized()> Private mHiddenWorkDays As New colCalendarDays
+    <System.NonSerialized()> Private mcolHiddenWorkDays As New ArrayList
     <System.NonSerialized()> Private mHiddensWorkDayCount As Integer
 
     Private mOutlineString As String

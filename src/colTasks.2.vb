@@ -7,13 +7,9 @@ Partial Public Class colTasks
     ''' mProject, mTaskList and the two date lists are excluded from serialization. After
     ''' deserializing, they stay Nothing until set again.
     ''' </summary>
-    <NonSerializedAttribute()> Private mProject As cDalreliaProject
-    <NonSerializedAttribute()> Private mTaskList As IList(Of cTask)
     ''' <summary>
     ''' These lists are keyed by String, so their order is string order, not date order.
     ''' </summary>
-    <NonSerializedAttribute()> Private mTasksByStartDate As SortedList(Of String, cTask)
-    <NonSerializedAttribute()> Private mTasksByFinishDate As SortedList(Of String, cTask)
     Public Sub ShadowTasksClose()
         For Each lTask In mTaskList
             lTask.ShadowTask = Nothing

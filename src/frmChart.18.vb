@@ -12,7 +12,6 @@ Partial Public Class frmChart
 
     #Region " Class Level Variables "
 
-    Private Property pbxChart As PictureBox
 
 #End Region
 

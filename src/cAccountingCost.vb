@@ -1,0 +1,5 @@
+<Serializable()> Public Class cAccountingCost
+End Class
+
+<Serializable()> Public Class colAccountingCosts
+End Class

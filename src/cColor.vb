@@ -1,0 +1,2 @@
+Public Class cColor
+End Class

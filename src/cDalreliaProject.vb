@@ -1,0 +1,2 @@
+<Serializable()> Public Class cDalreliaProject
+End Class

@@ -1,0 +1,2 @@
+Public Class cGanttBar
+End Class

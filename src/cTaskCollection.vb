@@ -1,0 +1,2 @@
+Public Class cTaskCollection
+End Class

@@ -1,0 +1,2 @@
+Public Class colDalreliaProjects
+End Class

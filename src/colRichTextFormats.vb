@@ -1,0 +1,5 @@
+Public Class colRichTextFormats
+End Class
+
+Public Class colRichTextColors
+End Class

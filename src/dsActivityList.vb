@@ -1,0 +1,3 @@
+Partial Public Class dsActivityList
+    Inherits DataSet
+End Class

@@ -1,0 +1,3 @@
+Partial Public Class dsResourceAssignments
+    Inherits DataSet
+End Class

@@ -1,0 +1,3 @@
+Partial Public Class dsTrendData
+    Inherits DataSet
+End Class

@@ -1,0 +1,2 @@
+Public Class frmImportP3DbfMapGrouping
+End Class

@@ -1,0 +1,2 @@
+Public Class frmImportP6MapSuccessors
+End Class

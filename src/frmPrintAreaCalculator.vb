@@ -1,0 +1,2 @@
+Public Class frmPrintAreaCalculator
+End Class

@@ -1,0 +1,2 @@
+Public Class frmProjectStatus
+End Class

@@ -1,0 +1,2 @@
+Public Class frmProperties
+End Class

@@ -1,0 +1,2 @@
+Public Class frmPropertiesChart
+End Class

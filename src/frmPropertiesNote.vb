@@ -1,0 +1,2 @@
+Public Class frmPropertiesNote
+End Class

@@ -1,0 +1,2 @@
+Public Class frmSearchActivitiesByNumber
+End Class

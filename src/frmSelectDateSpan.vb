@@ -1,0 +1,2 @@
+Public Class frmSelectDateSpan
+End Class

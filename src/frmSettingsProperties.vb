@@ -1,0 +1,2 @@
+Public Class frmSettingsProperties
+End Class

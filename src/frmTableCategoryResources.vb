@@ -1,0 +1,2 @@
+Public Class frmTableCategoryResources
+End Class

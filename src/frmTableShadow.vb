@@ -1,0 +1,2 @@
+Public Class frmTableShadow
+End Class

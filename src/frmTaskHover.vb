@@ -1,0 +1,2 @@
+Public Class frmTaskHover
+End Class

@@ -1,0 +1,2 @@
+Public Class frmUsers
+End Class

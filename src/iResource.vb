@@ -1,0 +1,2 @@
+Public Interface iResource
+End Interface
