@@ -13,11 +13,6 @@ Friend Enum AuthenticatedLicenseStatus
     InvalidKey
     InvalidSignature
 End Enum
-Friend Enum EvaluationDialogResult
-    [Exit]
-    [Continue]
-    InstallLicense
-End Enum
 Friend Enum TextEncoding
     Hex
     Base32
