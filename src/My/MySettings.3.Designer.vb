@@ -185,6 +185,42 @@ Namespace My
                 Me("TaskDefaultProgressWidthInches") = value
             End Set
         End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("ForwardDiagonal")>  _
+        Public Property TaskDefaultProgressHatchStyle() As Global.System.Drawing.Drawing2D.HatchStyle
+            Get
+                Return CType(Me("TaskDefaultProgressHatchStyle"),Global.System.Drawing.Drawing2D.HatchStyle)
+            End Get
+            Set
+                Me("TaskDefaultProgressHatchStyle") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Green")>  _
+        Public Property TaskDefaultProgressHatchForegroundColor() As Global.System.Drawing.Color
+            Get
+                Return CType(Me("TaskDefaultProgressHatchForegroundColor"),Global.System.Drawing.Color)
+            End Get
+            Set
+                Me("TaskDefaultProgressHatchForegroundColor") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("White")>  _
+        Public Property TaskDefaultProgressHatchBackgroundColor() As Global.System.Drawing.Color
+            Get
+                Return CType(Me("TaskDefaultProgressHatchBackgroundColor"),Global.System.Drawing.Color)
+            End Get
+            Set
+                Me("TaskDefaultProgressHatchBackgroundColor") = value
+            End Set
+        End Property
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _

@@ -29,6 +29,18 @@ Namespace My
 
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("False")>  _
+        Public Property DisplayTaskActivityIDs() As Boolean
+            Get
+                Return CType(Me("DisplayTaskActivityIDs"),Boolean)
+            End Get
+            Set
+                Me("DisplayTaskActivityIDs") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.Configuration.DefaultSettingValueAttribute("True")>  _
         Public Property DisplayTaskNames() As Boolean
             Get
@@ -662,6 +674,30 @@ Namespace My
 
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("0")>  _
+        Public Property DalreliaTasksDateMinGap() As Integer
+            Get
+                Return CType(Me("DalreliaTasksDateMinGap"),Integer)
+            End Get
+            Set
+                Me("DalreliaTasksDateMinGap") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("False")>  _
+        Public Property DalreliaTasksNameResetToTaskLength() As Boolean
+            Get
+                Return CType(Me("DalreliaTasksNameResetToTaskLength"),Boolean)
+            End Get
+            Set
+                Me("DalreliaTasksNameResetToTaskLength") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.Configuration.DefaultSettingValueAttribute("True")>  _
         Public Property ImageDefaultDisplayBorderLine() As Boolean
             Get
@@ -825,6 +861,191 @@ Namespace My
             End Get
             Set
                 Me("CalendarFillColor") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("0")>  _
+        Public Property CalendarFillTransparency() As Integer
+            Get
+                Return CType(Me("CalendarFillTransparency"),Integer)
+            End Get
+            Set
+                Me("CalendarFillTransparency") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+        Public Property P6ActivitiesLastXmlFileName() As String
+            Get
+                Return CType(Me("P6ActivitiesLastXmlFileName"),String)
+            End Get
+            Set
+                Me("P6ActivitiesLastXmlFileName") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+        Public Property P6ActivitiesLastXMLFileLocation() As String
+            Get
+                Return CType(Me("P6ActivitiesLastXMLFileLocation"),String)
+            End Get
+            Set
+                Me("P6ActivitiesLastXMLFileLocation") = value
+            End Set
+        End Property
+
+        ''' <summary>
+        ''' The designer text of the map forms is "ID", but the activity ID element of a P6 XML file is
+        ''' "Id" (element names are case sensitive; the WBS and project readers already use "Id"). With
+        ''' "ID" no activity would get its ID, so the default is "Id".
+        ''' </summary>
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Id")>  _
+        Public Property P6ActivityIDName() As String
+            Get
+                Return CType(Me("P6ActivityIDName"),String)
+            End Get
+            Set
+                Me("P6ActivityIDName") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Name")>  _
+        Public Property P6ActivityDescriptionName() As String
+            Get
+                Return CType(Me("P6ActivityDescriptionName"),String)
+            End Get
+            Set
+                Me("P6ActivityDescriptionName") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("0")>  _
+        Public Property P6ActivityIDFromField() As Integer
+            Get
+                Return CType(Me("P6ActivityIDFromField"),Integer)
+            End Get
+            Set
+                Me("P6ActivityIDFromField") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("1")>  _
+        Public Property P6ActivityIDSubField1EndPos() As Integer
+            Get
+                Return CType(Me("P6ActivityIDSubField1EndPos"),Integer)
+            End Get
+            Set
+                Me("P6ActivityIDSubField1EndPos") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("1")>  _
+        Public Property P6ActivityIDSubField1GroupLevel() As Integer
+            Get
+                Return CType(Me("P6ActivityIDSubField1GroupLevel"),Integer)
+            End Get
+            Set
+                Me("P6ActivityIDSubField1GroupLevel") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("1")>  _
+        Public Property P6ActivityIDSubField1StartPos() As Integer
+            Get
+                Return CType(Me("P6ActivityIDSubField1StartPos"),Integer)
+            End Get
+            Set
+                Me("P6ActivityIDSubField1StartPos") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("2")>  _
+        Public Property P6ActivityIDSubField2EndPos() As Integer
+            Get
+                Return CType(Me("P6ActivityIDSubField2EndPos"),Integer)
+            End Get
+            Set
+                Me("P6ActivityIDSubField2EndPos") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("2")>  _
+        Public Property P6ActivityIDSubField2GroupLevel() As Integer
+            Get
+                Return CType(Me("P6ActivityIDSubField2GroupLevel"),Integer)
+            End Get
+            Set
+                Me("P6ActivityIDSubField2GroupLevel") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("2")>  _
+        Public Property P6ActivityIDSubField2StartPos() As Integer
+            Get
+                Return CType(Me("P6ActivityIDSubField2StartPos"),Integer)
+            End Get
+            Set
+                Me("P6ActivityIDSubField2StartPos") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("3")>  _
+        Public Property P6ActivityIDSubField3EndPos() As Integer
+            Get
+                Return CType(Me("P6ActivityIDSubField3EndPos"),Integer)
+            End Get
+            Set
+                Me("P6ActivityIDSubField3EndPos") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("3")>  _
+        Public Property P6ActivityIDSubField3GroupLevel() As Integer
+            Get
+                Return CType(Me("P6ActivityIDSubField3GroupLevel"),Integer)
+            End Get
+            Set
+                Me("P6ActivityIDSubField3GroupLevel") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("3")>  _
+        Public Property P6ActivityIDSubField3StartPos() As Integer
+            Get
+                Return CType(Me("P6ActivityIDSubField3StartPos"),Integer)
+            End Get
+            Set
+                Me("P6ActivityIDSubField3StartPos") = value
             End Set
         End Property
     End Class

@@ -53,6 +53,557 @@ Namespace My
 
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+        Public Property P3ActivitiesLastXmlFileName() As String
+            Get
+                Return CType(Me("P3ActivitiesLastXmlFileName"),String)
+            End Get
+            Set
+                Me("P3ActivitiesLastXmlFileName") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+        Public Property P3ActivitiesLastXMLFileLocation() As String
+            Get
+                Return CType(Me("P3ActivitiesLastXMLFileLocation"),String)
+            End Get
+            Set
+                Me("P3ActivitiesLastXMLFileLocation") = value
+            End Set
+        End Property
+
+        ''' <summary>
+        ''' The P3 XML rows name their fields as the P3 tables do (ACT, TITLE, OD, RD, ES, EF, AS, AF;
+        ''' see MainModule.DisplayXMLActivities). The map form's designer text ("ID", "Description")
+        ''' names no element of such a row, so the defaults are the P3 field names.
+        ''' </summary>
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("ACT")>  _
+        Public Property P3ActivityIDName() As String
+            Get
+                Return CType(Me("P3ActivityIDName"),String)
+            End Get
+            Set
+                Me("P3ActivityIDName") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("TITLE")>  _
+        Public Property P3ActivityDescriptionName() As String
+            Get
+                Return CType(Me("P3ActivityDescriptionName"),String)
+            End Get
+            Set
+                Me("P3ActivityDescriptionName") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("OD")>  _
+        Public Property P3OriginalDurationName() As String
+            Get
+                Return CType(Me("P3OriginalDurationName"),String)
+            End Get
+            Set
+                Me("P3OriginalDurationName") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("RD")>  _
+        Public Property P3RemainingDurationName() As String
+            Get
+                Return CType(Me("P3RemainingDurationName"),String)
+            End Get
+            Set
+                Me("P3RemainingDurationName") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("ES")>  _
+        Public Property P3EarlyStartName() As String
+            Get
+                Return CType(Me("P3EarlyStartName"),String)
+            End Get
+            Set
+                Me("P3EarlyStartName") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("AS")>  _
+        Public Property P3ActualStartName() As String
+            Get
+                Return CType(Me("P3ActualStartName"),String)
+            End Get
+            Set
+                Me("P3ActualStartName") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("EF")>  _
+        Public Property P3EarlyFinishName() As String
+            Get
+                Return CType(Me("P3EarlyFinishName"),String)
+            End Get
+            Set
+                Me("P3EarlyFinishName") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("AF")>  _
+        Public Property P3ActualFinishName() As String
+            Get
+                Return CType(Me("P3ActualFinishName"),String)
+            End Get
+            Set
+                Me("P3ActualFinishName") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("0")>  _
+        Public Property P3UseDescriptionFieldNCharactersForGrouping() As Integer
+            Get
+                Return CType(Me("P3UseDescriptionFieldNCharactersForGrouping"),Integer)
+            End Get
+            Set
+                Me("P3UseDescriptionFieldNCharactersForGrouping") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("0")>  _
+        Public Property P3ActivityIDFromField() As Integer
+            Get
+                Return CType(Me("P3ActivityIDFromField"),Integer)
+            End Get
+            Set
+                Me("P3ActivityIDFromField") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("False")>  _
+        Public Property P3ActivityIDUseSubFields() As Boolean
+            Get
+                Return CType(Me("P3ActivityIDUseSubFields"),Boolean)
+            End Get
+            Set
+                Me("P3ActivityIDUseSubFields") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("False")>  _
+        Public Property P3GroupByActivityIDSubFields1() As Boolean
+            Get
+                Return CType(Me("P3GroupByActivityIDSubFields1"),Boolean)
+            End Get
+            Set
+                Me("P3GroupByActivityIDSubFields1") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("False")>  _
+        Public Property P3GroupByActivityIDSubFields2() As Boolean
+            Get
+                Return CType(Me("P3GroupByActivityIDSubFields2"),Boolean)
+            End Get
+            Set
+                Me("P3GroupByActivityIDSubFields2") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("False")>  _
+        Public Property P3GroupByActivityIDSubFields3() As Boolean
+            Get
+                Return CType(Me("P3GroupByActivityIDSubFields3"),Boolean)
+            End Get
+            Set
+                Me("P3GroupByActivityIDSubFields3") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("False")>  _
+        Public Property P3GroupByActivityIDSubFields4() As Boolean
+            Get
+                Return CType(Me("P3GroupByActivityIDSubFields4"),Boolean)
+            End Get
+            Set
+                Me("P3GroupByActivityIDSubFields4") = value
+            End Set
+        End Property
+
+        ''' <summary>
+        ''' The sub-field positions go straight into the map form's NumericUpDown boxes (start 1 to 9, end of
+        ''' field 2 from 2, ends of fields 3 and 4 from 3, up to 10); 0 is out of range there and is no
+        ''' position for Mid$. The defaults split a 10-character ID into characters 1, 2, 3 and 4-10, as the
+        ''' P6 sub-field 4 defaults do.
+        ''' </summary>
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("1")>  _
+        Public Property P3ActivityIDSubField1EndPos() As Integer
+            Get
+                Return CType(Me("P3ActivityIDSubField1EndPos"),Integer)
+            End Get
+            Set
+                Me("P3ActivityIDSubField1EndPos") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("1")>  _
+        Public Property P3ActivityIDSubField1GroupLevel() As Integer
+            Get
+                Return CType(Me("P3ActivityIDSubField1GroupLevel"),Integer)
+            End Get
+            Set
+                Me("P3ActivityIDSubField1GroupLevel") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("1")>  _
+        Public Property P3ActivityIDSubField1StartPos() As Integer
+            Get
+                Return CType(Me("P3ActivityIDSubField1StartPos"),Integer)
+            End Get
+            Set
+                Me("P3ActivityIDSubField1StartPos") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("2")>  _
+        Public Property P3ActivityIDSubField2EndPos() As Integer
+            Get
+                Return CType(Me("P3ActivityIDSubField2EndPos"),Integer)
+            End Get
+            Set
+                Me("P3ActivityIDSubField2EndPos") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("2")>  _
+        Public Property P3ActivityIDSubField2GroupLevel() As Integer
+            Get
+                Return CType(Me("P3ActivityIDSubField2GroupLevel"),Integer)
+            End Get
+            Set
+                Me("P3ActivityIDSubField2GroupLevel") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("2")>  _
+        Public Property P3ActivityIDSubField2StartPos() As Integer
+            Get
+                Return CType(Me("P3ActivityIDSubField2StartPos"),Integer)
+            End Get
+            Set
+                Me("P3ActivityIDSubField2StartPos") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("3")>  _
+        Public Property P3ActivityIDSubField3EndPos() As Integer
+            Get
+                Return CType(Me("P3ActivityIDSubField3EndPos"),Integer)
+            End Get
+            Set
+                Me("P3ActivityIDSubField3EndPos") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("3")>  _
+        Public Property P3ActivityIDSubField3GroupLevel() As Integer
+            Get
+                Return CType(Me("P3ActivityIDSubField3GroupLevel"),Integer)
+            End Get
+            Set
+                Me("P3ActivityIDSubField3GroupLevel") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("3")>  _
+        Public Property P3ActivityIDSubField3StartPos() As Integer
+            Get
+                Return CType(Me("P3ActivityIDSubField3StartPos"),Integer)
+            End Get
+            Set
+                Me("P3ActivityIDSubField3StartPos") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("10")>  _
+        Public Property P3ActivityIDSubField4EndPos() As Integer
+            Get
+                Return CType(Me("P3ActivityIDSubField4EndPos"),Integer)
+            End Get
+            Set
+                Me("P3ActivityIDSubField4EndPos") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("4")>  _
+        Public Property P3ActivityIDSubField4GroupLevel() As Integer
+            Get
+                Return CType(Me("P3ActivityIDSubField4GroupLevel"),Integer)
+            End Get
+            Set
+                Me("P3ActivityIDSubField4GroupLevel") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("4")>  _
+        Public Property P3ActivityIDSubField4StartPos() As Integer
+            Get
+                Return CType(Me("P3ActivityIDSubField4StartPos"),Integer)
+            End Get
+            Set
+                Me("P3ActivityIDSubField4StartPos") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("False")>  _
+        Public Property P3SuccessorIncludeRelationships() As Boolean
+            Get
+                Return CType(Me("P3SuccessorIncludeRelationships"),Boolean)
+            End Get
+            Set
+                Me("P3SuccessorIncludeRelationships") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+        Public Property P3SuccessorsLastXmlFileName() As String
+            Get
+                Return CType(Me("P3SuccessorsLastXmlFileName"),String)
+            End Get
+            Set
+                Me("P3SuccessorsLastXmlFileName") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+        Public Property P3SuccessorsLastXMLFileLocation() As String
+            Get
+                Return CType(Me("P3SuccessorsLastXMLFileLocation"),String)
+            End Get
+            Set
+                Me("P3SuccessorsLastXMLFileLocation") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Row")>  _
+        Public Property P3SuccessorRecordName() As String
+            Get
+                Return CType(Me("P3SuccessorRecordName"),String)
+            End Get
+            Set
+                Me("P3SuccessorRecordName") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("ACT")>  _
+        Public Property P3SuccessorPredecessorActivityIDName() As String
+            Get
+                Return CType(Me("P3SuccessorPredecessorActivityIDName"),String)
+            End Get
+            Set
+                Me("P3SuccessorPredecessorActivityIDName") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("SUC")>  _
+        Public Property P3SuccessorActivityIDName() As String
+            Get
+                Return CType(Me("P3SuccessorActivityIDName"),String)
+            End Get
+            Set
+                Me("P3SuccessorActivityIDName") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("REL")>  _
+        Public Property P3SuccessorRelationTypeName() As String
+            Get
+                Return CType(Me("P3SuccessorRelationTypeName"),String)
+            End Get
+            Set
+                Me("P3SuccessorRelationTypeName") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("LAG")>  _
+        Public Property P3SuccessorRelationLagDaysName() As String
+            Get
+                Return CType(Me("P3SuccessorRelationLagDaysName"),String)
+            End Get
+            Set
+                Me("P3SuccessorRelationLagDaysName") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("False")>  _
+        Public Property P3CodeIncludeActivityCodes() As Boolean
+            Get
+                Return CType(Me("P3CodeIncludeActivityCodes"),Boolean)
+            End Get
+            Set
+                Me("P3CodeIncludeActivityCodes") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+        Public Property P3CodesLastXmlFileName() As String
+            Get
+                Return CType(Me("P3CodesLastXmlFileName"),String)
+            End Get
+            Set
+                Me("P3CodesLastXmlFileName") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+        Public Property P3CodesLastXmlFileLocation() As String
+            Get
+                Return CType(Me("P3CodesLastXmlFileLocation"),String)
+            End Get
+            Set
+                Me("P3CodesLastXmlFileLocation") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Code")>  _
+        Public Property P3CodeRecordName() As String
+            Get
+                Return CType(Me("P3CodeRecordName"),String)
+            End Get
+            Set
+                Me("P3CodeRecordName") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("ID")>  _
+        Public Property P3CodeActivityIDName() As String
+            Get
+                Return CType(Me("P3CodeActivityIDName"),String)
+            End Get
+            Set
+                Me("P3CodeActivityIDName") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Code")>  _
+        Public Property P3CodeActivityCodeName() As String
+            Get
+                Return CType(Me("P3CodeActivityCodeName"),String)
+            End Get
+            Set
+                Me("P3CodeActivityCodeName") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Value")>  _
+        Public Property P3CodeActivityCodeValueName() As String
+            Get
+                Return CType(Me("P3CodeActivityCodeValueName"),String)
+            End Get
+            Set
+                Me("P3CodeActivityCodeValueName") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Description")>  _
+        Public Property P3CodeActivityCodeDescriptionName() As String
+            Get
+                Return CType(Me("P3CodeActivityCodeDescriptionName"),String)
+            End Get
+            Set
+                Me("P3CodeActivityCodeDescriptionName") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.Configuration.DefaultSettingValueAttribute("Blue")>  _
         Public Property ColorChartBandLineEnd() As Global.System.Drawing.Color
             Get
@@ -96,6 +647,54 @@ Namespace My
             End Get
             Set
                 Me("ColorChartBandLineToParentTransparency") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Yellow")>  _
+        Public Property ColorChartBandSelected() As Global.System.Drawing.Color
+            Get
+                Return CType(Me("ColorChartBandSelected"),Global.System.Drawing.Color)
+            End Get
+            Set
+                Me("ColorChartBandSelected") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("125")>  _
+        Public Property ColorChartBandSelectedTransparency() As Integer
+            Get
+                Return CType(Me("ColorChartBandSelectedTransparency"),Integer)
+            End Get
+            Set
+                Me("ColorChartBandSelectedTransparency") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Orange")>  _
+        Public Property ColorChartBandActive() As Global.System.Drawing.Color
+            Get
+                Return CType(Me("ColorChartBandActive"),Global.System.Drawing.Color)
+            End Get
+            Set
+                Me("ColorChartBandActive") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("125")>  _
+        Public Property ColorChartBandActiveTransparency() As Integer
+            Get
+                Return CType(Me("ColorChartBandActiveTransparency"),Integer)
+            End Get
+            Set
+                Me("ColorChartBandActiveTransparency") = value
             End Set
         End Property
 
@@ -192,6 +791,21 @@ Namespace My
             End Get
             Set
                 Me("BandDefaultBarEndHeightInches") = value
+            End Set
+        End Property
+
+        ''' <summary>
+        ''' frmBandNew keeps a typed length only when it is more than 7 days, so the default is above 7.
+        ''' </summary>
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("10")>  _
+        Public Property BandDefaultNewBarLengthDays() As Integer
+            Get
+                Return CType(Me("BandDefaultNewBarLengthDays"),Integer)
+            End Get
+            Set
+                Me("BandDefaultNewBarLengthDays") = value
             End Set
         End Property
 

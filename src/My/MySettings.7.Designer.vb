@@ -303,9 +303,14 @@ Namespace My
             End Set
         End Property
 
+        ''' <summary>
+        ''' Holds an eMSP07DurationUnits value. 0 is no member of it, and with 0 the task reader
+        ''' rejects every task that has a duration ("Invalid Duration Format"). The reader stores
+        ''' planned and remaining durations in minutes, so the default is Minutes (3).
+        ''' </summary>
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("0")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("3")>  _
         Public Property MSP07ActivityDurationUnits() As Integer
             Get
                 Return CType(Me("MSP07ActivityDurationUnits"),Integer)

@@ -545,6 +545,78 @@ Namespace My
 
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("480")>  _
+        Public Property MSP07ProjectWorkMinutesPerDay() As Integer
+            Get
+                Return CType(Me("MSP07ProjectWorkMinutesPerDay"),Integer)
+            End Get
+            Set
+                Me("MSP07ProjectWorkMinutesPerDay") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("MinutesPerDay")>  _
+        Public Property MSP07ProjectWorkMinutesPerDayName() As String
+            Get
+                Return CType(Me("MSP07ProjectWorkMinutesPerDayName"),String)
+            End Get
+            Set
+                Me("MSP07ProjectWorkMinutesPerDayName") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("2400")>  _
+        Public Property MSP07ProjectWorkMinutesPerWeek() As Integer
+            Get
+                Return CType(Me("MSP07ProjectWorkMinutesPerWeek"),Integer)
+            End Get
+            Set
+                Me("MSP07ProjectWorkMinutesPerWeek") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("MinutesPerWeek")>  _
+        Public Property MSP07ProjectWorkMinutesPerWeekName() As String
+            Get
+                Return CType(Me("MSP07ProjectWorkMinutesPerWeekName"),String)
+            End Get
+            Set
+                Me("MSP07ProjectWorkMinutesPerWeekName") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("20")>  _
+        Public Property MSP07ProjectWorkDaysPerMonth() As Integer
+            Get
+                Return CType(Me("MSP07ProjectWorkDaysPerMonth"),Integer)
+            End Get
+            Set
+                Me("MSP07ProjectWorkDaysPerMonth") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("DaysPerMonth")>  _
+        Public Property MSP07ProjectWorkDaysPerMonthName() As String
+            Get
+                Return CType(Me("MSP07ProjectWorkDaysPerMonthName"),String)
+            End Get
+            Set
+                Me("MSP07ProjectWorkDaysPerMonthName") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.Configuration.DefaultSettingValueAttribute("False")>  _
         Public Property DisplayNegFreeSlackHighlighted() As Boolean
             Get
@@ -588,6 +660,54 @@ Namespace My
             End Get
             Set
                 Me("AccountingDefaultWorkUnits") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+        Public Property AccountingDefaultProjectNumber() As String
+            Get
+                Return CType(Me("AccountingDefaultProjectNumber"),String)
+            End Get
+            Set
+                Me("AccountingDefaultProjectNumber") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("False")>  _
+        Public Property AccountingConcatenateAccountNumber() As Boolean
+            Get
+                Return CType(Me("AccountingConcatenateAccountNumber"),Boolean)
+            End Get
+            Set
+                Me("AccountingConcatenateAccountNumber") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("-")>  _
+        Public Property AccountingConcatenateSeparator() As String
+            Get
+                Return CType(Me("AccountingConcatenateSeparator"),String)
+            End Get
+            Set
+                Me("AccountingConcatenateSeparator") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+        Public Property AccountingLastAccountNumber() As String
+            Get
+                Return CType(Me("AccountingLastAccountNumber"),String)
+            End Get
+            Set
+                Me("AccountingLastAccountNumber") = value
             End Set
         End Property
 
@@ -840,6 +960,286 @@ Namespace My
             End Get
             Set
                 Me("P3SuccessorsLastDbfFileName") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+        Public Property P3SuccessorsLastDbfFileLocation() As String
+            Get
+                Return CType(Me("P3SuccessorsLastDbfFileLocation"),String)
+            End Get
+            Set
+                Me("P3SuccessorsLastDbfFileLocation") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+        Public Property P3ResourcesLastDbfFileName() As String
+            Get
+                Return CType(Me("P3ResourcesLastDbfFileName"),String)
+            End Get
+            Set
+                Me("P3ResourcesLastDbfFileName") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+        Public Property P3ResourcesLastDbfFileLocation() As String
+            Get
+                Return CType(Me("P3ResourcesLastDbfFileLocation"),String)
+            End Get
+            Set
+                Me("P3ResourcesLastDbfFileLocation") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+        Public Property P3CostsLastDbfFileName() As String
+            Get
+                Return CType(Me("P3CostsLastDbfFileName"),String)
+            End Get
+            Set
+                Me("P3CostsLastDbfFileName") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+        Public Property P3CostsLastDbfFileLocation() As String
+            Get
+                Return CType(Me("P3CostsLastDbfFileLocation"),String)
+            End Get
+            Set
+                Me("P3CostsLastDbfFileLocation") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("0")>  _
+        Public Property P3ActivityDurationUnits() As Integer
+            Get
+                Return CType(Me("P3ActivityDurationUnits"),Integer)
+            End Get
+            Set
+                Me("P3ActivityDurationUnits") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("0")>  _
+        Public Property P3LinkLagDurationUnits() As Integer
+            Get
+                Return CType(Me("P3LinkLagDurationUnits"),Integer)
+            End Get
+            Set
+                Me("P3LinkLagDurationUnits") = value
+            End Set
+        End Property
+
+        ''' <summary>
+        ''' GetBandFromWbsName finds no band when this is empty, so the default is the "." that the P3
+        ''' export also offers as its WBS separator.
+        ''' </summary>
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute(".")>  _
+        Public Property P3BandGroupWbsSeparatorCharacter() As String
+            Get
+                Return CType(Me("P3BandGroupWbsSeparatorCharacter"),String)
+            End Get
+            Set
+                Me("P3BandGroupWbsSeparatorCharacter") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+        Public Property P3Code1Name() As String
+            Get
+                Return CType(Me("P3Code1Name"),String)
+            End Get
+            Set
+                Me("P3Code1Name") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+        Public Property P3Code2Name() As String
+            Get
+                Return CType(Me("P3Code2Name"),String)
+            End Get
+            Set
+                Me("P3Code2Name") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+        Public Property P3Code3Name() As String
+            Get
+                Return CType(Me("P3Code3Name"),String)
+            End Get
+            Set
+                Me("P3Code3Name") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+        Public Property P3Code4Name() As String
+            Get
+                Return CType(Me("P3Code4Name"),String)
+            End Get
+            Set
+                Me("P3Code4Name") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+        Public Property P3Code5Name() As String
+            Get
+                Return CType(Me("P3Code5Name"),String)
+            End Get
+            Set
+                Me("P3Code5Name") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+        Public Property P3Code6Name() As String
+            Get
+                Return CType(Me("P3Code6Name"),String)
+            End Get
+            Set
+                Me("P3Code6Name") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("0")>  _
+        Public Property P3GroupLevel1() As Integer
+            Get
+                Return CType(Me("P3GroupLevel1"),Integer)
+            End Get
+            Set
+                Me("P3GroupLevel1") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("0")>  _
+        Public Property P3GroupLevel2() As Integer
+            Get
+                Return CType(Me("P3GroupLevel2"),Integer)
+            End Get
+            Set
+                Me("P3GroupLevel2") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("0")>  _
+        Public Property P3GroupLevel3() As Integer
+            Get
+                Return CType(Me("P3GroupLevel3"),Integer)
+            End Get
+            Set
+                Me("P3GroupLevel3") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("0")>  _
+        Public Property P3GroupLevel4() As Integer
+            Get
+                Return CType(Me("P3GroupLevel4"),Integer)
+            End Get
+            Set
+                Me("P3GroupLevel4") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("0")>  _
+        Public Property P3GroupLevel5() As Integer
+            Get
+                Return CType(Me("P3GroupLevel5"),Integer)
+            End Get
+            Set
+                Me("P3GroupLevel5") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("0")>  _
+        Public Property P3GroupLevel6() As Integer
+            Get
+                Return CType(Me("P3GroupLevel6"),Integer)
+            End Get
+            Set
+                Me("P3GroupLevel6") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+        Public Property P3ExportDirectory() As String
+            Get
+                Return CType(Me("P3ExportDirectory"),String)
+            End Get
+            Set
+                Me("P3ExportDirectory") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("0")>  _
+        Public Property P3ExportWbsMethod() As Integer
+            Get
+                Return CType(Me("P3ExportWbsMethod"),Integer)
+            End Get
+            Set
+                Me("P3ExportWbsMethod") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute(".")>  _
+        Public Property P3ExportWbsSeparator() As String
+            Get
+                Return CType(Me("P3ExportWbsSeparator"),String)
+            End Get
+            Set
+                Me("P3ExportWbsSeparator") = value
             End Set
         End Property
     End Class

@@ -8,6 +8,20 @@ Namespace My
         Inherits Global.System.Configuration.ApplicationSettingsBase
         
         ''' <summary>
+        ''' Under Mono the settings provider writes every loaded value of the class, and a value
+        ''' still at its default goes out as an empty string. Read back in the next run, such a
+        ''' string setting is "" and a colour is Color.Empty instead of its default. Each loaded
+        ''' value is therefore handed back to itself before the save, so that the value in use is
+        ''' what is written.
+        ''' </summary>
+        Public Overrides Sub Save()
+            For Each lValue As Global.System.Configuration.SettingsPropertyValue In Me.PropertyValues
+                lValue.PropertyValue = lValue.PropertyValue
+            Next
+            MyBase.Save()
+        End Sub
+        
+        ''' <summary>
         ''' Every property in this class is user scoped. Its value is kept per Windows user, can be
         ''' read and written at run time, and is written to that user's configuration file when the
         ''' settings object is saved. The DefaultSettingValue string is used only while the user has
