@@ -183,33 +183,33 @@ Partial Public Class ShadowReport
         fkc = New Global.System.Data.ForeignKeyConstraint("TaskBand", New Global.System.Data.DataColumn() {Me.tableBands.BandIDColumn}, New Global.System.Data.DataColumn() {Me.tableTasks.BandIDColumn})
         Me.tableTasks.Constraints.Add(fkc)
         fkc.AcceptRejectRule = Global.System.Data.AcceptRejectRule.None
-        fkc.DeleteRule = Global.System.Data.Rule.Dalrelia
-        fkc.UpdateRule = Global.System.Data.Rule.Dalrelia
+        fkc.DeleteRule = Global.System.Data.Rule.Cascade
+        fkc.UpdateRule = Global.System.Data.Rule.Cascade
         fkc = New Global.System.Data.ForeignKeyConstraint("ShadowTaskBand", New Global.System.Data.DataColumn() {Me.tableShadowBands.BandIDColumn}, New Global.System.Data.DataColumn() {Me.tableShadowTasks.BandIDColumn})
         Me.tableShadowTasks.Constraints.Add(fkc)
         fkc.AcceptRejectRule = Global.System.Data.AcceptRejectRule.None
-        fkc.DeleteRule = Global.System.Data.Rule.Dalrelia
-        fkc.UpdateRule = Global.System.Data.Rule.Dalrelia
+        fkc.DeleteRule = Global.System.Data.Rule.Cascade
+        fkc.UpdateRule = Global.System.Data.Rule.Cascade
         fkc = New Global.System.Data.ForeignKeyConstraint("ActivitiesEarlyTaskBand", New Global.System.Data.DataColumn() {Me.tableBands.BandIDColumn}, New Global.System.Data.DataColumn() {Me.tableActivitiesEarly.BandIDColumn})
         Me.tableActivitiesEarly.Constraints.Add(fkc)
         fkc.AcceptRejectRule = Global.System.Data.AcceptRejectRule.None
-        fkc.DeleteRule = Global.System.Data.Rule.Dalrelia
-        fkc.UpdateRule = Global.System.Data.Rule.Dalrelia
+        fkc.DeleteRule = Global.System.Data.Rule.Cascade
+        fkc.UpdateRule = Global.System.Data.Rule.Cascade
         fkc = New Global.System.Data.ForeignKeyConstraint("ActivitiesDelayTaskBand", New Global.System.Data.DataColumn() {Me.tableBands.BandIDColumn}, New Global.System.Data.DataColumn() {Me.tableActivitiesDelay.BandIDColumn})
         Me.tableActivitiesDelay.Constraints.Add(fkc)
         fkc.AcceptRejectRule = Global.System.Data.AcceptRejectRule.None
-        fkc.DeleteRule = Global.System.Data.Rule.Dalrelia
-        fkc.UpdateRule = Global.System.Data.Rule.Dalrelia
+        fkc.DeleteRule = Global.System.Data.Rule.Cascade
+        fkc.UpdateRule = Global.System.Data.Rule.Cascade
         fkc = New Global.System.Data.ForeignKeyConstraint("ActivitiesAddedTaskBand", New Global.System.Data.DataColumn() {Me.tableBands.BandIDColumn}, New Global.System.Data.DataColumn() {Me.tableActivitiesAdded.BandIDColumn})
         Me.tableActivitiesAdded.Constraints.Add(fkc)
         fkc.AcceptRejectRule = Global.System.Data.AcceptRejectRule.None
-        fkc.DeleteRule = Global.System.Data.Rule.Dalrelia
-        fkc.UpdateRule = Global.System.Data.Rule.Dalrelia
+        fkc.DeleteRule = Global.System.Data.Rule.Cascade
+        fkc.UpdateRule = Global.System.Data.Rule.Cascade
         fkc = New Global.System.Data.ForeignKeyConstraint("ActivitiesDeletedTaskBand", New Global.System.Data.DataColumn() {Me.tableShadowBands.BandIDColumn}, New Global.System.Data.DataColumn() {Me.tableActivitiesDeleted.BandIDColumn})
         Me.tableActivitiesDeleted.Constraints.Add(fkc)
         fkc.AcceptRejectRule = Global.System.Data.AcceptRejectRule.None
-        fkc.DeleteRule = Global.System.Data.Rule.Dalrelia
-        fkc.UpdateRule = Global.System.Data.Rule.Dalrelia
+        fkc.DeleteRule = Global.System.Data.Rule.Cascade
+        fkc.UpdateRule = Global.System.Data.Rule.Cascade
         Me.relationTaskBand = New Global.System.Data.DataRelation("TaskBand", New Global.System.Data.DataColumn() {Me.tableBands.BandIDColumn}, New Global.System.Data.DataColumn() {Me.tableTasks.BandIDColumn}, false)
         Me.Relations.Add(Me.relationTaskBand)
         Me.relationShadowTaskBand = New Global.System.Data.DataRelation("ShadowTaskBand", New Global.System.Data.DataColumn() {Me.tableShadowBands.BandIDColumn}, New Global.System.Data.DataColumn() {Me.tableShadowTasks.BandIDColumn}, false)

@@ -24,33 +24,6 @@ Partial Public Class dsCostAccounting
     Public Delegate Sub TasksRowChangeEventHandler(ByVal sender As Object, ByVal e As TasksRowChangeEvent)
 
     <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")> _
-    Partial Public Class AccountingMethodRow
-        Inherits Global.System.Data.DataRow
-
-        Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
-            MyBase.New(rb)
-        End Sub
-    End Class
-
-    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")> _
-    Partial Public Class AccrualMethodBandsRow
-        Inherits Global.System.Data.DataRow
-
-        Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
-            MyBase.New(rb)
-        End Sub
-    End Class
-
-    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")> _
-    Partial Public Class AccrualMethodTasksRow
-        Inherits Global.System.Data.DataRow
-
-        Friend Sub New(ByVal rb As Global.System.Data.DataRowBuilder)
-            MyBase.New(rb)
-        End Sub
-    End Class
-
-    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")> _
     Public Class AccountingMethodRowChangeEvent
         Inherits Global.System.EventArgs
 

@@ -631,7 +631,7 @@ Partial Public Class dsCostAccounting
         AddAccrualMethodTasks(tableAccrualMethodTasks)
 
 
-        ' Clear does not dalrelia to Bands or Tasks, because the relations carry no constraints.
+        ' Clear does not cascade to Bands or Tasks, because the relations carry no constraints.
         ' The band and task tables are therefore cleared separately below.
         tableProjects.Clear()
         AddProjects(pProject, tableProjects)

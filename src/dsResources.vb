@@ -411,7 +411,7 @@ Partial Public Class dsResources
         MyBase.Tables.Add(Me.tableAssignments)
         ' Every relation is made with createConstraints False, so no foreign-key constraints are
         ' added. Child rows whose IDs have no parent row are accepted, and deleting a parent does
-        ' not dalrelia. EnforceConstraints still applies to any other constraints.
+        ' not cascade. EnforceConstraints still applies to any other constraints.
         Me.relationCategories_Resources = New Global.System.Data.DataRelation("Categories_Resources", New Global.System.Data.DataColumn() {Me.tableCategories.CategoryIDColumn}, New Global.System.Data.DataColumn() {Me.tableResources.CategoryIDColumn}, false)
         Me.Relations.Add(Me.relationCategories_Resources)
         Me.relationResources_BandAssignments = New Global.System.Data.DataRelation("Resources_BandAssignments", New Global.System.Data.DataColumn() {Me.tableResources.ResourceIDColumn}, New Global.System.Data.DataColumn() {Me.tableBandAssignments.ResourceIDColumn}, false)
@@ -674,6 +674,188 @@ Partial Public Class dsResources
             ' lEnum is Nothing if GetEnumerator threw, hence the check before Dispose.
             If Not lEnum Is Nothing Then lEnum.Dispose()
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' Adds one row per band with its span, work setting, accounting values and parent band,
+    ''' stamped with mProject's ID and Name. The table is created if it is missing, because the
+    ''' project constructor adds it to the set afterwards. A root band gets ParentID 0. Nothing
+    ''' adds no rows.
+    ''' </summary>
+    Public Sub AddBands(ByRef pBands As colBands)
+        Dim lrow As DataRow
+
+        If pBands Is Nothing Then Exit Sub
+
+        If Me.tableBands Is Nothing Then Me.tableBands = New dsResources.BandsDataTable()
+        For Each lBand As cBand In pBands.BandList
+            With lBand
+                lrow = Me.tableBands.NewRow
+                lrow.Item("BandID") = .ID
+                lrow.Item("BandName") = .Name
+                lrow.Item("SpanStart") = .SpanStart
+                lrow.Item("SpanEnd") = .SpanEnd
+                lrow.Item("SpanDays") = .SpanDays
+                lrow.Item("WorkDays") = .DurationDays(True)
+                lrow.Item("PercentComplete") = .PercentComplete(False)
+                ' Work type and units are stored as their value and as their ToString name text.
+                lrow.Item("BandWorkType") = .BandWorkType
+                lrow.Item("BandWorkTypeName") = .BandWorkType.ToString
+                lrow.Item("BandWorkAmount") = .BandWorkAmount
+                lrow.Item("BandWorkUnits") = .BandWorkUnits
+                lrow.Item("BandWorkUnitsName") = .BandWorkUnits.ToString
+                lrow.Item("PlannedBandValue") = .PlannedBandValue
+                lrow.Item("EarnedBandValue") = .EarnedBandValue
+                lrow.Item("ActualBandCost") = .ActualBandCost
+                lrow.Item("PlannedTasksValue") = .PlannedTasksValue
+                lrow.Item("EarnedTasksValue") = .EarnedTasksValue
+                lrow.Item("ActualTasksCost") = .ActualTasksCost
+                lrow.Item("PlannedBandResourceValue") = .PlannedBandResourceValue
+                lrow.Item("EarnedBandResourceValue") = .EarnedBandResourceValue
+                lrow.Item("ActualBandResourceCost") = .ActualBandResourceCost
+                lrow.Item("PlannedTasksResourceValue") = .PlannedTasksResourceValue
+                lrow.Item("EarnedTasksResourceValue") = .EarnedTasksResourceValue
+                lrow.Item("ActualTasksResourceCost") = .ActualTasksResourceCost
+                lrow.Item("PlannedSubBandsValue") = .PlannedSubBandsValue
+                lrow.Item("EarnedSubBandsValue") = .EarnedSubBandsValue
+                lrow.Item("ActualSubBandsCost") = .ActualSubBandsCost
+                lrow.Item("PlannedBandTotalValue") = .PlannedBandTotalValue
+                lrow.Item("EarnedBandTotalValue") = .EarnedBandTotalValue
+                lrow.Item("ActualBandTotalCost") = .ActualBandTotalCost
+                lrow.Item("PlannedTaskTotalValue") = .PlannedTaskTotalValue
+                lrow.Item("EarnedTaskTotalValue") = .EarnedTaskTotalValue
+                lrow.Item("ActualTaskTotalValue") = .ActualTaskTotalCost
+                lrow.Item("PlannedBandTotalResourceValue") = .PlannedBandTotalResourceValue
+                lrow.Item("EarnedBandTotalResourceValue") = .EarnedBandTotalResourceValue
+                lrow.Item("ActualBandTotalResourceCost") = .ActualBandTotalResourceCost
+                lrow.Item("PlannedTaskTotalResourceValue") = .PlannedTaskTotalResourceValue
+                lrow.Item("EarnedTaskTotalResourceValue") = .EarnedTaskTotalResourceValue
+                lrow.Item("ActualTaskTotalResourceCost") = .ActualTaskTotalResourceCost
+                lrow.Item("PlannedTotalValue") = .PlannedTotalValue
+                lrow.Item("EarnedTotalValue") = .EarnedTotalValue
+                lrow.Item("ActualTotalCost") = .ActualTotalCost
+                lrow.Item("AccrualMethod") = .AccrualMethod
+                lrow.Item("AccrualMethodName") = .AccrualMethodName()
+                lrow.Item("AccrualDate") = .AccrualDate
+                lrow.Item("AccountingMethod") = .AccountingMethod
+                lrow.Item("AccountingMethodName") = .AccountingMethodName
+                lrow.Item("AccountNumber") = .AccountNumber
+                If Not .ParentBand Is Nothing Then
+                    lrow.Item("ParentID") = .ParentBand.ID
+                    lrow.Item("ParentName") = .ParentBand.Name
+                Else
+                    lrow.Item("ParentID") = 0
+                End If
+                lrow.Item("ProjectID") = mProject.ID
+                lrow.Item("ProjectName") = mProject.Name
+                Me.tableBands.Rows.Add(lrow)
+            End With
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Adds one row per task with its dates, work setting, accounting values and band, stamped
+    ''' with mProject's ID and Name. The table is created if it is missing, as for AddBands. A task
+    ''' without a band keeps DBNull in BandID and BandName. Nothing adds no rows.
+    ''' </summary>
+    Public Sub AddTasks(ByRef pTasks As colTasks)
+        Dim lrow As DataRow
+
+        If pTasks Is Nothing Then Exit Sub
+
+        If Me.tableTasks Is Nothing Then Me.tableTasks = New dsResources.TasksDataTable()
+        For Each lTask As cTask In pTasks.TaskList
+            With lTask
+                lrow = Me.tableTasks.NewRow
+                lrow.Item("TaskID") = .ID
+                lrow.Item("TaskName") = .Name
+                lrow.Item("Start") = .Start
+                lrow.Item("Finish") = .Finish
+                lrow.Item("DurationDays") = .DurationDays
+                lrow.Item("PercentComplete") = .PercentComplete
+                lrow.Item("ActivityWorkType") = .ActivityWorkType
+                lrow.Item("ActivityWorkTypeName") = .ActivityWorkType.ToString
+                lrow.Item("ActivityWorkAmount") = .ActivityWorkAmount
+                lrow.Item("ActivityWorkUnits") = .ActivityWorkUnits
+                lrow.Item("ActivityWorkUnitsName") = .ActivityWorkUnits.ToString
+                lrow.Item("AccountNumber") = .AccountNumber
+                lrow.Item("PlannedTaskValue") = .PlannedTaskValue
+                lrow.Item("EarnedTaskValue") = .EarnedTaskValue
+                lrow.Item("ActualTaskCost") = .ActualTaskCost
+                lrow.Item("PlannedTaskResourceValue") = .PlannedTaskResourceValue
+                lrow.Item("EarnedTaskResourceValue") = .EarnedTaskResourceValue
+                lrow.Item("ActualTaskResourceCost") = .ActualTaskResourceCost
+                lrow.Item("PlannedTotalValue") = .PlannedTotalValue
+                lrow.Item("EarnedTotalValue") = .EarnedTotalValue
+                lrow.Item("ActualTotalCost") = .ActualTotalCost
+                lrow.Item("AccrualMethod") = .AccrualMethod
+                lrow.Item("AccrualMethodName") = .AccrualMethodName()
+                lrow.Item("AccrualDate") = .AccountingCostAccrualDate()
+                If Not .Band Is Nothing Then
+                    lrow.Item("BandID") = .Band.ID
+                    lrow.Item("BandName") = .Band.Name
+                End If
+                lrow.Item("ProjectID") = mProject.ID
+                lrow.Item("ProjectName") = mProject.Name
+                Me.tableTasks.Rows.Add(lrow)
+            End With
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Adds one row per resource assignment: task assignments to TaskAssignments, band
+    ''' assignments to BandAssignments. Both tables must already exist, which the project
+    ''' constructor ensures. The assignment's globalID is the AssignID, so each row keys one
+    ''' assignment. Nothing adds no rows.
+    ''' </summary>
+    Public Sub AddAssignments(ByRef pResources As colResources)
+        Dim lrow As DataRow
+
+        If pResources Is Nothing Then Exit Sub
+
+        For Each lResource As cResource In pResources.ResourceList
+            For Each lAssignment As cResourceAssignment In lResource.ResourceAssignments.ResourceAssignmentList
+                With lAssignment
+                    If .AssignmentType = DalreliaGeneral.eResourceAssignmentType.Task Then
+                        lrow = Me.tableTaskAssignments.NewRow
+                        If Not .Task Is Nothing Then
+                            lrow.Item("TaskID") = .Task.ID
+                            lrow.Item("TaskName") = .Task.Name
+                        End If
+                    Else
+                        lrow = Me.tableBandAssignments.NewRow
+                        If Not .Band Is Nothing Then
+                            lrow.Item("BandID") = .Band.ID
+                            lrow.Item("BandName") = .Band.Name
+                        End If
+                    End If
+                    lrow.Item("AssignID") = .globalID
+                    lrow.Item("ResourceID") = lResource.ID
+                    lrow.Item("ResourceName") = lResource.Name
+                    lrow.Item("AssignQuantity") = .AssignedQuantity
+                    lrow.Item("AccountNumber") = .AccountNumber
+                    lrow.Item("PlannedValue") = .PlannedValue()
+                    lrow.Item("EarnedValue") = .EarnedValue
+                    lrow.Item("ActualCost") = .ActualCost
+                    lrow.Item("AccrualDate") = .AccrualDate
+                    lrow.Item("AccrualMethod") = .AccrualMethod
+                    lrow.Item("AccrualMethodName") = .AccrualMethod.ToString
+                    lrow.Item("WorkType") = .WorkType.ToString
+                    lrow.Item("FixedWorkAmount") = .WorkAmount
+                    lrow.Item("FixedWorkUnits") = .WorkAmountUnitsString
+                    lrow.Item("CategoryID") = lResource.CategoryID
+                    If Not lResource.Category Is Nothing Then lrow.Item("CategoryName") = lResource.Category.Name
+                    lrow.Item("DaysAssigned") = .TotalDaysAssigned
+                    lrow.Item("DaysCompleted") = .TotalDaysCompleted
+                    lrow.Item("PercentComplete") = .PercentComplete
+                    If .AssignmentType = DalreliaGeneral.eResourceAssignmentType.Task Then
+                        Me.tableTaskAssignments.Rows.Add(lrow)
+                    Else
+                        Me.tableBandAssignments.Rows.Add(lrow)
+                    End If
+                End With
+            Next
+        Next
     End Sub
     
 End Class
