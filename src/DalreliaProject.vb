@@ -777,6 +777,75 @@ End Class
         CreateBrushesAndPens()
     End Sub
 
+    ''' <summary>
+    ''' Block on whole minutes; the seconds are 0.
+    ''' </summary>
+    Public Sub New(ByVal pID As Int64, ByVal pName As String, ByVal pStartHr As Int32, ByVal pStartMin As Int32, ByVal pEndHr As Int32, ByVal pEndMin As Int32)
+        Me.New(pID, pName, pStartHr, pStartMin, 0, pEndHr, pEndMin, 0)
+    End Sub
+
+    ''' <summary>
+    ''' Rebuilds the start TimeSpan from the stored hour, minute and second. Callers that change
+    ''' StartHour, StartMinute or StartSecond call this, then ResetTimeWorking.
+    ''' </summary>
+    Public Sub SetStartTimeSpan()
+        mStartTimeSpan = New TimeSpan(mStartHour, mStartMinute, mStartSecond)
+    End Sub
+
+    ''' <summary>
+    ''' Rebuilds the end TimeSpan from the stored hour, minute and second.
+    ''' </summary>
+    Public Sub SetEndTimeSpan()
+        mEndTimeSpan = New TimeSpan(mEndHour, mEndMinute, mEndSecond)
+    End Sub
+
+    ''' <summary>
+    ''' Draws the block as a bar on the hour scale of the work time editor: pXoffset is the X of
+    ''' pScaleStartHour, each hour is pPixelsPerHour wide, and the bar starts at pYoffset. The parts
+    ''' outside the scale are cut off. The bar and its two end handles are kept for the hit tests
+    ''' (Contains, OverStartHandle, OverEndHandle, OverTimeBar); the handles are shown while the
+    ''' block is selected.
+    ''' </summary>
+    Public Sub Draw(ByRef pG As System.Drawing.Graphics, ByVal pPixelsPerHour As Single, ByVal pXoffset As Single, ByVal pYoffset As Single, ByVal pScaleStartHour As Int32, ByVal pScaleEndHour As Int32)
+        Const cBarHeight As Integer = 20
+        Const cHandleWidth As Integer = 6
+        Dim lStartHours As Double = mStartTimeSpan.TotalHours
+        Dim lEndHours As Double = mEndTimeSpan.TotalHours
+        Dim lXStart As Integer
+        Dim lXEnd As Integer
+
+        If BrushNormal Is Nothing Or BrushSelected Is Nothing Or PenBorderNormal Is Nothing Or PenBorderSelected Is Nothing Then
+            CreateBrushesAndPens()
+        End If
+
+        If lStartHours < pScaleStartHour Then lStartHours = pScaleStartHour
+        If lEndHours > pScaleEndHour Then lEndHours = pScaleEndHour
+        If lEndHours <= lStartHours Then
+            ' Nothing of the block lies on the scale.
+            mTimeBar = Rectangle.Empty
+            mStartHandle = Rectangle.Empty
+            mEndHandle = Rectangle.Empty
+            Exit Sub
+        End If
+
+        lXStart = CInt(pXoffset + (lStartHours - pScaleStartHour) * pPixelsPerHour)
+        lXEnd = CInt(pXoffset + (lEndHours - pScaleStartHour) * pPixelsPerHour)
+
+        mTimeBar = New Rectangle(lXStart, CInt(pYoffset), lXEnd - lXStart, cBarHeight)
+        mStartHandle = New Rectangle(lXStart - cHandleWidth \ 2, CInt(pYoffset), cHandleWidth, cBarHeight)
+        mEndHandle = New Rectangle(lXEnd - cHandleWidth \ 2, CInt(pYoffset), cHandleWidth, cBarHeight)
+
+        If mSelected Then
+            pG.FillRectangle(BrushSelected, mTimeBar)
+            pG.DrawRectangle(PenBorderSelected, mTimeBar)
+            pG.FillRectangle(Brushes.Black, mStartHandle)
+            pG.FillRectangle(Brushes.Black, mEndHandle)
+        Else
+            pG.FillRectangle(BrushNormal, mTimeBar)
+            pG.DrawRectangle(PenBorderNormal, mTimeBar)
+        End If
+    End Sub
+
     'WORK DAY TIME BLOCK SELECTION
     Public Property Selected() As Boolean
         Get

@@ -416,6 +416,15 @@ Public Class cRichTextLine
         End Get
     End Property
 
+    ''' <summary>
+    ''' The room the line takes when lines are stacked: its height from the last Draw.
+    ''' </summary>
+    ReadOnly Property Size(ByVal pG As System.Drawing.Graphics) As Single
+        Get
+            Return LineHeightPixels(pG)
+        End Get
+    End Property
+
     Sub Draw(ByVal pG As System.Drawing.Graphics, _
          ByVal pX As Single, _
          ByVal pY As Single, _

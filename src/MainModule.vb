@@ -11,6 +11,10 @@ Module MainModule
 
 
     Public Const conHoursPerDay As Integer = 24
+    Public Const conMinutesPerHour As Integer = 60
+    Public Const conSecondsPerMinute As Integer = 60
+    Public Const conDaysPerWeek As Integer = 7
+    Public Const conDaysPerWorkWeek As Integer = 5
     Public Const conDefaultCalID As Integer = 0
 
     Public conSecondsPerDay As Integer = 86400 ' DO NOT DECLARE AS CONSTANTS - Change with project changes

@@ -880,5 +880,171 @@ End Class
     End Function
 End Class
 
+''' <summary>
+''' One actual cost entry. Its ID stays 0 until a collection's Add assigns one.
+''' </summary>
 <Serializable()> Public Class cActualCost
+    '********************************************************************************
+    '*   Class cActualCost
+    '********************************************************************************
+    <NonSerialized()> Private mProject As cDalreliaProject
+    Private mID As Integer
+    Private mCostDate As DateTime
+    Private mActualCost As Single
+    Private mEditDate As DateTime
+    Private mEditedBy As String
+    Private mInvoiceNumber As String
+    Private mAccountNumber As String
+    Private mDescription As String
+
+    Public Sub New()
+
+    End Sub
+    Public Sub New(ByVal pActualCost As Single, ByVal pCostDate As Date,
+                   ByVal pInvoiceNumber As String, ByVal pAccountNumber As String,
+                   ByVal pDescription As String, ByVal pEditedBy As String)
+        mCostDate = pCostDate
+        mActualCost = pActualCost
+        mInvoiceNumber = pInvoiceNumber
+        mAccountNumber = pAccountNumber
+        mDescription = pDescription
+        mEditedBy = pEditedBy
+        ' The edit date is today's date with the time cut off.
+        mEditDate = Now.Date
+    End Sub
+    Public Property ID() As Integer
+        Get
+            Return mID
+        End Get
+        Set(ByVal value As Integer)
+            mID = value
+        End Set
+    End Property
+    Public Property Description() As String
+        Get
+            Return mDescription
+        End Get
+        Set(ByVal Value As String)
+            mDescription = Value
+        End Set
+    End Property
+    Public Property CostDate() As DateTime
+        Get
+            Return mCostDate
+        End Get
+        Set(ByVal Value As DateTime)
+            mCostDate = Value
+        End Set
+    End Property
+    Public Property ActualCost() As Single
+        Get
+            Return mActualCost
+        End Get
+        Set(ByVal value As Single)
+            mActualCost = value
+        End Set
+    End Property
+    Public Property EditDate() As DateTime
+        Get
+            Return mEditDate
+        End Get
+        Set(ByVal Value As DateTime)
+            mEditDate = Value
+        End Set
+    End Property
+    Public Property EditedBy() As String
+        Get
+            Return mEditedBy
+        End Get
+        Set(ByVal Value As String)
+            mEditedBy = Value
+        End Set
+    End Property
+    Public Property InvoiceNumber() As String
+        Get
+            Return mInvoiceNumber
+        End Get
+        Set(ByVal Value As String)
+            mInvoiceNumber = Value
+        End Set
+    End Property
+    Public Property AccountNumber() As String
+        Get
+            Return mAccountNumber
+        End Get
+        Set(ByVal Value As String)
+            mAccountNumber = Value
+        End Set
+    End Property
+    Public Function Save(ByVal pBF As System.IO.BinaryWriter) As Boolean
+        '*************************************************************************************
+        '* Actual Cost Record
+        '* 1 byte <73>
+        '* 4 bytes - ID
+        '* String - Invoice Number
+        '* String - Account Number
+        '* String - Description
+        '* 4 Bytes Actual Cost
+        '* 8 bytes - Cost Date
+        '* 8 bytes - EditDate
+        '* String - Edited By
+        '* 4 bytes <1072>
+        '**************************************************************************************
+        Try
+            With pBF
+                .Write(CByte(73))
+                .Write(mID)
+                SaveString(pBF, mInvoiceNumber)
+                SaveString(pBF, mAccountNumber)
+                SaveString(pBF, mDescription)
+                .Write(mActualCost)
+                .Write(mCostDate.ToBinary)
+                .Write(mEditDate.ToBinary)
+                SaveString(pBF, mEditedBy)
+                .Write(1072) ' end marker
+            End With
+            Return True
+        Catch ex As Exception
+            MsgBox("Error Saving Actual Cost Record:" & vbCrLf & ex.Message, MsgBoxStyle.Critical)
+            Return False
+        End Try
+    End Function
+    Public Function Load(ByVal pProject As cDalreliaProject, ByVal pBF As System.IO.BinaryReader) As Boolean
+        '********************************************************************************
+        '*   Load Method
+        '********************************************************************************
+        Try
+            With pBF
+                mProject = pProject
+                Dim F As Byte = .ReadByte ' Record Start marker
+                If F = 73 Then
+                    mID = .ReadInt32
+                    mInvoiceNumber = LoadString(pBF)
+                    If pProject.sLoadFileVersion.Build >= 164 Then mAccountNumber = LoadString(pBF) Else mAccountNumber = ""
+                    mDescription = LoadString(pBF)
+                    mActualCost = .ReadSingle
+                    mCostDate = LoadDate(pBF)
+                    mEditDate = LoadDate(pBF)
+                    mEditedBy = LoadString(pBF)
+                    If pProject.sLoadFileVersion.Build >= 126 Then
+                        Dim V As Integer = .ReadInt32 ' End marker
+                        If V = 1072 Then
+                            Return True
+                        Else
+                            MsgBox("Error Reading Actual Cost Record")
+                            Return False
+                        End If
+                    Else
+                        Return True
+                    End If
+                Else
+                    If DebugLevel1 > 2 Then LogMessage(LogFileName, "Load Actual Cost - Invalid Record")
+                    Return False
+                End If
+            End With
+        Catch ex As Exception
+            If DebugLevel1 > 2 Then LogMessage(LogFileName, "Load cActualCost - " & ex.Message)
+            Return False
+        End Try
+    End Function
 End Class

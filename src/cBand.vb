@@ -557,6 +557,160 @@ Imports System.Runtime.Serialization
     End Function
 
     ''' <summary>
+    ''' Reads one band record written by Save, field by field in the same order. Tasks, sub bands,
+    ''' the parent, the chart row and the properties are kept as IDs (and the span as dates) until
+    ''' ResetCollectionsAfterLoad. The closing 1005 is read for files from build 126 on. Returns
+    ''' False on a wrong leading byte, a failed sub-record, a wrong closing value or any read error.
+    ''' </summary>
+    Public Function Load(ByVal pProject As cDalreliaProject, ByVal pBF As System.IO.BinaryReader) As Boolean
+        Dim lByte As Byte
+        Dim lText As String
+        Try
+
+            With pBF
+                mProject = pProject
+
+                lByte = .ReadByte
+                If lByte <> 6 Then
+                    If DebugLevel1 > 2 Then LogMessage(LogFileName, "Load Band - Invalid Record")
+                    Return False
+                End If
+
+                mID = .ReadInt64
+                mClonedFromID = .ReadInt64
+                mName = LoadString(pBF)
+                mGUID = New Guid(.ReadBytes(16))
+
+                mLevel = .ReadInt32
+                mPropertiesID = .ReadInt64
+
+                'tasks are found again by their IDs
+                mTaskNumbers = LoadLongArray(pBF)
+
+                mBandNotes = New colTextBoxes(pProject)
+                If Not mBandNotes.Load(pProject, pBF) Then
+                    If DebugLevel1 > 2 Then LogMessage(LogFileName, "Load Band - Invalid Band Notes Record")
+                    Return False
+                End If
+
+                mBandBar = LoadRectangle(pBF)
+                mBandName = New cTextBox(pProject)
+                If Not mBandName.Load(pProject, pBF) Then
+                    If DebugLevel1 > 2 Then LogMessage(LogFileName, "Load Band - Invalid Band Name Record")
+                    Return False
+                End If
+
+                mDalreliaGroupToLevel = .ReadInt32
+
+                mTotalRows = .ReadInt32
+                mBandOutlineNumber = LoadString(pBF)
+                mBandRowYOffset = .ReadInt32
+                mLinkLinesDisplayed = .ReadBoolean
+
+                mSubBandNumbers = LoadLongArray(pBF)
+
+                mParentBandID = .ReadInt64
+                mMaxOutlineLevel = .ReadInt32
+                mPageOffset = .ReadInt32
+
+                mBandYLocTop = .ReadInt32
+                mIsVisible = .ReadBoolean
+
+                mChartRowID = .ReadInt64
+                mBandNodeKeepExpandedOnHeightChange = .ReadBoolean
+                mPrintBandRowNumber = .ReadInt32
+                mPrintPageNumberStart = .ReadInt32
+                mPrintPageNumberFinish = .ReadInt32
+                mProjectAllRowNumberStart = .ReadInt32
+                mProjectAllRowNumberFinish = .ReadInt32
+                mPrintProjectRowNumberStart = .ReadInt32
+                mPrintProjectRowNumberFinish = .ReadInt32
+                mIsExpandedForPrint = .ReadBoolean
+                mIsExpanded = .ReadBoolean
+                mSelected = .ReadBoolean
+
+                mFrozen = .ReadBoolean
+                mBandLineColor = LoadColor(pBF)
+
+                mUseCustomColors = .ReadBoolean
+                mBandSummaryCustomColor = LoadColor(pBF)
+                mBandSummaryCustomTransparency = .ReadInt32
+                mBandSummaryEndCustomColor = LoadColor(pBF)
+                mBandSummaryEndCustomTransparency = .ReadInt32
+                mBandSummaryBarCustomLineStyle = LoadLineStyle(pProject, pBF)
+                mBandSummaryBarEndCustomLineStyle = LoadLineStyle(pProject, pBF)
+                mBandSummaryBarEndHeightCustomInches = .ReadSingle
+                mSpanStart = LoadDate(pBF)
+                mSpanEnd = LoadDate(pBF)
+                mSpanChangeFreeze = .ReadBoolean
+                ' The MSP unique ID is a number written as text.
+                lText = LoadString(pBF)
+                If IsNumeric(lText) Then mMspUniqueID = CLng(lText) Else mMspUniqueID = 0
+
+                mUsersOfBand = New colUsersOfBand
+                If Not mUsersOfBand.Load(pProject, pBF) Then
+                    If DebugLevel1 > 2 Then LogMessage(LogFileName, "Load Band - Invalid mUsersOfBand Record")
+                    Return False
+                End If
+                mCheckedOut = .ReadBoolean
+
+                mBandWorkType = .ReadInt32
+                mBandWorkAmount = .ReadSingle
+                mBandWorkUnits = .ReadInt32
+                mPlannedBandValue = .ReadSingle
+                mEarnedBandValue = .ReadSingle
+                mActualBandCost = .ReadSingle
+                mActualBandResourceCost = .ReadSingle
+                mActualCosts = New colActualCosts
+                If Not mActualCosts.Load(pProject, pBF) Then
+                    If DebugLevel1 > 2 Then LogMessage(LogFileName, "Load Band - Invalid Actual Costs Records")
+                    Return False
+                End If
+                mPlannedValues = New colPlannedValues
+                If Not mPlannedValues.Load(pProject, pBF) Then
+                    If DebugLevel1 > 2 Then LogMessage(LogFileName, "Load Band - Invalid Planned Values Records")
+                    Return False
+                End If
+                mAccountNumber = LoadString(pBF)
+
+                mAccrualMethod = .ReadInt32
+                mAccountingMethod = .ReadInt32
+
+                mWbsId = .ReadInt64
+                mWbsName = LoadString(pBF)
+                mWbsParentWbsId = .ReadInt64
+                mWbsObsId = .ReadInt64
+                mWbsGUID = New Guid(.ReadBytes(16))
+                mWbsSequenceNumber = .ReadInt32
+
+                mTrendData = .ReadBoolean
+                ' An empty list is read back as Nothing; the band keeps an empty list instead.
+                mTrendDataDates = LoadDateArrayList(pBF)
+                If mTrendDataDates Is Nothing Then mTrendDataDates = New ArrayList
+                mTrendCompleteDates = LoadDateArrayList(pBF)
+                If mTrendCompleteDates Is Nothing Then mTrendCompleteDates = New ArrayList
+
+                If pProject.sLoadFileVersion.Build >= 126 Then
+                    If .ReadInt32 <> 1005 Then
+                        MsgBox("Error Reading Band Record")
+                        Return False
+                    End If
+                End If
+
+            End With
+
+            Return True
+
+        Catch ex As Exception
+
+            If DebugLevel1 > 2 Then LogMessage(LogFileName, "Load cBand - " & ex.Message)
+            Return False
+
+        End Try
+
+    End Function
+
+    ''' <summary>
     ''' Records one trend point: the data date and the band's current span end. Completed bands
     ''' record nothing. The two lists stay aligned by index, so they must only change together.
     ''' </summary>
@@ -7089,6 +7243,182 @@ Imports System.Runtime.Serialization
 
 
     End Function
+
+    ''' <summary>
+    ''' True when pY lies within the band's row as last drawn (mBandBar), so only a drawn band is
+    ''' ever found by its Y.
+    ''' </summary>
+    Public Function At(ByVal pY As Integer) As Boolean
+        If Not mDrawn Or mBandBar.IsEmpty Then Return False
+        Return pY >= mBandBar.Top And pY < mBandBar.Bottom
+    End Function
+
+    ''' <summary>
+    ''' Draws the summary bar of the band on its row: a line from the span start to the span end with
+    ''' an end bar at each end on the chart (the band's custom line styles when UseCustomColors is
+    ''' set, otherwise those of its property class), the line up to the parent band, the band name
+    ''' placed against the bar, the authorized users and the assigned resources, and the lock of a
+    ''' frozen band. The row-high box over the span is kept in mBandBar for the hit tests; a selected
+    ''' band and the active band get their frames. Returns False when the band is not on the chart.
+    ''' </summary>
+    Public Function DrawBandSpan(ByRef pG As System.Drawing.Graphics, _
+            ByVal pXscale As Single, ByVal pYScale As Single, _
+            ByVal pXoffset As Single, ByVal pYoffset As Single, _
+            ByVal pChartStartXOffset As Single, ByVal pChartZoomWidth As Integer, _
+            ByVal pChartBoundsPixels As System.Drawing.Rectangle, ByVal pChartStartDayXStartPixels As Integer, _
+            ByVal pDisplayBandNames As Boolean, ByVal pDisplayBandNumbers As Boolean, ByVal pDisplayBandWbsID As Boolean, _
+            ByVal pDisplayBandLineToParent As Boolean, ByVal pDisplayResourceNames As Boolean, _
+            ByVal pDisplayResourceLocation As DalreliaGeneral.eResourceDisplayLocation, _
+            ByVal pDisplayBandAuthorizedUsers As Boolean, ByVal pActiveBandID As Long, _
+            Optional ByVal pTopOfChart As Single = 0) As Boolean
+
+        Dim lXStart As Integer
+        Dim lXEnd As Integer
+        Dim lYCenter As Integer
+        Dim lRowTop As Integer
+        Dim lRowHeight As Integer
+        Dim lDrawStart As Boolean
+        Dim lDrawEnd As Boolean
+        Dim lSummaryPen As Pen
+        Dim lEndPen As Pen
+        Dim lEndHalf As Integer
+        Dim lProps As cProperties = mProperties
+
+        mDrawn = False
+        If mChartRow Is Nothing Or mSpanStartDay Is Nothing Or mSpanEndDay Is Nothing Or lProps Is Nothing Then
+            mBandBar = Rectangle.Empty
+            Return False
+        End If
+
+        lXStart = CInt((mSpanStartDay.XStartPixels - pChartStartXOffset) * pXscale)
+        lXEnd = CInt((mSpanEndDay.XEndPixels - pChartStartXOffset) * pXscale)
+        If lXEnd < 0 Or lXStart > pChartZoomWidth Or lXEnd < lXStart Then
+            mBandBar = Rectangle.Empty
+            Return False
+        End If
+
+        lRowTop = CInt(BandYLocTop + pYoffset)
+        lRowHeight = CInt(mProject.mRowHeightPixels)
+        lYCenter = lRowTop + lRowHeight \ 2
+        ' On a print page the rows above the chart top are left out.
+        If MainModule.sPrinting And pTopOfChart > 0 And lYCenter < pTopOfChart Then
+            mBandBar = Rectangle.Empty
+            Return False
+        End If
+
+        ' Ends outside the chart are cut at its edges and get no end bar.
+        lDrawStart = (lXStart >= 0)
+        lDrawEnd = (lXEnd <= pChartZoomWidth)
+        If Not lDrawStart Then lXStart = 0
+        If Not lDrawEnd Then lXEnd = pChartZoomWidth
+
+        If mUseCustomColors And mBandSummaryBarCustomLineStyle IsNot Nothing And mBandSummaryBarEndCustomLineStyle IsNot Nothing Then
+            lSummaryPen = mBandSummaryBarCustomLineStyle.LinePen
+            lEndPen = mBandSummaryBarEndCustomLineStyle.LinePen
+            lEndHalf = CInt(mBandSummaryBarEndHeightCustomHalfPixels)
+        Else
+            lSummaryPen = lProps.PenBandSummary
+            lEndPen = lProps.PenBandSummaryEnd
+            lEndHalf = CInt(lProps.BandSummaryBarEndHeightHalfPixels)
+        End If
+
+        ' The line to the parent runs from the band start up (or down) to the parent's bar.
+        If pDisplayBandLineToParent And mParentBand IsNot Nothing Then
+            If mParentBand.ChartRow IsNot Nothing And lDrawStart Then
+                Dim lParentY As Integer = CInt(mParentBand.BandYLocTop + pYoffset + lRowHeight \ 2)
+                pG.DrawLine(lProps.PenBandToParent, lXStart, lYCenter, lXStart, lParentY)
+            End If
+        End If
+
+        pG.DrawLine(lSummaryPen, lXStart, lYCenter, lXEnd, lYCenter)
+        If lDrawStart Then pG.DrawLine(lEndPen, lXStart, lYCenter - lEndHalf, lXStart, lYCenter + lEndHalf)
+        If lDrawEnd Then pG.DrawLine(lEndPen, lXEnd, lYCenter - lEndHalf, lXEnd, lYCenter + lEndHalf)
+
+        mBandBar = New Rectangle(lXStart, lRowTop, lXEnd - lXStart, lRowHeight)
+
+        If Not MainModule.sPrinting Then
+            If mSelected Then pG.DrawRectangle(lProps.PenBandSelected, mBandBar)
+            If mID = pActiveBandID Then pG.DrawRectangle(lProps.PenBandActive, mBandBar)
+            ' A user restriction takes precedence over frozen, as for tasks.
+            Dim lLockRect As New Rectangle(lXStart + lProps.TaskBarOffsetHalf, lYCenter, lProps.TaskBarOffset, lProps.TaskBarOffset)
+            If mUserRestricted Then
+                MainModule.DrawFrozenLock(pG, System.Drawing.Pens.DarkRed, lProps.BrushFrozen, lLockRect, _
+                                          lProps.TaskBarOffset, lProps.TaskBarOffset2X, lProps.TaskBarOffsetHalf)
+            ElseIf mFrozen Then
+                MainModule.DrawFrozenLock(pG, lProps.PenFrozen, lProps.BrushFrozen, lLockRect, _
+                                          lProps.TaskBarOffset, lProps.TaskBarOffset2X, lProps.TaskBarOffsetHalf)
+            End If
+        End If
+
+        If mBandName IsNot Nothing And (pDisplayBandNames Or pDisplayBandNumbers Or pDisplayBandWbsID) Then
+            mBandName.Draw(pG, CInt(pChartStartXOffset), pChartZoomWidth, pChartBoundsPixels, pChartStartDayXStartPixels, CInt(pYoffset), _
+                           False, lProps.TaskBarOffset, lProps.TaskBarOffsetHalf, _
+                           pDisplayBandNumbers, pDisplayBandNames, pDisplayBandWbsID, 0, mBandBar)
+        End If
+
+        Dim lTextFont As Font = lProps.NotesDefaultResource.TextFont
+        Dim lTextBrush As SolidBrush = lProps.NotesDefaultResource.TextBrush
+        Dim lTextX As Single = lXEnd + lEndHalf + 2
+        If lTextFont IsNot Nothing And lTextBrush IsNot Nothing Then
+            Dim lTextHeight As Single = lTextFont.GetHeight(pG)
+            If pDisplayBandAuthorizedUsers And mUsersOfBand IsNot Nothing Then
+                If mUsersOfBand.Count > 0 Then
+                    mUsersOfBand.DrawNames(pG, lTextX, lYCenter - lTextHeight / 2, lTextFont, lTextBrush)
+                    lTextX += pG.MeasureString(mUsersOfBand.ToString & "(EA)", lTextFont).Width
+                End If
+            End If
+            If pDisplayResourceNames And mResourceAssignments IsNot Nothing Then
+                Dim lNames As String = mResourceAssignments.ToString
+                If lNames <> "" Then
+                    If pDisplayResourceLocation = DalreliaGeneral.eResourceDisplayLocation.Right Then
+                        pG.DrawString(lNames, lTextFont, lTextBrush, lTextX, lYCenter - lTextHeight / 2)
+                    Else
+                        pG.DrawString(lNames, lTextFont, lTextBrush, lXStart, lYCenter + lEndHalf + 1)
+                    End If
+                End If
+            End If
+        End If
+
+        mDrawn = True
+        Return True
+
+    End Function
+
+    ''' <summary>
+    ''' Boundary of a band hidden by a search filter: a frame over its span, from its own row down to
+    ''' the lowest row of its tasks and sub bands, in the band summary pen. The band itself is not
+    ''' drawn, so it cannot be picked.
+    ''' </summary>
+    Public Sub DrawBandRect(ByRef pG As System.Drawing.Graphics, _
+            ByVal pXscale As Single, ByVal pYScale As Single, _
+            ByVal pXoffset As Single, ByVal pYoffset As Single, _
+            ByVal pChartStartXOffset As Single, ByVal pChartZoomWidth As Integer, _
+            ByVal pChartBoundsPixels As System.Drawing.Rectangle, ByVal pChartStartDayXStartPixels As Integer, _
+            ByVal pDisplayBandNames As Boolean, ByVal pDisplayBandNumbers As Boolean, ByVal pDisplayBandWbsID As Boolean, _
+            ByVal pDisplayBandLineToParent As Boolean, ByVal pDisplayResourceNames As Boolean, _
+            ByVal pDisplayResourceLocation As DalreliaGeneral.eResourceDisplayLocation, _
+            ByVal pDisplayBandAuthorizedUsers As Boolean, ByVal pActiveBandID As Long)
+
+        mDrawn = False
+        mBandBar = Rectangle.Empty
+        If mChartRow Is Nothing Or mSpanStartDay Is Nothing Or mSpanEndDay Is Nothing Or mProperties Is Nothing Then Exit Sub
+
+        Dim lXStart As Integer = CInt((mSpanStartDay.XStartPixels - pChartStartXOffset) * pXscale)
+        Dim lXEnd As Integer = CInt((mSpanEndDay.XEndPixels - pChartStartXOffset) * pXscale)
+        If lXEnd < 0 Or lXStart > pChartZoomWidth Or lXEnd < lXStart Then Exit Sub
+        If lXStart < 0 Then lXStart = 0
+        If lXEnd > pChartZoomWidth Then lXEnd = pChartZoomWidth
+
+        Dim lTop As Integer = CInt(BandYLocTop + pYoffset)
+        Dim lBottom As Integer = lTop + CInt(mProject.mRowHeightPixels)
+        ' TotalRows refreshes LastRowID, the lowest row of the band's tasks and sub bands.
+        If TotalRows > 1 Then
+            Dim lLastRow As cChartRow = mProject.ChartRows.Item(LastRowID)
+            If lLastRow IsNot Nothing Then lBottom = CInt(lLastRow.RowBottom + pYoffset)
+        End If
+
+        pG.DrawRectangle(mProperties.PenBandSummary, lXStart, lTop, lXEnd - lXStart, lBottom - lTop)
+    End Sub
 
     Public Function ContainingBand(ByVal pPt As Point) As cBand
 

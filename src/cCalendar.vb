@@ -279,6 +279,74 @@ Imports System.IO
 
     End Function
     ''' <summary>
+    ''' Reads one record written by Save, in the same order. The record carries its own version
+    ''' (from build 132 on), and the end marker is read only when that version is build 126 or
+    ''' later. Returns False on a wrong marker, a failed holiday or no-work-day record, a wrong end
+    ''' marker or any read error.
+    ''' </summary>
+    Public Function Load(ByVal pProject As cDalreliaProject, ByVal pBF As BinaryReader) As Boolean
+        Dim lByte As Byte
+        Dim lEnd As Integer
+        Try
+            With pBF
+                lByte = .ReadByte
+                If lByte <> 64 Then
+                    If DebugLevel1 > 2 Then LogMessage(LogFileName, "Load Calendar - Invalid Record")
+                    Return False
+                End If
+
+                If pProject Is Nothing Then
+                    mDalreliaVersionNumber = LoadVersionNumber(pBF)
+                ElseIf pProject.sLoadFileVersion.Build >= 132 Then
+                    mDalreliaVersionNumber = LoadVersionNumber(pBF)
+                Else
+                    mDalreliaVersionNumber = pProject.sLoadFileVersion
+                End If
+
+                mName = LoadString(pBF)
+                mID = .ReadInt32
+                mGUID = New Guid(.ReadBytes(16))
+                mReferenceID = .ReadInt32
+
+                mHolidays = New colHolidays
+                If Not mHolidays.Load(pProject, pBF) Then
+                    If DebugLevel1 > 2 Then LogMessage(LogFileName, "Load Calendar: " & CStr(mID) & " - Invalid Holidays Record")
+                    Return False
+                End If
+
+                mTimeWorking = New TimeSpan(.ReadInt64)
+                mTotalWorkHours = .ReadDouble
+                mTotalWorkDays = .ReadInt64
+
+                mNoWorkDays = New colNoWorkDays
+                If Not mNoWorkDays.Load(pProject, pBF) Then
+                    If DebugLevel1 > 2 Then LogMessage(LogFileName, "Load Calendar: " & CStr(mID) & " - Invalid No Work Days Record")
+                    Return False
+                End If
+                mIsDefaultCalendar = .ReadBoolean
+                mCalendarSequential = .ReadBoolean
+                mCalendarSeqDay = .ReadBoolean
+                mCalendarSeqWeek = .ReadBoolean
+                mCalendarSeqMonth = .ReadBoolean
+                mCalendarSeqQtr = .ReadBoolean
+                mCalendarSeqYear = .ReadBoolean
+                mCalendarSeqFirstDayOfWeek = .ReadInt32
+
+                If mDalreliaVersionNumber.Build >= 126 Then
+                    lEnd = .ReadInt32
+                    If lEnd <> &H427 Then
+                        MsgBox("Error Reading Calendar Record")
+                        Return False
+                    End If
+                End If
+            End With
+            Return True
+        Catch ex As Exception
+            If DebugLevel1 > 2 Then LogMessage(LogFileName, "Load cCalendar - " & ex.Message)
+            Return False
+        End Try
+    End Function
+    ''' <summary>
     ''' WorkDaysPerWeek is not in the saved record, so it has to be recomputed from NoWorkDays after
     ''' loading.
     ''' </summary>

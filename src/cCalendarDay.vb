@@ -725,6 +725,17 @@ Imports System.Math
             Return mXStartPixels - pChartStartXOffset
         End Get
     End Property
+    ''' <summary>
+    ''' Zero-based position of the day in its span's day list; for the chart start day, the index of
+    ''' the chart's first column. The position does not depend on pChartStartXOffset, the scroll
+    ''' offset of the caller's drawing pass. A day without a span gives -1.
+    ''' </summary>
+    Public ReadOnly Property Index(pChartStartXOffset As Single) As Integer
+        Get
+            If mProjectSpan Is Nothing Then Return -1
+            Return mProjectSpan.IndexOfItem(Me)
+        End Get
+    End Property
     Public Property XStart As Integer
         Get
             Return mXStart

@@ -621,6 +621,183 @@ Imports System.Drawing.Text
         Return True
     End Function
     ''' <summary>
+    ''' Reads one record written by Save, in the same order. The start day and row are kept as
+    ''' mStartDate and mStartRowID, and the picture box is made, until ResetCollectionsAfterLoad.
+    ''' The saved size mode goes to mImageSizeMode, which ResetCollectionsAfterLoad applies to the
+    ''' new picture box. The 1065 end value is read for files from build 126 on.
+    ''' </summary>
+    Public Function Load(ByVal pProject As cDalreliaProject, ByVal pBF As IO.BinaryReader) As Boolean
+        Dim lByte As Byte
+        With pBF
+            Try
+                mProject = pProject
+                lByte = .ReadByte
+                If lByte <> CByte(66) Then
+                    If DebugLevel1 > 2 Then LogMessage(LogFileName, "Load Image - Invalid Record")
+                    Return False
+                End If
+                mID = .ReadInt64
+                mGUID = New Guid(.ReadBytes(16))
+                mImageFile = LoadString(pBF)
+
+                mImageLocation.X = .ReadInt32
+                mImageLocation.Y = .ReadInt32
+                mImageSize.Width = .ReadInt32
+                mImageSize.Height = .ReadInt32
+                mImageSizeMode = CType(.ReadInt32, PictureBoxSizeMode)
+                mStartDate = LoadDate(pBF)
+                mStartRowID = .ReadInt64
+                mHiddenColor = LoadColor(pBF)
+                mHiddenFont = LoadFont(pProject, pBF)
+                mXChartOffsetInitial = .ReadSingle
+                mYChartOffsetInitial = .ReadSingle
+                mDayWidthPixelsInitial = .ReadSingle
+                mRowHeightPixelsInitial = .ReadSingle
+                mImageWidthInches = .ReadSingle
+                mImageHeightInches = .ReadSingle
+                mImageDeltaXLoc = .ReadInt32
+                mImageDeltaYLoc = .ReadInt32
+                mDisplayBorderLine = .ReadBoolean
+                mBorderStyle = CType(.ReadInt32, BorderStyle)
+                mBorderLineStyle = LoadLineStyle(pProject, pBF)
+                mHide = .ReadBoolean
+                If pProject.sLoadFileVersion.Build >= 126 Then
+                    If .ReadInt32 <> 1065 Then
+                        MsgBox("Error Reading Image Record")
+                        Return False
+                    End If
+                End If
+            Catch _err As Exception
+                If DebugLevel1 > 2 Then LogMessage(LogFileName, "Load cImage - " & _err.Message)
+                Return False
+            End Try
+        End With
+        Return True
+    End Function
+    ''' <summary>
+    ''' Set-up of a new image placed at a day and row: the dates and IDs that Save and the load
+    ''' reset use, the picture box and border style that the constructor leaves empty, the image
+    ''' defaults from My.Settings, its size in inches for the current screen, and the zoom state it
+    ''' was made at.
+    ''' </summary>
+    Private Sub InitializeImage()
+        If mStartDay IsNot Nothing Then mStartDate = mStartDay.DayDate
+        If mStartRow IsNot Nothing Then mStartRowID = mStartRow.ID
+        mImagePictureBox = New PictureBox
+        mBorderLineStyle = New cLineStyle(My.Settings.ImageDefaultBorderColor, My.Settings.ImageDefaultBorderWidthInches, _
+                                          My.Settings.ImageDefaultBorderLineStyle, sPixelsXPerInch)
+        SetImageDefaults()
+        mImagePictureBox.SizeMode = mImageSizeMode
+        If sPixelsXPerInch > 0 Then mImageWidthInches = mImageSize.Width / sPixelsXPerInch
+        If sPixelsYPerInch > 0 Then mImageHeightInches = mImageSize.Height / sPixelsYPerInch
+        mImageDeltaXLoc = 0
+        mImageDeltaYLoc = 0
+        If mProject IsNot Nothing Then
+            mChart = mProject.ProjChart
+            mXChartOffsetInitial = mProject.mChartStartXOffset
+            mYChartOffsetInitial = mProject.mChartStartYOffset
+            mDayWidthPixelsInitial = mProject.mDayWidthPixels
+            mRowHeightPixelsInitial = mProject.mRowHeightPixels
+        End If
+        mSelected = False
+        mHide = False
+    End Sub
+
+    ''' <summary>
+    ''' Draws the image at its start day and row plus the stored offsets, sized from its inch size
+    ''' for the current resolution, and laid into that box by its size mode. A missing picture file
+    ''' shows a box in the hidden colour with the file name. The border is drawn when
+    ''' DisplayBorderLine is set; a selected image gets the selection frame and its move and expand
+    ''' handles. A hidden image shows only its hidden square, and pHideImages skips the image.
+    ''' pYPageOffset moves the image down by a print page offset.
+    ''' </summary>
+    Public Sub Draw(ByVal pG As Graphics, ByVal pChartStartXOffset As Integer, ByVal pChartZoomWidth As Integer, _
+                    ByVal pChartBoundsPixels As Rectangle, ByVal pChartStartDayXStartPixels As Integer, _
+                    ByVal pYoffset As Integer, ByVal pHideImages As Boolean, ByVal pYPageOffset As Integer)
+        Dim lX As Integer
+        Dim lY As Integer
+        Dim lWidth As Integer
+        Dim lHeight As Integer
+        Dim lHandle As Single = CSng(0.06 * sPixelsXPerInch)
+
+        mDrawn = False
+        If pHideImages Then Return
+        If mStartDay Is Nothing Or mStartRow Is Nothing Then Return
+        If mImageSelectedPen Is Nothing Or mHandleBrush Is Nothing Or mHiddenBrush Is Nothing Then UpdatePensAndBrushes()
+
+        If mHide Then
+            pG.FillRectangle(mHiddenBrush, mHiddenRect)
+            mDrawn = True
+            Return
+        End If
+
+        If MainModule.sPrinting Then
+            lX = mStartDay.XCenterPixels - pChartStartDayXStartPixels + mImageDeltaXLoc
+            lY = mStartRow.PrintRowCenter + pYoffset + pYPageOffset + mImageDeltaYLoc
+        Else
+            lX = mStartDay.XCenterDisplayPixels(pChartStartXOffset) + mImageDeltaXLoc
+            lY = mStartRow.DisplayRowCenter + pYoffset + pYPageOffset + mImageDeltaYLoc
+        End If
+        If mImageWidthInches > 0 And mImageHeightInches > 0 Then
+            lWidth = CInt(mImageWidthInches * sPixelsXPerInch)
+            lHeight = CInt(mImageHeightInches * sPixelsYPerInch)
+        Else
+            lWidth = mImageSize.Width
+            lHeight = mImageSize.Height
+        End If
+        mImageRect = New Rectangle(lX, lY, lWidth, lHeight)
+        mImageRectDrawn = mImageRect
+        mHiddenRect = New Rectangle(lX, lY, CInt(lHandle), CInt(lHandle))
+        If mImageRect.Right < 0 Or mImageRect.Left > pChartZoomWidth Then Return
+
+        Dim lImage As Image = Nothing
+        If mImagePictureBox IsNot Nothing Then lImage = mImagePictureBox.Image
+        If lImage Is Nothing Or mImageNotFound Then
+            pG.FillRectangle(mHiddenBrush, mImageRect)
+            If mHiddenFont IsNot Nothing Then
+                pG.DrawString("Image Not Found:" & vbCrLf & mImageFile, mHiddenFont, Brushes.Black, New RectangleF(mImageRect.X, mImageRect.Y, mImageRect.Width, mImageRect.Height))
+            End If
+        Else
+            Select Case mImageSizeMode
+                Case PictureBoxSizeMode.StretchImage
+                    pG.DrawImage(lImage, mImageRect)
+                Case PictureBoxSizeMode.Zoom
+                    ' The whole image fits the box with its proportions kept, centred.
+                    Dim lScale As Single = Math.Min(CSng(lWidth / lImage.Width), CSng(lHeight / lImage.Height))
+                    Dim lZoomWidth As Integer = CInt(lImage.Width * lScale)
+                    Dim lZoomHeight As Integer = CInt(lImage.Height * lScale)
+                    pG.DrawImage(lImage, lX + (lWidth - lZoomWidth) \ 2, lY + (lHeight - lZoomHeight) \ 2, lZoomWidth, lZoomHeight)
+                Case PictureBoxSizeMode.CenterImage
+                    Dim lState As Drawing2D.GraphicsState = pG.Save()
+                    pG.SetClip(mImageRect, Drawing2D.CombineMode.Intersect)
+                    pG.DrawImage(lImage, lX + (lWidth - lImage.Width) \ 2, lY + (lHeight - lImage.Height) \ 2, lImage.Width, lImage.Height)
+                    pG.Restore(lState)
+                Case PictureBoxSizeMode.AutoSize
+                    ' The box takes the picture's own size.
+                    mImageRect = New Rectangle(lX, lY, lImage.Width, lImage.Height)
+                    mImageRectDrawn = mImageRect
+                    pG.DrawImage(lImage, mImageRect)
+                Case Else
+                    Dim lState As Drawing2D.GraphicsState = pG.Save()
+                    pG.SetClip(mImageRect, Drawing2D.CombineMode.Intersect)
+                    pG.DrawImage(lImage, lX, lY, lImage.Width, lImage.Height)
+                    pG.Restore(lState)
+            End Select
+        End If
+
+        If mDisplayBorderLine And mBorderLineStyle IsNot Nothing Then pG.DrawRectangle(BorderLinePen, mImageRect)
+
+        If mSelected And Not MainModule.sPrinting Then
+            ' Move handle in the lower left corner, expand handle in the lower right corner.
+            pG.DrawRectangle(mImageSelectedPen, mImageRect)
+            mMoveRect = New RectangleF(mImageRect.Left, mImageRect.Bottom - lHandle, lHandle, lHandle)
+            mExpandRect = New RectangleF(mImageRect.Right - lHandle, mImageRect.Bottom - lHandle, lHandle, lHandle)
+            pG.FillRectangle(mHandleBrush, mMoveRect)
+            pG.FillRectangle(mHandleBrush, mExpandRect)
+        End If
+        mDrawn = True
+    End Sub
+    ''' <summary>
     ''' Like MoveToMouse, this bypasses the StartDay and StartRow setters and leaves mMoveToDay and
     ''' mMoveToRow set. Worked example: with mImageRect.Y = 140, a row center of 120 and a chart Y
     ''' offset of 10, the Y delta is 10.

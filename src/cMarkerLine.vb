@@ -585,6 +585,88 @@
         End With
     End Sub
 
+    ''' <summary>
+    ''' Draws the marker at the start or end of its day as a strip FillWidthPixels wide running down
+    ''' the chart (the printed chart area when printing, the zoomed chart height on screen), with the
+    ''' border pen when DisplayBorderLine is set or as a plain line when the strip has no width. The
+    ''' strip, widened to at least two handle widths, is kept in mDayLineRect for the hit tests. The
+    ''' name is written at the top of the strip, and unless HideAnchorLines is set each attached note
+    ''' gets an anchor line from its left edge to the marker. A day outside the chart draws nothing
+    ''' and clears mDayLineRect.
+    ''' </summary>
+    Public Sub Draw(ByVal pG As Graphics, ByVal pXscale As Single, ByVal pYscale As Single, ByVal pYoffset As Integer, _
+                    ByVal pChartStartDay As cCalendarDay, ByVal pChartEndDay As cCalendarDay, _
+                    ByVal pChartZoomWidth As Integer, ByVal pChartZoomHeight As Integer, ByVal pChartBoundsPixels As Rectangle)
+        Dim lX As Integer
+        Dim lTop As Integer
+        Dim lBottom As Integer
+        Dim lFillWidth As Integer
+        Dim lStrip As Rectangle
+        Dim lHitWidth As Integer
+
+        Try
+            If mLineDay Is Nothing Or pChartStartDay Is Nothing Or pChartEndDay Is Nothing Then
+                mDayLineRect = Rectangle.Empty
+                Exit Sub
+            End If
+            If mLineDay < pChartStartDay Or mLineDay > pChartEndDay Then
+                mDayLineRect = Rectangle.Empty
+                Exit Sub
+            End If
+            If mLinePen Is Nothing Or mMarkerFillBrush Is Nothing Then LoadPropertiesMarkerline()
+
+            If mEndOfDay Then
+                lX = CInt((mLineDay.XEndPixels - pChartStartDay.XStartPixels) * pXscale)
+            Else
+                lX = CInt((mLineDay.XStartPixels - pChartStartDay.XStartPixels) * pXscale)
+            End If
+            If lX < 0 Or lX > pChartZoomWidth Then
+                mDayLineRect = Rectangle.Empty
+                Exit Sub
+            End If
+
+            If MainModule.sPrinting Then
+                lTop = pChartBoundsPixels.Top
+                lBottom = pChartBoundsPixels.Bottom
+            Else
+                lTop = 0
+                lBottom = pChartZoomHeight
+            End If
+
+            lFillWidth = CInt(mFillWidthpixels * pXscale)
+            lStrip = New Rectangle(lX - lFillWidth \ 2, lTop, lFillWidth, lBottom - lTop)
+            If lFillWidth > 0 Then
+                pG.FillRectangle(mMarkerFillBrush, lStrip)
+                If mDisplayBorderLine Then pG.DrawRectangle(mLinePen, lStrip)
+            Else
+                pG.DrawLine(mLinePen, lX, lTop, lX, lBottom)
+            End If
+
+            ' The hit area is never narrower than two handle widths, so a thin line can be picked.
+            lHitWidth = lFillWidth
+            If lHitWidth < 2 * cRelationship.sSelectionZoneOffset Then lHitWidth = 2 * cRelationship.sSelectionZoneOffset
+            mDayLineRect = New Rectangle(lX - lHitWidth \ 2, lTop, lHitWidth, lBottom - lTop)
+
+            If mName <> "" And mLineTextFont IsNot Nothing Then
+                pG.DrawString(mName, mLineTextFont, mProperties.NotesDefaultMarkerLine.TextBrush, lX + lFillWidth \ 2 + 2, lTop + 2, mLineTextFormat)
+            End If
+
+            If Not mHideAnchorLines And mMarkerLineNotes IsNot Nothing Then
+                For Each lNote As cTextBox In mMarkerLineNotes.TextBoxList
+                    If lNote.Drawn And Not lNote.Hide Then
+                        Dim lNoteY As Single = lNote.Top + lNote.Height / 2
+                        pG.DrawLine(mLinePen, CSng(lX), lNoteY, lNote.Left, lNoteY)
+                    End If
+                Next
+            End If
+
+            If mSelected Then DrawSelectedRectangle(pG)
+
+        Catch ex As Exception
+            Debug.Print("cMarkerLine:Draw Error - {0}", ex.Message)
+        End Try
+    End Sub
+
     Public Sub DrawSelectedRectangle(ByVal pG As Graphics)
         pG.DrawRectangle(mLineSelectedPen, mDayLineRect)
     End Sub

@@ -977,6 +977,241 @@ Public Class cP6v2ImportMap
     Private mP6XmlRec As XElement
 
     ''' <summary>
+    ''' Parses the Project record into ProjectID, ProjectGUID, ProjectWbsID and ProjectName, using
+    ''' the four project field names. A missing element gives 0, an empty GUID or "". A value that
+    ''' does not convert shows the import message, and the fields after it keep their old values.
+    ''' </summary>
+    Public WriteOnly Property P6XmlProjectRec() As XElement
+        Set(ByVal Value As XElement)
+            Dim xs As XElement
+            Try
+                mP6XmlProjectRec = Value
+                If mProjectIDName <> "" Then
+                    xs = mP6XmlProjectRec.Element(P6v2ns + mProjectIDName)
+                    If Not xs Is Nothing Then
+                        mProjectID = xs.Value
+                    Else
+                        mProjectID = 0
+                    End If
+                End If
+                If mProjectGUIDName <> "" Then
+                    xs = mP6XmlProjectRec.Element(P6v2ns + mProjectGUIDName)
+                    ' P6 writes the GUID in braces, which the Guid constructor accepts.
+                    If Not xs Is Nothing AndAlso xs.Value <> "" Then
+                        mProjectGUID = New Guid(xs.Value)
+                    Else
+                        mProjectGUID = Guid.Empty
+                    End If
+                End If
+                If mProjectWbsIDName <> "" Then
+                    xs = mP6XmlProjectRec.Element(P6v2ns + mProjectWbsIDName)
+                    If Not xs Is Nothing Then
+                        mProjectWbsID = xs.Value
+                    Else
+                        mProjectWbsID = ""
+                    End If
+                End If
+                If mProjectNameName <> "" Then
+                    xs = mP6XmlProjectRec.Element(P6v2ns + mProjectNameName)
+                    If Not xs Is Nothing Then
+                        mProjectName = xs.Value
+                    Else
+                        mProjectName = ""
+                    End If
+                End If
+            Catch ex As Exception
+                MsgBox("P6 Project Record Import Error: " & vbCr & ex.Message, MsgBoxStyle.Information Or MsgBoxStyle.OkOnly)
+            End Try
+        End Set
+    End Property
+
+    ''' <summary>
+    ''' Parses one WBS record into the Wbs* values, using the Wbs*Name field names. A missing
+    ''' element gives 0, an empty GUID or "". Status is kept only when it is numeric; P6 writes it
+    ''' as text such as "Active", which gives 0.
+    ''' </summary>
+    Public WriteOnly Property P6XmlWbsRec() As XElement
+        Set(ByVal Value As XElement)
+            Dim xs As XElement
+            Try
+                mP6XmlWbsRec = Value
+                If mWbsIdName <> "" Then
+                    xs = mP6XmlWbsRec.Element(P6v2ns + mWbsIdName)
+                    If Not xs Is Nothing Then
+                        mWbsId = xs.Value
+                    Else
+                        mWbsId = 0
+                    End If
+                End If
+                If mWbsNameName <> "" Then
+                    xs = mP6XmlWbsRec.Element(P6v2ns + mWbsNameName)
+                    If Not xs Is Nothing Then
+                        mWbsName = xs.Value
+                    Else
+                        mWbsName = ""
+                    End If
+                End If
+                If mWbsParentIdName <> "" Then
+                    xs = mP6XmlWbsRec.Element(P6v2ns + mWbsParentIdName)
+                    If Not xs Is Nothing Then
+                        mWbsParentId = xs.Value
+                    Else
+                        mWbsParentId = 0
+                    End If
+                End If
+                If mWbsObsIdName <> "" Then
+                    xs = mP6XmlWbsRec.Element(P6v2ns + mWbsObsIdName)
+                    If Not xs Is Nothing Then
+                        mWbsObsId = xs.Value
+                    Else
+                        mWbsObsId = 0
+                    End If
+                End If
+                If mWbsSequenceNumberName <> "" Then
+                    xs = mP6XmlWbsRec.Element(P6v2ns + mWbsSequenceNumberName)
+                    If Not xs Is Nothing Then
+                        mWbsSequenceNumber = xs.Value
+                    Else
+                        mWbsSequenceNumber = 0
+                    End If
+                End If
+                If mWbsGuidName <> "" Then
+                    xs = mP6XmlWbsRec.Element(P6v2ns + mWbsGuidName)
+                    If Not xs Is Nothing AndAlso xs.Value <> "" Then
+                        mWbsGuid = New Guid(xs.Value)
+                    Else
+                        mWbsGuid = Guid.Empty
+                    End If
+                End If
+                If mWbsStatusName <> "" Then
+                    xs = mP6XmlWbsRec.Element(P6v2ns + mWbsStatusName)
+                    If Not xs Is Nothing AndAlso IsNumeric(xs.Value) Then
+                        mWbsStatus = xs.Value
+                    Else
+                        mWbsStatus = 0
+                    End If
+                End If
+            Catch ex As Exception
+                MsgBox("P6 WBS Record Import Error: " & vbCr & ex.Message, MsgBoxStyle.Information Or MsgBoxStyle.OkOnly)
+            End Try
+        End Set
+    End Property
+
+    ''' <summary>
+    ''' Parses one activity record. Every activity value is cleared first, so a value that does not
+    ''' convert stops the record with the import message and leaves the values after it cleared:
+    ''' a record that fails before its dates keeps the no-date sentinels and is skipped by the
+    ''' callers. Order: ID and its sub-fields, UID, GUID, description, duration type, durations,
+    ''' dates, calendar, WBS, codes. A record without a GUID gets a new one, since the task takes
+    ''' it as its own. The code records fill slots 1 to 6 in the order they appear.
+    ''' </summary>
+    Public WriteOnly Property P6XmlActivityRec() As XElement
+        Set(ByVal Value As XElement)
+            Dim xs As XElement
+            mP6XmlRec = Value
+            mP6ActivityID = ""
+            mP6ActivityUID = 0
+            mP6ActivityGUID = Guid.NewGuid
+            mP6ActivityDescription = ""
+            mP6DurationType = 0
+            mPlannedDuration = 0
+            mRemainingDuration = 0
+            mStart = Date.MaxValue
+            mFinish = Date.MinValue
+            mStartIsActualDate = False
+            mFinishIsActualDate = False
+            mP6ActivityCalendarId = 0
+            mWbsActivityWbsId = 0
+            mCode1Name = ""
+            mCode1Value = ""
+            mCode1Description = ""
+            mCode2Name = ""
+            mCode2Value = ""
+            mCode2Description = ""
+            mCode3Name = ""
+            mCode3Value = ""
+            mCode3Description = ""
+            mCode4Name = ""
+            mCode4Value = ""
+            mCode4Description = ""
+            mCode5Name = ""
+            mCode5Value = ""
+            mCode5Description = ""
+            mCode6Name = ""
+            mCode6Value = ""
+            mCode6Description = ""
+            Try
+                If mActivityIDName <> "" Then
+                    xs = mP6XmlRec.Element(P6v2ns + mActivityIDName)
+                    If Not xs Is Nothing Then mP6ActivityID = xs.Value
+                End If
+                If mUseActivityIDSubFields Then
+                    mActivitySubField1.P6ActivityID = mP6ActivityID
+                    mActivitySubField2.P6ActivityID = mP6ActivityID
+                    mActivitySubField3.P6ActivityID = mP6ActivityID
+                    mActivitySubField4.P6ActivityID = mP6ActivityID
+                End If
+                If mP6ActivityUidName <> "" Then
+                    xs = mP6XmlRec.Element(P6v2ns + mP6ActivityUidName)
+                    If Not xs Is Nothing Then mP6ActivityUID = xs.Value
+                End If
+                If mP6ActivityGUIDName <> "" Then
+                    xs = mP6XmlRec.Element(P6v2ns + mP6ActivityGUIDName)
+                    If Not xs Is Nothing AndAlso xs.Value <> "" Then mP6ActivityGUID = New Guid(xs.Value)
+                End If
+                If mActivityDescriptionName <> "" Then
+                    xs = mP6XmlRec.Element(P6v2ns + mActivityDescriptionName)
+                    If Not xs Is Nothing Then mP6ActivityDescription = xs.Value
+                End If
+                ' P6 names the duration type in words, such as "Fixed Duration and Units"; only a
+                ' number is kept.
+                If mP6DurationTypeName <> "" Then
+                    xs = mP6XmlRec.Element(P6v2ns + mP6DurationTypeName)
+                    If Not xs Is Nothing AndAlso IsNumeric(xs.Value) Then mP6DurationType = xs.Value
+                End If
+                ' Durations are stored as read, in the map's P6ActivityDurationUnits.
+                If mPlannedDurationName <> "" Then
+                    xs = mP6XmlRec.Element(P6v2ns + mPlannedDurationName)
+                    If Not xs Is Nothing AndAlso xs.Value <> "" Then mPlannedDuration = xs.Value
+                End If
+                If mRemainingDurationName <> "" Then
+                    xs = mP6XmlRec.Element(P6v2ns + mRemainingDurationName)
+                    If Not xs Is Nothing AndAlso xs.Value <> "" Then mRemainingDuration = xs.Value
+                End If
+                ' Both readers also set StartIsActualDate and FinishIsActualDate.
+                mStart = P6XmlStartDate(mP6XmlRec)
+                mFinish = P6XmlFinishDate(mP6XmlRec)
+                If mP6ActivityCalendarIdName <> "" Then
+                    xs = mP6XmlRec.Element(P6v2ns + mP6ActivityCalendarIdName)
+                    If Not xs Is Nothing AndAlso xs.Value <> "" Then mP6ActivityCalendarId = xs.Value
+                End If
+                If mWbsActivityWbsIdName <> "" Then
+                    xs = mP6XmlRec.Element(P6v2ns + mWbsActivityWbsIdName)
+                    If Not xs Is Nothing AndAlso xs.Value <> "" Then mWbsActivityWbsId = xs.Value
+                End If
+                If mP6ActivityCodeRecordName <> "" Then
+                    Dim iCodeNumber As Integer = 0
+                    For Each xCode As XElement In mP6XmlRec.Elements(P6v2ns + mP6ActivityCodeRecordName)
+                        iCodeNumber += 1
+                        mP6ActivityCodeTypeId = 0
+                        mP6ActivityCodeValueId = 0
+                        mP6ActivityCodeValueName = ""
+                        xs = xCode.Element(P6v2ns + mP6ActivityCodeTypeIdName)
+                        If Not xs Is Nothing Then mP6ActivityCodeTypeId = xs.Value
+                        xs = xCode.Element(P6v2ns + mP6ActivityCodeValueIdName)
+                        If Not xs Is Nothing Then mP6ActivityCodeValueId = xs.Value
+                        xs = xCode.Element(P6v2ns + mP6ActivityCodeValueNameName)
+                        If Not xs Is Nothing Then mP6ActivityCodeValueName = xs.Value
+                        SaveActivityCode(iCodeNumber, mP6ActivityCodeTypeId, mP6ActivityCodeValueId, mP6ActivityCodeValueName)
+                    Next
+                End If
+            Catch ex As Exception
+                MsgBox("P6 Activity Record Import Error: " & vbCr & ex.Message, MsgBoxStyle.Information Or MsgBoxStyle.OkOnly)
+            End Try
+        End Set
+    End Property
+
+    ''' <summary>
     ''' Copies the mapping into My.Settings. It only assigns the values; they reach user storage
     ''' when the settings are saved. Of the activity codes, only Code1Name to Code6Name are written.
     ''' Code values and descriptions, the project field names and the group-by-code options are not

@@ -903,6 +903,70 @@ Imports System.Drawing.Drawing2D
 
     End Sub
 
+    ''' <summary>
+    ''' Printer settings of a zone made without a template: the project's saved print page
+    ''' settings when there are any (see SavePrintSettings), otherwise the default page settings of
+    ''' the system printer. Margins go through their setters, so the print bounds follow.
+    ''' </summary>
+    Private Sub InitDefaultPrinterSettings()
+        If mPrintProject Is Nothing Then mPrintProject = New PrintDocument
+
+        If mPropertiesChart IsNot Nothing AndAlso mPropertiesChart.PrintPageSettings IsNot Nothing Then
+            mPageDefaults = CType(mPropertiesChart.PrintPageSettings.Clone, PageSettings)
+        Else
+            mPageDefaults = CType(mPrintProject.DefaultPageSettings.Clone, PageSettings)
+        End If
+
+        With mPageDefaults
+            mPrinterName = .PrinterSettings.PrinterName
+            mPaperSource = .PaperSource
+            mPaperSize = .PaperSize
+            mResolution = .PrinterResolution
+            mPrintColor = .Color
+        End With
+        mCustomPageSizes = New SortedList(Of String, PaperSize)
+        mCustomPageSizeList = mCustomPageSizes.Values
+
+        InitPageOrientation()
+        InitMargins()
+    End Sub
+
+    ''' <summary>
+    ''' Printer settings copied from mTemplatePrintZone: page settings, printer, orientation, paper,
+    ''' quality, colour, custom sizes and margins. Without a template the defaults are used.
+    ''' </summary>
+    Public Sub InitTemplatePrinterSettings()
+        If mTemplatePrintZone Is Nothing Then
+            InitDefaultPrinterSettings()
+            Exit Sub
+        End If
+        If mPrintProject Is Nothing Then mPrintProject = New PrintDocument
+
+        With mTemplatePrintZone
+            mPageDefaults = CType(.mPageDefaults.Clone, PageSettings)
+            mPrinterName = .mPrinterName
+            mPageOrientation = .mPageOrientation
+            mPaperSource = .mPaperSource
+            mPaperSize = .mPaperSize
+            mResolution = .mResolution
+            mPrintColor = .mPrintColor
+            PrintPreviewScale = .PrintPreviewScale
+            If .mCustomPageSizes Is Nothing Then
+                mCustomPageSizes = New SortedList(Of String, PaperSize)
+            Else
+                mCustomPageSizes = New SortedList(Of String, PaperSize)(.mCustomPageSizes)
+            End If
+            mCustomPageSizeList = mCustomPageSizes.Values
+
+            MarginLeft = .mMarginLeft
+            MarginTop = .mMarginTop
+            MarginRight = .mMarginRight
+            MarginBottom = .mMarginBottom
+        End With
+
+        LoadPrintZoneToPrintProject()
+    End Sub
+
     Public Sub CopyPrintZoneSettings(ByVal pPrintZone As cPrintZone)
 
         mTemplatePrintZone = pPrintZone
@@ -1306,13 +1370,64 @@ Imports System.Drawing.Drawing2D
         End Set
     End Property
 
-    Public ReadOnly Property PageSize() As PaperSize
+    ''' <summary>
+    ''' Like PageSource and Resolution, the setter also updates mPageDefaults. The print area is not
+    ''' recomputed here; callers follow with ResetPrintPageArea.
+    ''' </summary>
+    Public Property PageSize() As PaperSize
         Get
             Return mPaperSize
 
         End Get
+        Set(ByVal Value As PaperSize)
+            mPaperSize = Value
+            mPageDefaults.PaperSize = Value
+        End Set
 
     End Property
+
+    ''' <summary>
+    ''' Applies the zone's page size and orientation to mPageDefaults and recomputes the page and
+    ''' print bounds from them and the margins. Called after the printer, page size, orientation or
+    ''' print quality changes.
+    ''' </summary>
+    Public Sub ResetPrintPageArea()
+        If mPaperSize Is Nothing Then
+            mPaperSize = mPageDefaults.PaperSize
+        Else
+            mPageDefaults.PaperSize = mPaperSize
+        End If
+        If mPageOrientation = 1 Then
+            mPageDefaults.Landscape = True
+        Else
+            mPageDefaults.Landscape = False
+        End If
+        SetPrintBounds()
+    End Sub
+
+    ''' <summary>
+    ''' Page bounds are the paper in inches, turned for landscape. Print bounds are the part inside
+    ''' the margins, which are held in hundredths of an inch. For example: Letter (850 x 1100) in
+    ''' landscape with 50 margins all round gives a 11 x 8.5 page and a 10 x 7.5 print area at
+    ''' (0.5, 0.5).
+    ''' </summary>
+    Private Sub SetPrintBounds()
+        Dim lPaper As PaperSize = mPaperSize
+        If lPaper Is Nothing Then lPaper = mPageDefaults.PaperSize
+        Dim lWidthInches As Single = CSng(lPaper.Width / 100)
+        Dim lHeightInches As Single = CSng(lPaper.Height / 100)
+
+        If mPageOrientation = 1 Then
+            Dim lSwap As Single = lWidthInches
+            lWidthInches = lHeightInches
+            lHeightInches = lSwap
+        End If
+
+        mPageBoundsInches = New RectangleF(0, 0, lWidthInches, lHeightInches)
+        mPrintBoundsInches = New RectangleF(mMarginLeft / 100, mMarginTop / 100, _
+                                            lWidthInches - (mMarginLeft + mMarginRight) / 100, _
+                                            lHeightInches - (mMarginTop + mMarginBottom) / 100)
+    End Sub
 
     ''' <summary>
     ''' Keyed by PaperName. Adding a different PaperSize whose name is already present makes

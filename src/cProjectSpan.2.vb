@@ -424,6 +424,14 @@ Partial Public Class cProjectSpan
             Return mWorkDays
         End Get
     End Property
+    ''' <summary>
+    ''' Zero-based position in date order, the same as ItemWithIndexOf: Nothing past either end.
+    ''' </summary>
+    Public ReadOnly Property Item(ByVal pIndex As Integer) As cCalendarDay
+        Get
+            Return ItemWithIndexOf(pIndex)
+        End Get
+    End Property
     Public ReadOnly Property Item(ByVal pDate As Date) As cCalendarDay
         Get
             Dim tempcalendarday As cCalendarDay = Nothing

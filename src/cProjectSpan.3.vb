@@ -345,9 +345,9 @@ Partial Public Class cProjectSpan
     ''' </summary>
     Private Sub SetAccountingChartRangesAllDays()
 
-        With ProjectSpan
+        With Me
 
-            For Each lDay In ProjectSpan.ListOfDays
+            For Each lDay In mDayList
 
                 With lDay
 

@@ -80,6 +80,56 @@ Imports System.Runtime.Serialization.Formatters.Binary
     <NonSerialized()> Private mDisplayNoWorkVerticalHatchBrush As HatchBrush
 #End Region
 
+#Region "  Constructors"
+    ''' <summary>
+    ''' An empty span for pProject: no days yet, one work-time set (pWorkDayTimes, whose first
+    ''' work day is the default work times of new days), the calendar and accounting properties
+    ''' from the user defaults, and no calendars. Load or Clone fill in the rest.
+    ''' </summary>
+    Public Sub New(ByVal pProject As cDalreliaProject, ByVal pWorkDayTimes As colWorkDayTimes)
+        mProject = pProject
+        mDays = New SortedList(Of DateTime, cCalendarDay)
+        mDayList = mDays.Values
+        mWorkDays = New SortedList(Of DateTime, cCalendarDay)
+        mWorkDayList = mWorkDays.Values
+        mWorkDayTimes = pWorkDayTimes
+        If mWorkDayTimes IsNot Nothing AndAlso mWorkDayTimes.Count > 0 Then
+            mDefaultWorkTimes = mWorkDayTimes(0)
+        Else
+            mDefaultWorkTimes = New colWorkTimeBlocks
+        End If
+        mPropertiesCalendar = New cPropertiesCalendar
+        mPropertiesAccounting = New cPropertiesAccounting
+        mCalendars = New colCalendars
+        mcolNoWorkDays = New colNoWorkDays
+        mChartHiddenDays = New cHiddenDays
+    End Sub
+
+    ''' <summary>
+    ''' A span from pStart to pEnd with one default calendar (the program default holidays and no-work
+    ''' days), the class properties pProperties, and the display lines of pPropertiesChart. The days
+    ''' themselves are made by InitializeCalendarDays once the project can supply its display
+    ''' calendar.
+    ''' </summary>
+    Public Sub New(ByVal pID As Long, ByVal pName As String, ByVal pStart As Date, ByVal pEnd As Date, _
+                   ByVal pProject As cDalreliaProject, ByVal pProperties As cProperties, _
+                   ByVal pWorkDayTimes As colWorkDayTimes, ByVal pPropertiesChart As cPropertiesChart)
+        Me.New(pProject, pWorkDayTimes)
+        mID = pID
+        mName = pName
+        mSpanStart = pStart
+        mSpanEnd = pEnd
+        mProperties = pProperties
+        If pProperties IsNot Nothing Then mPropertiesID = pProperties.ID
+        mIsDefaultCalendar = True
+        AddCalendar(0, "Default", mcolNoWorkDays)
+        If pPropertiesChart IsNot Nothing Then
+            CalendarHeightInches = pPropertiesChart.ChartCalendarHeightInches
+            UpdateDisplayDayLines(pPropertiesChart)
+        End If
+    End Sub
+#End Region
+
 #Region "  Save / Load Methods"
     '=========================================================================================================
     '= 
@@ -645,7 +695,10 @@ Imports System.Runtime.Serialization.Formatters.Binary
 
 #End Region
 #Region "  Set Default Values not saved by Binary Writer"
-    Public WriteOnly Property DefaultWorkTimes() As colWorkTimeBlocks
+    Public Property DefaultWorkTimes() As colWorkTimeBlocks
+        Get
+            Return mDefaultWorkTimes
+        End Get
         Set(value As colWorkTimeBlocks)
             mDefaultWorkTimes = value
         End Set

@@ -736,6 +736,156 @@ Partial Public Class cProperties 'Dalrelia-e Properties
     End Function
 
     ''' <summary>
+    ''' Reads one record written by Save, in the same order and widths. The record carries its own
+    ''' version (from build 132 on), and the 1001 end marker is read only when that version is
+    ''' build 126 or later. The class calendar is kept as mClassCalendarGUID until
+    ''' ResetCalendarsAfterLoad. Returns False on a wrong leading byte, a failed sub-record, a
+    ''' wrong end marker or any read error; fields read before the failure stay overwritten.
+    ''' </summary>
+    Public Function Load(ByVal pProject As cDalreliaProject, ByVal pBF As BinaryReader) As Boolean
+
+        Dim myBR As BinaryReader
+        Dim myByte As Byte
+
+        Try
+            myBR = pBF
+            With myBR
+                myByte = .ReadByte
+                If myByte <> 2 Then
+                    If DebugLevel1 > 2 Then LogMessage(LogFileName, "Load Properties - Invalid Record")
+                    Return False
+                End If
+                If pProject Is Nothing OrElse pProject.sLoadFileVersion Is Nothing Then
+                    Me.mDalreliaVersionNumber = LoadVersionNumber(pBF)
+                ElseIf pProject.sLoadFileVersion.Build >= 132 Then
+                    Me.mDalreliaVersionNumber = LoadVersionNumber(pBF)
+                Else
+                    Me.mDalreliaVersionNumber = pProject.sLoadFileVersion
+                End If
+                CheckForVersionPriorTo030210005(Me.mDalreliaVersionNumber)
+                If pProject IsNot Nothing Then Me.mProject = pProject
+
+                Me.mName = LoadString(pBF)
+
+                Me.mID = .ReadInt64
+                Me.mClonedFromID = .ReadInt64
+                Me.mGUID = New Guid(.ReadBytes(16))
+                Me.mClonedFromGuid = New Guid(.ReadBytes(16))
+
+                Me.mClassCalendarGUID = New Guid(.ReadBytes(16))
+                Me.mDisplayActivities = .ReadBoolean
+                Me.mLastDisplayedPropertyPage = CType(.ReadInt32, DalreliaGeneral.ePropertyPage)
+                Me.mProjectName = LoadString(pBF)
+
+                Me.mDalreliaTasks = .ReadBoolean
+                Me.mImportFileType = .ReadInt32
+                Me.mProjectFileType = LoadString(pBF)
+                Me.mForceNewRowOnConnectedTaskNoRelation = .ReadBoolean
+
+                Me.mCustomColors = LoadIntegerArray(pBF)
+
+                Me.mWorkHoursPerDay = .ReadDouble
+                Me.mWorkHoursPerWeek = .ReadDouble
+
+                Me.mChartColor = New cColorChart
+                If Not Me.mChartColor.Load(pProject, pBF) Then
+                    If DebugLevel1 > 2 Then LogMessage(LogFileName, "Load Properties - Invalid mChartColor Record")
+                    Return False
+                End If
+
+                Me.mTaskBarStyle = CType(.ReadInt32, DalreliaGeneral.eTaskBarStyle)
+
+                Me.mTaskLineWidthInches = .ReadSingle
+                Me.mTaskBarLineStyle = LoadLineStyle(pProject, pBF)
+                Me.mTaskLineEndRadiusInches = .ReadSingle
+                Me.mTaskLineEndRadiusPixels = .ReadSingle
+
+                Me.mTaskBarProgressLineStyle = LoadLineStyle(pProject, pBF)
+                Me.mDisplayTaskProgressAsHatchStyle = .ReadBoolean
+                Me.mTaskProgressOffsetInches = .ReadSingle
+                Me.mTaskProgressOffsetPixels = .ReadInt32
+                ' Pixel height before inch height, as Save writes them.
+                Me.mTaskLineHeightPixels = .ReadSingle
+                Me.mTaskLineHeightInches = .ReadSingle
+                Me.mTaskRectangleHeightInches = .ReadSingle
+                Me.mSummaryLineEndRadiusInches = .ReadSingle
+                Me.mSummaryLineEndRadiusPixels = .ReadSingle
+                Me.mTaskBarOffset = .ReadSingle
+                Me.mTaskBarOffset2X = .ReadSingle
+                Me.mTaskBarOffsetHalf = .ReadSingle
+                Me.mTaskSelectionHeightInches = .ReadSingle
+                Me.mTaskSelectionHeightHalfInches = .ReadSingle
+                Me.mTaskSelectionHeightPixels = .ReadSingle
+                Me.mTaskSelectionHeightHalfPixels = .ReadSingle
+
+                Me.mBandSummaryBarLineStyle = LoadLineStyle(pProject, pBF)
+                Me.mBandSummaryBarEndLineStyle = LoadLineStyle(pProject, pBF)
+                Me.mBandSummaryBarToParentLineStyle = LoadLineStyle(pProject, pBF)
+                Me.mBandSummaryBarEndHeightInches = .ReadSingle
+
+                Me.mMileStoneDefault = New cPropertiesMileStone()
+                If Not Me.mMileStoneDefault.Load(pProject, pBF) Then
+                    If DebugLevel1 > 2 Then LogMessage(LogFileName, "Load Properties - Invalid mMileStoneDefault Record")
+                    Return False
+                End If
+
+                Me.mChartShowNotes = .ReadBoolean
+                Me.mPrintNotes = .ReadBoolean
+
+                Me.mNotesDefaultChart = LoadNoteDefault(pProject, pBF)
+                Me.mNotesDefaultChartRTF = LoadNoteDefault(pProject, pBF)
+                Me.mNotesDefaultBand = LoadNoteDefault(pProject, pBF)
+                Me.mNotesDefaultTask = LoadNoteDefault(pProject, pBF)
+
+                Me.mTaskNameDefault = LoadNoteDefault(pProject, pBF)
+                Me.mMileStoneNameDefault = LoadNoteDefault(pProject, pBF)
+                Me.mBandNameDefault = LoadNoteDefault(pProject, pBF)
+                Me.mNotesDefaultMarkerLine = LoadNoteDefault(pProject, pBF)
+                If Me.mNotesDefaultChart Is Nothing Or Me.mNotesDefaultChartRTF Is Nothing _
+                   Or Me.mNotesDefaultBand Is Nothing Or Me.mNotesDefaultTask Is Nothing _
+                   Or Me.mTaskNameDefault Is Nothing Or Me.mMileStoneNameDefault Is Nothing _
+                   Or Me.mBandNameDefault Is Nothing Or Me.mNotesDefaultMarkerLine Is Nothing Then
+                    Return False
+                End If
+
+                Me.mMarkerLineDefault = New cPropertiesMarkerLine()
+                If Me.mMarkerLineDefault.Load(pProject, pBF) = False Then
+                    If DebugLevel1 > 2 Then LogMessage(LogFileName, "Load Properties - Invalid mMarkerLineDefault Record")
+                    Return False
+                End If
+                Me.mNotesDefaultResource = LoadNoteDefault(pProject, pBF)
+                If Me.mNotesDefaultResource Is Nothing Then Return False
+
+                Me.mUnitsRelationshipTime = .ReadInt32
+                Me.mUnitsDurationTime = .ReadInt32
+                Me.mTaskFillEndHandle = .ReadBoolean
+                If Me.mDalreliaVersionNumber.Build >= 126 Then
+                    If .ReadInt32 <> 1001 Then
+                        MsgBox("Error Reading Class Properties Record")
+                        Return False
+                    End If
+                End If
+            End With
+
+            Return True
+
+        Catch ex As Exception
+            If DebugLevel1 > 2 Then LogMessage(LogFileName, "Load cProperties - " & ex.Message)
+            Return False
+        End Try
+    End Function
+
+    ''' <summary>
+    ''' Reads one note-default record for Load. Returns Nothing when the record is not valid.
+    ''' </summary>
+    Private Shared Function LoadNoteDefault(ByVal pProject As cDalreliaProject, ByVal pBF As BinaryReader) As cPropertiesTextBox
+        Dim myNoteDefault As New cPropertiesTextBox()
+        If myNoteDefault.Load(pProject, pBF) Then Return myNoteDefault
+        If DebugLevel1 > 2 Then LogMessage(LogFileName, "Load Properties - Invalid Note Default Record")
+        Return Nothing
+    End Function
+
+    ''' <summary>
     ''' Routine to save the class properties as part of the general
     '''  Project Properties
     ''' </summary>

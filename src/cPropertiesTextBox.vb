@@ -103,6 +103,62 @@ Public Class cPropertiesTextBox
         End Try
 
     End Function
+    ''' <summary>
+    ''' Reads one record written by Save, in the same order. The record carries its own version
+    ''' (from build 132 on), and the 1020 end marker is read only when that version is build 126 or
+    ''' later. The brushes are not in the record and are rebuilt from the loaded colours.
+    ''' </summary>
+    Public Function Load(ByVal pProject As cDalreliaProject, ByVal pBF As IO.BinaryReader) As Boolean
+        Dim lByte As Byte
+        Try
+            With pBF
+                lByte = .ReadByte
+                If lByte <> 21 Then
+                    If DebugLevel1 > 2 Then LogMessage(LogFileName, "Load Textbox Properties - Invalid Record")
+                    Return False
+                End If
+                If pProject Is Nothing OrElse pProject.sLoadFileVersion Is Nothing Then
+                    mDalreliaVersionNumber = LoadVersionNumber(pBF)
+                ElseIf pProject.sLoadFileVersion.Build >= 132 Then
+                    mDalreliaVersionNumber = LoadVersionNumber(pBF)
+                Else
+                    mDalreliaVersionNumber = pProject.sLoadFileVersion
+                End If
+                mGUID = New Guid(.ReadBytes(16))
+                mClassName = LoadString(pBF)
+                mNoteType = CType(.ReadByte, DalreliaGeneral.eNoteType)
+                mTextFont = LoadFont(pProject, pBF)
+                mAutoSize = .ReadBoolean
+                mAutoScale = .ReadBoolean
+                mFixed = .ReadBoolean
+                mAllCaps = .ReadBoolean
+                mForeColor = LoadColor(pBF)
+                mBackColor = LoadColor(pBF)
+                mBackColorTransparency = .ReadInt32
+                mHiddenFont = LoadFont(pProject, pBF)
+                mHiddenColor = LoadColor(pBF)
+                mDisplayBorderLine = .ReadBoolean
+                mTextBoxColor = LoadColor(pBF)
+                mNameOffsetXInches = .ReadSingle
+                mNameOffsetYInches = .ReadSingle
+                mTextMinWidthInches = .ReadSingle
+                mBorderLineStyle = LoadLineStyle(pProject, pBF)
+                If mDalreliaVersionNumber.Build >= 126 Then
+                    If .ReadInt32 <> 1020 Then
+                        MsgBox("Error Reading Textbox Properties Record")
+                        Return False
+                    End If
+                End If
+            End With
+            ResetPensAndBrushes()
+            Return True
+
+        Catch ex As Exception
+            If DebugLevel1 > 2 Then LogMessage(LogFileName, "Load cPropertiesTextBox - " & ex.Message)
+            Return False
+        End Try
+
+    End Function
     Private mDalreliaVersionNumber As Version
     Public Property DalreliaVersionNumber() As Version
         Get

@@ -20,7 +20,7 @@
 
 #Region "Save and Load"
     Public Function Save(ByVal pBF As System.IO.BinaryWriter) As Boolean
-        If mToolBars.Save(pBF) Then Return True Else Return False
+        If ToolBars.Save(pBF) Then Return True Else Return False
     End Function
     Public Function Load(pProject As cDalreliaProject, ByVal pBF As System.IO.BinaryReader) As Boolean
         mToolBars = New colToolBars

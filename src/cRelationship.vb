@@ -248,6 +248,61 @@ Partial Public Class cRelationship
         Return vResults
     End Function
     ''' <summary>
+    ''' Reads one record written by Save, in the same order and widths. The tasks are kept as their
+    ''' IDs and GUIDs until ResetCollectionsAfterLoad. The closing 1012 is read for files from
+    ''' build 126 on. Returns False on a wrong leading byte, a wrong closing marker or any read
+    ''' error.
+    ''' </summary>
+    Public Function Load(ByVal pProject As cDalreliaProject, ByVal pBF As BinaryReader) As Boolean
+        Dim vResults As Boolean
+        Dim vBF As BinaryReader
+        Dim vByte As Byte
+        Try
+            vBF = pBF
+            mProject = pProject
+            With vBF
+                vByte = .ReadByte
+                If vByte <> 13 Then
+                    If DebugLevel1 > 2 Then LogMessage(LogFileName, "Load Relationship - Invalid Record")
+                    Return False
+                End If
+                mID = .ReadString
+                mPredecessorID = .ReadInt64
+                mSuccessorID = .ReadInt64
+                mRelationshipType = CType(.ReadInt32, DalreliaGeneral.eRelationType)
+                mRelationshipLag = .ReadInt64
+                mUserXOffsetInches = .ReadSingle
+                mUserXOffsetPixels = .ReadSingle
+                mUserStartXOffsetInches = .ReadSingle
+                mUserStartXOffsetPixels = .ReadSingle
+                mUserEndXOffsetInches = .ReadSingle
+                mUserEndXOffsetPixels = .ReadSingle
+                mUserMidPtYOffsetInches = .ReadSingle
+                mUserMidPtYOffsetPixels = .ReadSingle
+                mUserOffsets = .ReadBoolean
+                mLinkColor = LoadColor(pBF)
+                mChartLinkFreeSlackThreshold = .ReadInt32
+
+                mLinkMidPtYInches = .ReadSingle
+                mLinkMidPtYPixels = .ReadInt32
+                mGUID = New Guid(.ReadBytes(16))
+                mPredecessorGUID = New Guid(.ReadBytes(16))
+                mSuccessorGUID = New Guid(.ReadBytes(16))
+                vResults = True
+                If pProject.sLoadFileVersion.Build >= 126 Then
+                    If .ReadInt32 <> 1012 Then
+                        MsgBox("Error Reading Relationship Record")
+                        vResults = False
+                    End If
+                End If
+            End With
+        Catch ex As Exception
+            If DebugLevel1 > 2 Then LogMessage(LogFileName, "Load cRelationship - " & ex.Message)
+            vResults = False
+        End Try
+        Return vResults
+    End Function
+    ''' <summary>
     ''' Rebinds a loaded link to its project. Task references are looked up by ID only when missing
     ''' and only for IDs above 0. GUIDs and band numbers are refreshed from the tasks, and the link
     ''' is re-added to both tasks' collections.
@@ -1906,6 +1961,115 @@ Partial Public Class cRelationship
             mDrawn = False
         End Try
 
+    End Sub
+
+    ''' <summary>
+    ''' Draws the vertical piece into the successor, the mirror of
+    ''' DrawVerticalStartSegmentWithUserOffset: it leaves the midline at pXStart minus the user
+    ''' offset and, with an offset, jogs back over to pXStop on a diagonal no taller than half a row,
+    ''' then runs into the successor and ends in the arrowhead. pYEndOffset is the room left for the
+    ''' arrow at pYstop. The arrow's box becomes the successor handle.
+    ''' </summary>
+    Private Sub DrawVerticalEndSegmentWithUserOffset(ByVal pG As Graphics, ByVal pPen As Pen, ByVal pXStart As Int32, ByVal pXStop As Int32, ByVal pXOffset As Int32, ByVal pXEndOffset As Int32, ByVal pYStartOffset As Int32, ByVal pYEndOffset As Int32, ByVal pYstart As Int32, ByVal pYstop As Int32, ByRef pSelectionHandle As Rectangle)
+        Dim vDirection As Int32
+        Dim vLength As Int32
+        Dim vOffsetXHandleLinkY As Int32
+        Dim vYLineEnd As Int32
+        Dim vXMidline As Int32 = pXStart - pXOffset
+        Dim vRowHeightPixelsHalf As Int32 = mProject.mRowHeightPixelsHalf
+        Try
+            If pYstart = pYstop Then Exit Sub
+            ' Down into the top of the successor, or up into its bottom.
+            If pYstart < pYstop Then vDirection = 1 Else vDirection = -1
+            vLength = Math.Abs(pYstop - pYstart) - pYStartOffset - pYEndOffset
+            If vLength < 0 Then vLength = 0
+            vYLineEnd = pYstop - vDirection * pYEndOffset
+
+            If pXOffset = 0 Then
+                pG.DrawLine(pPen, pXStop, pYstart + vDirection * pYStartOffset, pXStop, vYLineEnd)
+                If bCriticalLink Then
+                    pG.DrawLine(sPenLinkCritical, pXStop, pYstart + vDirection * pYStartOffset, pXStop, vYLineEnd)
+                End If
+            Else
+                vOffsetXHandleLinkY = Math.Abs(pXOffset)
+                If vOffsetXHandleLinkY > vRowHeightPixelsHalf Then vOffsetXHandleLinkY = vRowHeightPixelsHalf
+                If vOffsetXHandleLinkY > vLength Then vOffsetXHandleLinkY = vLength
+                Dim vPointArray As Point() = New Point(2) {}
+                vPointArray(0) = New Point(vXMidline, pYstart + vDirection * pYStartOffset)
+                vPointArray(1) = New Point(vXMidline, vYLineEnd - vDirection * vOffsetXHandleLinkY)
+                vPointArray(2) = New Point(pXStop, vYLineEnd)
+                pG.DrawLines(pPen, vPointArray)
+                If bCriticalLink Then
+                    pG.DrawLines(sPenLinkCritical, vPointArray)
+                End If
+            End If
+            If mSelected Then
+                DrawLinkUserXHandle(pG, vXMidline, pYstart, vYLineEnd, pSelectionHandle)
+            End If
+
+            ' The zone runs along the part at the midline X, never shorter than one zone width.
+            Dim vZoneHeight As Int32 = Math.Abs(vYLineEnd - pYstart)
+            If vZoneHeight < sSelectionZoneOffset Then vZoneHeight = sSelectionZoneOffset
+            mSelectionZones.Add(New Rectangle(vXMidline - sSelectionZoneOffsetHalf, Math.Min(pYstart, vYLineEnd), sSelectionZoneOffset, vZoneHeight))
+
+            ' Arrowhead as a closed triangle pointing along the line: the tip at pYstop, the back
+            ' corners two arrow sizes back and one arrow size to either side, as for the same-row
+            ' arrow.
+            mArrowPoints = New PointF() {New PointF(CSng(pXStop), CSng(pYstop)), _
+                                          New PointF(CSng(pXStop - sLinkLineArrowSizePixels), CSng(pYstop - vDirection * sLinkLineArrow2xSizePixels)), _
+                                          New PointF(CSng(pXStop + sLinkLineArrowSizePixels), CSng(pYstop - vDirection * sLinkLineArrow2xSizePixels)), _
+                                          New PointF(CSng(pXStop), CSng(pYstop))}
+            pG.FillPolygon(MyLinkBrush, mArrowPoints)
+            If bCriticalLink Then
+                pG.DrawPolygon(sPenLinkCritical, mArrowPoints)
+            End If
+            ' The successor handle is the arrow's box, placed by the side offset Draw3 chose for
+            ' the link type.
+            mArrowHandle = New Rectangle(CInt(pXStop + mArrowHandleLeft), CInt(Math.Min(pYstop, pYstop - vDirection * sLinkLineArrow2xSizePixels)), CInt(sLinkLineArrow2xSizePixels), CInt(sLinkLineArrow2xSizePixels))
+            mLinkSuccessorHandle = mArrowHandle
+
+        Catch ex As Exception
+            MsgBox("Error Drawing Relationship End with User X Offset" & vbCrLf & ex.Message, vbExclamation)
+            mDrawn = False
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Link between tasks at the same X, one above the other: a single vertical run shifted by the
+    ''' user X offset (mUserXOffsetPixels) with the same jog as the end segment, ending in the arrow.
+    ''' Its handle is mUserXHandle.
+    ''' </summary>
+    Private Sub DrawVerticalLinkLineWithUserOffset(ByVal pG As Graphics, ByVal pPen As Pen, ByVal pXstart As Int32, ByVal pXstop As Int32, ByVal pYstart As Int32, ByVal pYstop As Int32)
+        DrawVerticalEndSegmentWithUserOffset(pG, pPen, pXstart, pXstop, CInt(mUserXOffsetPixels), 0, 0, CInt(sLinkLineArrowSizePixels), pYstart, pYstop, mUserXHandle)
+    End Sub
+
+    ''' <summary>
+    ''' Square handle centred on a vertical piece at pX, halfway between pYstart and pYstop. The
+    ''' rectangle is handed back through pSelectionHandle for the hit tests.
+    ''' </summary>
+    Private Sub DrawLinkUserXHandle(ByVal pG As Graphics, ByVal pX As Int32, ByVal pYstart As Int32, ByVal pYstop As Int32, ByRef pSelectionHandle As Rectangle)
+        pSelectionHandle = New Rectangle(pX - sLinkLineHandleHalfSizePixels, MidPoint(pYstart, pYstop) - sLinkLineHandleHalfSizePixels, _
+                                         sLinkLineHandleSizePixels, sLinkLineHandleSizePixels)
+        pG.DrawRectangle(MyLinkPenOffset, pSelectionHandle)
+    End Sub
+
+    ''' <summary>
+    ''' Square handle centred on the midline, halfway between its two ends. Dragging it moves the
+    ''' midline (mUserMidPtYHandle).
+    ''' </summary>
+    Private Sub DrawLinkUserYHandle(ByVal pG As Graphics, ByVal pXStart As Int32, ByVal pXStop As Int32, ByVal pMidPt As Int32)
+        mUserMidPtYHandle = New Rectangle(MidPoint(pXStart, pXStop) - sLinkLineHandleHalfSizePixels, pMidPt - sLinkLineHandleHalfSizePixels, _
+                                          sLinkLineHandleSizePixels, sLinkLineHandleSizePixels)
+        pG.DrawRectangle(MyLinkPenOffset, mUserMidPtYHandle)
+    End Sub
+
+    ''' <summary>
+    ''' Handle at the link start on the predecessor, between the two arrow offsets Draw3 worked out
+    ''' (on the side of the bar the link leaves), at the Y SetYEndPoints set.
+    ''' </summary>
+    Private Sub DrawPredHandle(ByVal pG As Graphics, ByVal pPen As Pen, ByVal pXstart As Int32, ByVal pXstop As Int32, ByVal pArrowOffset1 As Int32, ByVal pArrowOffset2 As Int32)
+        mLinkPredecessorHandle = New Rectangle(pArrowOffset1, mLinkPredecessorHandleYstart, pArrowOffset2 - pArrowOffset1, sLinkLineHandleSizePixels)
+        pG.DrawRectangle(pPen, mLinkPredecessorHandle)
     End Sub
 
     ''' <summary>
@@ -4131,7 +4295,7 @@ Partial Public Class cRelationship
         'The relationship keys are pred:succ:..., the predecessor Id comes first
         vPredCount = InStr(1, mID, ":") - 1 'Get the predId
         If vPredCount > 0 Then
-            vStrId = Mid(mID, 1, vPredCount)
+            vStrId = Strings.Mid(mID, 1, vPredCount)
             Return vStrId
         Else
             Return Nothing
@@ -4150,7 +4314,7 @@ Partial Public Class cRelationship
         vSuccCount = InStr(vPredCount, mID, ":") - 1
         vSuccIDLen = vSuccCount - vPredCount + 1 'width of successor Id in the key
         If vSuccIDLen > 0 Then
-            vStrId = Mid(mID, vPredCount, vSuccIDLen)
+            vStrId = Strings.Mid(mID, vPredCount, vSuccIDLen)
             Return vStrId
         Else
             Return Nothing

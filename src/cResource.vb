@@ -8,6 +8,7 @@ Imports System.Runtime.Serialization
 ''' than stored.
 ''' </summary>
 <Serializable()> Public Class cResource
+    Implements iResource
 
 
 #Region "Instance Variables"
@@ -189,6 +190,78 @@ Imports System.Runtime.Serialization
             ' On failure, part of the record may already be in the stream. The caller gets False,
             ' and the stream is not rewound.
             MsgBox("Error Saving Resource:" & mName & vbNewLine & ex.Message, MsgBoxStyle.Critical)
+            Return False
+        End Try
+    End Function
+
+    ''' <summary>
+    ''' Reads one record written by Save, in the same order. The record carries its own version
+    ''' (from build 132 on), and the 1048 trailer is read only when that version is build 126 or
+    ''' later. The category is kept as its GUID and ID until ResetCategoryAfterFileLoad, and the
+    ''' assignments as IDs until ResetCollectionsAfterLoad.
+    ''' </summary>
+    Public Function Load(ByVal pProject As cDalreliaProject, ByVal pBF As BinaryReader) As Boolean
+        Dim lByte As Byte
+        Dim lEnd As Integer
+        Try
+            With pBF
+                lByte = .ReadByte
+                If lByte <> 49 Then
+                    If DebugLevel1 > 2 Then LogMessage(LogFileName, "Load Resource - Invalid Record")
+                    Return False
+                End If
+                If pProject Is Nothing OrElse pProject.sLoadFileVersion Is Nothing Then
+                    mDalreliaVersionNumber = LoadVersionNumber(pBF)
+                ElseIf pProject.sLoadFileVersion.Build >= 132 Then
+                    mDalreliaVersionNumber = LoadVersionNumber(pBF)
+                Else
+                    mDalreliaVersionNumber = pProject.sLoadFileVersion
+                End If
+                mProject = pProject
+                mID = .ReadInt64
+                mName = LoadString(pBF)
+
+                mCategoryID = .ReadInt64
+                mGUID = New Guid(.ReadBytes(16))
+                mCategoryGUID = New Guid(.ReadBytes(16))
+                mResourceType = .ReadInt32
+                mCalendarID = .ReadInt32
+                mReferenceCalendarID = .ReadInt32
+                mInitials = LoadString(pBF)
+                mEmail = LoadString(pBF)
+
+                mResourceMessaging = .ReadInt32
+                mQuantityUnits = LoadString(pBF)
+                mAccountNumber = LoadString(pBF)
+                mAvailableOn = LoadDate(pBF)
+                mAvailableUntil = LoadDate(pBF)
+                mPercentEffort = .ReadSingle
+                mCostRate = .ReadSingle
+                mCostInterval = .ReadInt32
+                mFixedAmountPerDay = .ReadSingle
+
+                mFixedAmountPerDayUnits = .ReadInt32
+                mDailyTotalWarningThreshold = .ReadInt32
+
+                mResourceAssignments = New colResourceAssignments(pProject, Me)
+                If Not mResourceAssignments.Load(pProject, pBF) Then
+                    If DebugLevel1 > 2 Then LogMessage(LogFileName, "Load Resource:" & mName & " - Invalid Resource Assignments Record")
+                    Return False
+                End If
+                mFillColor = LoadColor(pBF)
+                mViewResource = .ReadBoolean
+
+                If mDalreliaVersionNumber.Build >= 126 Then
+                    lEnd = .ReadInt32
+                    If lEnd <> 1048 Then
+                        MsgBox("Error Reading Resource Record")
+                        Return False
+                    End If
+                End If
+            End With
+            Return True
+        Catch ex As Exception
+            If DebugLevel1 > 2 Then LogMessage(LogFileName, "Load cResource - " & ex.Message)
             Return False
         End Try
     End Function

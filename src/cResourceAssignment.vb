@@ -839,6 +839,60 @@ Public Class cResourceAssignment
     End Function
 
     ''' <summary>
+    ''' Reads one record written by Save, in the same order. Only the IDs of the task or band and
+    ''' of the resource are read; ResetCollectionsAfterLoad links the objects. Returns False on a
+    ''' wrong leading byte, a wrong trailer or any read error.
+    ''' </summary>
+    Public Function Load(ByVal pProject As cDalreliaProject, ByVal pBF As BinaryReader) As Boolean
+
+        Dim lByte As Byte
+        Dim lEnd As Integer
+
+        Try
+            With pBF
+                lByte = .ReadByte
+                If lByte <> 80 Then
+                    If DebugLevel1 > 2 Then LogMessage(LogFileName, "Load Resource Assignment - Invalid Record")
+                    Return False
+                End If
+                mID = .ReadInt64
+                mGUID = New System.Guid(.ReadBytes(16))
+                mAssignmentType = .ReadInt32
+                ' Only the owner of the saved type has an ID in the record; the other stays 0.
+                If mAssignmentType = DalreliaGeneral.eResourceAssignmentType.Task Then
+                    mTaskID = .ReadInt64
+                    mBandID = 0
+                Else
+                    mBandID = .ReadInt64
+                    mTaskID = 0
+                End If
+                mResourceID = .ReadInt64
+
+                mAssignedQuantity = .ReadSingle
+                mPlannedValue = .ReadSingle
+                mActualCost = .ReadSingle
+
+                mWorkType = .ReadInt32
+                mWorkAmount = .ReadSingle
+                mWorkAmountUnits = .ReadInt32
+                mAccountNumber = LoadString(pBF)
+
+                lEnd = .ReadInt32
+                If lEnd <> 1079 Then
+                    MsgBox("Error Reading Resource Assignment Record")
+                    Return False
+                End If
+            End With
+            Return True
+
+        Catch ex As Exception
+            If DebugLevel1 > 2 Then LogMessage(LogFileName, "Load cResourceAssignment - " & ex.Message)
+            Return False
+        End Try
+
+    End Function
+
+    ''' <summary>
     ''' Truncated results end in "...", keeping the total length at pMaxLen: with 20, the first
     ''' 17 characters plus "...". pMaxLen must be at least 3 for Remove to accept the index.
     ''' </summary>

@@ -45,7 +45,7 @@ Partial Public Class cTask
     Dim mCriticalEarlyFinish As Date = Date.MinValue
     Dim mCriticalLateStart As Date = Date.MaxValue
     Dim mCriticalLateFinish As Date = Date.MinValue
-    Dim bNeedToUpdateMileStonePath As Boolean = True
+    Friend bNeedToUpdateMileStonePath As Boolean = True
 
     Dim mCumulativePredList As New colIDs
 
@@ -335,24 +335,25 @@ Partial Public Class cTask
                 'ActivityCodes are now saved with the project file.
 
                 If mTaskSearchCode1 Is Nothing Then
-                    .Write(0)
+                    .Write(CLng(0))
                 Else
                     .Write(mTaskSearchCode1.ID)
                 End If
 
                 If mTaskSearchCode2 Is Nothing Then
-                    .Write(0)
+                    .Write(CLng(0))
                 Else
                     .Write(mTaskSearchCode2.ID)
                 End If
 
                 If mTaskSearchCode3 Is Nothing Then
-                    .Write(0)
+                    .Write(CLng(0))
                 Else
                     .Write(mTaskSearchCode3.ID)
                 End If
 
-                ' The layout interleaves the slots: IDs for slots 1 to 3, then indices 1 to 3,
+                ' Each slot's ID is a Long; an empty slot writes a Long zero so the width stays
+                ' the same. The layout interleaves the slots: IDs for slots 1 to 3, then indices 1 to 3,
                 ' then IDs for slots 4 to 6, then indices 4 to 6. A reader must follow the same
                 ' order.
                 .Write(mTaskSearchCode1Index)
@@ -360,19 +361,19 @@ Partial Public Class cTask
                 .Write(mTaskSearchCode3Index)
 
                 If mTaskSearchCode4 Is Nothing Then
-                    .Write(0)
+                    .Write(CLng(0))
                 Else
                     .Write(mTaskSearchCode4.ID)
                 End If
 
                 If mTaskSearchCode5 Is Nothing Then
-                    .Write(0)
+                    .Write(CLng(0))
                 Else
                     .Write(mTaskSearchCode5.ID)
                 End If
 
                 If mTaskSearchCode6 Is Nothing Then
-                    .Write(0)
+                    .Write(CLng(0))
                 Else
                     .Write(mTaskSearchCode6.ID)
                 End If
@@ -398,6 +399,208 @@ Partial Public Class cTask
             ' user sees a message box and the caller gets False.
             MsgBox("Error Saving Activity:" + mID.ToString + vbCrLf + ex.Message, MsgBoxStyle.Critical)
             Save = False
+        End Try
+
+    End Function
+
+    ''' <summary>
+    ''' Reads one activity record written by Save, field by field in the same order and widths.
+    ''' Band, chart row, properties, calendar, search codes and the linked tasks are kept as IDs,
+    ''' GUIDs or numbers, and the start and finish days as dates, until ResetCollectionsAfterLoad.
+    ''' The 1008 end marker is read for files from build 126 on.
+    ''' </summary>
+    Function Load(ByVal pProject As cDalreliaProject, ByVal pBF As BinaryReader) As Boolean
+
+        Dim lByte As Byte
+
+        Try
+
+            With pBF
+                mProject = pProject
+                lByte = .ReadByte
+                If lByte <> 9 Then
+                    If DebugLevel1 > 2 Then LogMessage(LogFileName, "Load Activity - Invalid Record")
+                    Return False
+                End If
+                mID = .ReadInt64
+                mActivityID = LoadString(pBF)
+                mClonedFromID = .ReadInt64
+                mGUID = New Guid(.ReadBytes(16))
+
+                mName = LoadString(pBF)
+
+                mPropertiesID = .ReadInt64
+
+                mTextDeltaXLoc = .ReadInt32
+                mTextDeltaYLoc = .ReadInt32
+                mTextDeltaWidth = .ReadInt32
+                mTextDeltaHeight = .ReadInt32
+
+                mTaskName = New cTextBox(pProject)
+                If Not mTaskName.Load(pProject, pBF) Then
+                    If DebugLevel1 > 2 Then LogMessage(LogFileName, "Load Activity - Invalid Task Name Record")
+                    Return False
+                End If
+
+                mTaskNotes = New colTextBoxes(pProject)
+                If Not mTaskNotes.Load(pProject, pBF) Then
+                    If DebugLevel1 > 2 Then LogMessage(LogFileName, "Load Activity - Invalid Task Notes Record")
+                    Return False
+                End If
+
+                mMileStone = .ReadBoolean
+                mSummary = .ReadBoolean
+
+                ' The day objects are found again by these dates in ResetCollectionsAfterLoad.
+                mStartDate = LoadDate(pBF)
+                mFinishDate = LoadDate(pBF)
+
+                mScheduledStart = LoadDate(pBF)
+                mScheduledFinish = LoadDate(pBF)
+
+                mDurationDays = .ReadDouble
+                mDuration = .ReadInt64
+                mDurationType = .ReadInt32
+                mDurationFormat = .ReadInt32
+
+                mDurationComplete = .ReadInt64
+                mDurationRemaining = .ReadInt64
+                mSavedDuration = .ReadInt64
+
+                mActualStart = LoadDate(pBF)
+                mActualFinish = LoadDate(pBF)
+
+                mConstraintDate = LoadDate(pBF)
+                mConstrained = .ReadBoolean
+
+                mConstraintType = .ReadInt32
+                mConstraintID = .ReadInt32
+
+                mPriority = .ReadInt32
+                mPercentComplete = .ReadInt32
+
+                mPercentWorkComplete = .ReadInt32
+
+                mTask_Type = .ReadInt32
+                mActivityWorkType = .ReadInt32
+                mActivityWorkAmount = .ReadSingle
+                mActivityWorkUnits = .ReadInt32
+
+                mCreated = LoadDate(pBF)
+
+                mModified = LoadDate(pBF)
+                mModifiedNote = LoadString(pBF)
+
+                mEarlyStart = LoadDate(pBF)
+                mEarlyFinish = LoadDate(pBF)
+
+                mLateStart = LoadDate(pBF)
+                mLateFinish = LoadDate(pBF)
+
+                mCriticalEarlyStart = LoadDate(pBF)
+                mCriticalEarlyFinish = LoadDate(pBF)
+
+                mCriticalLateStart = LoadDate(pBF)
+                mCriticalLateFinish = LoadDate(pBF)
+
+                mTotalSlack = .ReadSingle
+                mTotalFloat = .ReadSingle
+
+                mDeadline = LoadDate(pBF)
+
+                mWork = .ReadDouble
+                mActualWork = .ReadDouble
+                mRemainingWork = .ReadDouble
+
+                mPredecessorNumbers = LoadLongArray(pBF)
+                mSuccessorNumbers = LoadLongArray(pBF)
+
+                mCritical = .ReadBoolean
+                mBandTask = .ReadBoolean
+
+                mBandID = .ReadInt64
+
+                mChartRowID = .ReadInt64
+                mFrozen = .ReadBoolean
+
+                mTaskTextBoxTransparency = .ReadInt32
+                mTaskTextBoxNoWorkTransparency = .ReadInt32
+                mTaskRow = .ReadInt32
+
+                ' Only milestones carry their milestone properties in the record.
+                If mMileStone Then
+                    mPropertiesMileStone = New cPropertiesMileStone
+                    If Not mPropertiesMileStone.Load(pProject, pBF) Then
+                        If DebugLevel1 > 2 Then LogMessage(LogFileName, "Load Activity - Invalid Milestone Properties Record")
+                        Return False
+                    End If
+                End If
+                mOutlineString = LoadString(pBF)
+
+                mTaskCalendarGUID = New Guid(.ReadBytes(16))
+                mReportedStart = LoadDate(pBF)
+                mReportedFinish = LoadDate(pBF)
+                mPlannedTaskValue = .ReadSingle
+                mEarnedTaskValue = .ReadSingle
+                mActualTaskCost = .ReadSingle
+                mActualTaskResourceCost = .ReadSingle
+
+                mActualCosts = New colActualCosts
+                If Not mActualCosts.Load(pProject, pBF) Then
+                    If DebugLevel1 > 2 Then LogMessage(LogFileName, "Load Activity - Invalid Actual Costs Records")
+                    Return False
+                End If
+
+                mPlannedValues = New colPlannedValues
+                If Not mPlannedValues.Load(pProject, pBF) Then
+                    If DebugLevel1 > 2 Then LogMessage(LogFileName, "Load Activity - Invalid Planned Value Records")
+                    Return False
+                End If
+
+                mAccountNumber = LoadString(pBF)
+
+                mAccrualMethod = .ReadInt32
+
+                mTrendData = .ReadBoolean
+                ' An empty list is read back as Nothing; the task keeps an empty list instead.
+                mTrendDataDates = LoadDateArrayList(pBF)
+                If mTrendDataDates Is Nothing Then mTrendDataDates = New ArrayList
+                mTrendCompleteDates = LoadDateArrayList(pBF)
+                If mTrendCompleteDates Is Nothing Then mTrendCompleteDates = New ArrayList
+
+                ' Same interleaving as Save: IDs 1 to 3, indices 1 to 3, IDs 4 to 6, indices 4 to 6.
+                mTaskSearchCode1ID = .ReadInt64
+                mTaskSearchCode2ID = .ReadInt64
+                mTaskSearchCode3ID = .ReadInt64
+
+                mTaskSearchCode1Index = .ReadInt64
+                mTaskSearchCode2Index = .ReadInt64
+                mTaskSearchCode3Index = .ReadInt64
+
+                mTaskSearchCode4ID = .ReadInt64
+                mTaskSearchCode5ID = .ReadInt64
+                mTaskSearchCode6ID = .ReadInt64
+
+                mTaskSearchCode4Index = .ReadInt64
+                mTaskSearchCode5Index = .ReadInt64
+                mTaskSearchCode6Index = .ReadInt64
+
+                mImportCalendarID = .ReadInt32
+
+                If pProject.sLoadFileVersion.Build >= 126 Then
+                    If .ReadInt32 <> 1008 Then
+                        MsgBox("Error Reading Activity Record:" + mID.ToString)
+                        Return False
+                    End If
+                End If
+
+            End With
+            ' What was just read is what the file holds, so the task is not modified yet.
+            mModifiedByUser = False
+            Load = True
+        Catch ex As Exception
+            If DebugLevel1 > 2 Then LogMessage(LogFileName, "Load cTask - " & ex.Message)
+            Load = False
         End Try
 
     End Function

@@ -324,7 +324,7 @@ Partial Public Class cTask
         Dim wString As String
         ' The band's outline number is followed by this task's ID. For example, band "1.2" and ID
         ' 7 give "1.2.7".
-        wString = mBand.MspOutlineNumber & "." & Format(mID, "0")
+        wString = mBand.MspOutlineNumber & "." & Strings.Format(mID, "0")
         Return wString
     End Function
     Public Function MspOutlineLevel() As Integer

@@ -827,6 +827,150 @@ Imports System.Runtime.Serialization
         mModifiedByUser = True
     End Sub
 
+#Region " Initialize, Draw "
+
+    ''' <summary>
+    ''' Common set-up of a new note, run by the constructors once type, anchors and properties are
+    ''' set: a new GUID, the links to the project's chart, property classes and resources, the
+    ''' default box size (the minimum note width, one text line high), the zoom state the box was
+    ''' made at, and the pens and brushes.
+    ''' </summary>
+    Private Sub InitializeTextBox()
+        mGUID = Guid.NewGuid
+        If mText Is Nothing Then mText = ""
+        If mChartNoteRTF Then mRtfText = New cRichText(mText)
+
+        mChart = mProject.ProjChart
+        If mPropertiesCollection Is Nothing Then mPropertiesCollection = mProject.PropertiesCollection
+        If mResources Is Nothing Then mResources = mProject.Resources
+
+        If mTextBoxWidthInches = 0 Then mTextBoxWidthInches = mPropertiesTextBox.TextMinWidthInches
+        If mTextBoxHeightInches = 0 And sPixelsYPerInch > 0 Then
+            mTextBoxHeightInches = mPropertiesTextBox.TextFont.GetHeight(sPixelsYPerInch) / sPixelsYPerInch
+        End If
+        mTextRect.Width = mTextBoxWidthInches * sPixelsXPerInch
+        mTextRect.Height = mTextBoxHeightInches * sPixelsYPerInch
+
+        mXChartOffsetInitial = mProject.mChartStartXOffset
+        mYChartOffsetInitial = mProject.mChartStartYOffset
+        mDayWidthPixelsInitial = mProject.mDayWidthPixels
+        mRowHeightPixelsInitial = mProject.mRowHeightPixels
+
+        mSelected = False
+        mHide = False
+        ResetPensAndBrushes()
+    End Sub
+
+    ''' <summary>
+    ''' After its band moved, a band note or band name follows the band: it takes the band's span
+    ''' start day and row and keeps its offsets from them.
+    ''' </summary>
+    Public Sub UpdatePositionAfterBandMove()
+        If mBand Is Nothing Then Exit Sub
+        If mBand.SpanStartDay IsNot Nothing Then mStartDay = mBand.SpanStartDay
+        If mBand.ChartRow IsNot Nothing Then mStartRow = mBand.ChartRow
+    End Sub
+
+    ''' <summary>
+    ''' Draws the note on the chart or print page. Notes (chart, RTF, band, task, marker) and
+    ''' legends are placed at their start day and row plus the stored offsets by ResizeNoteRect.
+    ''' Task, milestone, band and resource names are placed against pNameRect (the bar they name)
+    ''' by ResizeNameRect, with the text the display flags select: numbers (pDisplayNumbers), names
+    ''' (pDisplayNames) and activity IDs or WBS (pDisplayIds). pTextOffsetYPixels moves a name down,
+    ''' as the shadow text offset does for shadow tasks. A hidden note shows only its hidden square,
+    ''' and pHideNotes hides the note types. A selected note gets the selection frame and its move
+    ''' and expand handles.
+    ''' </summary>
+    Public Sub Draw(ByVal pG As Graphics, ByVal pChartStartXOffset As Integer, ByVal pChartZoomWidth As Integer, _
+                    ByVal pChartBoundsPixels As Rectangle, ByVal pChartStartDayXStartPixels As Integer, ByVal pYOffset As Integer, _
+                    ByVal pHideNotes As Boolean, ByVal pTaskBarOffsetPixels As Single, ByVal pTaskBarOffsetHalfPixels As Single, _
+                    ByVal pDisplayNumbers As Boolean, ByVal pDisplayNames As Boolean, ByVal pDisplayIds As Boolean, _
+                    ByVal pTextOffsetYPixels As Single, ByVal pNameRect As Rectangle)
+
+        Dim lText As String
+        Dim lSize As Size
+        Dim lRect As RectangleF
+        Dim lHandle As Single = CSng(0.06 * sPixelsXPerInch)
+
+        mDrawn = False
+        If mPropertiesTextBox Is Nothing Then Exit Sub
+        If pHideNotes And IsNoteType Then Exit Sub
+        If mStartDay Is Nothing Or mStartRow Is Nothing Then Exit Sub
+
+        If mHide Then
+            ' Only the small square at the upper left shows that a note lies here.
+            pG.FillRectangle(HiddenBrush, mHiddenRect)
+            mDrawn = True
+            Exit Sub
+        End If
+
+        Select Case mNoteType
+            Case DalreliaGeneral.eNoteType.TaskName, DalreliaGeneral.eNoteType.MileStoneName
+                If mTask Is Nothing Then Exit Sub
+                lText = TaskTextToDisplay(pDisplayNumbers, pDisplayIds, DalreliaGeneral.eTaskNumberFormat.Dalrelia, pDisplayNames)
+                lSize = ResizeNameRect(pG, lText, pNameRect, mTextDeltaXLoc, 1, mTextDeltaYLoc + pTextOffsetYPixels, 1, pYOffset, _
+                                       pChartBoundsPixels.Bottom, pTaskBarOffsetPixels, pTaskBarOffsetHalfPixels, _
+                                       mTask.Properties.TaskBarStyle = DalreliaGeneral.eTaskBarStyle.Rectangle)
+            Case DalreliaGeneral.eNoteType.BandName
+                If mBand Is Nothing Then Exit Sub
+                lText = BandTextToDisplay(pDisplayNumbers, pDisplayNames, pDisplayIds)
+                lSize = ResizeNameRect(pG, lText, pNameRect, mTextDeltaXLoc, 1, mTextDeltaYLoc + pTextOffsetYPixels, 1, pYOffset, _
+                                       pChartBoundsPixels.Bottom, pTaskBarOffsetPixels, pTaskBarOffsetHalfPixels, False)
+            Case DalreliaGeneral.eNoteType.ResourceName
+                lText = mText
+                If lText = "" And mTask IsNot Nothing Then lText = mTask.ResourceAssignments.ToString
+                lSize = ResizeNameRect(pG, lText, pNameRect, mTextDeltaXLoc, 1, mTextDeltaYLoc + pTextOffsetYPixels, 1, pYOffset, _
+                                       pChartBoundsPixels.Bottom, pTaskBarOffsetPixels, pTaskBarOffsetHalfPixels, False)
+            Case Else
+                lText = mText
+                lSize = ResizeNoteRect(pG, lText, New Rectangle(0, 0, CInt(mTextRect.Width), CInt(mTextRect.Height)), _
+                                       mTextDeltaXLoc, 1, mTextDeltaYLoc, 1, pYOffset, pChartStartDayXStartPixels, _
+                                       pChartBoundsPixels.Bottom, mStartDay.XCenterPixels)
+        End Select
+
+        lRect = New RectangleF(mTextRect.X, mTextRect.Y, lSize.Width, lSize.Height)
+        mTextRectDrawn = lRect
+        ' Nothing to show when the box lies wholly left or right of the chart.
+        If lRect.Right < 0 Or lRect.Left > pChartZoomWidth Then Exit Sub
+
+        pG.FillRectangle(TextBoxBrush, lRect)
+        If DisplayBorderLine Then pG.DrawRectangle(BorderLinePen, lRect.X, lRect.Y, lRect.Width, lRect.Height)
+
+        Select Case mNoteType
+            Case DalreliaGeneral.eNoteType.ChartNoteRTF
+                If mRtfText Is Nothing Then mRtfText = New cRichText(mText)
+                mRtfText.Draw(pG, Rectangle.Round(lRect))
+            Case DalreliaGeneral.eNoteType.ClassLegend
+                pG.DrawString(lText, TextFont, TextBrush, lRect, TextFormat)
+                DrawClassLegend(pG, CInt(lRect.X), CInt(lRect.Y), 1, 1)
+            Case DalreliaGeneral.eNoteType.ResourceLegend
+                pG.DrawString(lText, TextFont, TextBrush, lRect, TextFormat)
+                DrawResourceLegend(pG, CInt(lRect.X), CInt(lRect.Y), 1, 1)
+            Case Else
+                pG.DrawString(lText, TextFont, TextBrush, lRect, TextFormat)
+        End Select
+
+        mHiddenRect = New Rectangle(CInt(lRect.X), CInt(lRect.Y), CInt(lHandle), CInt(lHandle))
+
+        If mSelected And Not MainModule.sPrinting Then
+            ' The move handle sits in the lower left corner and the expand handle in the lower
+            ' right corner. AutoSize notes follow their text, so they get no expand handle.
+            pG.DrawRectangle(TextBoxSelectedPen, lRect.X, lRect.Y, lRect.Width, lRect.Height)
+            mMoveRect = New RectangleF(lRect.Left, lRect.Bottom - lHandle, lHandle, lHandle)
+            pG.FillRectangle(HandleBrush, mMoveRect)
+            If AutoSize Then
+                mExpandRect = RectangleF.Empty
+            Else
+                mExpandRect = New RectangleF(lRect.Right - lHandle, lRect.Bottom - lHandle, lHandle, lHandle)
+                pG.FillRectangle(HandleBrush, mExpandRect)
+            End If
+        End If
+
+        mDrawn = True
+    End Sub
+
+#End Region
+
 #Region " Save and Load Task Functions "
 
     Public Function Save(ByVal pBF As System.IO.BinaryWriter) As Boolean
@@ -961,6 +1105,110 @@ Imports System.Runtime.Serialization
             ' Any exception while writing is shown to the user, and the False return is the only
             ' signal the caller gets.
             MsgBox("Error Saving Textbox:" & vbCrLf & ex.Message, MsgBoxStyle.Critical)
+            Return False
+        End Try
+    End Function
+
+    Public Function Load(ByVal pProject As cDalreliaProject, ByVal pBF As System.IO.BinaryReader) As Boolean
+        ' Reads one record written by Save, in the same order. Links are read as IDs (task, band,
+        ' marker line, start row) and the start day as its date; ResetCollectionsAfterLoad turns
+        ' them into objects. The 1018 end marker is read for files from build 126 on.
+        Dim lByte As Byte
+        Dim count As Integer
+
+        Try
+            With pBF
+                mProject = pProject
+                lByte = .ReadByte
+                If lByte <> 19 Then
+                    If DebugLevel1 > 2 Then LogMessage(LogFileName, "Load Textbox - Invalid Record")
+                    Return False
+                End If
+                mID = .ReadInt64
+                mGUID = New Guid(.ReadBytes(16))
+                mNoteType = CType(.ReadByte, DalreliaGeneral.eNoteType)
+
+                ' The owner block follows Save: none for name notes, otherwise a zero byte for "no
+                ' owner" or the owner's user record (which starts with its own non-zero byte).
+                If mNoteType = DalreliaGeneral.eNoteType.BandName Or mNoteType = DalreliaGeneral.eNoteType.MileStoneName Or mNoteType = DalreliaGeneral.eNoteType.TaskName Then
+                    mOwner = Nothing
+                ElseIf .PeekChar = 0 Then
+                    .ReadByte()
+                    mOwner = Nothing
+                Else
+                    mOwner = New cUserForProject
+                    If Not mOwner.Load(pProject, pBF) Then
+                        If DebugLevel1 > 2 Then LogMessage(LogFileName, "Load Textbox Owner Failed:" & mID.ToString)
+                        Return False
+                    End If
+                End If
+
+                mChartNote = .ReadBoolean
+                mChartNoteRTF = .ReadBoolean
+                mBandNote = .ReadBoolean
+                mBandNameNote = .ReadBoolean
+                mTaskNote = .ReadBoolean
+                mTaskNameNote = .ReadBoolean
+                mMarkerLineNote = .ReadBoolean
+                mClassLegend = .ReadBoolean
+                mMileStoneName = .ReadBoolean
+                mResourceName = .ReadBoolean
+                mResourceLegend = .ReadBoolean
+                mTaskID = .ReadInt64
+                mBandID = .ReadInt64
+                mMarkerLineID = .ReadInt64
+                mLegendWidthInches = .ReadSingle
+                mLegendHeightInches = .ReadSingle
+                mLegendItems = .ReadInt32
+                count = .ReadInt32
+                If count > 0 Then
+                    ReDim mLegendColors(count - 1)
+                    For item As Integer = 0 To (count - 1)
+                        mLegendColors(item) = LoadColor(pBF)
+                    Next
+                Else
+                    mLegendColors = Nothing
+                End If
+
+                mFirstLegendDraw = .ReadBoolean
+
+                mStartDate = LoadDate(pBF)
+                mStartRowID = .ReadInt64
+                mText = LoadString(pBF)
+                mTextRect = LoadRectangleF(pBF)
+                mTextRectDrawn = LoadRectangleF(pBF)
+                mHiddenRect = LoadRectangle(pBF)
+                mXChartOffsetInitial = .ReadSingle
+                mYChartOffsetInitial = .ReadSingle
+                mDayWidthPixelsInitial = .ReadSingle
+                mRowHeightPixelsInitial = .ReadSingle
+                mTextBoxWidthInches = .ReadSingle
+                mTextBoxHeightInches = .ReadSingle
+
+                mMoveRect = LoadRectangleF(pBF)
+                mMoveCorner = LoadRectangleF(pBF)
+                mExpandRect = LoadRectangleF(pBF)
+
+                mTextDeltaXLoc = .ReadInt32
+                mTextDeltaYLoc = .ReadInt32
+                mHide = .ReadBoolean
+
+                mPropertiesTextBox = New cPropertiesTextBox
+                If Not mPropertiesTextBox.Load(pProject, pBF) Then
+                    If DebugLevel1 > 2 Then LogMessage(LogFileName, "Load Textbox - Invalid Properties Record:" & mID.ToString)
+                    Return False
+                End If
+
+                If pProject.sLoadFileVersion.Build >= 126 Then
+                    If .ReadInt32 <> 1018 Then
+                        MsgBox("Error Reading Textbox Record")
+                        Return False
+                    End If
+                End If
+            End With
+            Return True
+        Catch ex As Exception
+            If DebugLevel1 > 2 Then LogMessage(LogFileName, "Load cTextBox - " & ex.Message)
             Return False
         End Try
     End Function

@@ -449,6 +449,38 @@ End Class
         End With
     End Function
     ''' <summary>
+    ''' Reads the fields written by SaveBase, in the same order. The 1059 trailer is read for files
+    ''' from build 126 on, and always when no project is given (a users file). Returns False on a
+    ''' wrong leading byte, a wrong trailer or any read error.
+    ''' </summary>
+    Protected Function LoadBase(ByVal pProject As cDalreliaProject, ByVal pBF As BinaryReader) As Boolean
+        Dim lByte As Byte
+        Try
+            With pBF
+                lByte = .ReadByte
+                If lByte <> 60 Then
+                    If DebugLevel1 > 2 Then LogMessage(LogFileName, "Load User - Invalid Record")
+                    Return False
+                End If
+                mGUID = New Guid(.ReadBytes(16))
+                mName = LoadString(pBF)
+                mPassword = LoadString(pBF)
+                mUsesPassword = .ReadBoolean
+                mDefaultUserRole = CType(.ReadByte, eUserRoles)
+                If pProject Is Nothing OrElse pProject.sLoadFileVersion.Build >= 126 Then
+                    If .ReadInt32 <> 1059 Then
+                        MsgBox("Error Reading User Record")
+                        Return False
+                    End If
+                End If
+                Return True
+            End With
+        Catch ex As Exception
+            If DebugLevel1 > 2 Then LogMessage(LogFileName, "Load cUser - " & ex.Message)
+            Return False
+        End Try
+    End Function
+    ''' <summary>
     ''' Global ID To be used to Identify This User
     ''' </summary>
     Public Property gID() As Guid
@@ -613,6 +645,35 @@ End Class
             Return True
         Catch ex As Exception
             MsgBox("Error Saving User of Band:" & vbCrLf & ex.Message, MsgBoxStyle.Critical)
+            Return False
+        End Try
+    End Function
+    ''' <summary>
+    ''' Reads one record written by Save. Only the project user's GUID is read; ResetCollectionsAfterLoad
+    ''' finds the user. The 1061 trailer is read for files from build 126 on.
+    ''' </summary>
+    Public Function Load(ByVal pProject As cDalreliaProject, ByVal pBF As BinaryReader) As Boolean
+        Dim lByte As Byte
+        Try
+            With pBF
+                lByte = .ReadByte
+                If lByte <> 62 Then
+                    If DebugLevel1 > 2 Then LogMessage(LogFileName, "Load User of Band - Invalid Record")
+                    Return False
+                End If
+                ProjectUserGUID = New Guid(.ReadBytes(16))
+                BandEditRole = CType(.ReadInt32, eUserRoles)
+                HasBandCheckedOut = .ReadBoolean
+                If pProject.sLoadFileVersion.Build >= 126 Then
+                    If .ReadInt32 <> 1061 Then
+                        MsgBox("Error Reading User of Band Record")
+                        Return False
+                    End If
+                End If
+                Return True
+            End With
+        Catch ex As Exception
+            If DebugLevel1 > 2 Then LogMessage(LogFileName, "Load cUserOfBand - " & ex.Message)
             Return False
         End Try
     End Function

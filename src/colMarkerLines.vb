@@ -360,6 +360,14 @@ Imports System.Runtime.Serialization
         Return Nothing
     End Function
 
+    ''' <summary>
+    ''' Selects the first line under pPt, as SelectLineContaining does, so that SelectedMarkerLine
+    ''' returns it afterwards. False, with every line deselected, when no line is hit.
+    ''' </summary>
+    Public Function OverMarkerLine(ByVal pPt As Point) As Boolean
+        Return SelectLineContaining(pPt.X, pPt.Y) IsNot Nothing
+    End Function
+
     Public Function Over(pPt As Point) As Boolean
         If Me.Contains(pPt) = True Then Return True
 

@@ -231,8 +231,8 @@ Public Class colRelationships
     End Function
 
     Private Sub AddLinksCreatedByUser(ByVal pProjectUser As cUserForProject, ByVal pMasterProject As cDalreliaProject, ByVal pCheckInProject As cDalreliaProject)
-        Dim linksCreatedByUser As colRelationships = LinksCreatedByUser(pProjectUser, pMasterProject, pCheckInProject.Relationships)
-        If linksCreatedByUser.Count > 0 Then AddLinks(linksCreatedByUser, pMasterProject)
+        Dim lLinksCreatedByUser As colRelationships = LinksCreatedByUser(pProjectUser, pMasterProject, pCheckInProject.Relationships)
+        If lLinksCreatedByUser.Count > 0 Then AddLinks(lLinksCreatedByUser, pMasterProject)
     End Sub
 
     ''' <summary>
@@ -260,8 +260,8 @@ Public Class colRelationships
 
     Private Sub RemoveLinksDeletedByUser(ByVal pProjectUser As cUserForProject, ByVal pMasterProject As cDalreliaProject, ByVal pCheckInProject As cDalreliaProject)
         'delete the links in the mast must be deleted prior to the tasks being deleted
-        Dim linksDeletedByUser As colRelationships = LinksDeletedByUser(pProjectUser, pMasterProject, pCheckInProject.Relationships)
-        If linksDeletedByUser.Count > 0 Then DeleteLinks(linksDeletedByUser, pMasterProject)
+        Dim lLinksDeletedByUser As colRelationships = LinksDeletedByUser(pProjectUser, pMasterProject, pCheckInProject.Relationships)
+        If lLinksDeletedByUser.Count > 0 Then DeleteLinks(lLinksDeletedByUser, pMasterProject)
     End Sub
     ''' <summary>
     ''' Links are matched by globalID, so a list taken from another collection works. Links not

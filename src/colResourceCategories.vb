@@ -78,11 +78,13 @@ Imports System.Runtime.Serialization
     ''' categories too. A category that is missing there is cloned with ID 0, so the target
     ''' project assigns a new ID, and with no parent because it becomes a root. For both new and
     ''' found categories, the subcategories and resources are replaced with copies from here.
+    ''' Returns the root categories as they now stand in pProject.
     ''' </summary>
-    Public Sub CopyRootCategories(ByVal pProject As cDalreliaProject)
+    Public Function CopyRootCategories(ByVal pProject As cDalreliaProject) As colResourceCategories
 
         Dim mCategoryMerge As cResourceCategory
         Dim mNewCategory As cResourceCategory
+        Dim mColRootCategories As New colResourceCategories(pProject)
 
         For Each mCategoryMerge In Me.mCategoryList
             mNewCategory = pProject.ResourceCategories.Item(mCategoryMerge.globalID)
@@ -95,9 +97,11 @@ Imports System.Runtime.Serialization
 
             mNewCategory.Categories = CopySubCategories(pProject, mCategoryMerge.Categories, mNewCategory)
             mNewCategory.Resources = mCategoryMerge.Resources.CopyResources(pProject, mCategoryMerge.Resources, mNewCategory)
+            mColRootCategories.Add(mNewCategory)
         Next
 
-    End Sub
+        Return mColRootCategories
+    End Function
 
     ''' <summary>
     ''' Recursive deep copy for pProject. Resources are copied against the new category, and

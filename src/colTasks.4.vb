@@ -455,6 +455,15 @@ Partial Public Class colTasks : Implements IComparer(Of String)
     End Property
 
     ''' <summary>
+    ''' Default lookup by task ID, so that Tasks(id) with a Long finds the task the way Item does.
+    ''' </summary>
+    Default Public ReadOnly Property ItemGUIDof(ByVal pIDKey As Long) As cTask
+        Get
+            Return Item(pIDKey)
+        End Get
+    End Property
+
+    ''' <summary>
     ''' 1-based position. Any out-of-range index returns Nothing instead of throwing.
     ''' </summary>
     Public ReadOnly Property ItemIndexOf(ByVal pIndex As Integer) As cTask

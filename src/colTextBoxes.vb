@@ -84,7 +84,7 @@ Public Class colTextBoxes
         Try
 
             With pBF
-                .Write(eRecordType.recTextBoxCollection)
+                .Write(CByte(eRecordType.recTextBoxCollection))
                 If mTextBoxes.Count > 0 Then
                     .Write(mTextBoxes.Count)
                     For Each lBand As cTextBox In mTextBoxList

@@ -27,6 +27,6 @@ Partial Public Class frmAccountingCost3
     ''' These initializers run right after MyBase.New and before the rest of the constructor body,
     ''' so the values the constructor assigns replace these defaults.
     ''' </summary>
-    Private mEditTask As Boolean = False
-    Private mEditBand As Boolean = False
+    Friend mEditTask As Boolean = False
+    Friend mEditBand As Boolean = False
 End Class

@@ -35,6 +35,18 @@ Imports System.Drawing.Imaging
     Private bFormLoaded As Boolean
     Private mHatchBox As Rectangle
 
+    ''' <summary>
+    ''' Opens the selector on the current hatch colours and style; they are the results until a
+    ''' sample is chosen and OK pressed.
+    ''' </summary>
+    Public Sub New(ByVal pProject As cDalreliaProject, ByVal pForeColor As Color, ByVal pBackColor As Color, ByVal pHatchStyle As HatchStyle)
+        InitializeComponent()
+        mProject = pProject
+        mForeColor = pForeColor
+        mBackColor = pBackColor
+        mHatchStyle = pHatchStyle
+    End Sub
+
 
     Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
         Me.DialogResult = System.Windows.Forms.DialogResult.OK

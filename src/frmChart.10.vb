@@ -15,7 +15,7 @@ Partial Public Class frmChart
     ''' priority is task, then chart note, then band, so a note or band is only edited when no task
     ''' is selected.
     ''' </summary>
-    Private Sub frmChart_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub frmChart_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
         'On KeyPress on the chart - if NOT editing near critical float then start editing in relation to selected items
         If Not mEditingDisplayNearCritical Then
             Dim TextPoint As New System.Drawing.Point
@@ -288,14 +288,14 @@ Partial Public Class frmChart
         End If
     End Sub
 
-    Private Sub frmChart_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub frmChart_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         If e.KeyCode = Keys.ShiftKey Then mChartShiftKeyDown = True
     End Sub
 
     ''' <summary>
     ''' The shift flag is cleared on release of any key, not only Shift.
     ''' </summary>
-    Private Sub frmChart_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub frmChart_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
         mChartShiftKeyDown = False  'Release the shift key - if it was being held down
 
         ' Editing and selection modes are tested before Delete. Delete or Escape pressed during an

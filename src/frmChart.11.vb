@@ -11,7 +11,7 @@ Partial Public Class frmChart
 #End Region
 
 #Region "Toolbar"
-    Private Sub tsbTaskDisplayNumber_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsbTaskDisplayNumber_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbTaskDisplayNumber.Click, cmuTaskDisplayNumber.Click
         If mProject.mDisplayTaskNumbers = True Then
             tsbTaskDisplayNumber.Checked = False
             mProject.mDisplayTaskNumbers = False
@@ -22,7 +22,7 @@ Partial Public Class frmChart
         pbxChartRefresh()
     End Sub
 
-    Private Sub tsbTaskDisplayNames_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsbTaskDisplayNames_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbTaskDisplayNames.Click, cmuTaskDisplayName.Click
         If mProject.mDisplayTaskNames = True Then
             tsbTaskDisplayNames.Checked = False
             mProject.mDisplayTaskNames = False
@@ -32,7 +32,7 @@ Partial Public Class frmChart
         End If
         pbxChartRefresh()
     End Sub
-    Private Sub tsbDisplayCriticalTasks_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsbDisplayCriticalTasks_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbDisplayCriticalTasks.Click
         ' Unlike the other toggles, this one reads the button's Checked state rather than the
         ' project flag, so the two must stay in step.
         If tsbDisplayCriticalTasks.Checked = True Then
@@ -67,7 +67,7 @@ Partial Public Class frmChart
 
 #Region "ChartPopUp"
 
-    Private Sub cmuAddBandNote_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmuAddBandNote_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmuAddBandNote.Click
         'Get editing mouse down at that point for the row outside the top band
         'Create text fox with text collection
         If mouseAtDay Is Nothing Then Exit Sub
@@ -93,7 +93,7 @@ Partial Public Class frmChart
         pbxChart.Refresh()
     End Sub
 
-    Private Sub cmuChartCreateChartNote_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmuChartCreateChartNote_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmuChartCreateChartNote.Click
         'Get editing mouse down at that point for the row outside the top band
         'Create text fox with text collection
         If mouseAtDay Is Nothing Then Exit Sub
@@ -109,7 +109,7 @@ Partial Public Class frmChart
         pbxChartRefresh()
     End Sub
 
-    Private Sub cmuChartCreateRichNote_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmuChartCreateRichNote_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmuChartCreateRichNote.Click
         'Get editing mouse down at that point for the row outside the top band
         'Create text fox with text collection
         If mouseAtDay Is Nothing Then Exit Sub
@@ -122,14 +122,14 @@ Partial Public Class frmChart
         pbxChartRefresh()
     End Sub
 
-    Private Sub tsbDeleteMarkerLine_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsbDeleteMarkerLine_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmuMarkerLineDelete.Click
         If mSelectedMarkerLine Is Nothing Then Exit Sub
         mMarkerLines.Remove(mSelectedMarkerLine)
         mSelectedMarkerLine = Nothing
         pbxChartRefresh()
     End Sub
 
-    Private Sub cmuTaskCompleteToDate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmuTaskCompleteToDate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmuTaskCompleteToDate.Click
         If mouseAtDay Is Nothing Then Exit Sub
         ' With several activities selected, all are marked complete and the clicked day is not
         ' used. A single activity is marked complete up to the clicked day.
@@ -170,7 +170,7 @@ Partial Public Class frmChart
 #End Region
 
 #Region "ChartSelectionKeyListeners"
-    Private Sub GotoToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub GotoToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuViewGoToActivity.Click
         Dim ofGotoActivity As New frmGotoActivity
         ofGotoActivity.Text = "Goto Activity #"
         ofGotoActivity.lblGoto.Text = "Activity #:"
@@ -385,7 +385,7 @@ Partial Public Class frmChart
         End Try
     End Sub
 
-    Private Sub tsbDisplayBandRowNumbers_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsbDisplayBandRowNumbers_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbDisplayBandRowNumbers.Click, cmuChartDisplayRowNumbers.Click
         If mProject.PropertiesChart.ChartRowNumbers = True Then
             tsbDisplayBandRowNumbers.Checked = False
             mProject.PropertiesChart.ChartRowNumbers = False
@@ -397,7 +397,7 @@ Partial Public Class frmChart
         pbxChartRefresh()
     End Sub
 
-    Private Sub tsbDisplayBandNamesOnRows_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsbDisplayBandNamesOnRows_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbDisplayBandNamesOnRows.Click, cmuChartDisplayBandNamesOnRows.Click, cmuBandDisplayNameOnRow.Click
         If mProject.PropertiesChart.DisplayBandNamesOnRows = True Then
             tsbDisplayBandNamesOnRows.Checked = False
             mProject.PropertiesChart.DisplayBandNamesOnRows = False
@@ -410,7 +410,7 @@ Partial Public Class frmChart
         End If
         pbxChartRefresh()
     End Sub
-    Private Sub tsbTaskPropertiesClass_Click(sender As System.Object, e As System.Windows.Forms.ToolStripItemClickedEventArgs)
+    Private Sub tsbTaskPropertiesClass_Click(sender As System.Object, e As System.Windows.Forms.ToolStripItemClickedEventArgs) Handles tsbDefaultTaskPropertyClass.DropDownItemClicked
         ' Ignores clicks raised while the form is still loading and the dropdown is being filled.
         If bFormLoaded = False Then Exit Sub
         Dim tsbClicked As ToolStripMenuItem = e.ClickedItem

@@ -618,7 +618,7 @@ Partial Public Class frmChart
 
    End Sub
 
-   Private Sub frmChart_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+   Private Sub frmChart_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
       Dim ofSave As DialogResult
       ' Location, size and maximized state are recorded before the save prompt, so they change
@@ -741,7 +741,7 @@ Partial Public Class frmChart
    End Function
 
 
-   Private Sub frmChart_Shown(ByVal sender As Object, ByVal e As System.EventArgs)
+   Private Sub frmChart_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
       pbxCalendar.Refresh()
       pbxChart.Refresh()
 

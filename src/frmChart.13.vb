@@ -337,7 +337,7 @@ Partial Public Class frmChart
 
   End Sub
 
-  Private Sub frmChart_MouseWheel(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+  Private Sub frmChart_MouseWheel(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseWheel
 
     ' With Shift held, the wheel zooms around the mouse instead of scrolling.
     If mChartShiftKeyDown Then

@@ -502,7 +502,7 @@ Partial Public Class frmChart
         Me.pbxChart.Refresh()
     End Sub
 
-    Private Sub txtDisplayNearCritical_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtDisplayNearCritical_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtDisplayNearCritical.GotFocus
         mEditingDisplayNearCritical = True
     End Sub
 
@@ -511,7 +511,7 @@ Partial Public Class frmChart
     ''' to the plain critical path. Either choice switches the chart into critical-path display and
     ''' turns off early and late start display.
     ''' </summary>
-    Private Sub txtDisplayNearCritical_Validated(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtDisplayNearCritical_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtDisplayNearCritical.Validated
         If bFormLoaded = False Then Exit Sub
 
         If TypeOf sender Is ToolStripTextBox Then
@@ -547,7 +547,7 @@ Partial Public Class frmChart
     ''' <summary>
     ''' nSlack is parsed here only to check the text. The value is applied in the Validated handler.
     ''' </summary>
-    Private Sub txtDisplayNearCritical_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub txtDisplayNearCritical_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtDisplayNearCritical.Validating
         Dim tb As ToolStripTextBox
         Dim nSlack As Integer = 0
         If bFormLoaded = False Then Exit Sub

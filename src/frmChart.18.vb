@@ -257,7 +257,7 @@ Partial Public Class frmChart
             ActPath = My.Settings.DalreliaProjectDefaultPath
             ActivitiesFilePath = ActPath & "\" & ActFileName
         End If
-        SaveProjectAsP6v2XML(mProject, ActPath, ActFileName, SaveFileDialog)
+        SaveProjectAsP6v7XML(mProject, ActPath, ActFileName, SaveFileDialog)
     End Sub
     Private Sub mnuFileExportMSP2007XML_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFileExportMSP2007XML.Click
         Dim ActPath, ActivitiesFilePath, ActFileName As String

@@ -6,7 +6,7 @@ Partial Public Class frmChart
     ''' position past 12, means no limit and is stored as 0. For example, position 5 gives limit 10
     ''' and the caption "&lt;10".
     ''' </summary>
-    Private Sub tscDisplayLinksFSLimit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tscDisplayLinksFSLimit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tscDisplayLinksFSLimit.SelectedIndexChanged
         ' Ignores selection events raised before the form has finished loading.
         If Not bFormLoaded Then Exit Sub
         Dim ilimit As Integer = 0
@@ -64,7 +64,7 @@ Partial Public Class frmChart
         pbxChart.Refresh() 'reconfigure the links
     End Sub
 
-    Private Sub tsbDisplayLinksHighlightNegFreeSlack_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsbDisplayLinksHighlightNegFreeSlack_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbDisplayLinksHighlightNegFreeSlack.Click
 
         'toggle the current state
         mProject.mDisplayNegFreeSlackHighLighted = Not mProject.mDisplayNegFreeSlackHighLighted
@@ -75,7 +75,7 @@ Partial Public Class frmChart
         pbxChart.Refresh()
     End Sub
 
-    Private Sub mnuEditPropertiesDalrelia_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub mnuEditPropertiesDalrelia_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuEditPropertiesDalrelia.Click
         'show the dalrelia properties
         Dim ofProps As New frmPropertiesDalrelia
         ofProps.ShowDialog()
@@ -84,7 +84,7 @@ Partial Public Class frmChart
     ''' <summary>
     ''' Works on whatever band or tasks are currently selected.
     ''' </summary>
-    Private Sub tsbTaskResetTextLength_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsbTaskResetTextLength_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbTaskResetTextLength.Click
         ResetTaskNameLengthToTaskDuration()
         pbxChart.Refresh()
     End Sub

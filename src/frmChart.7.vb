@@ -98,13 +98,13 @@ Partial Public Class frmChart
         End Set
     End Property
 
-    Private Sub frmDalreliaTSPD_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs)
+    Private Sub frmDalreliaTSPD_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
         If Not bFormLoaded Then Exit Sub
         If mProjSpan Is Nothing Then Exit Sub
 
     End Sub
 
-    Private Sub frmDalreliaTSPD_Resize(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub frmDalreliaTSPD_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
 
         If Not bChartLoaded Then Exit Sub
         pbxCalendar.Refresh()
@@ -471,6 +471,7 @@ Partial Public Class frmChart
                 End If
                 NewStartDay = tDay
                 mProject.mChartStartXOffset = NewStartDay.XStartPixels
+                mProject.mChartStartDay = NewStartDay
 
             Else
                 If RefreshChart Then RedrawChart()
@@ -507,6 +508,7 @@ Partial Public Class frmChart
                 End If
                 NewStartDay = tDay
                 mProject.mChartStartXOffset = NewStartDay.XStartPixels
+                mProject.mChartStartDay = NewStartDay
             Else
                 If RefreshChart Then RedrawChart()
                 Exit Sub

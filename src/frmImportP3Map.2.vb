@@ -324,7 +324,7 @@ Partial Public Class frmImportP3Map
                 txtSuccessorsXMLFileLocation.Text = .P3SuccessorsLastXMLFilePath
             End If
             'Codes
-            If .P3CodesLastXMLFileLocation = "" Or .P3SuccessorsLastXMLFileName = "" Then
+            If .P3CodesLastXMLFileLocation = "" Or .P3CodesLastXMLFileName = "" Then
                 Me.txtCodesXMLFileLocation.Text = ""
             Else
                 txtCodesXMLFileLocation.Text = .P3CodesLastXMLFilePath

@@ -595,7 +595,7 @@ Partial Public Class frmImportP3Map
     ''' <summary>
     ''' Same chain rule: "no level" closes levels 5 and 6, and any other choice opens level 5.
     ''' </summary>
-    Private Sub rbnSub1ActivityIDLevel4_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbnSub4ActivityIDLevel4.Click, rbnSub3ActivityIDLevel4.Click, rbnSub2ActivityIDLevel4.Click, rbnSub1ActivityIDLevel3.Click, rbnNoLevel4.Click, rbnNameLevel4.Click, rbnCode6Level4.Click, rbnCode5Level4.Click, rbnCode4Level4.Click, rbnCode3Level4.Click, rbnCode2Level4.Click, rbnCode1Level4.Click
+    Private Sub rbnSub1ActivityIDLevel4_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbnSub4ActivityIDLevel4.Click, rbnSub3ActivityIDLevel4.Click, rbnSub2ActivityIDLevel4.Click, rbnSub1ActivityIDLevel4.Click, rbnNoLevel4.Click, rbnNameLevel4.Click, rbnCode6Level4.Click, rbnCode5Level4.Click, rbnCode4Level4.Click, rbnCode3Level4.Click, rbnCode2Level4.Click, rbnCode1Level4.Click
         If Not bFormLoaded Then Exit Sub
         bFormLoaded = False
         Dim rbn As System.Windows.Forms.RadioButton = CType(sender, System.Windows.Forms.RadioButton)
@@ -618,7 +618,7 @@ Partial Public Class frmImportP3Map
     ''' <summary>
     ''' Same chain rule for the last link: "no level" closes level 6, and any other choice opens it.
     ''' </summary>
-    Private Sub rbnSub1ActivityIDLevel5_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbnSub4ActivityIDLevel5.Click, rbnSub3ActivityIDLevel5.Click, rbnSub2ActivityIDLevel5.Click, rbnSub1ActivityIDLevel3.Click, rbnNoLevel5.Click, rbnNameLevel5.Click, rbnCode6Level5.Click, rbnCode5Level5.Click, rbnCode4Level5.Click, rbnCode3Level5.Click, rbnCode2Level5.Click, rbnCode1Level5.Click
+    Private Sub rbnSub1ActivityIDLevel5_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbnSub4ActivityIDLevel5.Click, rbnSub3ActivityIDLevel5.Click, rbnSub2ActivityIDLevel5.Click, rbnSub1ActivityIDLevel5.Click, rbnNoLevel5.Click, rbnNameLevel5.Click, rbnCode6Level5.Click, rbnCode5Level5.Click, rbnCode4Level5.Click, rbnCode3Level5.Click, rbnCode2Level5.Click, rbnCode1Level5.Click
         If Not bFormLoaded Then Exit Sub
         bFormLoaded = False
         Dim rbn As System.Windows.Forms.RadioButton = CType(sender, System.Windows.Forms.RadioButton)
@@ -745,5 +745,459 @@ Partial Public Class frmImportP3Map
         End With
 
     End Sub
+
+#Region "Save P3 Map Settings - Activity ID, Field Names and Group By"
+
+    ''' <summary>
+    ''' Saves the four activity ID sub-field definitions, the sub-field group-by flags and the source
+    ''' of the activity ID into mP3ImportMap, the same way the P6 grouping dialog saves its map.
+    ''' </summary>
+    Private Sub SaveActivityIDSubFields()
+
+        ' Fresh objects are built on every save, so start, end and level come only from the current
+        ' controls and never carry over from sub-fields already in the map.
+        Dim mSubField1 As New cP3ActivityIDSubField
+        Dim mSubField2 As New cP3ActivityIDSubField
+        Dim mSubField3 As New cP3ActivityIDSubField
+        Dim mSubField4 As New cP3ActivityIDSubField
+
+        ' Run in field order 1 to 4; each writes its item into the GroupLevel slot of its chosen
+        ' level, so when two sub-fields pick the same level the later one wins.
+        SaveActivityIDSubField(1, mSubField1)
+        SaveActivityIDSubField(2, mSubField2)
+        SaveActivityIDSubField(3, mSubField3)
+        SaveActivityIDSubField(4, mSubField4)
+
+        With mP3ImportMap
+            ' The four-sub-field flag is set only when the three-sub-field box is also ticked.
+            If chkBreakActivityIDInto3SubFields.Checked = True Then
+                .GroupByActivityIDSubFields3 = True
+                If chkBreakActivityIDInto4SubFields.Checked = True Then
+                    .GroupByActivityIDSubFields4 = True
+                End If
+            End If
+
+            .ActivitySubField1 = mSubField1
+            .ActivitySubField2 = mSubField2
+            .ActivitySubField3 = mSubField3
+            .ActivitySubField4 = mSubField4
+
+            ' If none of these buttons is checked, ActivityIDFromField keeps the value the map held.
+            If rbnUseCompleteFieldForActivityID.Checked Then
+                .ActivityIDFromField = eP3ActivityIDFromField.CompleteP3ActivityIDField
+            ElseIf rbnSubField1ForActivityID.Checked Then
+                .ActivityIDFromField = eP3ActivityIDFromField.SubField1
+            ElseIf rbnSubField2ForActivityID.Checked Then
+                .ActivityIDFromField = eP3ActivityIDFromField.SubField2
+            ElseIf rbnSubField3ForActivityID.Checked Then
+                .ActivityIDFromField = eP3ActivityIDFromField.SubField3
+            ElseIf rbnSubField4ForActivityID.Checked Then
+                .ActivityIDFromField = eP3ActivityIDFromField.SubField4
+            End If
+        End With
+
+    End Sub
+
+    ''' <summary>
+    ''' Fills pSubField for sub-field pFieldNumber from that field's start and end spinners and level
+    ''' buttons, and records the sub-field in the map's GroupLevel slot for the chosen level.
+    ''' </summary>
+    Private Sub SaveActivityIDSubField(ByVal pFieldNumber As Integer, ByVal pSubField As cP3ActivityIDSubField)
+        Dim lStart As System.Windows.Forms.NumericUpDown
+        Dim lEnd As System.Windows.Forms.NumericUpDown
+        Dim lLevels() As System.Windows.Forms.RadioButton
+        Dim lItem As eP3GroupItem
+
+        Select Case pFieldNumber
+            Case 1
+                lStart = nudActivityField1Start
+                lEnd = nudActivityField1End
+                lLevels = New System.Windows.Forms.RadioButton() {rbnSub1ActivityIDLevel1, rbnSub1ActivityIDLevel2, rbnSub1ActivityIDLevel3, rbnSub1ActivityIDLevel4, rbnSub1ActivityIDLevel5, rbnSub1ActivityIDLevel6}
+                lItem = eP3GroupItem.ActivityIDSubField1
+            Case 2
+                lStart = nudActivityField2Start
+                lEnd = nudActivityField2End
+                lLevels = New System.Windows.Forms.RadioButton() {rbnSub2ActivityIDLevel1, rbnSub2ActivityIDLevel2, rbnSub2ActivityIDLevel3, rbnSub2ActivityIDLevel4, rbnSub2ActivityIDLevel5, rbnSub2ActivityIDLevel6}
+                lItem = eP3GroupItem.ActivityIDSubField2
+            Case 3
+                lStart = nudActivityField3Start
+                lEnd = nudActivityField3End
+                lLevels = New System.Windows.Forms.RadioButton() {rbnSub3ActivityIDLevel1, rbnSub3ActivityIDLevel2, rbnSub3ActivityIDLevel3, rbnSub3ActivityIDLevel4, rbnSub3ActivityIDLevel5, rbnSub3ActivityIDLevel6}
+                lItem = eP3GroupItem.ActivityIDSubField3
+            Case 4
+                lStart = nudActivityField4Start
+                lEnd = nudActivityField4End
+                lLevels = New System.Windows.Forms.RadioButton() {rbnSub4ActivityIDLevel1, rbnSub4ActivityIDLevel2, rbnSub4ActivityIDLevel3, rbnSub4ActivityIDLevel4, rbnSub4ActivityIDLevel5, rbnSub4ActivityIDLevel6}
+                lItem = eP3GroupItem.ActivityIDSubField4
+            Case Else
+                ' A number outside 1 to 4 sets only FieldNumber.
+                pSubField.FieldNumber = pFieldNumber
+                Exit Sub
+        End Select
+
+        With pSubField
+            .FieldNumber = pFieldNumber
+            .StartPos = CInt(lStart.Value)
+            .EndPos = CInt(lEnd.Value)
+            ' With no level button checked, Level is not assigned and no GroupLevel slot is written.
+            For iLevel As Integer = 1 To 6
+                If lLevels(iLevel - 1).Checked Then
+                    .Level = iLevel
+                    SetGroupLevel(iLevel, lItem)
+                    Exit For
+                End If
+            Next
+        End With
+    End Sub
+
+    ''' <summary>
+    ''' Writes pItem into the map's GroupLevel1 to GroupLevel6 slot given by pLevel.
+    ''' </summary>
+    Private Sub SetGroupLevel(ByVal pLevel As Integer, ByVal pItem As eP3GroupItem)
+        With mP3ImportMap
+            Select Case pLevel
+                Case 1
+                    .GroupLevel1 = pItem
+                Case 2
+                    .GroupLevel2 = pItem
+                Case 3
+                    .GroupLevel3 = pItem
+                Case 4
+                    .GroupLevel4 = pItem
+                Case 5
+                    .GroupLevel5 = pItem
+                Case 6
+                    .GroupLevel6 = pItem
+            End Select
+        End With
+    End Sub
+
+    ''' <summary>
+    ''' Copies the XML element names of the activity record, as typed, from the text boxes into the
+    ''' map. These are the names LoadDefaultSettings shows.
+    ''' </summary>
+    Private Sub SaveXMLFieldNames()
+        With mP3ImportMap
+            .ActivityIDName = txtID.Text
+            .ActivityDescriptionName = txtDescription.Text
+            .OriginalDurationName = txtOD.Text
+            .RemainingDurationName = txtRD.Text
+            .EarlyStartName = txtES.Text
+            .ActualStartName = txtAS.Text
+            .EarlyFinishName = txtEF.Text
+            .ActualFinishName = txtAF.Text
+            .Code1Name = txtCode1.Text
+            .Code2Name = txtCode2.Text
+            .Code3Name = txtCode3.Text
+            .Code4Name = txtCode4.Text
+            .Code5Name = txtCode5.Text
+            .Code6Name = txtCode6.Text
+        End With
+    End Sub
+
+    ''' <summary>
+    ''' Resets the code and activity ID sub-field group-by flags to False and their levels to 0, and
+    ''' the first group level to None, before the per-level saves write the current choices.
+    ''' </summary>
+    Private Sub GroupLevelSettingsClear()
+        With mP3ImportMap
+            .GroupByCode1 = False
+            .GroupCode1Level = 0
+            .GroupByCode2 = False
+            .GroupCode2Level = 0
+            .GroupByCode3 = False
+            .GroupCode3Level = 0
+            .GroupByCode4 = False
+            .GroupCode4Level = 0
+            .GroupByCode5 = False
+            .GroupCode5Level = 0
+            .GroupByCode6 = False
+            .GroupCode6Level = 0
+            .GroupByActivityIDSubFields1 = False
+            .GroupByActivityIDSubFields1Level = 0
+            .GroupByActivityIDSubFields2 = False
+            .GroupByActivityIDSubFields2Level = 0
+            .GroupByActivityIDSubFields3 = False
+            .GroupByActivityIDSubFields3Level = 0
+            .GroupByActivityIDSubFields4 = False
+            .GroupByActivityIDSubFields4Level = 0
+            .GroupLevel1 = eP3GroupItem.None
+        End With
+    End Sub
+
+    Private Sub SaveGroupLevel1ByCode()
+        SaveGroupLevelByCode(1, rbnCode1Level1, rbnCode2Level1, rbnCode3Level1, rbnCode4Level1, rbnCode5Level1, rbnCode6Level1, _
+                             rbnSub1ActivityIDLevel1, rbnSub2ActivityIDLevel1, rbnSub3ActivityIDLevel1, rbnSub4ActivityIDLevel1)
+    End Sub
+    Private Sub SaveGroupLevel2ByCode()
+        SaveGroupLevelByCode(2, rbnCode1Level2, rbnCode2Level2, rbnCode3Level2, rbnCode4Level2, rbnCode5Level2, rbnCode6Level2, _
+                             rbnSub1ActivityIDLevel2, rbnSub2ActivityIDLevel2, rbnSub3ActivityIDLevel2, rbnSub4ActivityIDLevel2)
+    End Sub
+    Private Sub SaveGroupLevel3ByCode()
+        SaveGroupLevelByCode(3, rbnCode1Level3, rbnCode2Level3, rbnCode3Level3, rbnCode4Level3, rbnCode5Level3, rbnCode6Level3, _
+                             rbnSub1ActivityIDLevel3, rbnSub2ActivityIDLevel3, rbnSub3ActivityIDLevel3, rbnSub4ActivityIDLevel3)
+    End Sub
+    Private Sub SaveGroupLevel4ByCode()
+        SaveGroupLevelByCode(4, rbnCode1Level4, rbnCode2Level4, rbnCode3Level4, rbnCode4Level4, rbnCode5Level4, rbnCode6Level4, _
+                             rbnSub1ActivityIDLevel4, rbnSub2ActivityIDLevel4, rbnSub3ActivityIDLevel4, rbnSub4ActivityIDLevel4)
+    End Sub
+    Private Sub SaveGroupLevel5ByCode()
+        SaveGroupLevelByCode(5, rbnCode1Level5, rbnCode2Level5, rbnCode3Level5, rbnCode4Level5, rbnCode5Level5, rbnCode6Level5, _
+                             rbnSub1ActivityIDLevel5, rbnSub2ActivityIDLevel5, rbnSub3ActivityIDLevel5, rbnSub4ActivityIDLevel5)
+    End Sub
+    Private Sub SaveGroupLevel6ByCode()
+        SaveGroupLevelByCode(6, rbnCode1Level6, rbnCode2Level6, rbnCode3Level6, rbnCode4Level6, rbnCode5Level6, rbnCode6Level6, _
+                             rbnSub1ActivityIDLevel6, rbnSub2ActivityIDLevel6, rbnSub3ActivityIDLevel6, rbnSub4ActivityIDLevel6)
+    End Sub
+
+    ''' <summary>
+    ''' Writes the choice of one group level into the map. For the chosen code or sub-field it makes
+    ''' three writes: its GroupBy flag to True, its own level field to pLevel, and the GroupLevel slot
+    ''' of pLevel to that item. With nothing checked only the slot is written, as None. The first
+    ''' checked button in the order code 1 to 6, sub-field 1 to 4 wins.
+    ''' </summary>
+    Private Sub SaveGroupLevelByCode(ByVal pLevel As Integer, _
+                                     ByVal pCode1 As System.Windows.Forms.RadioButton, ByVal pCode2 As System.Windows.Forms.RadioButton, _
+                                     ByVal pCode3 As System.Windows.Forms.RadioButton, ByVal pCode4 As System.Windows.Forms.RadioButton, _
+                                     ByVal pCode5 As System.Windows.Forms.RadioButton, ByVal pCode6 As System.Windows.Forms.RadioButton, _
+                                     ByVal pSub1 As System.Windows.Forms.RadioButton, ByVal pSub2 As System.Windows.Forms.RadioButton, _
+                                     ByVal pSub3 As System.Windows.Forms.RadioButton, ByVal pSub4 As System.Windows.Forms.RadioButton)
+        With mP3ImportMap
+            If pCode1.Checked = True Then
+                .GroupByCode1 = True
+                .GroupCode1Level = pLevel
+                SetGroupLevel(pLevel, eP3GroupItem.Code1)
+            ElseIf pCode2.Checked = True Then
+                .GroupByCode2 = True
+                .GroupCode2Level = pLevel
+                SetGroupLevel(pLevel, eP3GroupItem.Code2)
+            ElseIf pCode3.Checked = True Then
+                .GroupByCode3 = True
+                .GroupCode3Level = pLevel
+                SetGroupLevel(pLevel, eP3GroupItem.Code3)
+            ElseIf pCode4.Checked = True Then
+                .GroupByCode4 = True
+                .GroupCode4Level = pLevel
+                SetGroupLevel(pLevel, eP3GroupItem.Code4)
+            ElseIf pCode5.Checked = True Then
+                .GroupByCode5 = True
+                .GroupCode5Level = pLevel
+                SetGroupLevel(pLevel, eP3GroupItem.Code5)
+            ElseIf pCode6.Checked = True Then
+                .GroupByCode6 = True
+                .GroupCode6Level = pLevel
+                SetGroupLevel(pLevel, eP3GroupItem.Code6)
+            ElseIf pSub1.Checked = True Then
+                .GroupByActivityIDSubFields1 = True
+                .GroupByActivityIDSubFields1Level = pLevel
+                SetGroupLevel(pLevel, eP3GroupItem.ActivityIDSubField1)
+            ElseIf pSub2.Checked = True Then
+                .GroupByActivityIDSubFields2 = True
+                .GroupByActivityIDSubFields2Level = pLevel
+                SetGroupLevel(pLevel, eP3GroupItem.ActivityIDSubField2)
+            ElseIf pSub3.Checked = True Then
+                .GroupByActivityIDSubFields3 = True
+                .GroupByActivityIDSubFields3Level = pLevel
+                SetGroupLevel(pLevel, eP3GroupItem.ActivityIDSubField3)
+            ElseIf pSub4.Checked = True Then
+                .GroupByActivityIDSubFields4 = True
+                .GroupByActivityIDSubFields4Level = pLevel
+                SetGroupLevel(pLevel, eP3GroupItem.ActivityIDSubField4)
+            Else
+                SetGroupLevel(pLevel, eP3GroupItem.None)
+            End If
+        End With
+    End Sub
+
+    ''' <summary>
+    ''' Records grouping by activity description. When the box is ticked, the description takes the
+    ''' level of the checked name button and is written into that GroupLevel slot; this runs after
+    ''' the coded levels, so it wins a shared level. Unticking stores False and 0 characters.
+    ''' </summary>
+    Private Sub SaveGroupByDescription()
+        With mP3ImportMap
+            If chkUseDescriptionField.Checked Then
+                .GroupByDescription = True
+                .GroupDescriptionCharacters = CInt(nudDescriptionCharacters.Value)
+                If rbnNameLevel1.Checked Then
+                    .GroupDescriptionLevel = 1
+                    .GroupLevel1 = eP3GroupItem.Description
+                ElseIf rbnNameLevel2.Checked Then
+                    .GroupDescriptionLevel = 2
+                    .GroupLevel2 = eP3GroupItem.Description
+                ElseIf rbnNameLevel3.Checked Then
+                    .GroupDescriptionLevel = 3
+                    .GroupLevel3 = eP3GroupItem.Description
+                ElseIf rbnNameLevel4.Checked Then
+                    .GroupDescriptionLevel = 4
+                    .GroupLevel4 = eP3GroupItem.Description
+                ElseIf rbnNameLevel5.Checked Then
+                    .GroupDescriptionLevel = 5
+                    .GroupLevel5 = eP3GroupItem.Description
+                ElseIf rbnNameLevel6.Checked Then
+                    .GroupDescriptionLevel = 6
+                    .GroupLevel6 = eP3GroupItem.Description
+                End If
+            Else
+                .GroupByDescription = False
+                .GroupDescriptionCharacters = 0
+            End If
+        End With
+    End Sub
+
+#End Region
+
+#Region "P3 Map Files - Browse and Map"
+
+    Private Sub btnBrowseActivities_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBrowseActivities.Click
+        BrowseP3ActivitiesXmlFile(mP3ImportMap)
+    End Sub
+
+    ''' <summary>
+    ''' Lets the user pick the P3 activities XML file. The start folder is, in order: the folder of
+    ''' the path in the box, the map's last folder, the default project path, then the default
+    ''' directory under My Documents. The chosen name and folder go into the map and My.Settings.
+    ''' </summary>
+    Public Sub BrowseP3ActivitiesXmlFile(ByVal pP3ImportMap As cP3ImportMap)
+        Dim sOpenPath As String
+        Dim uiP3XmlFile As System.IO.FileInfo
+        Dim iReturn As System.Windows.Forms.DialogResult
+
+        If txtActivitiesXMLFileLocation.Text = "" Then
+            If pP3ImportMap.P3ActivitiesLastXMLFileLocation <> "" Then
+                sOpenPath = pP3ImportMap.P3ActivitiesLastXMLFileLocation
+            Else
+                If My.Settings.DalreliaProjectDefaultPath = "" Then
+                    sOpenPath = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\" & My.Settings.DalreliaProjectDefaultDirectory
+                Else
+                    sOpenPath = My.Settings.DalreliaProjectDefaultPath
+                End If
+            End If
+        Else
+            uiP3XmlFile = My.Computer.FileSystem.GetFileInfo(txtActivitiesXMLFileLocation.Text)
+            pP3ImportMap.P3ActivitiesLastXMLFileName = uiP3XmlFile.Name
+            pP3ImportMap.P3ActivitiesLastXMLFileLocation = uiP3XmlFile.DirectoryName
+            sOpenPath = uiP3XmlFile.DirectoryName
+        End If
+
+        OpenFileDialog.Multiselect = False
+        OpenFileDialog.InitialDirectory = sOpenPath
+        OpenFileDialog.DefaultExt = sDalreliaXLMFileDefaultExtension
+        OpenFileDialog.FileName = pP3ImportMap.P3ActivitiesLastXMLFileName
+        OpenFileDialog.Filter = sDalreliaXLMFileFilters
+        iReturn = OpenFileDialog.ShowDialog()
+
+        If iReturn = System.Windows.Forms.DialogResult.OK Then
+            Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
+            uiP3XmlFile = My.Computer.FileSystem.GetFileInfo(OpenFileDialog.FileName)
+            My.Settings.P3ActivitiesLastXmlFileName = uiP3XmlFile.Name
+            pP3ImportMap.P3ActivitiesLastXMLFileName = uiP3XmlFile.Name
+            My.Settings.P3ActivitiesLastXMLFileLocation = uiP3XmlFile.DirectoryName
+            pP3ImportMap.P3ActivitiesLastXMLFileLocation = uiP3XmlFile.DirectoryName
+            My.Settings.Save()
+            If uiP3XmlFile.Extension = ".xml" Then
+                If Not System.IO.File.Exists(OpenFileDialog.FileName) Then
+                    MsgBox("File Not Found: " & OpenFileDialog.FileName, MsgBoxStyle.Information)
+                Else
+                    txtActivitiesXMLFileLocation.Text = pP3ImportMap.P3ActivitysLastXMLFilePath
+                End If
+            Else
+                MsgBox("Invalid File Name: " & OpenFileDialog.FileName, MsgBoxStyle.Critical)
+            End If
+            Me.Cursor = System.Windows.Forms.Cursors.Default
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Opens the activity code map on the same map object, then shows the codes file it left in the
+    ''' map, whatever the dialog returned.
+    ''' </summary>
+    Private Sub btnMapCodes_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMapCodes.Click
+        Dim frmMapCodes As New frmImportP3MapActivityCodes(mP3ImportMap)
+        frmMapCodes.ShowDialog()
+
+        bFormLoaded = False
+        With mP3ImportMap
+            If .P3CodesLastXMLFileLocation = "" Or .P3CodesLastXMLFileName = "" Then
+                txtCodesXMLFileLocation.Text = ""
+            Else
+                txtCodesXMLFileLocation.Text = .P3CodesLastXMLFilePath
+            End If
+        End With
+        bFormLoaded = True
+    End Sub
+
+    ''' <summary>
+    ''' P3 has no successor field map dialog: the successors are read from their own XML file, so
+    ''' this lets the user pick that file. Its name and folder go into the map and My.Settings and
+    ''' the path is shown in the successors box.
+    ''' </summary>
+    Private Sub btnMapSuccessors_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMapSuccessors.Click
+        Dim sOpenPath As String
+        Dim uiP3XmlFile As System.IO.FileInfo
+        Dim iReturn As System.Windows.Forms.DialogResult
+
+        With mP3ImportMap
+            If txtSuccessorsXMLFileLocation.Text = "" Then
+                If .P3SuccessorsLastXMLFileLocation <> "" Then
+                    sOpenPath = .P3SuccessorsLastXMLFileLocation
+                ElseIf .P3ActivitiesLastXMLFileLocation <> "" Then
+                    sOpenPath = .P3ActivitiesLastXMLFileLocation
+                ElseIf My.Settings.DalreliaProjectDefaultPath = "" Then
+                    sOpenPath = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\" & My.Settings.DalreliaProjectDefaultDirectory
+                Else
+                    sOpenPath = My.Settings.DalreliaProjectDefaultPath
+                End If
+            Else
+                uiP3XmlFile = My.Computer.FileSystem.GetFileInfo(txtSuccessorsXMLFileLocation.Text)
+                .P3SuccessorsLastXMLFileName = uiP3XmlFile.Name
+                .P3SuccessorsLastXMLFileLocation = uiP3XmlFile.DirectoryName
+                sOpenPath = uiP3XmlFile.DirectoryName
+            End If
+
+            OpenFileDialog.Multiselect = False
+            OpenFileDialog.InitialDirectory = sOpenPath
+            OpenFileDialog.DefaultExt = sDalreliaXLMFileDefaultExtension
+            OpenFileDialog.FileName = .P3SuccessorsLastXMLFileName
+            OpenFileDialog.Filter = sDalreliaXLMFileFilters
+            iReturn = OpenFileDialog.ShowDialog()
+
+            If iReturn = System.Windows.Forms.DialogResult.OK Then
+                uiP3XmlFile = My.Computer.FileSystem.GetFileInfo(OpenFileDialog.FileName)
+                My.Settings.P3SuccessorsLastXmlFileName = uiP3XmlFile.Name
+                .P3SuccessorsLastXMLFileName = uiP3XmlFile.Name
+                My.Settings.P3SuccessorsLastXMLFileLocation = uiP3XmlFile.DirectoryName
+                .P3SuccessorsLastXMLFileLocation = uiP3XmlFile.DirectoryName
+                My.Settings.Save()
+                If uiP3XmlFile.Extension = ".xml" Then
+                    If Not System.IO.File.Exists(OpenFileDialog.FileName) Then
+                        MsgBox("File Not Found: " & OpenFileDialog.FileName, MsgBoxStyle.Information)
+                    Else
+                        .P3SuccessorsXMLDataLocation = eP6XMLDataLocation.SeparateXMLFile
+                        txtSuccessorsXMLFileLocation.Text = .P3SuccessorsLastXMLFilePath
+                    End If
+                Else
+                    MsgBox("Invalid File Name: " & OpenFileDialog.FileName, MsgBoxStyle.Critical)
+                End If
+            End If
+        End With
+    End Sub
+
+    ''' <summary>
+    ''' The character count and the six name options are usable only while the description field
+    ''' option is checked. Disabling a name option leaves its Checked state as it was.
+    ''' </summary>
+    Private Sub chkUseDescriptionField_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkUseDescriptionField.CheckedChanged
+        Dim bUse As Boolean = chkUseDescriptionField.Checked
+        nudDescriptionCharacters.Enabled = bUse
+        rbnNameLevel1.Enabled = bUse
+        rbnNameLevel2.Enabled = bUse
+        rbnNameLevel3.Enabled = bUse
+        rbnNameLevel4.Enabled = bUse
+        rbnNameLevel5.Enabled = bUse
+        rbnNameLevel6.Enabled = bUse
+    End Sub
+
+#End Region
 
 End Class

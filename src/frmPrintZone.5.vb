@@ -103,7 +103,7 @@ Partial Public Class frmPrintZone
             Dim NewPageSize As PaperSize
             ' In landscape the entered width and height are swapped, both in the size name and in
             ' the PaperSize dimensions.
-            If Me.mPrintZone.PageOrientation = Printing.PageOrientation.Portrait Then
+            If Me.mPrintZone.PageOrientation = DalreliaPrinter.ePageOrientation.Portrait Then
                 ' PaperSize takes hundredths of an inch, so 8.5 x 11 becomes 850 x 1100.
                 NewPageSize = New PaperSize("Custom: " & Format(pPageWidth, "0.00") & " x " & Format(pPageHeight, "0.00"), CInt(pPageWidth * 100), CInt(pPageHeight * 100))
             Else

@@ -85,7 +85,7 @@ Public Class frmPropertiesAccounting
         chkConcatenateAccountNumber.Checked = mProject.mAccountNumberConcatenate
         ' Only the first character is kept, to match the one-character MaxLength of the box. Left
         ' returns an empty string for an empty or Nothing separator.
-        txtConcatenateChar.Text = Left(mProject.mAccountNumberSeparator, 1)
+        txtConcatenateChar.Text = Strings.Left(mProject.mAccountNumberSeparator, 1)
         txtProjectAccountNumber.Text = mProject.AccountNumber
         ' Throws if the stored index is below -1 or beyond the five accrual items. -1 clears the
         ' selection.

@@ -657,6 +657,9 @@ Partial Public Class frmTask3
         End If
     End Sub
 
+    Private m_MonthCallClickCount As Integer
+    Private m_StartClickTickCount As Integer
+
     Private Sub MonthCal_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MonthCal.MouseDown
         Dim wElapsedTicks As Integer
 

@@ -82,6 +82,60 @@ Public Class cResourceCategory
 
     End Function
 
+    ''' <summary>
+    ''' Reads one record written by Save, in the same order. The record carries its own version
+    ''' (from build 132 on), and the 1050 trailer is read only when that version is build 126 or
+    ''' later. The parent is kept as ParentID and ParentGUID, and the resources as mResourceNumbers,
+    ''' until the reset passes relink them. Child categories are read with this category as their
+    ''' parent.
+    ''' </summary>
+    Public Function Load(pProject As cDalreliaProject, pBF As System.IO.BinaryReader) As Boolean
+
+        Dim lBF As System.IO.BinaryReader = pBF
+        Dim lByte As Byte
+        Dim lEnd As Integer
+        Try
+            lByte = lBF.ReadByte
+            If lByte <> 51 Then
+                If DebugLevel1 > 2 Then LogMessage(LogFileName, "Load Resource Category - Invalid Record")
+                Return False
+            End If
+            If pProject Is Nothing OrElse pProject.sLoadFileVersion Is Nothing Then
+                mDalreliaVersionNumber = LoadVersionNumber(pBF)
+            ElseIf pProject.sLoadFileVersion.Build >= 132 Then
+                mDalreliaVersionNumber = LoadVersionNumber(pBF)
+            Else
+                mDalreliaVersionNumber = pProject.sLoadFileVersion
+            End If
+            mProject = pProject
+
+            mID = lBF.ReadInt64
+            mName = LoadString(pBF)
+            ParentID = lBF.ReadInt64
+            mGUID = New Guid(lBF.ReadBytes(16))
+            ParentGUID = New Guid(lBF.ReadBytes(16))
+
+            mResourceNumbers = LoadLongArray(pBF)
+
+            mCategories = New colResourceCategories(pProject)
+            If Not mCategories.Load(pProject, pBF, Me) Then Return False
+
+            If mDalreliaVersionNumber.Build >= 126 Then
+                lEnd = lBF.ReadInt32
+                If lEnd <> 1050 Then
+                    MsgBox("Error Reading Resource Category Record")
+                    Return False
+                End If
+            End If
+            Return True
+
+        Catch ex As Exception
+            If DebugLevel1 > 2 Then LogMessage(LogFileName, "Load cResourceCategory - " & ex.Message)
+        End Try
+        Return False
+
+    End Function
+
 
     Public Sub ResetCategoriesAfterLoad(pProject As cDalreliaProject)
 

@@ -3,6 +3,14 @@ Imports System.Data.OleDb
 
 Module moduleExcelActualCosts
 
+    ''' <summary>
+    ''' The reader and the writer get their connections from DbProviderFactories under the name
+    ''' System.Data.OleDb; the provider this machine configures under that name is put in place first.
+    ''' </summary>
+    Sub New()
+        UseConfiguredOleDbProvider()
+    End Sub
+
 #Region "Load From Excel"
 
     Public Sub ReadExcelActualCostsDataSet(ByVal pProject As cDalreliaProject, ByVal pFileName As String, ByVal pBands As colBands, _
@@ -326,7 +334,7 @@ Module moduleExcelActualCosts
         ' completes.
         pProject.ProjChart.Cursor = Cursors.WaitCursor
 
-        Dim lCn As OleDbConnection = New OleDbConnection(lConnectionType)
+        Dim lCn As DbConnection = NewOleDbConnection(lConnectionType)
         lCn.Open()
 
         ' Column types set the cell formats. INTEGER for the band and activity numbers and
@@ -341,7 +349,7 @@ Module moduleExcelActualCosts
                                    "ActualCost REAL, " & _
                                    "Description TEXT, " & _
                                    "EditedBy TEXT)"
-        Dim lOleDbCommand As OleDbCommand = New OleDbCommand(lCmd, lCn)
+        Dim lOleDbCommand As DbCommand = NewOleDbCommand(lCmd, lCn)
 
         lOleDbCommand.ExecuteNonQuery()
         lCn.Close()

@@ -1,5 +1,13 @@
 Module moduleExcelPlannedValues
     ''' <summary>
+    ''' The reader and the writer get their connections from DbProviderFactories under the name
+    ''' System.Data.OleDb; the provider this machine configures under that name is put in place first.
+    ''' </summary>
+    Sub New()
+        UseConfiguredOleDbProvider()
+    End Sub
+
+    ''' <summary>
     ''' Reads the PlannedValues sheet of an .xls or .xlsx file into the given tasks and bands.
     ''' Problems are reported by message box, not by exceptions.
     ''' </summary>
@@ -355,14 +363,14 @@ Module moduleExcelPlannedValues
         pProject.ProjChart.Cursor = Cursors.WaitCursor
 
         ' SQL Code to Create Database
-        Dim lConn As New System.Data.OleDb.OleDbConnection(lConnString)
+        Dim lConn As System.Data.Common.DbConnection = NewOleDbConnection(lConnString)
         lConn.Open()
         Dim lcreateSQL As String
-        Dim lCommand As System.Data.OleDb.OleDbCommand
+        Dim lCommand As System.Data.Common.DbCommand
         ' These column names must stay identical to the headers ReadPlannedValues checks, or a
         ' generated sheet will fail validation.
         lcreateSQL = "CREATE TABLE PlannedValues (BandNumber INTEGER, ActivityNumber INTEGER, InvoiceNumber TEXT, AccountNumber TEXT, ValueDate DATETIME, PlannedValue REAL, Description TEXT, EditedBy TEXT)"
-        lCommand = New System.Data.OleDb.OleDbCommand(lcreateSQL, lConn)
+        lCommand = NewOleDbCommand(lcreateSQL, lConn)
         lCommand.ExecuteNonQuery()
         lConn.Close()
 

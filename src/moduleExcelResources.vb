@@ -3,6 +3,14 @@ Imports System.Data.Common
 Module moduleExcelResources
 
     ''' <summary>
+    ''' The reader and the writer get their connections from DbProviderFactories under the name
+    ''' System.Data.OleDb; the provider this machine configures under that name is put in place first.
+    ''' </summary>
+    Sub New()
+        UseConfiguredOleDbProvider()
+    End Sub
+
+    ''' <summary>
     ''' Start day for the next band created during import. ReadBandAssignments resets it every time
     ''' it runs. ReadTaskAssignments sets it only while it is still Nothing, so bands created from
     ''' the activity sheet continue after those created from the band sheet. The value is kept
@@ -302,7 +310,7 @@ Module moduleExcelResources
                     bWorkUnits = True
                 ElseIf oColumn.ColumnName = "QuantityUnits" Then
                     bQuantityUnits = True
-                ElseIf oColumn.ColumnName = "AccountID" Then
+                ElseIf oColumn.ColumnName = "AccountNumber" Then
                     bAccountNumber = True
                 ElseIf oColumn.ColumnName = "Color" Then
                     bResourceColor = True
@@ -428,7 +436,7 @@ Module moduleExcelResources
                         End If
 
                         If bAccountNumber Then
-                            strTemp = ReadExcelStringCell("AccountID", myRow)
+                            strTemp = ReadExcelStringCell("AccountNumber", myRow)
                             If strTemp <> "" Then myResource.AccountNumber = strTemp
                         End If
 
@@ -1613,11 +1621,11 @@ Module moduleExcelResources
             Dim strBands As String = "CREATE TABLE BandAssignments (BandNumber INTEGER, BandName TEXT, AssignedWorkType TEXT, AssignedWorkAmount REAL, AssignedWorkUnits TEXT, ResourceNumber INTEGER, ResourceName TEXT, AssignedQuantity REAL)"
             Dim strActivities As String = "CREATE TABLE ActivityAssignments (ActivityNumber INTEGER, ActivityName TEXT, AssignedWorkType TEXT, AssignedWorkAmount REAL, AssignedWorkUnits TEXT, ResourceNumber INTEGER, ResourceName TEXT, AssignedQuantity REAL, BandNumber INTEGER, BandName TEXT)"
 
-            Dim conn As New OleDb.OleDbConnection(strConn)
-            Dim cmdCats As New OleDb.OleDbCommand(strCategories, conn)
-            Dim cmdResources As New OleDb.OleDbCommand(strResources, conn)
-            Dim cmdBands As New OleDb.OleDbCommand(strBands, conn)
-            Dim cmdActivities As New OleDb.OleDbCommand(strActivities, conn)
+            Dim conn As DbConnection = NewOleDbConnection(strConn)
+            Dim cmdCats As DbCommand = NewOleDbCommand(strCategories, conn)
+            Dim cmdResources As DbCommand = NewOleDbCommand(strResources, conn)
+            Dim cmdBands As DbCommand = NewOleDbCommand(strBands, conn)
+            Dim cmdActivities As DbCommand = NewOleDbCommand(strActivities, conn)
 
             conn.Open()
             ' Run in order on one open connection. If one fails, the later ones are skipped and

@@ -59,6 +59,14 @@ Module moduleP3Dbf
    Private mProjectStart As Date
    Private mProjectEnd As Date
 
+   ''' <summary>
+   ''' The readers and writers get their connections from DbProviderFactories under the name
+   ''' System.Data.OleDb; the provider this machine configures under that name is put in place first.
+   ''' </summary>
+   Sub New()
+      UseConfiguredOleDbProvider()
+   End Sub
+
 #Region "Import Primavera P3 Activities from P3 DBF file"
    ''' <summary>
    ''' Entry point for the activity DBF. Clears the activity and band-name dictionaries, then reads
@@ -1954,7 +1962,7 @@ Module moduleP3Dbf
    ''' Returns the band for a code name, creating it once per import. mBandNames keeps later rows
    ''' with the same name from creating a second band. An empty name returns Nothing.
    ''' </summary>
-   Private Function GetBandFromCodeName(ByVal pCodeName As String, _
+   Friend Function GetBandFromCodeName(ByVal pCodeName As String, _
                                         ByVal pProject As cDalreliaProject, _
                                         ByVal pBands As colBands, _
                                         ByVal pProperties As cProperties, _
@@ -2275,12 +2283,12 @@ Module moduleP3Dbf
       Dim sConnectionString As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & pSaveFileName & ";Extended Properties=""Excel 12.0 Xml;HDR=YES;"""
       pProject.ProjChart.Cursor = Windows.Forms.Cursors.WaitCursor
 
-      Dim oCommand As OleDbCommand
-      Dim oConnection As New OleDbConnection(sConnectionString)
+      Dim oCommand As DbCommand
+      Dim oConnection As DbConnection = NewOleDbConnection(sConnectionString)
       oConnection.Open()
 
       Dim sCommandText As String = "CREATE TABLE Activities (ActivityID INTEGER, ActivityName TEXT(50), StartDate DATETIME, DurationDays INTEGER, DaysComplete INTEGER, PercentComplete REAL, BandID INTEGER)"
-      oCommand = New OleDbCommand(sCommandText, oConnection)
+      oCommand = NewOleDbCommand(sCommandText, oConnection)
       oCommand.ExecuteNonQuery()
 
       oConnection.Close()
@@ -2371,10 +2379,10 @@ Module moduleP3Dbf
       ' folder.
       sDbfConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & oP3ACT_Info.DirectoryName & ";Extended Properties=dBase III;"
       sDbfSuccessorsConnectionString = sDbfConnectionString
-      Dim oDbfConnection As OleDbConnection
+      Dim oDbfConnection As DbConnection
       pProject.ProjChart.Cursor = Windows.Forms.Cursors.WaitCursor
 
-      oDbfConnection = New OleDbConnection(sDbfSuccessorsConnectionString)
+      oDbfConnection = NewOleDbConnection(sDbfSuccessorsConnectionString)
 
       Dim iTableCount As Integer = pActivityDataSet.Tables.Count
       If iTableCount > 0 Then
@@ -2460,14 +2468,14 @@ Module moduleP3Dbf
 #End Region ' Export to P3 DBF Export Files :WriteDataSetToP3Dbf
 
 #Region "Export P3 Candidate Activities DBF :WriteActivityTableToP3DbfConnection"
-   Private Function WriteActivityTableToP3DbfConnection(ByVal pCn As OleDbConnection, ByVal pFileName As String, ByVal pTable As DataTable) As Boolean
+   Private Function WriteActivityTableToP3DbfConnection(ByVal pCn As DbConnection, ByVal pFileName As String, ByVal pTable As DataTable) As Boolean
       Try
          Dim sCreateCommandText As String
          ' The field widths fixed here are the limits the record writer truncates to: ACT 10,
          ' TITLE 48 and WBS 48. dBase field names are at most 10 characters.
-         sCreateCommandText = "CREATE TABLE " & pFileName & " ([ACT] TEXT(10), [TITLE] TEXT(48), [ES] DATETIME, [ESA] TEXT(1), [EF] DATETIME, [EFA] TEXT(1), [AS] DATETIME NULL, [AF] DATETIME NULL, [OD] FLOAT, [RD] FLOAT, [BC] FLOAT, [WBS] TEXT(48))"
+         sCreateCommandText = "CREATE TABLE " & pFileName & " ([ACT] TEXT(10), [TITLE] TEXT(48), [ES] DATETIME, [ESA] TEXT(1), [EF] DATETIME, [EFA] TEXT(1), [AS] DATETIME NULL, [AF] DATETIME NULL, [OD] FLOAT, [RD] FLOAT, [PCT] FLOAT, [BC] FLOAT, [WBS] TEXT(48))"
 
-         Dim oCreateCommand As New OleDbCommand(sCreateCommandText, pCn)
+         Dim oCreateCommand As DbCommand = NewOleDbCommand(sCreateCommandText, pCn)
          oCreateCommand.ExecuteNonQuery()
 
 
@@ -2490,7 +2498,7 @@ Module moduleP3Dbf
    ''' Builds one INSERT as literal text, with single quotes in text values doubled. The column list
    ''' depends on which of UpdatedStart and UpdatedFinish hold a date.
    ''' </summary>
-   Private Function WriteActivityRecordCommandForDataRow(ByVal pCn As OleDbConnection, _
+   Private Function WriteActivityRecordCommandForDataRow(ByVal pCn As DbConnection, _
                                                          ByVal pFilename As String, _
                                                          ByVal pTable As DataTable, _
                                                          ByVal pRow As DataRow) As Boolean
@@ -2512,13 +2520,13 @@ Module moduleP3Dbf
          ' short date pattern is M/d/yyyy. No actual start writes neither AS nor AF; an actual
          ' start without a finish writes AS only.
          If sASValue = "1/1/0001" Then
-            sInsertCommandText = "INSERT INTO  [" & pFilename & "] ([ACT], [TITLE], [ES], [ESA], [EF], [EFA], [OD], [RD], [BC], [WBS]) VALUES ('"
+            sInsertCommandText = "INSERT INTO  [" & pFilename & "] ([ACT], [TITLE], [ES], [ESA], [EF], [EFA], [OD], [RD], [PCT], [BC], [WBS]) VALUES ('"
 
          ElseIf sAFValue = "1/1/0001" Then
-            sInsertCommandText = "INSERT INTO  [" & pFilename & "] ([ACT], [TITLE], [ES], [ESA], [EF], [EFA], [AS], [OD], [RD], [BC], [WBS]) VALUES ('"
+            sInsertCommandText = "INSERT INTO  [" & pFilename & "] ([ACT], [TITLE], [ES], [ESA], [EF], [EFA], [AS], [OD], [RD], [PCT], [BC], [WBS]) VALUES ('"
 
          Else
-            sInsertCommandText = "INSERT INTO  [" & pFilename & "] ([ACT], [TITLE], [ES], [ESA], [EF], [EFA], [AS], [AF], [OD], [RD], [BC], [WBS]) VALUES ('"
+            sInsertCommandText = "INSERT INTO  [" & pFilename & "] ([ACT], [TITLE], [ES], [ESA], [EF], [EFA], [AS], [AF], [OD], [RD], [PCT], [BC], [WBS]) VALUES ('"
 
          End If
 
@@ -2556,12 +2564,12 @@ Module moduleP3Dbf
 
          sInsertCommandText = sInsertCommandText & sValue.Replace("'", "''") & "', '"
 
-         oColumn = pTable.Columns("Start")
+         oColumn = pTable.Columns("StartDate")
          sValue = DirectCast(pRow.Item(oColumn.ColumnName), Date).ToShortDateString
 
          sInsertCommandText = sInsertCommandText & sValue & "', '"
 
-         oColumn = pTable.Columns("DurationComplete")
+         oColumn = pTable.Columns("DaysComplete")
          Dim sDurationComplete As String
          If TypeOf pRow.Item(oColumn.ColumnName) Is DBNull Then
             sDurationComplete = oColumn.DataType.ToString
@@ -2575,7 +2583,7 @@ Module moduleP3Dbf
          End If
 
 
-         ' ESA gets "A" (actual) unless DurationComplete reads as the text "0".
+         ' ESA gets "A" (actual) unless DaysComplete reads as the text "0".
          If sValue = "0" Then
             sInsertCommandText = sInsertCommandText & "', '"
          Else
@@ -2583,12 +2591,12 @@ Module moduleP3Dbf
          End If
 
 
-         oColumn = pTable.Columns("Finish")
+         oColumn = pTable.Columns("FinishDate")
          sValue = DirectCast(pRow.Item(oColumn.ColumnName), Date).ToShortDateString
 
          sInsertCommandText = sInsertCommandText & sValue & "', '"
 
-         oColumn = pTable.Columns("DurationRemaining")
+         oColumn = pTable.Columns("DaysRemaining")
          Dim sDurationRemaining As String = CType(pRow.Item(oColumn.ColumnName), String)
          ' EFA gets "A" when nothing remains, and the same text goes into RD below.
          If sDurationRemaining = "0" Then
@@ -2606,11 +2614,13 @@ Module moduleP3Dbf
          End If
 
 
-         oColumn = pTable.Columns("Duration")
+         oColumn = pTable.Columns("DurationDays")
          sValue = CType(pRow.Item(oColumn.ColumnName), String)
 
          sInsertCommandText = sInsertCommandText & sValue & "', '"
          sInsertCommandText = sInsertCommandText & sDurationRemaining & "', '"
+         ' PCT, the percent complete, is the field the P3 activity import requires beside RD.
+         sInsertCommandText = sInsertCommandText & CType(pRow.Item("PercentComplete"), String) & "', '"
 
          oColumn = pTable.Columns("PlannedTotalValue")
          If TypeOf pRow.Item(oColumn.ColumnName) Is DBNull Then
@@ -2654,7 +2664,7 @@ Module moduleP3Dbf
 
          sInsertCommandText = sInsertCommandText & sValue.Replace("'", "''") & "')"
 
-         Dim oInsertCommand As New OleDbCommand(sInsertCommandText, pCn)
+         Dim oInsertCommand As DbCommand = NewOleDbCommand(sInsertCommandText, pCn)
          oInsertCommand.ExecuteNonQuery()
 
          Return True
@@ -2682,13 +2692,13 @@ Module moduleP3Dbf
 #End Region ' Export P3 Candidate Activities DBF :WriteActivityTableToP3DbfConnection
 
 #Region "Export P3 Candidate Successors :WriteSuccessorTableToP3DbfConnection"
-   Private Function WriteSuccessorTableToP3DbfConnection(ByVal pCn As OleDbConnection, ByVal pFileName As String, ByVal pTable As DataTable) As Boolean
+   Private Function WriteSuccessorTableToP3DbfConnection(ByVal pCn As DbConnection, ByVal pFileName As String, ByVal pTable As DataTable) As Boolean
       Try
 
          Dim sCreateCommandText As String
          ' P3SUC fields: ACT and SUC hold 10 characters, REL 2, and LAG a number.
          sCreateCommandText = "CREATE TABLE " & pFileName & " ([ACT] TEXT(10), [SUC] TEXT(10), [REL] TEXT(2), [LAG] FLOAT)"
-         Dim oCreateCommand As New OleDbCommand(sCreateCommandText, pCn)
+         Dim oCreateCommand As DbCommand = NewOleDbCommand(sCreateCommandText, pCn)
          oCreateCommand.ExecuteNonQuery()
 
          For Each oDataRow As DataRow In pTable.Rows
@@ -2705,7 +2715,7 @@ Module moduleP3Dbf
 
    End Function ' WriteSuccessorTableToP3DbfConnection
 
-   Private Function WriteSuccessorRecordCommandForDataRow(ByVal pCn As OleDbConnection, _
+   Private Function WriteSuccessorRecordCommandForDataRow(ByVal pCn As DbConnection, _
                                                           ByVal pFilename As String, _
                                                           ByVal pTable As DataTable, _
                                                           ByVal pRow As DataRow) As Boolean
@@ -2760,7 +2770,7 @@ Module moduleP3Dbf
          sValue = CType(pRow.Item(oColumn.ColumnName), String)
 
          sInsertCommandText = sInsertCommandText & sValue.Replace("'", "''") & "')"
-         Dim oInsertCommand As New OleDbCommand(sInsertCommandText, pCn)
+         Dim oInsertCommand As DbCommand = NewOleDbCommand(sInsertCommandText, pCn)
          oInsertCommand.ExecuteNonQuery()
 
          Return True
@@ -2782,13 +2792,13 @@ Module moduleP3Dbf
    ''' <param name="pTable"></param>
    ''' <returns></returns>
    ''' <remarks></remarks>
-   Private Function WriteResourceTableToP3DbfConnection(ByVal pCn As OleDbConnection, ByVal pFileName As String, ByVal pTable As DataTable, ByVal pTasks As colTasks) As Boolean
+   Private Function WriteResourceTableToP3DbfConnection(ByVal pCn As DbConnection, ByVal pFileName As String, ByVal pTable As DataTable, ByVal pTasks As colTasks) As Boolean
       ' Writes a direct-cost record for each task that has no assignments but a positive planned
       ' value, then one record per assignment row.
       Try
          Dim sCreateCommandText As String
          sCreateCommandText = "CREATE TABLE " & pFileName & " ([ACT] TEXT(10), [RES] TEXT(8), [ACC] TEXT(12), [RCP] TEXT(5), [RUT] TEXT(4), [BQ] FLOAT, [BC] FLOAT)"
-         Dim oCreateCommand As New OleDbCommand(sCreateCommandText, pCn)
+         Dim oCreateCommand As DbCommand = NewOleDbCommand(sCreateCommandText, pCn)
          oCreateCommand.ExecuteNonQuery()
 
          ''* Write a record for all activities without resource assignments
@@ -2826,7 +2836,7 @@ Module moduleP3Dbf
    ''' Writes a record with blank RES, RCP and RUT, BQ 0, and the task's planned value as BC. The
    ''' account and activity ID are cut to their field widths.
    ''' </summary>
-   Private Function WriteActivityDirectCostRecordCommandForDataRow(ByVal pCn As OleDbConnection, _
+   Private Function WriteActivityDirectCostRecordCommandForDataRow(ByVal pCn As DbConnection, _
                                                                    ByVal pFilename As String, _
                                                                    ByVal pTask As cTask) As Boolean
       Try
@@ -2849,7 +2859,7 @@ Module moduleP3Dbf
          sInsertCommandText = sInsertCommandText & "0', '" ' (BQ) [BUDGETED_UNITS_QYTY, float 22-1]
          sInsertCommandText = sInsertCommandText & CType(pTask.PlannedTaskValue, String) & "')" '(BC budget cost) [BUDGETED_COST, float 22-1]
 
-         Dim oInsertCommand As New OleDbCommand(sInsertCommandText, pCn)
+         Dim oInsertCommand As DbCommand = NewOleDbCommand(sInsertCommandText, pCn)
          oInsertCommand.ExecuteNonQuery()
 
          Return True
@@ -2866,7 +2876,7 @@ Module moduleP3Dbf
    ''' Only rows whose AssignmentType is "Activity" are written; any other row returns True without
    ''' writing. The task's own direct cost, if not 0, is written ahead of its assignment.
    ''' </summary>
-   Private Function WriteResourceRecordCommandForDataRow(ByVal pCn As OleDbConnection, _
+   Private Function WriteResourceRecordCommandForDataRow(ByVal pCn As DbConnection, _
                                                          ByVal pFilename As String, _
                                                          ByVal pTable As DataTable, _
                                                          ByVal pRow As DataRow, _
@@ -2978,7 +2988,7 @@ Module moduleP3Dbf
             sValue = CType(fBudgetCost, String)
             sInsertCommandText = sInsertCommandText & sValue & "')"
 
-            Dim oInsertCommand As New OleDbCommand(sInsertCommandText, pCn)
+            Dim oInsertCommand As DbCommand = NewOleDbCommand(sInsertCommandText, pCn)
             oInsertCommand.ExecuteNonQuery()
 
          End If

@@ -10,6 +10,14 @@ Module moduleP3Excel
     ''' </summary>
     Private mDalreliaTableNames() As String
 
+    ''' <summary>
+    ''' The readers get their connections from DbProviderFactories under the name System.Data.OleDb;
+    ''' the provider this machine configures under that name is put in place first.
+    ''' </summary>
+    Sub New()
+        UseConfiguredOleDbProvider()
+    End Sub
+
 #Region "Members"
     ''' <summary>
     ''' Activity ID to task, filled as activities are added. Relationship rows resolve their IDs
@@ -1894,14 +1902,14 @@ Module moduleP3Excel
 
         pProject.ProjChart.Cursor = Cursors.WaitCursor
 
-        Dim cn As New System.Data.OleDb.OleDbConnection(strAccessAceConn)
+        Dim cn As System.Data.Common.DbConnection = NewOleDbConnection(strAccessAceConn)
         cn.Open()
 
         ' On an Excel connection, CREATE TABLE adds a worksheet whose first row holds these column
         ' names.
         Dim query As String = "CREATE TABLE Activities (ActivityID INTEGER, ActivityName TEXT(50), StartDate DATETIME, DurationDays INTEGER, DaysComplete INTEGER, PercentComplete REAL, BandID INTEGER)"
 
-        Dim command As New System.Data.OleDb.OleDbCommand(query, cn)
+        Dim command As System.Data.Common.DbCommand = NewOleDbCommand(query, cn)
         command.ExecuteNonQuery()
         cn.Close()
 
@@ -1935,7 +1943,7 @@ Module moduleP3Excel
 
         pProject.ProjChart.Cursor = Cursors.WaitCursor
 
-        Dim cn As New System.Data.OleDb.OleDbConnection(sConnString)
+        Dim cn As System.Data.Common.DbConnection = NewOleDbConnection(sConnString)
         Dim iTableCount As Integer = pDataSet.Tables.Count
 
         If iTableCount > 0 Then
@@ -1983,7 +1991,7 @@ Module moduleP3Excel
     ''' Creates the sheet for the table and inserts its rows. It returns False at the first failing
     ''' row and leaves earlier rows in place.
     ''' </summary>
-    Private Function WriteTableToP3ExcelConnection(ByVal pCn As System.Data.OleDb.OleDbConnection, _
+    Private Function WriteTableToP3ExcelConnection(ByVal pCn As System.Data.Common.DbConnection, _
                                                    ByVal pTable As DataTable) As Boolean
 
 
@@ -1991,7 +1999,7 @@ Module moduleP3Excel
 
 
             Dim cmd As String = CreateTableCommandFromDataSet(pTable)
-            Dim command As New System.Data.OleDb.OleDbCommand(cmd, pCn)
+            Dim command As System.Data.Common.DbCommand = NewOleDbCommand(cmd, pCn)
 
             command.ExecuteNonQuery()
 
@@ -2012,7 +2020,7 @@ Module moduleP3Excel
     ''' Inserts one row. Every value is passed as a text parameter, and the parameters bind by
     ''' position to the ? markers in column order.
     ''' </summary>
-    Private Function WriteRecordCommandForDataRow(ByVal pCn As System.Data.OleDb.OleDbConnection, _
+    Private Function WriteRecordCommandForDataRow(ByVal pCn As System.Data.Common.DbConnection, _
                                                   ByVal pTable As DataTable, _
                                                   ByVal pRow As DataRow) As Boolean
         Dim sBracket As String = "["
@@ -2020,7 +2028,7 @@ Module moduleP3Excel
         Try
             Dim scmd As String = "INSERT INTO [" & pTable.TableName & "] ("
             Dim svalue As String = "VALUES ("
-            Dim command As System.Data.OleDb.OleDbCommand
+            Dim command As System.Data.Common.DbCommand
             Dim svaluedate As String
             Dim oValues As New List(Of String)
             For Each oColumn As DataColumn In pTable.Columns
@@ -2060,9 +2068,11 @@ Module moduleP3Excel
                 oValues.Add(svaluedate)
             Next
 
-            command = New System.Data.OleDb.OleDbCommand(scmd & ") " & svalue & ")", pCn)
+            command = NewOleDbCommand(scmd & ") " & svalue & ")", pCn)
             For Each sParameter As String In oValues
-                command.Parameters.AddWithValue("?", sParameter)
+                Dim oParameter As System.Data.Common.DbParameter = command.CreateParameter()
+                oParameter.Value = sParameter
+                command.Parameters.Add(oParameter)
             Next
             command.ExecuteNonQuery()
             Return True
@@ -2157,12 +2167,12 @@ Module moduleP3Excel
 
         pProject.ProjChart.Cursor = Cursors.WaitCursor
 
-        Dim cn As New System.Data.OleDb.OleDbConnection(sConnString)
+        Dim cn As System.Data.Common.DbConnection = NewOleDbConnection(sConnString)
         cn.Open()
 
         Dim query As String = "CREATE TABLE Activities (ActivityID INTEGER, ActivityName TEXT(50), StartDate DATETIME, DurationDays INTEGER, DaysComplete INTEGER, PercentComplete REAL, BandID INTEGER)"
 
-        Dim command As New System.Data.OleDb.OleDbCommand(query, cn)
+        Dim command As System.Data.Common.DbCommand = NewOleDbCommand(query, cn)
         command.ExecuteNonQuery()
         cn.Close()
 
@@ -2201,12 +2211,12 @@ Module moduleP3Excel
 
         pProject.ProjChart.Cursor = Cursors.WaitCursor
 
-        Dim cn As New System.Data.OleDb.OleDbConnection(sConnString)
+        Dim cn As System.Data.Common.DbConnection = NewOleDbConnection(sConnString)
         cn.Open()
 
         Dim query As String = "CREATE TABLE Bands (BandID INTEGER, BandName TEXT(50), ParentBandID INTEGER)"
 
-        Dim command As New System.Data.OleDb.OleDbCommand(query, cn)
+        Dim command As System.Data.Common.DbCommand = NewOleDbCommand(query, cn)
         command.ExecuteNonQuery()
         cn.Close()
 
@@ -2240,12 +2250,12 @@ Module moduleP3Excel
 
         pProject.ProjChart.Cursor = Cursors.WaitCursor
 
-        Dim cn As New System.Data.OleDb.OleDbConnection(sConnString)
+        Dim cn As System.Data.Common.DbConnection = NewOleDbConnection(sConnString)
         cn.Open()
 
         Dim query As String = "CREATE TABLE Links (PredID INTEGER, SuccID INTEGER, LinkType TEXT(2), LagDays INTEGER)"
 
-        Dim command As New System.Data.OleDb.OleDbCommand(query, cn)
+        Dim command As System.Data.Common.DbCommand = NewOleDbCommand(query, cn)
         command.ExecuteNonQuery()
         cn.Close()
 
@@ -2282,10 +2292,10 @@ Module moduleP3Excel
 
         pProject.ProjChart.Cursor = Cursors.WaitCursor
 
-        Dim cn As New System.Data.OleDb.OleDbConnection(sConnString)
-        Dim commandA As New System.Data.OleDb.OleDbCommand(squeryA, cn)
-        Dim commandB As New System.Data.OleDb.OleDbCommand(squeryB, cn)
-        Dim commandL As New System.Data.OleDb.OleDbCommand(squeryL, cn)
+        Dim cn As System.Data.Common.DbConnection = NewOleDbConnection(sConnString)
+        Dim commandA As System.Data.Common.DbCommand = NewOleDbCommand(squeryA, cn)
+        Dim commandB As System.Data.Common.DbCommand = NewOleDbCommand(squeryB, cn)
+        Dim commandL As System.Data.Common.DbCommand = NewOleDbCommand(squeryL, cn)
 
         cn.Open()
         commandA.ExecuteNonQuery()

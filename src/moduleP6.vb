@@ -1955,16 +1955,16 @@ Module moduleP6
             'MSP and P6 only, need to update all others
             tLinkRec = tRec.Element(P6v2ns + pP6XmlMap.P6SuccessorRelationLagDaysName)
             If Not (tLinkRec Is Nothing) Then
-                ' CLng throws on a non-numeric lag. For Days units the value is divided by
-                ' conWorkHoursPerDay, and for Hours units by conWorkMinutesPerDay. Any other unit
-                ' keeps the value as read. CLng rounds the quotient to the nearest whole number,
-                ' half to even.
+                ' CLng throws on a non-numeric lag and rounds a fraction to the nearest whole
+                ' number, half to even. The lag is then turned from the map's units into the work
+                ' minutes a link holds: Days units times conWorkMinutesPerDay, Hours units times
+                ' 60; Minutes units keep the value as read.
                 tLinkLag = CLng(tLinkRec.Value)
                 Select Case pP6XmlMap.P6SuccessorRelationLagUnits
                     Case DalreliaGeneral.eLinkLagDurationUnits.Days
-                        tLinkLag = CLng(tLinkLag / conWorkHoursPerDay)
+                        tLinkLag = CLng(tLinkLag * conWorkMinutesPerDay)
                     Case DalreliaGeneral.eLinkLagDurationUnits.Hours
-                        tLinkLag = CLng(tLinkLag / conWorkMinutesPerDay)
+                        tLinkLag = CLng(tLinkLag * 60)
                 End Select
             Else
                 tP6LinkLag = ""
@@ -2082,13 +2082,13 @@ Module moduleP6
             tLinkRec = tRec.Element(P6v7ns + pP6XmlMap.P6SuccessorRelationLagDaysName)
             If Not (tLinkRec Is Nothing) Then
                 ' The lag is an Integer here. CInt throws on non-numeric text or a value beyond
-                ' the Integer range. Units are converted as in the v2 overload.
+                ' the Integer range. Units are turned into work minutes as in the v2 overload.
                 tLinkLag = CInt(tLinkRec.Value)
                 Select Case pP6XmlMap.P6SuccessorRelationLagUnits
                     Case DalreliaGeneral.eLinkLagDurationUnits.Days
-                        tLinkLag = CInt(tLinkLag / conWorkHoursPerDay)
+                        tLinkLag = CInt(tLinkLag * conWorkMinutesPerDay)
                     Case DalreliaGeneral.eLinkLagDurationUnits.Hours
-                        tLinkLag = CInt(tLinkLag / conWorkMinutesPerDay)
+                        tLinkLag = CInt(tLinkLag * 60)
                 End Select
             Else
                 tP6LinkLag = ""

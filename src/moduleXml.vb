@@ -102,7 +102,9 @@ Module moduleXML
     ''' </summary>
     Public Sub WriteDalreliaProjectAsXML(ByVal pProject As cDalreliaProject, ByVal pXmlTextWriter As XmlTextWriter)
         Try
-            pXmlTextWriter.WriteStartElement("Project")
+            ' Every element below inherits this default namespace, which MS Project and the import look
+            ' elements up in.
+            pXmlTextWriter.WriteStartElement("Project", "http://schemas.microsoft.com/project")
             WriteDalreliaProjectInfoAsXML(pProject, pProject.Name, pXmlTextWriter)
             WriteCalendarsAsXML(pProject.ProjSpan, pXmlTextWriter)
             WriteBandsAsXML(pProject.Bands, pXmlTextWriter)
@@ -395,6 +397,7 @@ Module moduleXML
                         WriteXmlStringElement(pXmlTextWriter, "IsNull", "0")
                         WriteXmlStringElement(pXmlTextWriter, "Name", .Name)
                         WriteXmlStringElement(pXmlTextWriter, "Type", "0")
+                        WriteXmlStringElement(pXmlTextWriter, "WBS", .MspOutlineNumber)
                         WriteXmlStringElement(pXmlTextWriter, "OutlineLevel", .MspOutlineLevel.ToString)
                         WriteXmlStringElement(pXmlTextWriter, "OutlineNumber", .MspOutlineNumber)
                         WriteXmlStringElement(pXmlTextWriter, "Start", Format(.SpanStart, "yyyy-MM-ddT08:00:00"))
@@ -446,6 +449,7 @@ Module moduleXML
                     WriteXmlStringElement(pXmlTextWriter, "IsNull", "0")
                     WriteXmlStringElement(pXmlTextWriter, "Name", .Name)
                     WriteXmlStringElement(pXmlTextWriter, "Type", "0")
+                    WriteXmlStringElement(pXmlTextWriter, "WBS", .MspOutlineNumber)
                     WriteXmlStringElement(pXmlTextWriter, "OutlineLevel", .MspOutlineLevel.ToString)
                     WriteXmlStringElement(pXmlTextWriter, "OutlineNumber", .MspOutlineNumber)
                     WriteXmlStringElement(pXmlTextWriter, "Start", Format(.SpanStart, "yyyy-MM-ddT08:00:00"))
@@ -487,8 +491,9 @@ Module moduleXML
                 WriteXmlStringElement(pXmlTextWriter, "UID", Format(.ID, "0"))
                 WriteXmlStringElement(pXmlTextWriter, "IsNull", "0")
                 WriteXmlStringElement(pXmlTextWriter, "Name", .Name)
-                WriteXmlStringElement(pXmlTextWriter, "ActivityID", (.ActivityID))
+                WriteXmlStringElement(pXmlTextWriter, "ID", Format(.ID, "0"))
                 WriteXmlStringElement(pXmlTextWriter, "Type", "0")
+                WriteXmlStringElement(pXmlTextWriter, "WBS", .MspOutlineNumber)
                 WriteXmlStringElement(pXmlTextWriter, "OutlineLevel", .MspOutlineLevel().ToString)
                 WriteXmlStringElement(pXmlTextWriter, "OutlineNumber", .MspOutlineNumber)
                 WriteXmlStringElement(pXmlTextWriter, "Start", Format(.Start, "yyyy-MM-ddT08:00:00"))
@@ -503,8 +508,8 @@ Module moduleXML
                 WriteXmlStringElement(pXmlTextWriter, "Duration", vDuration)
                 WriteXmlStringElement(pXmlTextWriter, "DurationFormat", "7")
                 WriteXmlStringElement(pXmlTextWriter, "RegularWork", vDuration)
-                ' DurationRemainingDays is passed in as minutes, the same way as Duration above.
-                vDurationTimeSpan = New TimeSpan(0, CInt(.DurationRemainingDays), 0)
+                ' The remaining duration in minutes, the same way as Duration above.
+                vDurationTimeSpan = New TimeSpan(0, CInt(.DurationRemainingMinutes), 0)
                 vWorkHours = vDurationTimeSpan.Days * 24 + vDurationTimeSpan.Hours
                 vDuration = "PT" & vWorkHours.ToString("0H") & vDurationTimeSpan.Minutes.ToString("0M") & vDurationTimeSpan.Seconds.ToString("0S")
                 WriteXmlStringElement(pXmlTextWriter, "RemainingDuration", vDuration)
@@ -647,11 +652,12 @@ LinkInfoDone:
                 WriteXmlStringElement(pXmlTextWriter, "DurationFormat", "7")
                 WriteXmlStringElement(pXmlTextWriter, "CalendarUID", "1")
 
-                ' mProjectStartDay only decides whether StartDate is written; the date itself
-                ' comes from Tasks.SpanStart. FinishDate below follows the same pattern.
-                If Not .mProjectStartDay Is Nothing Then _
+                ' ProjectStartDay only decides whether StartDate is written (it falls back to the
+                ' span's first day when the project has no start line); the date itself comes from
+                ' Tasks.SpanStart. FinishDate below follows the same pattern.
+                If Not .ProjectStartDay Is Nothing Then _
                  WriteXmlStringElement(pXmlTextWriter, "StartDate", Format(.Tasks.SpanStart, "yyyy-MM-ddT08:00:00"))
-                If Not .mProjectEndDay Is Nothing Then _
+                If Not .ProjectEndDay Is Nothing Then _
                  WriteXmlStringElement(pXmlTextWriter, "FinishDate", Format(.Tasks.SpanEnd, "yyyy-MM-ddT17:00:00"))
                 If Not .mProjectUpdateDay Is Nothing Then _
                  WriteXmlStringElement(pXmlTextWriter, "StatusDate", Format(.mProjectUpdateDay.DayDate, "yyyy-MM-ddT08:00:00"))

@@ -14,5 +14,12 @@ Namespace DalreliaGeneral
         MileStoneName
         ResourceName
         ResourceLegend
+        ChartRTFNote = ChartNoteRTF
+        MarkerLineNote = MarkerNote
+        ''' <summary>
+        ''' The two legend kinds, which cPropertiesTextBox gives the legend defaults.
+        ''' </summary>
+        LegendNote = ClassLegend
+        SummaryMarkerNote = ResourceLegend
     End Enum
 End Namespace

@@ -234,6 +234,29 @@ Namespace DalreliaGeneral
         FinishNoEarlierThan
         FinishNoLaterThan
     End Enum
+    ''' <summary>
+    ''' The constraint codes of eConstrainType under the short names the task code uses (ASAP, ALAP,
+    ''' CMSO...). Each member has the eConstrainType value of the same meaning, so the stored
+    ''' constraint ID (0-ASAP to 7-FNLT) stays the same.
+    ''' </summary>
+    Public Enum eConstraintType As Integer
+        ASAP = eConstrainType.AsSoonAsPossible
+        ALAP = eConstrainType.AsLateAsPossible
+        MustStartOn = eConstrainType.MustStartOn
+        MustFinishOn = eConstrainType.MustFinishOn
+        StartNoEarlierThan = eConstrainType.StartNoEarlierThan
+        StartNoLaterThan = eConstrainType.StartNoLaterThan
+        FinishNoEarlierThan = eConstrainType.FinishNoEarlierThan
+        FinishNoLaterThan = eConstrainType.FinishNoLaterThan
+        CASAP = eConstrainType.AsSoonAsPossible
+        CALAP = eConstrainType.AsLateAsPossible
+        CMSO = eConstrainType.MustStartOn
+        CMFO = eConstrainType.MustFinishOn
+        CSNET = eConstrainType.StartNoEarlierThan
+        CSNLT = eConstrainType.StartNoLaterThan
+        CFNET = eConstrainType.FinishNoEarlierThan
+        CFNLT = eConstrainType.FinishNoLaterThan
+    End Enum
     Public Enum eDayType As Integer
         Day
         FirstDayOfWeek
@@ -290,6 +313,35 @@ Namespace DalreliaGeneral
         inches
         mm
         pixels
+        Millimeters = mm
+    End Enum
+    ''' <summary>
+    ''' The units of InchesToUnits and UnitsToInches, with the eUnitsLinear values: the *MM
+    ''' properties pass 1 for millimetres.
+    ''' </summary>
+    Public Enum DisplayUnitsType As Integer
+        Inches = eUnitsLinear.inches
+        Millimeters = eUnitsLinear.mm
+        Pixels = eUnitsLinear.pixels
+    End Enum
+    ''' <summary>
+    ''' Chart measurement units; eMM is the eUnitsLinear millimetre value.
+    ''' </summary>
+    Public Enum MeasurementType As Integer
+        eMM = eUnitsLinear.mm
+    End Enum
+    ''' <summary>
+    ''' Metric measures in millimetres, the eUnitsLinear value.
+    ''' </summary>
+    Public Enum eUnitOfMeasure As Integer
+        Metric = eUnitsLinear.mm
+    End Enum
+    ''' <summary>
+    ''' The measurement system of the display and print units (cProperties.UnitsDisplay and
+    ''' UnitsPrint, stored in the file): US standard measures in inches, the eUnitsLinear value 0.
+    ''' </summary>
+    Public Enum eMeasurementSystem As Integer
+        USStandard = eUnitsLinear.inches
     End Enum
     ''' <summary>
     ''' Plain and work units alternate in pairs, from Seconds 0 and WorkSeconds 1 to Days 6 and
@@ -308,6 +360,44 @@ Namespace DalreliaGeneral
         Weeks7d
         Months
         Years
+        ''' <summary>
+        ''' Plain units are elapsed time, so the Elapsed names take the plain values; a 7-day day
+        ''' is a calendar day and a 5-day day a work day.
+        ''' </summary>
+        SecondsElapsed = Seconds
+        MinutesElapsed = Minutes
+        HoursElapsed = Hours
+        DaysElapsed = Days
+        Days7d = Days
+        Days5d = WorkDays
+        ''' <summary>
+        ''' Names of the four units after WorkDays as WorkTimeBetween uses them: it divides work
+        ''' days by 5, 7, 30 and 365 for them, the Weeks5d, Weeks7d, Months and Years factors.
+        ''' </summary>
+        Weeks = Weeks5d
+        WorkWeeks = Weeks7d
+        CalendarWeeks = Months
+        CalendarMonths = Years
+    End Enum
+    ''' <summary>
+    ''' Time units of cProperties.UnitsDurationTime and UnitsRelationshipTime (stored in the file),
+    ''' with the eUnitsTime values.
+    ''' </summary>
+    Public Enum UnitsTime As Integer
+        eUnitsDays = eUnitsTime.Days
+    End Enum
+    ''' <summary>
+    ''' The units cRelationship.Lag and FreeSlack convert to, with the eUnitsTime values.
+    ''' </summary>
+    Public Enum eDurationUnits As Integer
+        Seconds = eUnitsTime.Seconds
+        Minutes = eUnitsTime.Minutes
+        Hours = eUnitsTime.Hours
+        Days = eUnitsTime.Days
+        Weeks5d = eUnitsTime.Weeks5d
+        Weeks7d = eUnitsTime.Weeks7d
+        Months = eUnitsTime.Months
+        Years = eUnitsTime.Years
     End Enum
     Public Enum eTaskBarStyle As Integer
         Rectangle
@@ -315,6 +405,13 @@ Namespace DalreliaGeneral
         LineCircle
         LineSquareCircle
         LineVertLine
+        ''' <summary>
+        ''' Names by the bar drawn: Linear draws DrawLineCircleTaskBar.
+        ''' </summary>
+        Rectangular = Rectangle
+        Linear = LineCircle
+        LinearSquare = LineSquare
+        LinearSquareCircle = LineSquareCircle
     End Enum
     Public Enum eTaskNumberFormat As Integer
         Dalrelia
@@ -399,6 +496,18 @@ Namespace DalreliaGeneral
         AllLinksForTask = 64
     End Enum
     ''' <summary>
+    ''' The link display state cRelationship.DrawPredLine tests, with the eDisplayLinkMode values:
+    ''' ThisBand draws links that touch the band, ThisBandStrictlyObserved links inside it,
+    ''' PredAndSuccInSameRowIsDark links leaving it, Focused the links of one task.
+    ''' </summary>
+    Public Enum eDisplay As Integer
+        All = eDisplayLinkMode.AllLinks
+        ThisBand = eDisplayLinkMode.AllLinksForBand
+        ThisBandStrictlyObserved = eDisplayLinkMode.AllLinksInBand
+        PredAndSuccInSameRowIsDark = eDisplayLinkMode.AllLinksExitingBand
+        Focused = eDisplayLinkMode.AllLinksForTask
+    End Enum
+    ''' <summary>
     ''' LinkTypeError is -1 so that FinishToFinish takes 0. An unset link therefore reads as
     ''' FinishToFinish, not as an error. Unknown is 4.
     ''' </summary>
@@ -427,12 +536,18 @@ Namespace DalreliaGeneral
         DayStart
         DayCenter
         DayEnd
+        DayStartCoord = DayStart
+        DayCenterCoord = DayCenter
+        DayEndCoord = DayEnd
     End Enum
 
     Public Enum eMileStoneRowLocation As Integer
         RowBottom
         RowCenter
         RowTop
+        Bottom = RowBottom
+        Center = RowCenter
+        Top = RowTop
     End Enum
 
     Public Enum eMileStoneSymbolType As Integer
@@ -507,11 +622,19 @@ Namespace DalreliaGeneral
         EstimatedElapsedPercent
 
         NoneEstimated = 53
+
+        DaysEstimated = EstimatedDays
+        HoursEstimated = EstimatedHours
+        MinutesEstimated = EstimatedMinutes
+        MonthsEstimated = EstimatedMonths
+        WeeksEstimated = EstimatedWeeks
+        ElapsedPercentage = ElapsedPercent
     End Enum
     Public Enum eMSP07XMLDataLocation As Integer
         None
         EmbeddedInActivitiesXMLFile
         SeparateXMLFile
+        Undefined = None
     End Enum
     Public Enum eP6GroupItem
         None
@@ -526,6 +649,11 @@ Namespace DalreliaGeneral
         Code4
         Code5
         Code6
+        Field1 = ActivityIDSubField1
+        Field2 = ActivityIDSubField2
+        Field3 = ActivityIDSubField3
+        Field4 = ActivityIDSubField4
+        ActivityDescription = Description
     End Enum
     ''' <summary>
     ''' Same members in the same order as eP3ImportMapAccountID, so equal names have equal values.
@@ -541,6 +669,7 @@ Namespace DalreliaGeneral
         None
         EmbeddedInActivitiesXMLFile
         SeparateXMLFile
+        NotDefined = None
     End Enum
     Public Enum eP6ActivityIDFromField
         CompleteP6ActivityIDField
@@ -548,6 +677,13 @@ Namespace DalreliaGeneral
         SubField2
         SubField3
         SubField4
+        ActivityID = CompleteP6ActivityIDField
+        Full = CompleteP6ActivityIDField
+        WholeField = CompleteP6ActivityIDField
+        ActivitySubField1 = SubField1
+        ActivitySubField2 = SubField2
+        ActivitySubField3 = SubField3
+        ActivitySubField4 = SubField4
     End Enum
     Public Enum eP3GroupItem
         None
@@ -562,6 +698,12 @@ Namespace DalreliaGeneral
         Code4
         Code5
         Code6
+        NotSelected = None
+        SubField1_Activity_ID = ActivityIDSubField1
+        SubField2_Activity_ID = ActivityIDSubField2
+        SubField3_Activity_ID = ActivityIDSubField3
+        SubField4_Activity_ID = ActivityIDSubField4
+        Activity_Description = Description
     End Enum
 
     Public Enum eP3ImportBandGroupMethod
@@ -581,12 +723,27 @@ Namespace DalreliaGeneral
         UseDalreliaBandWbsField
         GenerateWBSFromBands
     End Enum
+    ''' <summary>
+    ''' The P3 export WBS choice (My.Settings.P3ExportWbsMethod: 0 none, 2 generate from bands),
+    ''' with the eP3ExportWbsMethod values.
+    ''' </summary>
+    Public Enum P3WbsMethod As Integer
+        NoWbs = eP3ExportWbsMethod.None
+        DalreliaWbs = eP3ExportWbsMethod.UseDalreliaBandWbsField
+        BandHeirarchy = eP3ExportWbsMethod.GenerateWBSFromBands
+    End Enum
     Public Enum eP3ActivityIDFromField
         CompleteP3ActivityIDField
         SubField1
         SubField2
         SubField3
         SubField4
+        CompleteField = CompleteP3ActivityIDField
+        ExistingP3ActivityID = CompleteP3ActivityIDField
+        UseSubField1 = SubField1
+        UseSubField2 = SubField2
+        UseSubField3 = SubField3
+        UseSubField4 = SubField4
     End Enum
     Public Enum ePrintRowMode As Integer
         AllRows
@@ -611,6 +768,45 @@ Namespace DalreliaGeneral
         perBand6dWorkWeek
         perBand7dWorkWeek
         perBand30dWorkMonth
+
+        ''' <summary>
+        ''' Other names of the same intervals. Effort intervals are span work time (0 to 2), the
+        ''' plain per hour, per day and WFDR ones band work time (8 to 13).
+        ''' </summary>
+        perSpanWorkHours = perSpanWorkHour
+        perEffortHour = perSpanWorkHour
+        perEffortDay = perSpanWorkDay
+        perEffortWeek = perSpanWorkWeek
+        perSpanWeek = perSpan7dWeek
+        perSpanMonth = perSpan30dMonth
+        perHour = perBandWorkHour
+        perDay = perBandWorkDay
+        perEffortWorkWeekWFDR = perBand5dWorkWeek
+        perEffortWorkWeek6dWFDR = perBand6dWorkWeek
+        perEffortFullWeekWFDR = perBand7dWorkWeek
+        perEffortMonthWFDR = perBand30dWorkMonth
+        perBand30dMonth = perBand30dWorkMonth
+
+        ''' <summary>
+        ''' Short names used by cBand.PlannedValueForAssignedResource, whose cases compute as
+        ''' cResource.PlannedValue(cBand) does for the interval named here.
+        ''' </summary>
+        hrs = perSpanWorkHour
+        hr = perSpanWorkDay
+        mon = perSpanWorkWeek
+        mons = perSpanWorkWeek
+        mn = perSpanHour
+        dys = perSpanDay
+        wks = perSpan7dWeek
+        wk = perSpan30dMonth
+        bd = perActivity
+        per = perActivity
+        s = perBandWorkHour
+        day = perBandWorkDay
+        bd_wd = perBand5dWorkWeek
+        bd_wds = perBand6dWorkWeek
+        bd_d = perBand7dWorkWeek
+        per_d_mn = perBand30dWorkMonth
     End Enum
     ''' <summary>
     ''' Starts at 1, so zero matches neither location.
@@ -644,6 +840,11 @@ Namespace DalreliaGeneral
         WorkAmountDays
         WorkAmountWeeks
         WorkAmountMonths
+        Minutes = WorkAmountMinutes
+        Hours = WorkAmountHours
+        Days = WorkAmountDays
+        Weeks = WorkAmountWeeks
+        Months = WorkAmountMonths
     End Enum
     Public Enum eDalreliaLicenseType As Integer
         Node
@@ -678,6 +879,12 @@ Namespace DalreliaGeneral
         Modified
         Added
         Deleted
+        ''' <summary>
+        ''' Both build the TasksImpacted table that frmTableTasksImpacted shows for Impacted and
+        ''' Modified.
+        ''' </summary>
+        ImpactAnalysis = Impacted
+        PollardSchedule = Modified
     End Enum
     Public Enum eGanttViewMode
         Outline
@@ -688,10 +895,18 @@ Namespace DalreliaGeneral
         ViewOnlyCanCopy
         EditAssignedBands
         EditAll
+        ''' <summary>
+        ''' Appended after the stored roles, so their numbers stay.
+        ''' </summary>
+        ViewAndEditAccountingAndComments
+        ViewCanCopy = ViewOnlyCanCopy
+        EditAssigned = EditAssignedBands
+        EditNoDelete = EditAssignedBands
     End Enum
     Public Enum eWorkType
         WorkAmountFromDuration
         WorkAmountFixed
+        WorkQuantity = WorkAmountFromDuration
     End Enum
     Public Enum eResourceDisplayMode
         AssignmentSetting
@@ -713,6 +928,33 @@ Namespace DalreliaGeneral
         OnHalfComplete
         OnPercentWorkComplete
         OnSpecifiedDate
+
+        ''' <summary>
+        ''' Other names of the five methods: all on completion, all on start, all at half (mid
+        ''' span or 50 %), in proportion to the work complete (Linear, Completion), and on a given
+        ''' date compared with the project update day.
+        ''' </summary>
+        Complete = OnComplete
+        CompleteDate = OnComplete
+        Finish = OnComplete
+        OnFinish = OnComplete
+        Start = OnStart
+        StartDate = OnStart
+        Half = OnHalfComplete
+        HalfComplete = OnHalfComplete
+        On50PctComplete = OnHalfComplete
+        OnHalfway = OnHalfComplete
+        OnMidComplete = OnHalfComplete
+        SpanMidDate = OnHalfComplete
+        PercentComplete = OnPercentWorkComplete
+        OnPercentComplete = OnPercentWorkComplete
+        OnPctComplete = OnPercentWorkComplete
+        Linear = OnPercentWorkComplete
+        Completion = OnPercentWorkComplete
+        OnDate = OnSpecifiedDate
+        SpecificDate = OnSpecifiedDate
+        OnUpdateDate = OnSpecifiedDate
+        ProjectUpdate = OnSpecifiedDate
     End Enum
     Public Enum eAccountingRecordType
         Task
@@ -735,6 +977,50 @@ Namespace DalreliaGeneral
         RowTop
         RowBottom
         ShadowRow
+    End Enum
+    ''' <summary>
+    ''' Start and end codes of the hidden-days, holiday and no-work-day records (cHiddenDays,
+    ''' cHoliday, cNoWorkDay), taken from eRecordType and eEndRecordType: 31/1030, 33/1032 and
+    ''' 39/1038. Start codes are written as one byte, end codes as Int32.
+    ''' </summary>
+    Public Enum eCD_recordType As Integer
+        HiddenDays = eRecordType.recHiddenDays
+        HiddenDaysEnd = eEndRecordType.recHiddenDays
+        Holiday = eRecordType.recHoliday
+        HolidayEnd = eEndRecordType.recHoliday
+        NoWorkDay = eRecordType.recNoWorkDay
+        NoWorkDayEnd = eEndRecordType.recNoWorkDay
+    End Enum
+    ''' <summary>
+    ''' Start and end codes of colProjectCalendars (30/1029) and colWorkDayTimes (38/1037), taken from
+    ''' eRecordType and eEndRecordType. Start codes are written as one byte, end codes as Int32.
+    ''' </summary>
+    Public Enum RecordType As Integer
+        ColCalendars = eRecordType.recCalendarCollection
+        ColCalendarsEnd = eEndRecordType.recCalendarCollection
+        colWorkTimeBlocks = eRecordType.recWorkDayTimesCollection
+        colWorkTimeBlocksEnd = eEndRecordType.recWorkDayTimesCollection
+    End Enum
+    ''' <summary>
+    ''' Start codes of colHolidays (34) and colNoWorkDays (40), taken from eRecordType.
+    ''' </summary>
+    Public Enum RecordTypes As Integer
+        Holidays = eRecordType.recHolidayCollection
+        NoWorkDays = eRecordType.recNoWorkDayCollection
+    End Enum
+    ''' <summary>
+    ''' Which brushes a milestone last built (stored in the file); Display is 0, the default.
+    ''' </summary>
+    Public Enum eBrushType As Integer
+        Display
+        Printing
+    End Enum
+    ''' <summary>
+    ''' One-based positions in the project's calendar list (colProjectCalendars.ItemIndexOf):
+    ''' References is the first, default calendar.
+    ''' </summary>
+    Public Enum eCalendarIndex As Integer
+        References = 1
     End Enum
 
 End Namespace

@@ -35,6 +35,8 @@ Namespace DalreliaRTF
         FontTable
         ColorTable
         Skip
+        rtfFontTable = FontTable
+        rtfColorTable = ColorTable
     End Enum
     ''' <summary>
     ''' Max is the member count (3) and can size an array. Underline is 1 here but Italic is 1 in
@@ -45,6 +47,9 @@ Namespace DalreliaRTF
         Underline
         Italic
         Max
+        rtfBold = Bold
+        rtfUnderline = Underline
+        rtfItalic = Italic
     End Enum
     Public Enum eRtfParaFields As Integer
         IndentLeft
@@ -52,12 +57,19 @@ Namespace DalreliaRTF
         IndentFirst
         Justification
         Max
+        rtfLeftIndent = IndentLeft
+        rtfRightIndent = IndentRight
+        rtfFirstIndent = IndentFirst
+        rtfJustification = Justification
     End Enum
     Public Enum eRtfFontFields As Integer
         FontID
         FontName
         FontSize
         FontCharSet
+        rtfFontNum = FontID
+        rtfFontSize = FontSize
+        rtfFontCharSet = FontCharSet
     End Enum
     ''' <summary>
     ''' Max equals the member count: 9 here, 4 for paragraph, 5 for section and 3 for special
@@ -74,6 +86,15 @@ Namespace DalreliaRTF
         FacingPage
         Landscape
         Max
+        rtfPaperWidth = PageWidth
+        rtfPaperHeight = PageHeight
+        rtfLeftMargin = MarginLeft
+        rtfRightMargin = MarginRight
+        rtfTopMargin = MarginTop
+        rtfBottomMargin = MarginBottom
+        rtfPageStarts = PageNumberStart
+        rtfFacingPage = FacingPage
+        rtfLandscape = Landscape
     End Enum
     Public Enum eRtfSectFields As Integer
         Columns
@@ -82,12 +103,24 @@ Namespace DalreliaRTF
         PageNumberY
         PageFormat
         Max
+        rtfColumns = Columns
+        rtfSectionBreak = BreakType
+        ''' <summary>
+        ''' Fields 2 and 3 are the page number position ("\pgnx", "\pgny" in the symbol table);
+        ''' rtfApplySectionPropertyChange stores them under these two names.
+        ''' </summary>
+        rtfColumnSpace = PageNumberX
+        rtfPaperHeight = PageNumberY
+        rtfPageNumFormat = PageFormat
     End Enum
     Public Enum eRtfColorFields As Integer
         ColorID
         Red
         Green
         Blue
+        rtfColorRed = Red
+        rtfColorGreen = Green
+        rtfColorBlue = Blue
     End Enum
     ''' <summary>
     ''' Starts at 1, so zero is not a property type.
@@ -110,6 +143,13 @@ Namespace DalreliaRTF
         Plain
         Sectd
         Max
+        rtfPard = Pard
+        ''' <summary>
+        ''' Lower-case letter and roman page numbering: no special action, after Max so the
+        ''' field count stays 3.
+        ''' </summary>
+        rtfPgnLCLtr = Max + 1
+        rtfPgnLCRm = Max + 2
     End Enum
     ''' <summary>
     ''' One flat list of all fields, Bold 0 to ColorTable 32, so Max is 33.
@@ -174,5 +214,7 @@ Namespace DalreliaRTF
         Binary
         Hex
         SkipDestination
+        HexadecimalCharacter = Hex
+        Ignore = SkipDestination
     End Enum
 End Namespace

@@ -8,6 +8,14 @@ Namespace DalreliaSearch
         SearchDeSelect
     End Enum
     ''' <summary>
+    ''' What a search does with the activities it finds, stored in SettingsSearch (0 select, 1
+    ''' deselect), with the eSearchResult values.
+    ''' </summary>
+    Public Enum eOutputCriteria As Integer
+        SelectFoundList = eSearchResult.SearchSelect
+        DeselectFoundList = eSearchResult.SearchDeSelect
+    End Enum
+    ''' <summary>
     ''' Same members in the same order as eSearchTabIndex, so a search type and its tab share one
     ''' value.
     ''' </summary>
@@ -36,5 +44,8 @@ Namespace DalreliaSearch
         ContainingAll
         ContainingAny
         InSequence
+        SearchANDted = ContainingAll
+        SearchORed = ContainingAny
+        SearchInSequence = InSequence
     End Enum
 End Namespace

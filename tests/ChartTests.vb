@@ -1,0 +1,203 @@
+Imports System.Reflection
+
+''' <summary>
+''' The chart window (frmChart) on a project with one band and two activities: clicks select
+''' what is under the mouse, and a drag moves activities through the chart's own mouse handlers,
+''' with the locks and movement rules the drag goes through. The mouse is simulated on the chart's
+''' picture box at pixel positions computed from the project's days and rows.
+''' </summary>
+Public Class ChartTests
+    Implements IDisposable
+
+    Private ReadOnly mProject As cDalreliaProject
+    Private ReadOnly mChart As frmChart
+    Private ReadOnly mPicture As PictureBox
+    Private ReadOnly mTaskA As cTask
+    Private ReadOnly mTaskB As cTask
+
+    Public Sub New()
+        MainModule.OpenFileName = Nothing
+        Dim lMain As New frmMain
+        lMain.Show()
+        lMain.WindowState = FormWindowState.Normal
+        lMain.Size = New Size(1400, 1000)
+        Application.DoEvents()
+
+        ' File > New as the main window does it: a project and its chart window.
+        lMain.CreateNewProject(#3/2/2026#, #6/30/2026#)
+        Application.DoEvents()
+        mChart = CType(lMain.ActiveMdiChild, frmChart)
+        mProject = mChart.Project
+        mChart.WindowState = FormWindowState.Normal
+        mChart.Size = New Size(1200, 800)
+        Application.DoEvents()
+
+        mProject.PropertiesChart.ChartSnapsWorkdays = False
+        mProject.PropertiesChart.ChartAllowStartedTasksToBeMoved = False
+        mProject.mMoveLockDay = False
+        mProject.mMoveLockRow = False
+        mProject.sProjectRequireCheckoutCheckin = False
+        mProject.sChartMaintainPredecessorIntegrity = False
+        mProject.sChartMaintainSuccessorIntegrity = False
+
+        Dim lBand As cBand = mProject.Bands.FirstBand
+        mTaskA = AddActivity(lBand, "A", #3/9/2026#, #3/13/2026#)
+        mTaskB = AddActivity(lBand, "B", #3/23/2026#, #3/27/2026#)
+
+        mChart.SetChartStartDay(mProject.ProjSpan.Day(#3/2/2026#))
+        mProject.mChartStartRow = mProject.ChartRows.FirstRow
+        mChart.RedrawChart()
+        Application.DoEvents()
+
+        mPicture = CType(mChart.Controls.Find("pbxChart", True)(0), PictureBox)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        mChart.Dispose()
+        MainModule.ofMain.Dispose()
+        MainModule.ofMain = Nothing
+        MainModule.CasProj = Nothing
+    End Sub
+
+    Private Function AddActivity(ByVal pBand As cBand, ByVal pName As String, ByVal pStart As Date, ByVal pFinish As Date) As cTask
+        Dim lTask As New cTask(mProject, mProject.DefaultTaskProperties, 0, pName, pStart, pFinish, False)
+        lTask.DurationType = eDurationType.SpanTime
+        mProject.Tasks.Add(lTask, False)
+        pBand.AddTaskToBandAndRow(lTask, mProject.ChartRows, True, 0, False)
+        Return lTask
+    End Function
+
+#Region " Mouse "
+
+    ''' <summary>
+    ''' Screen pixel on the chart at the middle of a day and of a row, in the units the chart is
+    ''' painted in (days from the chart start day, rows from the chart start row) times the zoom.
+    ''' </summary>
+    Private Function PixelAt(ByVal pDate As Date, ByVal pRow As cChartRow) As Point
+        Dim lDay As cCalendarDay = mProject.ProjSpan.Day(pDate)
+        Dim lX As Single = (lDay.XStartPixels + lDay.XEndPixels) / 2.0F - mProject.mChartStartDay.XStartPixels
+        Dim lY As Single = (pRow.DisplayRowTop + pRow.DisplayRowBottom) / 2.0F - mProject.mChartStartRow.DisplayRowTop
+        Return New Point(CInt(lX * mChart.ZoomScale), CInt(lY * mChart.ZoomScale))
+    End Function
+
+    Private Sub Mouse(ByVal pEvent As String, ByVal pButton As MouseButtons, ByVal pAt As Point)
+        Dim lMethod As MethodInfo = GetType(Control).GetMethod(pEvent, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, New Type() {GetType(MouseEventArgs)}, Nothing)
+        lMethod.Invoke(mPicture, New Object() {New MouseEventArgs(pButton, 1, pAt.X, pAt.Y, 0)})
+        Application.DoEvents()
+    End Sub
+
+    Private Sub Click(ByVal pAt As Point)
+        Mouse("OnMouseDown", MouseButtons.Left, pAt)
+        Mouse("OnMouseUp", MouseButtons.Left, pAt)
+    End Sub
+
+    Private Sub Drag(ByVal pFrom As Point, ByVal pTo As Point)
+        Mouse("OnMouseDown", MouseButtons.Left, pFrom)
+        Mouse("OnMouseMove", MouseButtons.Left, New Point((pFrom.X + pTo.X) \ 2, (pFrom.Y + pTo.Y) \ 2))
+        Mouse("OnMouseMove", MouseButtons.Left, pTo)
+        Mouse("OnMouseUp", MouseButtons.Left, pTo)
+    End Sub
+
+    Private Function RowBelow(ByVal pRow As cChartRow, ByVal pRows As Integer) As cChartRow
+        Return mProject.ChartRows.Item(pRow.ID + pRows)
+    End Function
+
+#End Region
+
+    <Fact>
+    Public Sub AClickSelectsTheActivityUnderTheMouseAndAClickOnEmptyChartClearsIt()
+        Click(PixelAt(#3/11/2026#, mTaskA.ChartRow))
+
+        Assert.Same(mTaskA, mChart.SelectedTask)
+        Assert.True(mTaskA.Selected)
+        Assert.False(mTaskB.Selected)
+        Assert.Equal(1, mChart.SelectedTasks.Count)
+
+        Click(PixelAt(#3/11/2026#, RowBelow(mTaskA.ChartRow, 6)))
+
+        Assert.Null(mChart.SelectedTask)
+        Assert.False(mTaskA.Selected)
+        Assert.Equal(0, mChart.SelectedTasks.Count)
+    End Sub
+
+    <Fact>
+    Public Sub ShiftClicksAddToTheSelectionAndASecondShiftClickTakesAnActivityOut()
+        Click(PixelAt(#3/11/2026#, mTaskA.ChartRow))
+        mChart.mChartShiftKeyDown = True
+        Click(PixelAt(#3/25/2026#, mTaskB.ChartRow))
+
+        Assert.True(mTaskA.Selected)
+        Assert.True(mTaskB.Selected)
+        Assert.Equal(2, mChart.SelectedTasks.Count)
+
+        Click(PixelAt(#3/11/2026#, mTaskA.ChartRow))
+        mChart.mChartShiftKeyDown = False
+
+        Assert.False(mTaskA.Selected)
+        Assert.True(mTaskB.Selected)
+        Assert.Equal(1, mChart.SelectedTasks.Count)
+    End Sub
+
+    <Fact>
+    Public Sub DraggingAnActivityMovesItsDatesAndRowAndTheProjectRecordsThem()
+        Dim lRow As cChartRow = mTaskA.ChartRow
+        Dim lDuration As Long = mTaskA.Duration
+
+        Drag(PixelAt(#3/10/2026#, lRow), PixelAt(#3/17/2026#, RowBelow(lRow, 2)))
+
+        Dim lRecorded As cTask = mProject.Tasks.Item(mTaskA.ID)
+        Assert.Equal(#3/16/2026#, lRecorded.Start.Date)
+        Assert.Equal(#3/20/2026#, lRecorded.Finish.Date)
+        Assert.Equal(lDuration, lRecorded.Duration)
+        Assert.Equal(lRow.ID + 2, lRecorded.ChartRow.ID)
+        Assert.Equal(#3/23/2026#, mTaskB.Start.Date)
+        ' One drag is one undo step.
+        Assert.Equal(1, mChart.mUndoList.Count)
+    End Sub
+
+    <Fact>
+    Public Sub TheDayLockKeepsTheDatesAndTheRowLockKeepsTheRow()
+        Dim lRow As cChartRow = mTaskA.ChartRow
+
+        mProject.mMoveLockDay = True
+        Drag(PixelAt(#3/10/2026#, lRow), PixelAt(#3/17/2026#, RowBelow(lRow, 2)))
+
+        Assert.Equal(#3/9/2026#, mTaskA.Start.Date)
+        Assert.Equal(lRow.ID + 2, mTaskA.ChartRow.ID)
+
+        mProject.mMoveLockDay = False
+        mProject.mMoveLockRow = True
+        Dim lLockedRow As cChartRow = mTaskA.ChartRow
+        mChart.pbxChartRefresh()
+        Drag(PixelAt(#3/10/2026#, lLockedRow), PixelAt(#3/12/2026#, RowBelow(lLockedRow, 3)))
+
+        Assert.Equal(#3/11/2026#, mTaskA.Start.Date)
+        Assert.Equal(lLockedRow.ID, mTaskA.ChartRow.ID)
+    End Sub
+
+    <Fact>
+    Public Sub AFrozenActivityDoesNotMove()
+        mTaskA.Frozen = True
+        Dim lRow As cChartRow = mTaskA.ChartRow
+
+        Drag(PixelAt(#3/10/2026#, lRow), PixelAt(#3/17/2026#, lRow))
+
+        Assert.Equal(#3/9/2026#, mTaskA.Start.Date)
+        Assert.Equal(#3/13/2026#, mTaskA.Finish.Date)
+        Assert.Equal(0, mChart.mUndoList.Count)
+    End Sub
+
+    <Fact>
+    Public Sub AStartedActivityMovesOnlyWhenTheChartAllowsStartedActivitiesToMove()
+        mTaskA.ActualStart = #3/9/2026#
+        Dim lRow As cChartRow = mTaskA.ChartRow
+
+        Drag(PixelAt(#3/10/2026#, lRow), PixelAt(#3/12/2026#, lRow))
+        Assert.Equal(#3/9/2026#, mTaskA.Start.Date)
+
+        mProject.PropertiesChart.ChartAllowStartedTasksToBeMoved = True
+        Drag(PixelAt(#3/10/2026#, lRow), PixelAt(#3/12/2026#, lRow))
+        Assert.Equal(#3/11/2026#, mTaskA.Start.Date)
+    End Sub
+
+End Class

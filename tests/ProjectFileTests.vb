@@ -1,0 +1,260 @@
+''' <summary>
+''' The project file (.cdb): a project built through the program's own classes (bands on chart
+''' rows, activities in the bands, links, a second calendar with a holiday, notes and resources)
+''' is saved by cDalreliaProject.SaveProject and read back by LoadProject into a new project.
+''' </summary>
+Public Class ProjectFileTests
+    Implements IDisposable
+
+    Private ReadOnly mFolder As String
+
+    Public Sub New()
+        mFolder = Path.Combine(Path.GetTempPath(), "ProjectFileTests-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(mFolder)
+        ' The main window sets the screen DPI at start; the classes size everything from it.
+        If MainModule.sPixelsXPerInch = 0 Then
+            MainModule.sPixelsXPerInch = 96
+            MainModule.sPixelsXPerPoint = 96 / 72.0F
+        End If
+        If MainModule.sPixelsYPerInch = 0 Then
+            MainModule.sPixelsYPerInch = 96
+            MainModule.sPixelsYPerPoint = 96 / 72.0F
+        End If
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Try
+            Directory.Delete(mFolder, True)
+        Catch ex As IOException
+        End Try
+    End Sub
+
+#Region " Building a project in code "
+    Private Shared Function AddBand(pProject As cDalreliaProject, pName As String, pRow As Long, pStart As Date) As cBand
+        Dim lRow As cChartRow = pProject.ChartRows(pRow)
+        Dim lBand As New cBand(pName, pProject, pProject.Properties, pProject.ProjSpan.Day(pStart))
+        lBand.ChartRow = lRow
+        lBand.ID = 0
+        pProject.Bands.Add(lBand)
+        lRow.Bands.Add(lBand)
+        lBand.ResetLevels()
+        Return lBand
+    End Function
+
+    Private Shared Function AddTask(pProject As cDalreliaProject, pBand As cBand, pName As String, pStart As Date, pFinish As Date) As cTask
+        Dim lTask As New cTask(pProject, 0, pName, pProject.ProjSpan.Day(pStart), pProject.ProjSpan.Day(pFinish), pProject.Properties)
+        lTask.Band = pBand
+        lTask.ChartRow = pBand.ChartRow
+        pProject.Tasks.Add(lTask, False)
+        pBand.ChartRow.Tasks.Add(lTask, False)
+        pBand.TaskAdd(lTask, True)
+        Return lTask
+    End Function
+
+    Private Shared Function MakeProject(Optional pWithNotes As Boolean = True) As cDalreliaProject
+        Dim lProject As New cDalreliaProject(#1/5/2026#, #6/30/2026#)
+        lProject.Name = "Clinic Extension"
+
+        Dim lCalendar As New cCalendar(0, "Site Calendar", New colHolidays, New colNoWorkDays)
+        lCalendar.Holidays.Add(New cHoliday(#5/25/2026#))
+        lProject.ProjSpan.Calendars.Add(lCalendar)
+
+        Dim lDesign As cBand = AddBand(lProject, "Design", 1, #1/12/2026#)
+        Dim lBuild As cBand = AddBand(lProject, "Build", 3, #2/9/2026#)
+
+        Dim lSurvey As cTask = AddTask(lProject, lDesign, "Survey", #1/12/2026#, #1/23/2026#)
+        Dim lDrawings As cTask = AddTask(lProject, lDesign, "Drawings", #1/26/2026#, #2/6/2026#)
+        Dim lFoundations As cTask = AddTask(lProject, lBuild, "Foundations", #2/9/2026#, #3/6/2026#)
+
+        lProject.Relationships.CreateRelationshipBetweenTasks(lSurvey, lDrawings, eRelationType.FinishToStart, 0)
+        lProject.Relationships.CreateRelationshipBetweenTasks(lDrawings, lFoundations, eRelationType.StartToStart, 480)
+
+        If pWithNotes Then
+            Dim lTaskNote As New cTextBox(lProject, lSurvey)
+            lTaskNote.Text = "Check the boundary survey"
+            Dim lChartNote As New cTextBox(lProject, lProject.ProjSpan.Day(#3/2/2026#), lProject.ChartRows(4), lProject.Properties)
+            lChartNote.Text = "Permits due"
+        End If
+
+        Dim lCrew As New cResource(lProject)
+        lCrew.Name = "Site Crew"
+        lProject.Resources.Add(lCrew)
+        Dim lCrane As New cResource(lProject)
+        lCrane.Name = "Crane"
+        lProject.Resources.Add(lCrane)
+
+        lProject.ProjectUpdateDay = lProject.ProjSpan.Day(#2/2/2026#)
+        Return lProject
+    End Function
+#End Region
+
+    <Fact>
+    Public Sub AProjectMadeInCodeLoadsBackFromItsFileEqual()
+        Dim lSaved As cDalreliaProject = MakeProject()
+        Dim lFile As String = Path.Combine(mFolder, "Clinic.cdb")
+
+        Assert.True(lSaved.SaveProject(lFile, False))
+        Dim lLoaded As New cDalreliaProject
+        Assert.True(lSaved.LoadProject(lFile, lLoaded))
+
+        Assert.Equal(lSaved.Name, lLoaded.Name)
+        Assert.Equal(lSaved.globalID, lLoaded.globalID)
+        Assert.Equal(169, lLoaded.sLoadFileVersion.Build)
+        Assert.Equal(lFile, lLoaded.mOpenedFileName)
+
+        'span of days and calendars
+        Assert.Equal(#1/5/2026#, lLoaded.ProjSpan.FirstDay.DayDate)
+        Assert.Equal(#6/30/2026#, lLoaded.ProjSpan.Lastday.DayDate)
+        Assert.Equal(lSaved.ProjSpan.Count, lLoaded.ProjSpan.Count)
+        Assert.Equal(2, lLoaded.ProjSpan.Calendars.Count)
+        Dim lSite As cCalendar = lLoaded.ProjSpan.Calendars.CalendarList.Single(Function(c) c.Name = "Site Calendar")
+        Assert.NotNull(lSite.Holidays(#5/25/2026#))
+        Assert.Equal(#2/2/2026#, lLoaded.ProjectUpdateDay.DayDate)
+        Assert.Same(lLoaded.ProjSpan.Day(#2/2/2026#), lLoaded.ProjectUpdateDay)
+
+        'bands on their rows
+        Assert.Equal(2, lLoaded.Bands.Count)
+        For Each lBand As cBand In lSaved.Bands.BandList
+            Dim lLoadedBand As cBand = lLoaded.Bands.Item(lBand.globalID)
+            Assert.NotNull(lLoadedBand)
+            Assert.Equal(lBand.Name, lLoadedBand.Name)
+            Assert.Equal(lBand.ChartRow.ID, lLoadedBand.ChartRow.ID)
+            Assert.Same(lLoaded.ChartRows(lBand.ChartRow.ID), lLoadedBand.ChartRow)
+            Assert.Equal(lBand.Tasks.Count, lLoadedBand.Tasks.Count)
+        Next
+
+        'activities in their bands, on days of the loaded span
+        Assert.Equal(3, lLoaded.Tasks.Count)
+        For Each lTask As cTask In lSaved.Tasks.TaskList
+            Dim lLoadedTask As cTask = lLoaded.Tasks.ItemGUID(lTask.globalID)
+            Assert.NotNull(lLoadedTask)
+            Assert.Equal(lTask.Name, lLoadedTask.Name)
+            Assert.Equal(lTask.StartDay.DayDate, lLoadedTask.StartDay.DayDate)
+            Assert.Equal(lTask.FinishDay.DayDate, lLoadedTask.FinishDay.DayDate)
+            Assert.Same(lLoaded.ProjSpan.Day(lTask.StartDay.DayDate), lLoadedTask.StartDay)
+            Assert.Equal(lTask.Band.globalID, lLoadedTask.Band.globalID)
+            Assert.Same(lLoaded.Bands.Item(lTask.Band.globalID), lLoadedTask.Band)
+        Next
+
+        'links between the loaded activities
+        Assert.Equal(2, lLoaded.Relationships.Count)
+        For Each lLink As cRelationship In lSaved.Relationships.RelationsList
+            Dim lLoadedLink As cRelationship = lLoaded.Relationships.ItemByGUID(lLink.globalID)
+            Assert.NotNull(lLoadedLink)
+            Assert.Same(lLoaded.Tasks.ItemGUID(lLink.Predecessor.globalID), lLoadedLink.Predecessor)
+            Assert.Same(lLoaded.Tasks.ItemGUID(lLink.Successor.globalID), lLoadedLink.Successor)
+            Assert.Equal(lLink.RelationShipType, lLoadedLink.RelationShipType)
+            Assert.Equal(lLink.RelationshipLag, lLoadedLink.RelationshipLag)
+        Next
+        Dim lLoadedDrawings As cTask = lLoaded.Tasks.ItemWithName("Drawings")
+        Assert.Equal(1, lLoadedDrawings.Predecessors.Count)
+        Assert.Equal(1, lLoadedDrawings.Successors.Count)
+
+        'notes: the chart note and the note of the survey, once each
+        Dim lNotes As List(Of String) = lLoaded.ChartTextBoxes.TextBoxList.Select(Function(n) n.Text).OrderBy(Function(t) t).ToList()
+        Assert.Equal(New List(Of String) From {"Check the boundary survey", "Permits due"}, lNotes)
+        Dim lLoadedSurvey As cTask = lLoaded.Tasks.ItemWithName("Survey")
+        Assert.Equal(1, lLoadedSurvey.TaskNotes.Count)
+        Assert.Equal("Check the boundary survey", lLoadedSurvey.TaskNotes.TextBoxList(0).Text)
+
+        'resources
+        Assert.Equal(New List(Of String) From {"Crane", "Site Crew"}, lLoaded.Resources.ResourceList.Select(Function(r) r.Name).OrderBy(Function(n) n).ToList())
+    End Sub
+
+    <Fact>
+    Public Sub ABandCheckedOutFromTheSharedFileIsCheckedOutInThatFile()
+        Dim lFile As String = Path.Combine(mFolder, "Shared.cdb")
+        Dim lUserProject As cDalreliaProject = MakeProject()
+        Assert.True(lUserProject.SaveProject(lFile, False))
+        Dim lDesign As cBand = lUserProject.Bands.ItemWithName("Design")
+        Dim lChosen As New colBands(lUserProject)
+        lChosen.Add(lDesign)
+        Dim lUser As New cUserForProject
+        lUser.Name = "Planner"
+
+        Dim lShared As New cDalreliaProject
+        Assert.True(lUserProject.LoadProject(lFile, lShared, lDesign))
+        Assert.Same(lShared.Bands.Item(lDesign.globalID).ChartRow, lShared.mChartStartRow)
+        lShared.CheckOutProjectForUser(lUserProject, lUser, lChosen)
+
+        Dim lReread As New cDalreliaProject
+        Assert.True(lUserProject.LoadProject(lFile, lReread))
+        Assert.True(lReread.Bands.Item(lDesign.globalID).CheckedOut)
+        Assert.False(lReread.Bands.ItemWithName("Build").CheckedOut)
+    End Sub
+
+    <Fact>
+    Public Sub ABandRenamedByTheUserIsRenamedInTheSharedFileAtCheckIn()
+        Dim lFile As String = Path.Combine(mFolder, "Shared.cdb")
+        Dim lUserProject As cDalreliaProject = MakeProject(pWithNotes:=False)
+        Assert.True(lUserProject.SaveProject(lFile, False))
+        Dim lDesign As cBand = lUserProject.Bands.ItemWithName("Design")
+        lDesign.Name = "Design Phase"
+        Dim lUser As New cUserForProject
+        lUser.Name = "Planner"
+
+        Dim lShared As New cDalreliaProject
+        Assert.True(lUserProject.LoadProject(lFile, lShared))
+        lShared.CheckInProjectForUser(lUser, lUserProject)
+
+        Dim lReread As New cDalreliaProject
+        Assert.True(lUserProject.LoadProject(lFile, lReread))
+        Assert.Equal("Design Phase", lReread.Bands.Item(lDesign.globalID).Name)
+        Assert.Equal(2, lReread.Bands.Count)
+        Assert.Equal(3, lReread.Tasks.Count)
+        Assert.Equal(2, lReread.Relationships.Count)
+    End Sub
+
+    <Fact>
+    Public Sub TheSavedFileOpensAsTheShadowOfTheProjectBoundToIt()
+        Dim lFile As String = Path.Combine(mFolder, "Baseline.cdb")
+        Dim lProject As cDalreliaProject = MakeProject()
+        Assert.True(lProject.SaveProject(lFile, False))
+
+        Assert.True(lProject.LoadShadowProject(lFile))
+
+        Dim lShadow As cDalreliaProject = lProject.mShadowProject
+        Assert.NotNull(lShadow)
+        Assert.True(lShadow.mIAMShadowProject)
+        Assert.Same(lProject, lShadow.mMasterProject)
+        Assert.Equal(lProject.Tasks.Count, lShadow.Tasks.Count)
+        For Each lShadowTask As cTask In lShadow.Tasks.TaskList
+            Dim lTask As cTask = lProject.Tasks.ItemGUID(lShadowTask.globalID)
+            Assert.Same(lProject, lShadowTask.Project)
+            Assert.Same(lTask.StartDay, lShadowTask.StartDay)
+            Assert.Same(lTask.ChartRow, lShadowTask.ChartRow)
+        Next
+
+        lProject.CloseShadowProject()
+        Assert.Null(lProject.mShadowProject)
+    End Sub
+
+    <Fact>
+    Public Sub AnAutosaveWritesACopyAndKeepsTheProjectFile()
+        Dim lProject As cDalreliaProject = MakeProject()
+        Dim lFile As String = Path.Combine(mFolder, "Clinic.cdb")
+        Dim lAutosave As String = Path.Combine(mFolder, "Clinic__00.cdb")
+
+        Assert.True(lProject.SaveProject(lFile, False))
+        Assert.True(lProject.SaveProject(lAutosave, True))
+
+        Assert.Equal(lFile, lProject.mOpenedFileName)
+        Dim lLoaded As New cDalreliaProject
+        Assert.True(lProject.LoadProject(lAutosave, lLoaded))
+        Assert.Equal(3, lLoaded.Tasks.Count)
+    End Sub
+
+    <Fact>
+    Public Sub TheDayNumberOfADateCountsFromTheProjectStartWithoutADayZero()
+        Dim lProject As cDalreliaProject = MakeProject()
+        lProject.ProjectStartDay = lProject.ProjSpan.Day(#1/12/2026#)
+
+        Assert.Equal(1, lProject(#1/12/2026#))
+        Assert.Equal(3, lProject(#1/14/2026 3:30:00 PM#))
+        Assert.Equal(-1, lProject(#1/11/2026#))
+        Assert.Equal(-7, lProject(#1/5/2026#))
+        Assert.Equal(0, lProject(#12/31/2025#))
+        Assert.Equal(0, lProject(Date.MinValue))
+    End Sub
+
+End Class

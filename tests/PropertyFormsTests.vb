@@ -1,0 +1,373 @@
+Imports System.ComponentModel
+Imports System.Reflection
+
+''' <summary>
+''' The property forms on a project with a chart, one band and two activities: the cost values
+''' window (frmAccountingCost3), the band properties (frmPropertiesBand), the class properties
+''' (frmTaskClass) and the P3 XML map (frmImportP3Map). Each form is shown, edited through its
+''' controls' own events and its edits are read back from the project.
+''' </summary>
+Public Class PropertyFormsTests
+    Implements IDisposable
+
+    Private ReadOnly mProject As cDalreliaProject
+    Private ReadOnly mChart As frmChart
+    Private ReadOnly mBand As cBand
+    Private ReadOnly mTaskA As cTask
+    Private ReadOnly mTaskB As cTask
+
+    Public Sub New()
+        MainModule.ofMain = New frmMain
+        mProject = New cDalreliaProject(#3/2/2026#, #6/30/2026#)
+        MainModule.ofMain.SetActiveProject(mProject)
+
+        mChart = New frmChart(mProject)
+        mChart.Size = New Size(1000, 700)
+        mChart.Show()
+        Application.DoEvents()
+
+        mBand = mProject.Bands.FirstBand
+        mTaskA = AddActivity(mBand, "A", #3/9/2026#, #3/13/2026#)
+        mTaskB = AddActivity(mBand, "B", #3/23/2026#, #3/27/2026#)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        mChart.Dispose()
+        MainModule.ofMain.Dispose()
+        MainModule.ofMain = Nothing
+        MainModule.CasProj = Nothing
+    End Sub
+
+    Private Function AddActivity(ByVal pBand As cBand, ByVal pName As String, ByVal pStart As Date, ByVal pFinish As Date) As cTask
+        Dim lTask As New cTask(mProject, mProject.DefaultTaskProperties, 0, pName, pStart, pFinish, False)
+        lTask.DurationType = eDurationType.SpanTime
+        mProject.Tasks.Add(lTask, False)
+        pBand.AddTaskToBandAndRow(lTask, mProject.ChartRows, True, 0, False)
+        Return lTask
+    End Function
+
+    ''' <summary>
+    ''' Types pText into a box of a shown form and moves on, as Tab would: the box's Validating and
+    ''' Validated events run. Returns False when validation kept the focus in the box.
+    ''' </summary>
+    Private Function Enter(ByVal pForm As Form, ByVal pBox As TextBox, ByVal pText As String) As Boolean
+        pForm.Activate()
+        pBox.Focus()
+        Application.DoEvents()
+        pBox.Text = pText
+        Dim lValid As Boolean = pForm.Validate()
+        Application.DoEvents()
+        Return lValid
+    End Function
+
+    ''' <summary>
+    ''' Raises an event of a control the way a user action does (OnClick, OnScroll, ...).
+    ''' </summary>
+    Private Sub Raise(ByVal pControl As Control, ByVal pOnEvent As String)
+        Dim lMethod As MethodInfo = pControl.GetType().GetMethod(pOnEvent, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, New Type() {GetType(EventArgs)}, Nothing)
+        lMethod.Invoke(pControl, New Object() {EventArgs.Empty})
+        Application.DoEvents()
+    End Sub
+
+#Region " Cost values (frmAccountingCost3) "
+
+    Private Function ShowCostWindow(ByVal pTask As cTask) As frmAccountingCost3
+        Dim lForm As New frmAccountingCost3(mProject, pTask)
+        lForm.Show()
+        lForm.mEditBand = False
+        lForm.mEditTask = True
+        lForm.DisplayTask(pTask, True)
+        Application.DoEvents()
+        Return lForm
+    End Function
+
+    <Fact>
+    Public Sub AnActivitysPlannedValueAccrualDateAndAccountNumberTypedInTheCostWindowAreKept()
+        Dim lForm As frmAccountingCost3 = ShowCostWindow(mTaskA)
+        Try
+            Assert.True(Enter(lForm, lForm.txtTaskPlannedValue, "1500"))
+            Assert.Equal(1500.0F, mTaskA.PlannedTaskValue)
+
+            ' The band and project totals take the new planned value.
+            Assert.Equal(1500.0F, mBand.PlannedTasksValue)
+            Assert.Equal("1,500", lForm.txtBandTaskPlannedValue.Text)
+
+            ' "Specified Date" opens the accrual date for typing.
+            lForm.cboTaskEarnedOn.SelectedIndex = CInt(eAccrualMethod.OnSpecifiedDate)
+            Assert.Equal(eAccrualMethod.OnSpecifiedDate, mTaskA.AccrualMethod)
+            Assert.False(lForm.txtTaskAccrualDate.ReadOnly)
+            Assert.True(Enter(lForm, lForm.txtTaskAccrualDate, "2026-03-20"))
+            Assert.Equal(#3/20/2026#, mTaskA.AccrualDay.DayDate)
+
+            Assert.True(Enter(lForm, lForm.txtTaskAccountNumber, " 4711 "))
+            Assert.Equal("4711", mTaskA.AccountNumber)
+
+            ' Another activity shown in the window keeps its own values.
+            lForm.DisplayTask(mTaskB, False)
+            Assert.Equal("0", lForm.txtTaskPlannedValue.Text)
+            lForm.DisplayTask(mTaskA, False)
+            Assert.Equal("1,500", lForm.txtTaskPlannedValue.Text)
+            Assert.Equal("4711", lForm.txtTaskAccountNumber.Text)
+        Finally
+            lForm.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub AWrongPlannedValueOrAccrualDateIsRefusedAndTheActivityKeepsItsValues()
+        mTaskA.PlannedTaskValue = 200
+        mTaskA.AccrualMethod = eAccrualMethod.OnSpecifiedDate
+        mTaskA.AccrualDay = mProject.ProjSpan.Day(#3/12/2026#)
+        Dim lForm As frmAccountingCost3 = ShowCostWindow(mTaskA)
+        Try
+            Assert.False(Enter(lForm, lForm.txtTaskPlannedValue, "12x"))
+            Assert.Equal("Planned Value must be numeric", GetError(lForm, lForm.txtTaskPlannedValue))
+            Assert.Equal(200.0F, mTaskA.PlannedTaskValue)
+            Assert.True(Enter(lForm, lForm.txtTaskPlannedValue, "200"))
+            Assert.Equal("", GetError(lForm, lForm.txtTaskPlannedValue))
+
+            ' A date outside the project and a text that is no date are both refused.
+            Assert.False(Enter(lForm, lForm.txtTaskAccrualDate, "2027-01-04"))
+            Assert.Contains("<= Project Finish Date", GetError(lForm, lForm.txtTaskAccrualDate))
+            Assert.False(Enter(lForm, lForm.txtTaskAccrualDate, "3/40"))
+            Assert.StartsWith("Invalid Date", GetError(lForm, lForm.txtTaskAccrualDate))
+            Assert.Equal(#3/12/2026#, mTaskA.AccrualDay.DayDate)
+        Finally
+            lForm.txtTaskAccrualDate.Text = "2026-03-12"
+            lForm.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ABandsPlannedValueAndActualCostTypedInTheCostWindowAreKeptAndSummed()
+        Dim lForm As New frmAccountingCost3(mProject, mBand)
+        lForm.Show()
+        lForm.DisplayBand(mBand, True)
+        Application.DoEvents()
+        Try
+            Assert.Equal("tabBand", lForm.TabControl1.SelectedTab.Name)
+            Assert.True(Enter(lForm, lForm.txtBandPlannedValue, "2,000"))
+            Assert.True(Enter(lForm, lForm.txtBandActualCost, "750.5"))
+            Assert.False(Enter(lForm, lForm.txtBandResourceActualCost, "none"))
+            Assert.Equal("Actual Cost must be numeric", GetError(lForm, lForm.txtBandResourceActualCost))
+
+            Assert.Equal(2000.0F, mBand.PlannedBandValue)
+            Assert.Equal(750.5F, mBand.ActualBandCost)
+            Assert.Equal(0.0F, mBand.ActualBandResourceCost)
+            Assert.Equal(2000.0F, mProject.PlannedBandsValue)
+        Finally
+            lForm.txtBandResourceActualCost.Text = "0"
+            lForm.Close()
+        End Try
+    End Sub
+
+    Private Function GetError(ByVal pForm As frmAccountingCost3, ByVal pBox As Control) As String
+        Dim lField As FieldInfo = GetType(frmAccountingCost3).GetField("mErrorProvider", BindingFlags.NonPublic Or BindingFlags.Instance)
+        Return CType(lField.GetValue(pForm), ErrorProvider).GetError(pBox)
+    End Function
+
+#End Region
+
+#Region " Band properties (frmPropertiesBand) "
+
+    <Fact>
+    Public Sub ABandsSummaryBarSettingsAreKeptByApplyAndShownWhenTheDialogOpensAgain()
+        Dim lDisplayed As Boolean = mProject.PropertiesChart.DisplayBandSummaryBars
+        Dim lForm As New frmPropertiesBand(mProject, mBand, Nothing)
+        lForm.Show()
+        Application.DoEvents()
+        Try
+            Raise(lForm.chkSummaryBar, "OnClick")
+            lForm.nudBandSummaryBarWidth.Value = 0.2D
+            lForm.cboBandSummaryBarLineStyle.SelectedIndex = 2
+            lForm.nudBandSummaryBarEndHeight.Value = 1.5D
+            lForm.tbarBandSummaryBar.Value = 102
+            Raise(lForm.tbarBandSummaryBar, "OnScroll")
+            Assert.Equal("40%", lForm.lblSummaryBar.Text)
+            Raise(lForm.rbnUseCustomColors, "OnClick")
+            lForm.nudBandSummaryBarCustomWidth.Value = 0.3D
+            Assert.True(lForm.btnApply.Enabled)
+
+            lForm.btnApply.PerformClick()
+            Assert.False(lForm.btnApply.Enabled)
+        Finally
+            lForm.Close()
+        End Try
+
+        Assert.NotEqual(lDisplayed, mProject.PropertiesChart.DisplayBandSummaryBars)
+        With mProject.Properties
+            Assert.Equal(0.2F, .BandSummaryBarLineStyle.LineWidthInches, 3)
+            Assert.Equal(Drawing2D.DashStyle.Dot, .BandSummaryBarLineStyle.LineDashStyle)
+            Assert.Equal(1.5F, .BandSummaryBarEndHeightInches, 3)
+            Assert.Equal(102, .ChartColor.BandSummaryTransparency)
+            Assert.Equal(255 - 102, .ChartColor.BandSummary.A)
+        End With
+        Assert.True(mBand.UseCustomColors)
+        Assert.Equal(0.3F, mBand.BandSummaryBarCustomLineStyle.LineWidthInches, 3)
+
+        Dim lAgain As New frmPropertiesBand(mProject, mBand, Nothing)
+        Try
+            Assert.Equal(0.2D, lAgain.nudBandSummaryBarWidth.Value)
+            Assert.Equal(2, lAgain.cboBandSummaryBarLineStyle.SelectedIndex)
+            Assert.Equal(102, lAgain.tbarBandSummaryBar.Value)
+            Assert.True(lAgain.rbnUseCustomColors.Checked)
+            Assert.False(lAgain.btnApply.Enabled)
+        Finally
+            lAgain.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub CancellingTheBandDialogLeavesTheProjectAsItWas()
+        Dim lWidth As Single = mProject.Properties.BandSummaryBarLineStyle.LineWidthInches
+        Dim lForm As New frmPropertiesBand(mProject, mBand, Nothing)
+        lForm.Show()
+        Application.DoEvents()
+        lForm.nudBandSummaryBarWidth.Value = 0.45D
+        Raise(lForm.chkRowBackground, "OnClick")
+        lForm.btnCancel.PerformClick()
+
+        Assert.Equal(lWidth, mProject.Properties.BandSummaryBarLineStyle.LineWidthInches)
+        Assert.True(lForm.IsDisposed Or Not lForm.Visible)
+    End Sub
+
+#End Region
+
+#Region " Class properties (frmTaskClass) "
+
+    Private Function ShowClassDialog(ByVal pProperties As cProperties) As frmTaskClass
+        Dim lForm As New frmTaskClass(mProject, pProperties)
+        lForm.Show()
+        Application.DoEvents()
+        Raise(lForm, "OnActivated")
+        Return lForm
+    End Function
+
+    <Fact>
+    Public Sub AClassBarStyleAndNameBackgroundChangedInTheClassDialogReachTheClassAndItsActivities()
+        Dim lClass As cProperties = mProject.DefaultTaskProperties
+        Dim lForm As frmTaskClass = ShowClassDialog(lClass)
+
+        lForm.rbnTaskStyleRectangle.Checked = True
+        Raise(lForm.rbnTaskStyleRectangle, "OnClick")
+        Assert.True(lForm.nudTaskRectangleHeight.Enabled)
+        lForm.nudTaskRectangleHeight.Value = 0.15D
+        lForm.nudTaskLineWidth.Value = 0.04D
+        lForm.cboTaskLineStyle.SelectedIndex = 1
+        lForm.tbarTaskNameBackTransparency.Value = 128
+        Raise(lForm.tbarTaskNameBackTransparency, "OnScroll")
+        lForm.nudMileStoneHeight.Value = 0.3D
+        lForm.cboProperties.Text = "Main Work"
+
+        lForm.btnOK.PerformClick()
+
+        Assert.Equal(eTaskBarStyle.Rectangle, lClass.TaskBarStyle)
+        Assert.Equal(0.15F, lClass.TaskRectangleHeightInches, 3)
+        Assert.Equal(0.04F, lClass.TaskLineStyle.LineWidthInches, 3)
+        Assert.Equal(Drawing2D.DashStyle.Dash, lClass.TaskLineStyle.LineDashStyle)
+        Assert.Equal(128, lClass.TaskNameDefault.BackColorTransparency)
+        Assert.Equal(255 - 128, lClass.TaskNameDefault.BackColor.A)
+        Assert.Equal(0.3F, lClass.MileStoneDefault.HeightInches, 3)
+        Assert.Equal("Main Work", lClass.Name)
+        ' The activities of the class show the class's name look.
+        Assert.Same(lClass.TaskNameDefault, mTaskA.TaskName.PropertiesNote)
+        Assert.Equal(128, mTaskB.TaskName.PropertiesNote.BackColorTransparency)
+    End Sub
+
+    <Fact>
+    Public Sub CancelDropsTheClassEditsAndNewAddsACopyOfTheClass()
+        Dim lClass As cProperties = mProject.DefaultTaskProperties
+        Dim lStyle As eTaskBarStyle = lClass.TaskBarStyle
+        Dim lWidth As Single = lClass.TaskLineStyle.LineWidthInches
+        Dim lCount As Integer = mProject.PropertiesCollection.Count
+
+        Dim lForm As frmTaskClass = ShowClassDialog(lClass)
+        lForm.rbnTaskStyleLineRound.Checked = True
+        Raise(lForm.rbnTaskStyleLineRound, "OnClick")
+        lForm.nudTaskLineWidth.Value = 0.33D
+        lForm.btnCancel.PerformClick()
+
+        Assert.Equal(lStyle, lClass.TaskBarStyle)
+        Assert.Equal(lWidth, lClass.TaskLineStyle.LineWidthInches)
+
+        lForm = ShowClassDialog(lClass)
+        Try
+            lForm.btnNew.PerformClick()
+            Assert.Equal(lCount + 1, mProject.PropertiesCollection.Count)
+            Dim lCopy As cProperties = mProject.PropertiesCollection.ItemNameof(lClass.Name & " (Copy)")
+            Assert.NotNull(lCopy)
+            Assert.Same(lCopy, lForm.cboProperties.SelectedItem)
+            Assert.NotEqual(lClass.globalID, lCopy.globalID)
+        Finally
+            lForm.Close()
+        End Try
+    End Sub
+
+#End Region
+
+#Region " P3 XML map (frmImportP3Map) "
+
+    <Fact>
+    Public Sub TheP3MapDialogSavesTheFieldNamesSubFieldsAndGroupLevelsIntoTheMap()
+        Dim lMap As New cP3ImportMap()
+        lMap.UseActivityIDSubFields = False
+        lMap.GroupByDescription = False
+        lMap.P3SuccessorIncludeRelationships = False
+        lMap.P3CodeIncludeActivityCodes = False
+        Dim lForm As New frmImportP3Map(lMap)
+        lForm.Show()
+        Application.DoEvents()
+
+        lForm.txtID.Text = "ACT"
+        lForm.txtCode3.Text = "AREA"
+        lForm.chkUseActivitySubFields.Checked = True
+        lForm.nudActivityField1Start.Value = 1
+        lForm.nudActivityField1End.Value = 2
+        lForm.rbnSubField1ForActivityID.Checked = True
+        lForm.chkUseDescriptionField.Checked = True
+        Assert.True(lForm.rbnNameLevel1.Enabled)
+        lForm.rbnNameLevel1.Checked = True
+        lForm.rbnCode3Level2.Checked = True
+        lForm.rbnSub1ActivityIDLevel3.Checked = True
+        lForm.nudDescriptionCharacters.Value = 4
+        lForm.chkIncludeSuccessorRelationships.Checked = False
+        lForm.chkIncludeActivityCodes.Checked = False
+
+        lForm.btnSaveClose.PerformClick()
+
+        With lMap
+            Assert.Equal("ACT", .ActivityIDName)
+            Assert.Equal("AREA", .Code3Name)
+            Assert.True(.UseActivityIDSubFields)
+            Assert.Equal(1, .ActivitySubField1.StartPos)
+            Assert.Equal(2, .ActivitySubField1.EndPos)
+            Assert.Equal(3, .ActivitySubField1.Level)
+            Assert.Equal(eP3ActivityIDFromField.SubField1, .ActivityIDFromField)
+            Assert.Equal(eP3GroupItem.Description, .GroupLevel1)
+            Assert.Equal(1, .GroupDescriptionLevel)
+            Assert.Equal(eP3GroupItem.Code3, .GroupLevel2)
+            Assert.True(.GroupByCode3)
+            Assert.Equal(2, .GroupCode3Level)
+            Assert.Equal(eP3GroupItem.ActivityIDSubField1, .GroupLevel3)
+            Assert.True(.GroupByActivityIDSubFields1)
+            Assert.Equal(4, .GroupDescriptionCharacters)
+            Assert.False(.GroupByCode1)
+        End With
+
+        ' Unticking the description field takes the name options out of use.
+        Dim lAgain As New frmImportP3Map(lMap)
+        lAgain.Show()
+        Application.DoEvents()
+        Try
+            Assert.True(lAgain.chkUseDescriptionField.Checked)
+            lAgain.chkUseDescriptionField.Checked = False
+            Assert.False(lAgain.rbnNameLevel1.Enabled)
+            Assert.False(lAgain.nudDescriptionCharacters.Enabled)
+        Finally
+            lAgain.Close()
+        End Try
+    End Sub
+
+#End Region
+
+End Class

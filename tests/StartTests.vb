@@ -1,0 +1,211 @@
+Imports Dalrelia.My
+
+''' <summary>
+''' The program's start: MyApplication_Startup with its evaluation gate, then the main window
+''' (frmMain) and its first chart. Each test runs the application framework as the program's
+''' entry point does, with the licensing stand-in's evaluation data kept in a folder of the test
+''' (fresh, aged or tampered). Dialogs are answered as a user would: a timer finds the shown form
+''' and clicks its button.
+''' </summary>
+Public Class StartTests
+    Implements IDisposable
+
+    ''' <summary>The stand-in keeps its evaluation data in the folder this variable names.</summary>
+    Private Const EvaluationFolderVariable As String = "MELVAZO_EVALUATION_FOLDER"
+
+    Private ReadOnly mFolder As String
+    Private ReadOnly mSteps As New Queue(Of Func(Of Boolean))
+    Private mEvaluationDialogShown As Boolean
+
+    Public Sub New()
+        mFolder = Path.Combine(Path.GetTempPath(), "StartTests-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(mFolder)
+        Environment.SetEnvironmentVariable(EvaluationFolderVariable, mFolder)
+        ' The start counts the running copies of the program by this name.
+        MySettingsProperty.Settings.DalreliaProcessName = Process.GetCurrentProcess().ProcessName
+        MainModule.ofMain = Nothing
+        MainModule.CasProj = Nothing
+        MainModule.OpenFileName = Nothing
+        MainModule.bValidEval = False
+        MainModule.bValidLicense = False
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Environment.SetEnvironmentVariable(EvaluationFolderVariable, Nothing)
+        Try
+            Directory.Delete(mFolder, True)
+        Catch ex As IOException
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub FirstStartContinuesTheEvaluationIntoTheMainWindowAndFileNewOpensAChart()
+        Dim lChart As frmChart = Nothing
+        Dim lProject As cDalreliaProject = Nothing
+        mSteps.Enqueue(Function() ClickOnDialog("btnContinue"))
+        mSteps.Enqueue(Function()
+                           If MainModule.ofMain Is Nothing OrElse Not MainModule.ofMain.Visible Then Return False
+                           MainModule.ofMain.mnuFileNew.PerformClick()
+                           lChart = TryCast(MainModule.ofMain.ActiveMdiChild, frmChart)
+                           lProject = MainModule.CasProj
+                           Return True
+                       End Function)
+        mSteps.Enqueue(AddressOf CloseMainWindow)
+        mSteps.Enqueue(Function() ClickMessageBoxButton("No"))
+
+        Dim lMain As frmMain = RunProgram()
+
+        Assert.True(mEvaluationDialogShown)
+        Assert.True(MainModule.bValidEval)
+        Assert.Null(MainModule.DalreliaLic)
+        Assert.Equal(100, MainModule.DalreliaMaximumActivities)
+        Assert.NotNull(lMain)
+        Assert.NotNull(lChart)
+        Assert.Same(lMain, lChart.MdiParent)
+        Assert.Same(lProject, lChart.Project)
+        Assert.Same(lChart, lProject.ProjChart)
+        Assert.True(lProject.Bands.Count >= 1)
+    End Sub
+
+    <Fact>
+    Public Sub TheFileNamedOnTheCommandLineOpensInItsChart()
+        Dim lFile As String = Path.Combine(mFolder, "CommandLine.cdb")
+        Dim lSaved As New cDalreliaProject(#3/2/2026#, #9/30/2026#)
+        lSaved.Name = "CommandLine"
+        lSaved.SaveProject(lFile, False)
+        Dim lProject As cDalreliaProject = Nothing
+        mSteps.Enqueue(Function() ClickOnDialog("btnContinue"))
+        mSteps.Enqueue(Function()
+                           If MainModule.ofMain Is Nothing OrElse Not MainModule.ofMain.Visible Then Return False
+                           Dim lChart As frmChart = TryCast(MainModule.ofMain.ActiveMdiChild, frmChart)
+                           If Not lChart Is Nothing Then lProject = lChart.Project
+                           Return True
+                       End Function)
+        mSteps.Enqueue(AddressOf CloseMainWindow)
+        mSteps.Enqueue(Function() ClickMessageBoxButton("No"))
+
+        RunProgram(lFile)
+
+        Assert.NotNull(lProject)
+        Assert.Equal("CommandLine", lProject.Name)
+        Assert.Equal(lFile, lProject.mOpenedFileName)
+    End Sub
+
+    <Fact>
+    Public Sub OnTheThirtyFirstDayTheEvaluationCannotBeContinued()
+        WriteEvaluationFirstDay(Today.AddDays(-30))
+        Dim lContinueStillOpen As Boolean = False
+        mSteps.Enqueue(Function() ClickOnDialog("btnContinue"))
+        mSteps.Enqueue(Function()
+                           lContinueStillOpen = Not FindEvaluationDialog() Is Nothing
+                           Return True
+                       End Function)
+        mSteps.Enqueue(Function() ClickOnDialog("btnExit"))
+
+        Dim lMain As frmMain = RunProgram()
+
+        Assert.True(mEvaluationDialogShown)
+        Assert.True(lContinueStillOpen)
+        Assert.False(MainModule.bValidEval)
+        Assert.Null(lMain)
+    End Sub
+
+    <Fact>
+    Public Sub TamperedEvaluationDataStopsTheStartWithoutAnyDialog()
+        ' A first day after today: the clock was put back or the data was edited.
+        WriteEvaluationFirstDay(Today.AddDays(5))
+
+        Dim lMain As frmMain = RunProgram()
+
+        Assert.False(mEvaluationDialogShown)
+        Assert.False(MainModule.bValidEval)
+        Assert.Null(lMain)
+    End Sub
+
+#Region " Driving the program "
+
+    ''' <summary>
+    ''' Runs the program's application framework (Startup, main window, message loop) with
+    ''' pArguments as its command line, while a timer plays the queued steps one by one; a step
+    ''' is done when it returns True. Returns the main window if one was made.
+    ''' </summary>
+    Private Function RunProgram(ByVal ParamArray pArguments() As String) As frmMain
+        Dim lDeadline As Date = Now.AddSeconds(90)
+        Using lTimer As New System.Windows.Forms.Timer()
+            lTimer.Interval = 100
+            AddHandler lTimer.Tick,
+                Sub()
+                    If Not FindEvaluationDialog() Is Nothing Then mEvaluationDialogShown = True
+                    If Now > lDeadline Then
+                        lTimer.Stop()
+                        For Each lForm As Form In Application.OpenForms.Cast(Of Form)().Reverse().ToList()
+                            lForm.Close()
+                        Next
+                        Exit Sub
+                    End If
+                    If mSteps.Count > 0 AndAlso mSteps.Peek()() Then mSteps.Dequeue()
+                End Sub
+            lTimer.Start()
+            Dim lApplication As New MyApplication()
+            lApplication.Run(pArguments)
+            lTimer.Stop()
+        End Using
+        Assert.True(Now <= lDeadline, "The program did not finish its steps in time.")
+        Return MainModule.ofMain
+    End Function
+
+    Private Shared Function FindEvaluationDialog() As MelvaZo.EvaluationDialog
+        For Each lForm As Form In Application.OpenForms
+            If TypeOf lForm Is MelvaZo.EvaluationDialog AndAlso lForm.Visible Then Return CType(lForm, MelvaZo.EvaluationDialog)
+        Next
+        Return Nothing
+    End Function
+
+    ''' <summary>
+    ''' Clicks the named button of the shown evaluation dialog, as a user would (a disabled button
+    ''' does nothing).
+    ''' </summary>
+    Private Shared Function ClickOnDialog(ByVal pButtonName As String) As Boolean
+        Dim lDialog As MelvaZo.EvaluationDialog = FindEvaluationDialog()
+        If lDialog Is Nothing Then Return False
+        CType(lDialog.Controls.Find(pButtonName, True)(0), Button).PerformClick()
+        Return True
+    End Function
+
+    ''' <summary>
+    ''' Clicks the button with the text pText on a shown message box (the chart's save question).
+    ''' </summary>
+    Private Shared Function ClickMessageBoxButton(ByVal pText As String) As Boolean
+        For Each lForm As Form In Application.OpenForms
+            If Not lForm.Visible OrElse TypeOf lForm Is frmMain OrElse TypeOf lForm Is frmChart Then Continue For
+            For Each lControl As Control In lForm.Controls
+                If TypeOf lControl Is Button AndAlso lControl.Text.Replace("&", "") = pText Then
+                    CType(lControl, Button).PerformClick()
+                    Return True
+                End If
+            Next
+        Next
+        Return False
+    End Function
+
+    ''' <summary>
+    ''' Closes the main window after the timer's tick, so that the save question it raises runs in
+    ''' its own modal loop while the timer goes on ticking.
+    ''' </summary>
+    Private Shared Function CloseMainWindow() As Boolean
+        MainModule.ofMain.BeginInvoke(New MethodInvoker(AddressOf MainModule.ofMain.Close))
+        Return True
+    End Function
+
+    ''' <summary>
+    ''' Puts pFirstDay into the evaluation data that a first start leaves in the folder.
+    ''' </summary>
+    Private Sub WriteEvaluationFirstDay(ByVal pFirstDay As Date)
+        Dim lMonitor As New MelvaZo.RegistryEvaluationMonitor("MyEvaluationPassword")
+        Dim lDataFile As String = Directory.GetFiles(mFolder).Single()
+        File.WriteAllText(lDataFile, pFirstDay.ToString("yyyy-MM-dd", Globalization.CultureInfo.InvariantCulture))
+    End Sub
+
+#End Region
+
+End Class

@@ -1,0 +1,333 @@
+Imports System.Xml
+
+''' <summary>
+''' The XML imports and exports: a project built in code is written as MS Project 2007 XML and as
+''' Primavera P6 6.2 and 7 XML, and the matching import reads each file back into a new project
+''' with the same activities, links (types and lags) and holiday; a P3 XML file of rows is
+''' imported into bands by code; and each importer meets a bad record. Imports end in message
+''' boxes, which a timer answers with OK as a user would.
+''' </summary>
+Public Class XmlImportExportTests
+    Implements IDisposable
+
+    Private ReadOnly mFolder As String
+    Private ReadOnly mMessages As New List(Of String)
+
+    Public Sub New()
+        mFolder = Path.Combine(Path.GetTempPath(), "XmlImportExportTests-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(mFolder)
+        If MainModule.sPixelsXPerInch = 0 Then
+            MainModule.sPixelsXPerInch = 96
+            MainModule.sPixelsXPerPoint = 96 / 72.0F
+        End If
+        If MainModule.sPixelsYPerInch = 0 Then
+            MainModule.sPixelsYPerInch = 96
+            MainModule.sPixelsYPerPoint = 96 / 72.0F
+        End If
+        MainModule.ofMain = New frmMain
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        For Each lForm As Form In Application.OpenForms.Cast(Of Form)().ToList()
+            lForm.Dispose()
+        Next
+        MainModule.ofMain = Nothing
+        MainModule.CasProj = Nothing
+        Try
+            Directory.Delete(mFolder, True)
+        Catch ex As IOException
+        End Try
+    End Sub
+
+#Region " Building a project in code "
+    Private Shared Function AddBand(pProject As cDalreliaProject, pName As String, pRow As Long, pStart As Date) As cBand
+        Dim lRow As cChartRow = pProject.ChartRows(pRow)
+        Dim lBand As New cBand(pName, pProject, pProject.Properties, pProject.ProjSpan.Day(pStart))
+        lBand.ChartRow = lRow
+        lBand.ID = 0
+        pProject.Bands.Add(lBand)
+        lRow.Bands.Add(lBand)
+        lBand.ResetLevels()
+        Return lBand
+    End Function
+
+    Private Shared Function AddTask(pProject As cDalreliaProject, pBand As cBand, pName As String, pStart As Date, pFinish As Date) As cTask
+        Dim lTask As New cTask(pProject, 0, pName, pProject.ProjSpan.Day(pStart), pProject.ProjSpan.Day(pFinish), pProject.Properties)
+        lTask.ActivityID = "A" & pName.Substring(0, 3)
+        lTask.Band = pBand
+        lTask.ChartRow = pBand.ChartRow
+        pProject.Tasks.Add(lTask, False)
+        pBand.ChartRow.Tasks.Add(lTask, False)
+        pBand.TaskAdd(lTask, True)
+        Return lTask
+    End Function
+
+    ''' <summary>
+    ''' Two bands, four activities, three links (one with a one-day lag, one start-to-start) and a
+    ''' holiday on the first calendar.
+    ''' </summary>
+    Private Shared Function MakeProject() As cDalreliaProject
+        Dim lProject As New cDalreliaProject(#1/5/2026#, #6/30/2026#)
+        lProject.Name = "Clinic Extension"
+        lProject.ProjSpan.Calendars.FirstCalendar.Holidays.Add(New cHoliday(#2/16/2026#))
+
+        Dim lDesign As cBand = AddBand(lProject, "Design", 1, #1/12/2026#)
+        Dim lBuild As cBand = AddBand(lProject, "Build", 3, #2/9/2026#)
+
+        Dim lSurvey As cTask = AddTask(lProject, lDesign, "Survey", #1/12/2026#, #1/23/2026#)
+        Dim lDrawings As cTask = AddTask(lProject, lDesign, "Drawings", #1/26/2026#, #2/6/2026#)
+        Dim lFoundations As cTask = AddTask(lProject, lBuild, "Foundations", #2/10/2026#, #3/6/2026#)
+        Dim lFrame As cTask = AddTask(lProject, lBuild, "Frame", #3/9/2026#, #3/20/2026#)
+
+        lProject.Relationships.CreateRelationshipBetweenTasks(lSurvey, lDrawings, eRelationType.FinishToStart, 0)
+        lProject.Relationships.CreateRelationshipBetweenTasks(lDrawings, lFoundations, eRelationType.FinishToStart, 480)
+        lProject.Relationships.CreateRelationshipBetweenTasks(lFoundations, lFrame, eRelationType.StartToStart, 0)
+        Return lProject
+    End Function
+#End Region
+
+#Region " Comparing "
+    ''' <summary>
+    ''' The imported project has the saved project's activities (by name, with their first and
+    ''' last days) and its links (by the names at both ends, with type and lag in minutes).
+    ''' </summary>
+    Private Shared Sub AssertSameActivitiesAndLinks(pSaved As cDalreliaProject, pImported As cDalreliaProject)
+        Assert.Equal(pSaved.Tasks.Count, pImported.Tasks.Count)
+        For Each lTask As cTask In pSaved.Tasks.TaskList
+            Dim lImported As cTask = pImported.Tasks.TaskList.Single(Function(t) t.Name = lTask.Name)
+            Assert.Equal(lTask.StartDay.DayDate, lImported.StartDay.DayDate)
+            Assert.Equal(lTask.FinishDay.DayDate, lImported.FinishDay.DayDate)
+        Next
+        Assert.Equal(LinkList(pSaved), LinkList(pImported))
+    End Sub
+
+    Private Shared Function LinkList(pProject As cDalreliaProject) As List(Of String)
+        Return pProject.Relationships.RelationsList.
+            Select(Function(l) l.Predecessor.Name & ">" & l.Successor.Name & " " & l.RelationShipType.ToString & " " & l.RelationshipLag).
+            OrderBy(Function(s) s).ToList()
+    End Function
+#End Region
+
+#Region " Running an import "
+    ''' <summary>
+    ''' Runs pImport while a timer answers every message box with OK, keeping the texts of the
+    ''' boxes it answered. Returns the project the import made, or Nothing.
+    ''' </summary>
+    Private Function RunImport(pImport As Action) As cDalreliaProject
+        Dim lBefore As cDalreliaProject = MainModule.CasProj
+        Using lTimer As New System.Windows.Forms.Timer()
+            lTimer.Interval = 100
+            AddHandler lTimer.Tick, Sub() AnswerMessageBoxes()
+            lTimer.Start()
+            pImport()
+            lTimer.Stop()
+        End Using
+        Application.DoEvents()
+        If MainModule.CasProj Is lBefore Then Return Nothing
+        Return MainModule.CasProj
+    End Function
+
+    Private Sub AnswerMessageBoxes()
+        For Each lForm As Form In Application.OpenForms.Cast(Of Form)().ToList()
+            If Not lForm.Visible OrElse TypeOf lForm Is frmMain OrElse TypeOf lForm Is frmChart Then Continue For
+            For Each lControl As Control In lForm.Controls
+                If TypeOf lControl Is Button AndAlso lControl.Text.Replace("&", "") = "OK" Then
+                    mMessages.Add(MessageText(lForm))
+                    CType(lControl, Button).PerformClick()
+                    Exit For
+                End If
+            Next
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' The text a message box shows: the longest string field of its form.
+    ''' </summary>
+    Private Shared Function MessageText(pForm As Form) As String
+        Dim lText As String = pForm.Text
+        Dim lType As Type = pForm.GetType()
+        For Each lField As Reflection.FieldInfo In lType.GetFields(Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+            If lField.FieldType Is GetType(String) Then
+                Dim lValue As String = CStr(lField.GetValue(pForm))
+                If lValue IsNot Nothing AndAlso lValue.Length > lText.Length Then lText = lValue
+            End If
+        Next
+        Return lText
+    End Function
+
+    Private Function WriteFile(pName As String, pWrite As Action(Of XmlTextWriter)) As String
+        Dim lFile As String = Path.Combine(mFolder, pName)
+        Using lStream As FileStream = File.Create(lFile)
+            Dim lWriter As New XmlTextWriter(lStream, System.Text.Encoding.UTF8)
+            lWriter.Formatting = Formatting.Indented
+            lWriter.WriteStartDocument(True)
+            pWrite(lWriter)
+            lWriter.WriteEndDocument()
+            lWriter.Flush()
+        End Using
+        Return lFile
+    End Function
+#End Region
+
+    <Fact>
+    Public Sub AnMSProjectExportImportsBackWithTheSameActivitiesLinksAndHoliday()
+        Dim lSaved As cDalreliaProject = MakeProject()
+        Dim lFile As String = WriteFile("Clinic.xml", Sub(w) moduleXML.WriteDalreliaProjectAsXML(lSaved, w))
+
+        Dim lRoot As XElement = XDocument.Load(lFile).Root
+        Dim lNs As XNamespace = "http://schemas.microsoft.com/project"
+        Assert.Equal(lNs + "Project", lRoot.Name)
+        Dim lFoundations As XElement = lRoot.Descendants(lNs + "Task").Single(Function(t) t.Element(lNs + "Name").Value = "Foundations")
+        Assert.NotNull(lFoundations.Element(lNs + "ID"))
+        Assert.EndsWith("." & lFoundations.Element(lNs + "UID").Value, lFoundations.Element(lNs + "WBS").Value)
+
+        Dim lMap As New cMSP07ImportMap
+        lMap.UseWbsForActivityBands = True
+        lMap.PredecessorIncludeRelationships = True
+        Dim lStatus As New frmImportStatus
+        Dim lImported As cDalreliaProject = RunImport(Sub() moduleMSProject2007.OpenMSP07XMLFile(lFile, lMap, lStatus))
+
+        Assert.NotNull(lImported)
+        Assert.Equal("Clinic Extension", lImported.Name)
+        AssertSameActivitiesAndLinks(lSaved, lImported)
+        Assert.NotNull(lImported.ProjSpan.Calendars.FirstCalendar.Holidays(#2/16/2026#))
+        ' The summary tasks of the two bands come back as bands holding their activities.
+        Dim lFrame As cTask = lImported.Tasks.TaskList.Single(Function(t) t.Name = "Frame")
+        Assert.Equal("Build", lFrame.Band.Name)
+        Assert.DoesNotContain("Error", lStatus.txtErrorMsg.Text)
+    End Sub
+
+    <Fact>
+    Public Sub AP6v62ExportImportsBackThroughTheWbsWithTheSameActivitiesLinksAndHoliday()
+        Dim lSaved As cDalreliaProject = MakeProject()
+        Dim lFile As String = WriteFile("Clinic62.xml", Sub(w) moduleP6Export.WriteDalreliaProjectAsP6XML(lSaved, w, "http://schemas.primavera.com/2008/API/6.2/prmbo"))
+
+        Dim lMap As New cP6v2ImportMap
+        lMap.UseWbsForActivityBands = True
+        lMap.P6SuccessorIncludeRelationships = True
+        lMap.P6SuccessorsXMLDataLocation = eP6XMLDataLocation.EmbeddedInActivitiesXMLFile
+        lMap.P6CodeIncludeActivityCodes = False
+        Dim lImported As cDalreliaProject = RunImport(Sub() moduleP6.OpenP6v2XMLFile(lFile, lMap))
+
+        Assert.NotNull(lImported)
+        Assert.Equal("Clinic Extension", lImported.Name)
+        AssertSameActivitiesAndLinks(lSaved, lImported)
+        Assert.Equal("ASur", lImported.Tasks.TaskList.Single(Function(t) t.Name = "Survey").ActivityID)
+        Assert.Equal("Build", lImported.Tasks.TaskList.Single(Function(t) t.Name = "Frame").Band.Name)
+        Assert.NotNull(lImported.ProjSpan.Calendars.FirstCalendar.Holidays(#2/16/2026#))
+    End Sub
+
+    <Fact>
+    Public Sub AP6v7ExportImportsBackWithoutTheWbsWithTheSameActivitiesAndLinks()
+        Dim lSaved As cDalreliaProject = MakeProject()
+        Dim lFile As String = WriteFile("Clinic7.xml", Sub(w) moduleP6Export.WriteDalreliaProjectAsP6XML(lSaved, w, "http://xmlns.oracle.com/Primavera/P6/V7/API/BusinessObjects"))
+        Dim lNs As XNamespace = "http://xmlns.oracle.com/Primavera/P6/V7/API/BusinessObjects"
+        Assert.Contains(XDocument.Load(lFile).Descendants(lNs + "Type"), Function(t) t.Value = "Start to Start")
+
+        Dim lMap As New cP6v7ImportMap
+        lMap.UseWbsForActivityBands = False
+        lMap.UseCustomBandGroups = False
+        lMap.P6SuccessorIncludeRelationships = True
+        lMap.P6SuccessorsXMLDataLocation = eP6XMLDataLocation.EmbeddedInActivitiesXMLFile
+        lMap.P6CodeIncludeActivityCodes = False
+        Dim lImported As cDalreliaProject = RunImport(Sub() moduleP6.OpenP6v7XMLFile(lFile, lMap))
+
+        Assert.NotNull(lImported)
+        AssertSameActivitiesAndLinks(lSaved, lImported)
+    End Sub
+
+    <Fact>
+    Public Sub AP3XmlFileImportsIntoBandsByCodeWithItsLinks()
+        Dim lFile As String = Path.Combine(mFolder, "P3.xml")
+        File.WriteAllText(lFile,
+            "<Activities>" &
+            "<Row><ACT>A100</ACT><TITLE>Excavate</TITLE><OD>5</OD><RD>5</RD><ES>2026-03-02</ES><EF>2026-03-06</EF><AREA>N</AREA></Row>" &
+            "<Row><ACT>A110</ACT><TITLE>Pour</TITLE><OD>5</OD><RD>5</RD><ES>2026-03-10</ES><EF>2026-03-16</EF><AREA>N</AREA></Row>" &
+            "<Row><ACT>A200</ACT><TITLE>Roof</TITLE><OD>3</OD><RD>3</RD><ES>2026-03-18</ES><EF>2026-03-20</EF><AREA>S</AREA></Row>" &
+            "<Row><ACT>A100</ACT><SUC>A110</SUC><REL>FS</REL><LAG>1</LAG></Row>" &
+            "<Row><ACT>A110</ACT><SUC>A200</SUC><REL>SS</REL><LAG>0</LAG></Row>" &
+            "</Activities>")
+        Dim lMap As New cP3ImportMap
+        lMap.Code1Name = "AREA"
+        lMap.GroupLevel1 = eP3GroupItem.Code1
+        lMap.P3SuccessorIncludeRelationships = True
+        lMap.P3SuccessorsXMLDataLocation = eP6XMLDataLocation.EmbeddedInActivitiesXMLFile
+        Dim lImported As cDalreliaProject = RunImport(Sub() moduleP3Xml.OpenP3XMLFile(lFile, lMap))
+
+        Assert.NotNull(lImported)
+        Assert.Equal(3, lImported.Tasks.Count)
+        Dim lPour As cTask = lImported.Tasks.TaskList.Single(Function(t) t.ActivityID = "A110")
+        Assert.Equal("Pour", lPour.Name)
+        Assert.Equal(#3/10/2026#, lPour.StartDay.DayDate)
+        Assert.Equal("AREA-N", lPour.Band.Name)
+        Assert.Equal("AREA-S", lImported.Tasks.TaskList.Single(Function(t) t.ActivityID = "A200").Band.Name)
+        Assert.Equal({"Excavate>Pour FinishToStart 480", "Pour>Roof StartToStart 0"}, LinkList(lImported))
+    End Sub
+
+    <Fact>
+    Public Sub AnMSProjectLinkWithoutLagFormatIsLoggedAndDropsOnlyItsTasksLinks()
+        Dim lSaved As cDalreliaProject = MakeProject()
+        Dim lFile As String = WriteFile("Clinic.xml", Sub(w) moduleXML.WriteDalreliaProjectAsXML(lSaved, w))
+        Dim lDoc As XDocument = XDocument.Load(lFile)
+        Dim lNs As XNamespace = "http://schemas.microsoft.com/project"
+        Dim lFrame As XElement = lDoc.Descendants(lNs + "Task").Single(Function(t) t.Element(lNs + "Name").Value = "Frame")
+        lFrame.Element(lNs + "PredecessorLink").Element(lNs + "LagFormat").Remove()
+        lDoc.Save(lFile)
+
+        Dim lMap As New cMSP07ImportMap
+        lMap.UseWbsForActivityBands = True
+        lMap.PredecessorIncludeRelationships = True
+        Dim lStatus As New frmImportStatus
+        Dim lImported As cDalreliaProject = RunImport(Sub() moduleMSProject2007.OpenMSP07XMLFile(lFile, lMap, lStatus))
+
+        Assert.NotNull(lImported)
+        Assert.Equal(4, lImported.Tasks.Count)
+        Assert.Contains("Invalid LagFormat for SuccID:" & lFrame.Element(lNs + "UID").Value, lStatus.txtErrorMsg.Text)
+        Assert.Equal({"Drawings>Foundations FinishToStart 480", "Survey>Drawings FinishToStart 0"}, LinkList(lImported))
+    End Sub
+
+    <Fact>
+    Public Sub AP6ActivityWithATextObjectIdIsReportedAndSkipped()
+        Dim lSaved As cDalreliaProject = MakeProject()
+        Dim lFile As String = WriteFile("Clinic62.xml", Sub(w) moduleP6Export.WriteDalreliaProjectAsP6XML(lSaved, w, "http://schemas.primavera.com/2008/API/6.2/prmbo"))
+        Dim lDoc As XDocument = XDocument.Load(lFile)
+        Dim lNs As XNamespace = "http://schemas.primavera.com/2008/API/6.2/prmbo"
+        Dim lFrame As XElement = lDoc.Descendants(lNs + "Activity").Single(Function(t) t.Element(lNs + "Name").Value = "Frame")
+        lFrame.Element(lNs + "ObjectId").Value = "F-1"
+        lDoc.Save(lFile)
+
+        Dim lMap As New cP6v2ImportMap
+        lMap.UseWbsForActivityBands = True
+        lMap.P6SuccessorIncludeRelationships = True
+        lMap.P6SuccessorsXMLDataLocation = eP6XMLDataLocation.EmbeddedInActivitiesXMLFile
+        lMap.P6CodeIncludeActivityCodes = False
+        Dim lImported As cDalreliaProject = RunImport(Sub() moduleP6.OpenP6v2XMLFile(lFile, lMap))
+
+        Assert.NotNull(lImported)
+        Assert.Contains(mMessages, Function(m) m.Contains("P6 Activity Record Import Error"))
+        Assert.Equal({"Drawings", "Foundations", "Survey"}, lImported.Tasks.TaskList.Select(Function(t) t.Name).OrderBy(Function(n) n).ToArray())
+        Assert.Equal({"Drawings>Foundations FinishToStart 480", "Survey>Drawings FinishToStart 0"}, LinkList(lImported))
+    End Sub
+
+    <Fact>
+    Public Sub AP3RelationshipOfAnUnknownTypeIsSkipped()
+        Dim lFile As String = Path.Combine(mFolder, "P3.xml")
+        File.WriteAllText(lFile,
+            "<Activities>" &
+            "<Row><ACT>A100</ACT><TITLE>Excavate</TITLE><OD>5</OD><RD>5</RD><ES>2026-03-02</ES><EF>2026-03-06</EF></Row>" &
+            "<Row><ACT>A110</ACT><TITLE>Pour</TITLE><OD>5</OD><RD>5</RD><ES>2026-03-10</ES><EF>2026-03-16</EF></Row>" &
+            "<Row><ACT>A200</ACT><TITLE>Roof</TITLE><OD>3</OD><RD>3</RD><ES>2026-03-18</ES><EF>2026-03-20</EF></Row>" &
+            "<Row><ACT>A100</ACT><SUC>A110</SUC><REL>XX</REL><LAG>0</LAG></Row>" &
+            "<Row><ACT>A110</ACT><SUC>A200</SUC><REL>FS</REL><LAG>0</LAG></Row>" &
+            "</Activities>")
+        Dim lMap As New cP3ImportMap
+        lMap.P3SuccessorIncludeRelationships = True
+        lMap.P3SuccessorsXMLDataLocation = eP6XMLDataLocation.EmbeddedInActivitiesXMLFile
+        Dim lImported As cDalreliaProject = RunImport(Sub() moduleP3Xml.OpenP3XMLFile(lFile, lMap))
+
+        Assert.NotNull(lImported)
+        Assert.Equal(3, lImported.Tasks.Count)
+        Assert.Equal({"Pour>Roof FinishToStart 0"}, LinkList(lImported))
+    End Sub
+
+End Class
