@@ -246,6 +246,9 @@ Imports System.IO
         Me.New()
 
         mName = "Project " & mID.ToString
+        ' The days of the span are laid out with the day width, so it is set first.
+        If mDayWidthInches > 0 And sPixelsXPerInch > 0 Then DayWidthPixels = mDayWidthInches * sPixelsXPerInch
+        RowHeightInches = mRowHeightInches
 
         mPropertiesChart = New cPropertiesChart()
         mPropertiesCollection = New colProperties(Me)
@@ -272,10 +275,6 @@ Imports System.IO
         mActivityCodes = New colActivityCodes
         mUsersForProject = New colUsersForProject
         mPrintZones = New colPrintZones(Me)
-
-        If mDayWidthInches > 0 And sPixelsXPerInch > 0 Then DayWidthPixels = mDayWidthInches * sPixelsXPerInch
-        RowHeightInches = mRowHeightInches
-
     End Sub
 
     ''' <summary>

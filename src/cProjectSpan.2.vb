@@ -258,6 +258,10 @@ Partial Public Class cProjectSpan
             .mChartEndDay = mChartEndDay
             .mChartEndXPixels = .mChartEndDay.XEndPixels
         End With
+        ' With its days made, a new span is ready to draw, as a loaded span is after
+        ' ResetCollectionsAfterLoad.
+        mCalendarLoaded = True
+        InitBrushesAndPens()
     End Sub
 
     Public Function AddCalendar(ByVal pCalID As Integer, _

@@ -77,6 +77,9 @@ Partial Public Class cProjectSpan
         lCalendarHideNoWorkDays = mPropertiesCalendar.CalendarHideNoWorkDays
         lCalendarDaysDrawnPerMonth = mPropertiesCalendar.CalendarDaysDrawnPerMonth
 
+        ' The calendar drawn is the displayed one; calendars are numbered one above the ZID.
+        mCalendar = mCalendars(pCalZID + 1)
+        If mCalendar Is Nothing Then mCalendar = mCalendars.FirstCalendar
         lSeq = mCalendar.CalendarSequential
         lSeqDay = mCalendar.CalendarSeqDay
         lSeqWeek = mCalendar.CalendarSeqWeek

@@ -109,6 +109,13 @@ Partial Public Class frmChart
 
         UpdateChartPens()
 
+        ' The resource pane is open only while the resource graph or summary is displayed.
+        If mProject.mDisplayResourceSummary Then
+            ViewResourceSummary(True)
+        Else
+            ViewResourceGraph(mProject.mDisplayResourceGraph)
+        End If
+
         ' Toolbars: the layout saved on closing comes back first. A layout stored with the project
         ' replaces it.
         Try

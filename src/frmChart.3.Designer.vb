@@ -340,7 +340,6 @@ Partial Class frmChart
         Me.mnuFileExportP6v7XML.Name = "mnuFileExportP6v7XML"
         Me.mnuFileExportP6v7XML.Size = New System.Drawing.Size(185, 22)
         Me.mnuFileExportP6v7XML.Text = "P6.7 XML"
-        Me.mnuFileExportP6v7XML.Visible = False
         'mnuFileExportExcelXls
         Me.mnuFileExportExcelXls.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuFileExportXlsActivities, Me.mnuFileExportXlsBands, Me.mnuFileExportXlsLinks, Me.mnuFileExportXlsActivitiesBandsLinks, Me.mnuFileExportXlsAccountingData, Me.mnuFileExportXlsResources})
         Me.mnuFileExportExcelXls.Name = "mnuFileExportExcelXls"

@@ -272,31 +272,34 @@ Partial Class frmMain
         '
         'tsbNew
         '
-        Me.tsbNew.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.tsbNew.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.ImageAndText
         Me.tsbNew.Image = My.Resources.Resources.NewDocumentHS
         Me.tsbNew.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.tsbNew.Name = "tsbNew"
-        Me.tsbNew.Size = New System.Drawing.Size(23, 22)
-        Me.tsbNew.Text = "New Project"
+        Me.tsbNew.Size = New System.Drawing.Size(56, 22)
+        Me.tsbNew.Text = "New"
+        Me.tsbNew.ToolTipText = "New Project"
         '
         'tsbOpen
         '
-        Me.tsbOpen.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.tsbOpen.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.ImageAndText
         Me.tsbOpen.Image = My.Resources.Resources.OpenSelectedItemHS
         Me.tsbOpen.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.tsbOpen.Name = "tsbOpen"
-        Me.tsbOpen.Size = New System.Drawing.Size(23, 22)
-        Me.tsbOpen.Text = "Open Project"
+        Me.tsbOpen.Size = New System.Drawing.Size(56, 22)
+        Me.tsbOpen.Text = "Open"
+        Me.tsbOpen.ToolTipText = "Open Project"
         '
         'tsbSave
         '
-        Me.tsbSave.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.tsbSave.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.ImageAndText
         Me.tsbSave.Enabled = False
         Me.tsbSave.Image = My.Resources.Resources.AutoSaveFlashOff
         Me.tsbSave.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.tsbSave.Name = "tsbSave"
-        Me.tsbSave.Size = New System.Drawing.Size(23, 22)
-        Me.tsbSave.Text = "Save Project"
+        Me.tsbSave.Size = New System.Drawing.Size(56, 22)
+        Me.tsbSave.Text = "Save"
+        Me.tsbSave.ToolTipText = "Save Project"
         '
         'ssMain
         '

@@ -178,5 +178,31 @@ REM PUBLIC INTERFACE
 
     End Sub
 
+    ''' <summary>
+    ''' The margins of the chart's page settings, in hundredths of an inch.
+    ''' </summary>
+    Private ReadOnly Property PrintingLeftMargin() As Single
+        Get
+            Return mPropertiesChart.PrintPageSettings.Margins.Left
+        End Get
+    End Property
+
+    Private ReadOnly Property PrintingRightMargin() As Single
+        Get
+            Return mPropertiesChart.PrintPageSettings.Margins.Right
+        End Get
+    End Property
+
+    Private ReadOnly Property PrintingTopMargin() As Single
+        Get
+            Return mPropertiesChart.PrintPageSettings.Margins.Top
+        End Get
+    End Property
+
+    Private ReadOnly Property PrintingBottomMargin() As Single
+        Get
+            Return mPropertiesChart.PrintPageSettings.Margins.Bottom
+        End Get
+    End Property
 
 End Class

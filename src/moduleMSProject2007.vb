@@ -211,8 +211,9 @@ Module moduleMSProject2007
                     '============================================================================
                     Dim xCalendars As IEnumerable(Of XElement) = pXdoc.Descendants(MSP07ns + pMSP07XmlMap.CalendarRecordName)
                     ' This must run before tasks are created, because the task loader resolves
-                    ' each task's calendar through the reference IDs set here.
-                    MSP07XMLLoadCalendars(xCalendars, pMSP07XmlMap)
+                    ' each task's calendar through the reference IDs set here. The holidays it
+                    ' returns are counted in the summary.
+                    lHolidaysLoaded = MSP07XMLLoadCalendars(xCalendars, pMSP07XmlMap).Count
 
                     ' The flag is set before any task name box is created. The resize after
                     ' cascading then works from auto-sized boxes.

@@ -2540,7 +2540,7 @@ Module moduleP3Dbf
          End If
 
          oColumn = pTable.Columns("ActivityID")
-         sID = pRow.Item(oColumn.ColumnName)
+         sID = pRow.Item(oColumn.ColumnName).ToString
          If sID.Length > 10 Then
             sID = Left(sID, 10)
          End If
@@ -2729,7 +2729,7 @@ Module moduleP3Dbf
          ' The activity ID is preferred, and the numeric task ID is used when it is empty. Both
          ' ends follow this rule.
          oColumn = pTable.Columns("PredActID")
-         sValue = CType(pRow.Item(oColumn.ColumnName), String)
+         sValue = pRow.Item(oColumn.ColumnName).ToString
 
          If sValue = "" Then
             oColumn = pTable.Columns("PredID")
@@ -2743,7 +2743,7 @@ Module moduleP3Dbf
          sInsertCommandText = sInsertCommandText & sValue.Replace("'", "''") & "', '"
 
          oColumn = pTable.Columns("SuccActID")
-         sValue = CType(pRow.Item(oColumn.ColumnName), String)
+         sValue = pRow.Item(oColumn.ColumnName).ToString
 
          If sValue = "" Then
             oColumn = pTable.Columns("SuccID")
@@ -2842,11 +2842,11 @@ Module moduleP3Dbf
       Try
          Dim sInsertCommandText As String
          sInsertCommandText = "INSERT INTO  [" & pFilename & "] ([ACT], [RES], [ACC], [RCP], [RUT], [BQ], [BC]) VALUES ('"
-         Dim sID As String = pTask.ActivityID
+         Dim sID As String = If(pTask.ActivityID, "")
          If sID.Length > 10 Then
             sID = Left(sID, 10)
          End If
-         Dim sActAcc As String = pTask.AccountNumber
+         Dim sActAcc As String = If(pTask.AccountNumber, "")
          If sActAcc.Length > 12 Then
             sActAcc = Left(sActAcc, 12)
          End If
@@ -2900,7 +2900,7 @@ Module moduleP3Dbf
             lTaskID = pRow.Item(oColumn.ColumnName)
 
             oColumn = pTable.Columns("ActivityID")
-            sActivityID = pRow.Item(oColumn.ColumnName)
+            sActivityID = pRow.Item(oColumn.ColumnName).ToString
             If sActivityID = "" Then
                sActivityID = lTaskID
             End If

@@ -44,6 +44,8 @@ Public Class ChartTests
         mTaskA = AddActivity(lBand, "A", #3/9/2026#, #3/13/2026#)
         mTaskB = AddActivity(lBand, "B", #3/23/2026#, #3/27/2026#)
 
+        ' Empty rows below the activities to drag them onto.
+        mProject.ChartRows.AddRows(20)
         mChart.SetChartStartDay(mProject.ProjSpan.Day(#3/2/2026#))
         mProject.mChartStartRow = mProject.ChartRows.FirstRow
         mChart.RedrawChart()

@@ -19,6 +19,15 @@ Public Class ExcelP3Tests
     Public Sub New()
         mFolder = Path.Combine(Path.GetTempPath(), "ExcelP3Tests-" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(mFolder)
+        ' The main window sets the screen DPI when it loads; the classes size everything from it.
+        If MainModule.sPixelsXPerInch = 0 Then
+            MainModule.sPixelsXPerInch = 96
+            MainModule.sPixelsXPerPoint = 96 / 72.0F
+        End If
+        If MainModule.sPixelsYPerInch = 0 Then
+            MainModule.sPixelsYPerInch = 96
+            MainModule.sPixelsYPerPoint = 96 / 72.0F
+        End If
         MainModule.ofMain = New frmMain
     End Sub
 
@@ -262,6 +271,9 @@ Public Class ExcelP3Tests
     <Fact>
     Public Sub P3DbfExportReadsBackActivitiesSuccessorsAndResources()
         Dim lSource As cDalreliaProject = SampleProject()
+        ' An activity drawn on the chart has no activity ID until one is typed: its task ID stands in.
+        Dim lWalls As cTask = TaskWithActivityID(lSource, "A120")
+        lWalls.ActivityID = Nothing
         Dim lExport As New frmP3ExportFromDalreliaSettings(lSource)
         lExport.Show()
         lExport.txtExportDbfFileLocations.Text = mFolder
@@ -286,6 +298,7 @@ Public Class ExcelP3Tests
         Assert.Empty(mMessages)
 
         Assert.Equal(3, lTarget.Tasks.TaskList.Count)
+        lWalls.ActivityID = lWalls.ID.ToString
         For Each lTask As cTask In lSource.Tasks.TaskList
             Dim lCopy As cTask = TaskWithActivityID(lTarget, lTask.ActivityID)
             Assert.Equal(lTask.Name, lCopy.Name)
@@ -335,6 +348,8 @@ Public Class ExcelP3Tests
 
     Private Function NewProject() As cDalreliaProject
         Dim lProject As New cDalreliaProject(#3/2/2026#, #6/30/2026#)
+        ' Band 1, as File > New makes it.
+        GetOrCreateBand(lProject, 1, "", lProject.Bands, lProject.Properties, lProject.ChartRows)
         mCharts.Add(New frmChart(lProject))
         Return lProject
     End Function

@@ -83,7 +83,15 @@ Public Class ProjectFileTests
         lCrane.Name = "Crane"
         lProject.Resources.Add(lCrane)
 
+        Dim lSiteClass As cProperties = lProject.Properties.Clone(lProject)
+        lSiteClass.Name = "Site Work"
+        lProject.PropertiesCollection.Add(lSiteClass)
+        lProject.DefaultTaskProperties = lSiteClass
+
         lProject.ProjectUpdateDay = lProject.ProjSpan.Day(#2/2/2026#)
+        lProject.AccountNumber = "CX-12"
+        lProject.mDisplayCriticalPath = True
+        lProject.sProjectRequireCheckoutCheckin = True
         Return lProject
     End Function
 #End Region
@@ -101,6 +109,15 @@ Public Class ProjectFileTests
         Assert.Equal(lSaved.globalID, lLoaded.globalID)
         Assert.Equal(169, lLoaded.sLoadFileVersion.Build)
         Assert.Equal(lFile, lLoaded.mOpenedFileName)
+        Assert.Equal("CX-12", lLoaded.AccountNumber)
+        Assert.True(lLoaded.mDisplayCriticalPath)
+        Assert.True(lLoaded.sProjectRequireCheckoutCheckin)
+
+        'property classes: the project's own and the class of new activities
+        Assert.Equal(2, lLoaded.PropertiesCollection.Count)
+        Assert.Equal(lSaved.Properties.gID, lLoaded.Properties.gID)
+        Assert.Equal("Site Work", lLoaded.DefaultTaskProperties.Name)
+        Assert.Same(lLoaded.PropertiesCollection.ItemGUIDof(lSaved.DefaultTaskProperties.gID), lLoaded.DefaultTaskProperties)
 
         'span of days and calendars
         Assert.Equal(#1/5/2026#, lLoaded.ProjSpan.FirstDay.DayDate)

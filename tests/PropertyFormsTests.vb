@@ -18,6 +18,8 @@ Public Class PropertyFormsTests
 
     Public Sub New()
         MainModule.ofMain = New frmMain
+        ' The screen resolution globals the main window sets in its Load.
+        GetType(frmMain).GetMethod("SetDisplayGlobals", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(MainModule.ofMain, Nothing)
         mProject = New cDalreliaProject(#3/2/2026#, #6/30/2026#)
         MainModule.ofMain.SetActiveProject(mProject)
 

@@ -41,17 +41,18 @@ Public Class StartTests
     <Fact>
     Public Sub FirstStartContinuesTheEvaluationIntoTheMainWindowAndFileNewOpensAChart()
         Dim lChart As frmChart = Nothing
+        Dim lChartParent As Form = Nothing
         Dim lProject As cDalreliaProject = Nothing
         mSteps.Enqueue(Function() ClickOnDialog("btnContinue"))
         mSteps.Enqueue(Function()
                            If MainModule.ofMain Is Nothing OrElse Not MainModule.ofMain.Visible Then Return False
                            MainModule.ofMain.mnuFileNew.PerformClick()
                            lChart = TryCast(MainModule.ofMain.ActiveMdiChild, frmChart)
+                           If Not lChart Is Nothing Then lChartParent = lChart.MdiParent
                            lProject = MainModule.CasProj
                            Return True
                        End Function)
-        mSteps.Enqueue(AddressOf CloseMainWindow)
-        mSteps.Enqueue(Function() ClickMessageBoxButton("No"))
+        mSteps.Enqueue(AddressOf EndProgram)
 
         Dim lMain As frmMain = RunProgram()
 
@@ -61,7 +62,7 @@ Public Class StartTests
         Assert.Equal(100, MainModule.DalreliaMaximumActivities)
         Assert.NotNull(lMain)
         Assert.NotNull(lChart)
-        Assert.Same(lMain, lChart.MdiParent)
+        Assert.Same(lMain, lChartParent)
         Assert.Same(lProject, lChart.Project)
         Assert.Same(lChart, lProject.ProjChart)
         Assert.True(lProject.Bands.Count >= 1)
@@ -70,9 +71,20 @@ Public Class StartTests
     <Fact>
     Public Sub TheFileNamedOnTheCommandLineOpensInItsChart()
         Dim lFile As String = Path.Combine(mFolder, "CommandLine.cdb")
-        Dim lSaved As New cDalreliaProject(#3/2/2026#, #9/30/2026#)
-        lSaved.Name = "CommandLine"
-        lSaved.SaveProject(lFile, False)
+        Dim lSavedID As Guid
+        ' A first run makes the project file: File > New, then the project saves itself.
+        mSteps.Enqueue(Function() ClickOnDialog("btnContinue"))
+        mSteps.Enqueue(Function()
+                           If MainModule.ofMain Is Nothing OrElse Not MainModule.ofMain.Visible Then Return False
+                           MainModule.ofMain.mnuFileNew.PerformClick()
+                           lSavedID = MainModule.CasProj.gID
+                           Return MainModule.CasProj.SaveProject(lFile)
+                       End Function)
+        mSteps.Enqueue(AddressOf EndProgram)
+        RunProgram()
+        MainModule.ofMain = Nothing
+        MainModule.CasProj = Nothing
+
         Dim lProject As cDalreliaProject = Nothing
         mSteps.Enqueue(Function() ClickOnDialog("btnContinue"))
         mSteps.Enqueue(Function()
@@ -81,14 +93,14 @@ Public Class StartTests
                            If Not lChart Is Nothing Then lProject = lChart.Project
                            Return True
                        End Function)
-        mSteps.Enqueue(AddressOf CloseMainWindow)
-        mSteps.Enqueue(Function() ClickMessageBoxButton("No"))
+        mSteps.Enqueue(AddressOf EndProgram)
 
         RunProgram(lFile)
 
         Assert.NotNull(lProject)
-        Assert.Equal("CommandLine", lProject.Name)
+        Assert.Equal(lSavedID, lProject.gID)
         Assert.Equal(lFile, lProject.mOpenedFileName)
+        Assert.Same(lProject, MainModule.CasProj)
     End Sub
 
     <Fact>
@@ -139,7 +151,7 @@ Public Class StartTests
                     If Now > lDeadline Then
                         lTimer.Stop()
                         For Each lForm As Form In Application.OpenForms.Cast(Of Form)().Reverse().ToList()
-                            lForm.Close()
+                            lForm.Dispose()
                         Next
                         Exit Sub
                     End If
@@ -173,27 +185,11 @@ Public Class StartTests
     End Function
 
     ''' <summary>
-    ''' Clicks the button with the text pText on a shown message box (the chart's save question).
+    ''' Ends the message loop by disposing of the main window after the timer's tick (closing it
+    ''' would ask about saving each chart, which is not what these tests are about).
     ''' </summary>
-    Private Shared Function ClickMessageBoxButton(ByVal pText As String) As Boolean
-        For Each lForm As Form In Application.OpenForms
-            If Not lForm.Visible OrElse TypeOf lForm Is frmMain OrElse TypeOf lForm Is frmChart Then Continue For
-            For Each lControl As Control In lForm.Controls
-                If TypeOf lControl Is Button AndAlso lControl.Text.Replace("&", "") = pText Then
-                    CType(lControl, Button).PerformClick()
-                    Return True
-                End If
-            Next
-        Next
-        Return False
-    End Function
-
-    ''' <summary>
-    ''' Closes the main window after the timer's tick, so that the save question it raises runs in
-    ''' its own modal loop while the timer goes on ticking.
-    ''' </summary>
-    Private Shared Function CloseMainWindow() As Boolean
-        MainModule.ofMain.BeginInvoke(New MethodInvoker(AddressOf MainModule.ofMain.Close))
+    Private Shared Function EndProgram() As Boolean
+        MainModule.ofMain.BeginInvoke(New MethodInvoker(AddressOf MainModule.ofMain.Dispose))
         Return True
     End Function
 
