@@ -848,8 +848,17 @@ Imports System.Runtime.Serialization
         If mTextBoxHeightInches = 0 And sPixelsYPerInch > 0 Then
             mTextBoxHeightInches = mPropertiesTextBox.TextFont.GetHeight(sPixelsYPerInch) / sPixelsYPerInch
         End If
-        mTextRect.Width = mTextBoxWidthInches * sPixelsXPerInch
-        mTextRect.Height = mTextBoxHeightInches * sPixelsYPerInch
+        If IsNoteType Then
+            ' A note box starts at the default size; names take their height from their text.
+            mTextRect.Width = mTextBoxWidthInches * sPixelsXPerInch
+            mTextRect.Height = mTextBoxHeightInches * sPixelsYPerInch
+        ElseIf (mNoteType = DalreliaGeneral.eNoteType.TaskName Or mNoteType = DalreliaGeneral.eNoteType.MileStoneName) And mTask IsNot Nothing Then
+            ' A task name starts as long as its task bar, as ResizeTaskNameTextBox would size it.
+            mTextRect.Width = mTextBoxWidthInches * sPixelsXPerInch
+            If mTask.StartDay IsNot Nothing And mTask.FinishDay IsNot Nothing Then
+                If mTask.LengthPixels(0) > mTextRect.Width Then mTextRect.Width = mTask.LengthPixels(0)
+            End If
+        End If
 
         mXChartOffsetInitial = mProject.mChartStartXOffset
         mYChartOffsetInitial = mProject.mChartStartYOffset
@@ -895,6 +904,24 @@ Imports System.Runtime.Serialization
         mDrawn = False
         If mPropertiesTextBox Is Nothing Then Exit Sub
         If pHideNotes And IsNoteType Then Exit Sub
+        ' Names cannot be moved on their own: they keep their offsets from the task or band they
+        ' name, wherever that now is.
+        Select Case mNoteType
+            Case DalreliaGeneral.eNoteType.TaskName, DalreliaGeneral.eNoteType.MileStoneName, DalreliaGeneral.eNoteType.ResourceName
+                If mTask IsNot Nothing Then
+                    If mTask.ChartRow IsNot Nothing Then mStartRow = mTask.ChartRow
+                    If mNoteType = DalreliaGeneral.eNoteType.ResourceName Then
+                        If mTask.FinishDay IsNot Nothing Then mStartDay = mTask.FinishDay
+                    ElseIf mTask.StartDay IsNot Nothing Then
+                        mStartDay = mTask.StartDay
+                    End If
+                End If
+            Case DalreliaGeneral.eNoteType.BandName
+                If mBand IsNot Nothing Then
+                    If mBand.ChartRow IsNot Nothing Then mStartRow = mBand.ChartRow
+                    If mBand.SpanStartDay IsNot Nothing Then mStartDay = mBand.SpanStartDay
+                End If
+        End Select
         If mStartDay Is Nothing Or mStartRow Is Nothing Then Exit Sub
 
         If mHide Then
