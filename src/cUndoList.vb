@@ -116,12 +116,12 @@ Public Class cUndoList
             'Returns the last undo task but does not remove it from the list.
 
             If mUndos.Count = 0 Then
-                ' Nothing means there is nothing to undo. Otherwise the top entry stays on the
-                ' stack.
+                ' Nothing means there is nothing to undo, or the last entry is a band. Otherwise
+                ' the top entry stays on the stack.
                 Return Nothing
             Else
-                Dim lBand As cUndoTask = DirectCast(mUndos.Peek(), cUndoTask)
-                Return lBand
+                Dim lTask As cUndoTask = TryCast(mUndos.Peek(), cUndoTask)
+                Return lTask
             End If
         End Get
     End Property

@@ -30,8 +30,8 @@ Public Class colUsersForProject
 
 
     ''' <summary>
-    ''' Only Load sets this. Remove and RemoveUserWithName dereference it, so before Load they end
-    ''' in their catch and return False.
+    ''' Only Load sets this. Without it (a new project's users, the login list) Remove has no bands
+    ''' or owner to check.
     ''' </summary>
     <NonSerialized()> Private mProject As cDalreliaProject
 
@@ -347,12 +347,12 @@ Public Class colUsersForProject
 
             ' Band members and the project owner can never be removed. An id that is not present
             ' also gives False.
-            If mProject.Bands.UserIsAssignedToBand(Value) Then
+            If mProject IsNot Nothing AndAlso mProject.Bands.UserIsAssignedToBand(Value) Then
                 MsgBox("User is Assigned to Band - Cannot Delete: " & vbCrLf & Value.Name & "  GUID: " & Value.globalID, MsgBoxStyle.Information)
                 Return False
             End If
 
-            If mProject.ProjectOwnerUser.Equals(Value) Then
+            If mProject IsNot Nothing AndAlso Value.Equals(mProject.ProjectOwnerUser) Then
                 MsgBox("User is Project Owner - Cannot Delete: " & vbCrLf & Value.Name & "  GUID: " & Value.globalID, MsgBoxStyle.Information)
                 Return False
             End If
@@ -367,6 +367,19 @@ Public Class colUsersForProject
         End Try
         Return False
 
+    End Function
+
+    ''' <summary>
+    ''' Gives pUser a new name, keeping the name index in step. False when another user has the
+    ''' name already.
+    ''' </summary>
+    Public Function RenameUser(ByVal pUser As cUserForProject, ByVal pNewName As String) As Boolean
+        If pUser.Name = pNewName Then Return True
+        If mUserNames.ContainsKey(pNewName) Then Return False
+        If mUserNames.ContainsKey(pUser.Name) Then mUserNames.Remove(pUser.Name)
+        pUser.Name = pNewName
+        mUserNames.Add(pNewName, pUser)
+        Return True
     End Function
 
     Public Function RemoveUserWithName(ByVal pName As String) As Boolean
