@@ -347,13 +347,125 @@ Partial Public Class cDalreliaProject
     End Function
 
     ''' <summary>
-    ''' Draws one page of the chart with the chart's own Draw methods: the header of the print
-    ''' zone, the calendar, the chart rows with their bands and activities, the links, the notes
-    ''' and the marker lines, and the footer. The print zone, when given, sets the first day and
-    ''' row of the page. Pixel sizes are those of pG (SetSharedMemoryForDPI ran before). A printer
-    ''' Graphics (page unit Display) is switched to pixels and the page is placed at the margins;
-    ''' the preview passes a Graphics already moved to the margins. Returns whether another page
-    ''' follows: a print zone is one page.
+    ''' How the chart of a print zone falls on pages. The zone's chart is its days (at the day width)
+    ''' by its calendars, rows (at the row height) and resource graph, in inches; the zone's day and
+    ''' row scales size it on paper, and what does not fit the print area of one page goes on more
+    ''' pages across and down. A zone whose scales were set to fit (the scales are not locked)
+    ''' gives one page.
+    ''' </summary>
+    Public Structure PrintPageLayout
+        Public PagesAcross As Integer
+        Public PagesDown As Integer
+        ''' <summary>
+        ''' Printed inches per chart inch across (days) and down (rows and calendars).
+        ''' </summary>
+        Public ScaleX As Single
+        Public ScaleY As Single
+        Public ChartWidthInches As Single
+        Public ChartHeightInches As Single
+        Public RowsHeightInches As Single
+        Public CalendarHeightInches As Single
+        Public GraphHeightInches As Single
+        Public CalendarAtTop As Boolean
+        Public CalendarAtBottom As Boolean
+        ''' <summary>
+        ''' The print area of one page (inside the margins).
+        ''' </summary>
+        Public PageWidthInches As Single
+        Public PageHeightInches As Single
+
+        Public ReadOnly Property PageCount() As Integer
+            Get
+                Return PagesAcross * PagesDown
+            End Get
+        End Property
+    End Structure
+
+    ''' <summary>
+    ''' The page layout of pPrintZone on pages whose print area is pPageWidthInches by
+    ''' pPageHeightInches: the zone's days from its start to its end day, the display rows from its
+    ''' start to its end row, the calendars it prints at the top and bottom and the resource graph
+    ''' when the chart shows it (as SetSpanDays and SetSpanRows measure them), at the zone's scales.
+    ''' An axis that overflows a page by less than half a day or half a row (the rounding of a span
+    ''' set from a scale) is squeezed onto the page. Without a zone the chart window on the screen
+    ''' is laid out at scale 1.
+    ''' </summary>
+    Public Function GetPrintPageLayout(ByVal pCalZID As Integer, ByVal pPrintZone As cPrintZone, _
+                                       ByVal pPageWidthInches As Single, ByVal pPageHeightInches As Single) As PrintPageLayout
+        Dim lLayout As New PrintPageLayout
+        Dim lStartDay As cCalendarDay = mChartStartDay
+        Dim lEndDay As cCalendarDay = mChartEndDay
+        Dim lStartRow As cChartRow = mChartStartRow
+        Dim lEndRow As cChartRow = mChartEndRow
+        Dim lPropertiesChart As cPropertiesChart = mPropertiesChart
+
+        lLayout.PageWidthInches = pPageWidthInches
+        lLayout.PageHeightInches = pPageHeightInches
+        lLayout.ScaleX = 1
+        lLayout.ScaleY = 1
+        If pPrintZone IsNot Nothing Then
+            If pPrintZone.StartDay IsNot Nothing Then lStartDay = pPrintZone.StartDay
+            If pPrintZone.EndDay IsNot Nothing Then lEndDay = pPrintZone.EndDay
+            If pPrintZone.StartRow IsNot Nothing Then lStartRow = pPrintZone.StartRow
+            If pPrintZone.EndRow IsNot Nothing Then lEndRow = pPrintZone.EndRow
+            If pPrintZone.PropertiesChart IsNot Nothing Then lPropertiesChart = pPrintZone.PropertiesChart
+            lLayout.ScaleX = pPrintZone.PrintScaleDay
+            lLayout.ScaleY = pPrintZone.PrintScaleRow
+        End If
+        If lStartDay Is Nothing Then lStartDay = mProjSpan.FirstDay
+        If lEndDay Is Nothing Then lEndDay = mProjSpan.Lastday
+        If lStartRow Is Nothing Then lStartRow = mChartRows.FirstRow
+        If lEndRow Is Nothing Then lEndRow = mChartRows.LastRow
+
+        Dim lDays As Integer = CInt(mProjSpan.DisplayDaysBetween(pCalZID, lStartDay, lEndDay, mProjSpan.ChartHiddenDays) + 1)
+        Dim lRows As Integer = lEndRow.DisplayRowNumber - lStartRow.DisplayRowNumber + 1
+        If lDays < 1 Then lDays = 1
+        If lRows < 1 Then lRows = 1
+
+        lLayout.CalendarAtTop = lPropertiesChart.PrintCalendarAtTop
+        lLayout.CalendarAtBottom = lPropertiesChart.PrintCalendarAtBottom
+        lLayout.CalendarHeightInches = mProjSpan.CalendarHeightInches
+        If mDisplayResourceGraph And mChart IsNot Nothing Then lLayout.GraphHeightInches = mChart.ResourceGraphHeightInches
+        lLayout.ChartWidthInches = lDays * mDayWidthInches
+        lLayout.RowsHeightInches = lRows * mRowHeightInches
+        lLayout.ChartHeightInches = lLayout.RowsHeightInches + lLayout.GraphHeightInches
+        If lLayout.CalendarAtTop Then lLayout.ChartHeightInches += lLayout.CalendarHeightInches
+        If lLayout.CalendarAtBottom Then lLayout.ChartHeightInches += lLayout.CalendarHeightInches
+
+        lLayout.PagesAcross = PrintPagesFor(lLayout.ChartWidthInches, mDayWidthInches, lLayout.ScaleX, pPageWidthInches)
+        lLayout.PagesDown = PrintPagesFor(lLayout.ChartHeightInches, mRowHeightInches, lLayout.ScaleY, pPageHeightInches)
+        If lLayout.PagesAcross = 1 And lLayout.ChartWidthInches * lLayout.ScaleX > pPageWidthInches Then
+            lLayout.ScaleX = pPageWidthInches / lLayout.ChartWidthInches
+        End If
+        If lLayout.PagesDown = 1 And lLayout.ChartHeightInches * lLayout.ScaleY > pPageHeightInches Then
+            lLayout.ScaleY = pPageHeightInches / lLayout.ChartHeightInches
+        End If
+
+        Return lLayout
+    End Function
+
+    ''' <summary>
+    ''' Pages needed for pChartInches at pScale on pages of pPageInches, less half a pUnitInches
+    ''' (a day or a row) of overflow. For example: 30 days of 0.4 inch at scale 1 on 10 inch pages
+    ''' need 2 pages; 25.5 days need 1.
+    ''' </summary>
+    Private Function PrintPagesFor(ByVal pChartInches As Single, ByVal pUnitInches As Single, _
+                                   ByVal pScale As Single, ByVal pPageInches As Single) As Integer
+        If pPageInches <= 0 Or pScale <= 0 Then Return 1
+        Dim lPages As Integer = CInt(Math.Ceiling((pChartInches - pUnitInches / 2) * pScale / pPageInches))
+        If lPages < 1 Then lPages = 1
+        Return lPages
+    End Function
+
+    ''' <summary>
+    ''' Draws one page of the chart with the chart's own Draw methods: the header and footer of the
+    ''' print zone in the top and bottom margins, and within the margins the calendar at the top, the
+    ''' row backgrounds, day lines, chart rows with their bands and activities, band outlines, links,
+    ''' marker lines, notes and images, the resource graph and the calendar at the bottom, as
+    ''' GetPrintPageLayout lays them out at the zone's scales. Page pPageNumber is counted across
+    ''' first, then down. Pixel sizes are those of the shared DPI (SetSharedMemoryForDPI ran before).
+    ''' The page of a zone's own document is placed at pMarginBounds; the preview dialog passes a
+    ''' Graphics already moved to the margins. Returns whether another page follows.
     ''' </summary>
     Public Function PrintProjectPage(ByVal pCalZID As Integer, ByVal pG As Graphics, ByVal pPrintDocument As PrintDocument, _
                                      ByVal pPageBounds As Rectangle, ByVal pMarginBounds As Rectangle, _
@@ -372,68 +484,127 @@ Partial Public Class cDalreliaProject
         Dim lChartBoundsPixels As Rectangle = mChartBoundsPixels
         Dim lChartZoomWidth As Integer = mChartZoomWidth
         Dim lChartZoomHeight As Integer = mChartZoomHeight
+        ' The calendar's Draw sets the day width in inches from the DPI of the Graphics.
+        Dim lDayWidthInches As Single = mDayWidthInches
         Dim lState As GraphicsState = pG.Save()
+        Dim lMorePages As Boolean = False
 
         Try
+            If pG.PageUnit = GraphicsUnit.Display Then pG.PageUnit = GraphicsUnit.Pixel
             Dim lLeft As Single = 0
             Dim lTop As Single = 0
             Dim lWidth As Single = pMarginBounds.Width * pG.DpiX / 100
             Dim lHeight As Single = pMarginBounds.Height * pG.DpiY / 100
-            If pG.PageUnit = GraphicsUnit.Display Then
-                pG.PageUnit = GraphicsUnit.Pixel
+            If pPrintZone IsNot Nothing AndAlso pPrintDocument Is pPrintZone.PrintProject Then
                 lLeft = pMarginBounds.Left * pG.DpiX / 100
                 lTop = pMarginBounds.Top * pG.DpiY / 100
             End If
 
+            Dim lPropertiesChart As cPropertiesChart = mPropertiesChart
             If pPrintZone IsNot Nothing Then
                 If pPrintZone.StartDay IsNot Nothing Then mChartStartDay = pPrintZone.StartDay
                 If pPrintZone.EndDay IsNot Nothing Then mChartEndDay = pPrintZone.EndDay
                 If pPrintZone.StartRow IsNot Nothing Then mChartStartRow = pPrintZone.StartRow
                 If pPrintZone.EndRow IsNot Nothing Then mChartEndRow = pPrintZone.EndRow
-                pPrintZone.PrintHeader(pG, lLeft, lTop, lLeft + lWidth)
-                lTop += pPrintZone.Header.Height
-                lHeight -= pPrintZone.Header.Height + pPrintZone.Footer.Height
+                If pPrintZone.PropertiesChart IsNot Nothing Then lPropertiesChart = pPrintZone.PropertiesChart
             End If
             If mChartStartDay Is Nothing Then mChartStartDay = mProjSpan.FirstDay
+            If mChartEndDay Is Nothing Then mChartEndDay = mProjSpan.Lastday
             If mChartStartRow Is Nothing Then mChartStartRow = mChartRows.FirstRow
+            If mChartEndRow Is Nothing Then mChartEndRow = mChartRows.LastRow
             If mChartStartDay Is Nothing Or mChartStartRow Is Nothing Then Return False
 
-            Dim lCalendarHeight As Single = mProjSpan.CalendarHeightInches * sPixelsYPerInch
-            mChartStartXOffset = mChartStartDay.XStartPixels
-            mChartStartYoffset = mChartStartRow.DisplayRowTop
-            mChartBoundsPixels = New Rectangle(0, 0, CInt(lWidth), CInt(lHeight - lCalendarHeight))
-            mChartZoomWidth = mChartBoundsPixels.Width
-            mChartZoomHeight = mChartBoundsPixels.Height
+            Dim lLayout As PrintPageLayout = GetPrintPageLayout(pCalZID, pPrintZone, lWidth / pG.DpiX, lHeight / pG.DpiY)
+            If pPageNumber < 1 Or pPageNumber > lLayout.PageCount Then Return False
+            Dim lPageColumn As Integer = (pPageNumber - 1) Mod lLayout.PagesAcross
+            Dim lPageRow As Integer = (pPageNumber - 1) \ lLayout.PagesAcross
 
-            'calendar
-            pG.TranslateTransform(lLeft, lTop)
-            pG.SetClip(New RectangleF(0, 0, lWidth, lHeight))
-            mProjSpan.Draw(pCalZID, pG, mScaleX, mScaleY, mChartStartDay, 0, lWidth, Me, 1, mDayWidthPixels, False)
-
-            'chart below the calendar
-            pG.TranslateTransform(0, lCalendarHeight)
-            pG.SetClip(New RectangleF(0, 0, lWidth, lHeight - lCalendarHeight))
-            Dim lEndRowNumber As Integer = Integer.MaxValue
-            If pPrintZone IsNot Nothing And mChartEndRow IsNot Nothing Then lEndRowNumber = mChartEndRow.ChartRowNumber
-            mChartRows.Draw(pG, mProjSpan, mScaleX, mScaleY, mChartStartXOffset, -mChartStartYoffset, 1, 1, 0, _
-                            mChartStartRow.ChartRowNumber, lEndRowNumber, mPropertiesChart, 0, lHeight - lCalendarHeight)
-            mRelationships.Draw(pG, mProjSpan, mScaleX, mScaleY, mChartStartXOffset, -mChartStartYoffset, _
-                                CInt(mProperties.TaskLineEndRadiusPixels), DalreliaGeneral.eDisplay.All)
-            mChartTextBoxes.Draw(mProperties, pG, mScaleX, mScaleY, CInt(-mChartStartYoffset), Not mDisplayChartNotes, _
-                                 CInt(mChartStartXOffset), mChartZoomWidth, mChartBoundsPixels, CInt(mChartStartDay.XStartPixels))
-            mMarkerLines.Draw(pG, mScaleX, mScaleY, CInt(-mChartStartYoffset), mChartStartDay, mChartEndDay, _
-                              mChartZoomWidth, mChartZoomHeight, mChartBoundsPixels)
-
-            pG.Restore(lState)
-            lState = Nothing
             If pPrintZone IsNot Nothing Then
+                pPrintZone.PrintHeader(pG, lLeft, lTop, lLeft + lWidth)
                 pPrintZone.PrintFooter(pG, lLeft, lTop + lHeight, lLeft + lWidth)
             End If
+
+            'the chart in pixels of the shared DPI, scaled onto the print area of this page
+            Dim lChartWidth As Integer = CInt(lLayout.ChartWidthInches * sPixelsXPerInch)
+            Dim lRowsHeight As Integer = CInt(lLayout.RowsHeightInches * sPixelsYPerInch)
+            Dim lCalendarHeight As Single = lLayout.CalendarHeightInches * sPixelsYPerInch
+            Dim lGraphHeight As Integer = CInt(lLayout.GraphHeightInches * sPixelsYPerInch)
+            pG.TranslateTransform(lLeft, lTop)
+            pG.SetClip(New RectangleF(0, 0, lWidth, lHeight))
+            pG.ScaleTransform(lLayout.ScaleX * pG.DpiX / sPixelsXPerInch, lLayout.ScaleY * pG.DpiY / sPixelsYPerInch)
+            pG.TranslateTransform(-lPageColumn * lLayout.PageWidthInches / lLayout.ScaleX * sPixelsXPerInch, _
+                                  -lPageRow * lLayout.PageHeightInches / lLayout.ScaleY * sPixelsYPerInch)
+
+            mChartStartXOffset = mChartStartDay.XStartPixels
+            mChartZoomWidth = lChartWidth
+            mChartZoomHeight = lRowsHeight
+            mChartBoundsPixels = New Rectangle(0, 0, lChartWidth, lRowsHeight)
+
+            'calendar at the top
+            If lLayout.CalendarAtTop Then
+                mProjSpan.Draw(pCalZID, pG, mScaleX, mScaleY, mChartStartDay, 0, lChartWidth, Me, 1, mDayWidthPixels, False)
+                mDayWidthInches = lDayWidthInches
+                pG.TranslateTransform(0, lCalendarHeight)
+            End If
+
+            'chart rows: the zone's rows get their print row numbers, then the row backgrounds lay
+            'them out from the start row as the screen does
+            Dim lPrintStartRow As cChartRow = mChartStartRow
+            Dim lPrintEndRow As cChartRow = mChartEndRow
+            If pPrintZone IsNot Nothing Then
+                mChartRows.SetPrintRows(pPrintZone)
+            Else
+                sPrintPageFirstRow = lPrintStartRow.ChartRowNumber
+                sPrintPageLastRow = lPrintEndRow.ChartRowNumber
+            End If
+            Dim lBrushLight As New SolidBrush(lPropertiesChart.RowStripeLightColor)
+            Dim lBrushDark As New SolidBrush(lPropertiesChart.RowStripeDarkColor)
+            Dim lClip As Region = pG.Clip
+            pG.SetClip(New RectangleF(0, 0, lChartWidth, lRowsHeight + lGraphHeight), CombineMode.Intersect)
+            mChartRows.DrawBackground(pG, mScaleX, mScaleY, 0, 0, CInt(lPrintStartRow.ID), lRowsHeight, lBrushLight, lBrushDark, lPropertiesChart)
+            mChartStartRow = lPrintStartRow
+            mChartEndRow = lPrintEndRow
+            mChartStartYoffset = -lPrintStartRow.RowTop
+            mProjSpan.DrawChartDayLines(pCalZID, pG, Me, mChartBoundsPixels, mScaleX, mScaleY, mChartStartDay, mChartEndDay, _
+                                        mChartStartYoffset, pCalZID, 1, 0, lPropertiesChart)
+            mChartRows.Draw(pG, mProjSpan, mScaleX, mScaleY, 0, mChartStartYoffset, lChartWidth, lRowsHeight, 0, _
+                            lPrintStartRow.ChartRowNumber, lPrintEndRow.ChartRowNumber, lPropertiesChart, 0, lRowsHeight)
+            mChartEndRow = lPrintEndRow
+            mBands.DrawBandRect(pG, mScaleX, mScaleY, 0, mChartStartYoffset, mChartStartXOffset, mChartZoomWidth, mChartBoundsPixels, _
+                                mChartStartDay.XStartPixels, lPropertiesChart.DisplayBandLineToParent, _
+                                lPropertiesChart.DisplayBandAuthorizedUsers, 0)
+            mRelationships.Draw(pG, mProjSpan, mScaleX, mScaleY, 0, mChartStartYoffset, _
+                                CInt(mProperties.TaskLineEndRadiusPixels), DalreliaGeneral.eDisplay.All)
+            mMarkerLines.Draw(pG, mScaleX, mScaleY, CInt(mChartStartYoffset), mChartStartDay, mChartEndDay, _
+                              mChartZoomWidth, mChartZoomHeight, mChartBoundsPixels)
+            mChartTextBoxes.Draw(mProperties, pG, mScaleX, mScaleY, CInt(mChartStartYoffset), Not mProperties.ChartShowNotes, _
+                                 CInt(mChartStartXOffset), mChartZoomWidth, mChartBoundsPixels, mChartStartDay.XStartPixels)
+            mImages.Draw(mProperties, pG, mScaleX, mScaleY, CInt(mChartStartYoffset), False, _
+                         CInt(mChartStartXOffset), mChartZoomWidth, mChartBoundsPixels, mChartStartDay.XStartPixels)
+            lBrushLight.Dispose()
+            lBrushDark.Dispose()
+
+            'resource graph below the rows
+            If lGraphHeight > 0 Then
+                pG.TranslateTransform(0, lRowsHeight)
+                mResources.Draw(pG, lChartWidth, lGraphHeight, mScaleX, mScaleY, mChartStartDay, 0)
+                pG.TranslateTransform(0, -lRowsHeight)
+            End If
+            pG.Clip = lClip
+
+            'calendar at the bottom
+            If lLayout.CalendarAtBottom Then
+                mProjSpan.Draw(pCalZID, pG, mScaleX, mScaleY, mChartStartDay, lRowsHeight + lGraphHeight, lChartWidth, Me, 1, mDayWidthPixels, True)
+                mDayWidthInches = lDayWidthInches
+            End If
+
+            lMorePages = pPageNumber < lLayout.PageCount
 
         Catch ex As Exception
             MsgBox("Error Printing Project Page:" & vbCrLf & ex.Message, MsgBoxStyle.Exclamation)
         Finally
-            If lState IsNot Nothing Then pG.Restore(lState)
+            pG.Restore(lState)
+            mDayWidthInches = lDayWidthInches
             mChartStartDay = lChartStartDay
             mChartEndDay = lChartEndDay
             mChartStartRow = lChartStartRow
@@ -446,7 +617,7 @@ Partial Public Class cDalreliaProject
             mChartZoomHeight = lChartZoomHeight
         End Try
 
-        Return False
+        Return lMorePages
     End Function
 #End Region
 

@@ -141,6 +141,10 @@ Imports System.Drawing.Drawing2D
 #End Region
 
     <NonSerialized()> Private WithEvents mPrintProject As PrintDocument
+    ''' <summary>
+    ''' Resolution of the bitmap a page is drawn on before it goes on the printed page.
+    ''' </summary>
+    Private Const conPrintBitmapPixelsPerInch As Integer = 288
     <NonSerialized()> Private mPrintBoxPen As Pen
     <NonSerialized()> Private mPrintBoxSelectedPen As Pen
     <NonSerialized()> Private mZoneTextBrush As SolidBrush
@@ -3933,7 +3937,16 @@ Imports System.Drawing.Drawing2D
         Try
             Dim oPrintProject As System.Drawing.Printing.PrintDocument = CType(sender, PrintDocument)
 
-            Dim oGraphics As Graphics = e.Graphics
+            ' Mono's printer Graphics places text in points whatever its page unit, and a bitmap's
+            ' Graphics sizes fonts at 96 per inch whatever the bitmap's resolution. The page is
+            ' therefore drawn at the DPI of a bitmap's Graphics, enlarged to
+            ' conPrintBitmapPixelsPerInch on the bitmap, and the bitmap is put on the page.
+            Dim oPageBitmap As New Bitmap(CInt(e.PageBounds.Width * conPrintBitmapPixelsPerInch / 100), _
+                                          CInt(e.PageBounds.Height * conPrintBitmapPixelsPerInch / 100))
+            Dim oGraphics As Graphics = Graphics.FromImage(oPageBitmap)
+            oGraphics.Clear(Color.White)
+            oGraphics.PageUnit = GraphicsUnit.Pixel
+            oGraphics.ScaleTransform(conPrintBitmapPixelsPerInch / oGraphics.DpiX, conPrintBitmapPixelsPerInch / oGraphics.DpiY)
             Call mProject.SetSharedMemoryForDPI(oGraphics.DpiX, oGraphics.DpiY)
 
             mProject.Bands.UpdatePens()
@@ -3952,7 +3965,9 @@ Imports System.Drawing.Drawing2D
             ' page.
             e.HasMorePages = mProject.PrintProjectPage(mProject.mDisplayedCalendarZID, oGraphics, mPrintProject, e.PageBounds, e.MarginBounds, e.PageSettings, sPrintPageNumber, Me)
             sPrintPageNumber = sPrintPageNumber + 1
-
+            oGraphics.Dispose()
+            e.Graphics.DrawImage(oPageBitmap, e.PageBounds)
+            oPageBitmap.Dispose()
 
         Catch ex As Exception
             MsgBox("Error: PrintZone Print Page - " & ex.Message, MsgBoxStyle.Exclamation)

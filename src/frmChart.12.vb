@@ -195,8 +195,7 @@ Partial Public Class frmChart
       If mSelectedTextBox Is Nothing Then
          Exit Sub
       End If
-      Dim ofNote As New frmPropertiesNote(mProject, mSelectedTextBox)
-      ofNote.ShowDialog()
+      ShowNoteProperties(mSelectedTextBox)
    End Sub
 #End Region
 

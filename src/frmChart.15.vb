@@ -807,6 +807,7 @@ Partial Public Class frmChart
   End Sub
 
   Private Sub mnuBandCheckOut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuBandCheckOut.Click
+    BandCheckOut()
   End Sub
 
   Private Sub mnuHelpStatus_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuHelpStatus.Click

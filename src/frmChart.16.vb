@@ -447,7 +447,7 @@ Partial Public Class frmChart
     End Sub
 
     Private Sub mnuSearchResourcesByName_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuSearchResourcesByName.Click
-
+        SearchResourcesByName()
     End Sub
 
     Private Sub ReadToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)

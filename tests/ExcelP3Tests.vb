@@ -15,6 +15,8 @@ Public Class ExcelP3Tests
     Private ReadOnly mFolder As String
     Private ReadOnly mCharts As New List(Of frmChart)
     Private ReadOnly mMessages As New List(Of String)
+    ''' <summary>The P3 import settings a test changes, with their values before it.</summary>
+    Private ReadOnly mSettings As New Dictionary(Of String, Object)
 
     Public Sub New()
         mFolder = Path.Combine(Path.GetTempPath(), "ExcelP3Tests-" & Guid.NewGuid().ToString("N"))
@@ -32,6 +34,9 @@ Public Class ExcelP3Tests
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
+        For Each lSetting As KeyValuePair(Of String, Object) In mSettings
+            MySettingsProperty.Settings(lSetting.Key) = lSetting.Value
+        Next
         For Each lChart As frmChart In mCharts
             lChart.Dispose()
         Next
@@ -274,6 +279,10 @@ Public Class ExcelP3Tests
         ' An activity drawn on the chart has no activity ID until one is typed: its task ID stands in.
         Dim lWalls As cTask = TaskWithActivityID(lSource, "A120")
         lWalls.ActivityID = Nothing
+        ' The export dialog stores its folder and WBS choice in the settings.
+        For Each lName As String In New String() {"P3ExportDirectory", "P3ExportWbsMethod", "P3ExportWbsSeparator"}
+            SetSetting(lName, MySettingsProperty.Settings(lName))
+        Next
         Dim lExport As New frmP3ExportFromDalreliaSettings(lSource)
         lExport.Show()
         lExport.txtExportDbfFileLocations.Text = mFolder
@@ -285,9 +294,9 @@ Public Class ExcelP3Tests
             AssertFileKind(Path.Combine(mFolder, lName), New Byte() {3})
         Next
 
-        MySettingsProperty.Settings.P3BandGroupMethod = 0
-        MySettingsProperty.Settings.P3ActivityDurationUnits = 0
-        MySettingsProperty.Settings.P3LinkLagDurationUnits = 0
+        SetSetting("P3BandGroupMethod", 0)
+        SetSetting("P3ActivityDurationUnits", 0)
+        SetSetting("P3LinkLagDurationUnits", 0)
         Dim lTarget As cDalreliaProject = NewProject()
         mMessages.Clear()
         Answering(Sub()
@@ -322,9 +331,9 @@ Public Class ExcelP3Tests
         AddRow(lFile, "Relationships", "ACT, SUC, REL, LAG", "1000", "1010", "FS", 0.0)
         AddRow(lFile, "Relationships", "ACT, SUC, REL, LAG", "1010", "1020", "SS", 1.0)
 
-        MySettingsProperty.Settings.P3BandGroupMethod = 2
+        SetSetting("P3BandGroupMethod", 2)
         For lCode As Integer = 1 To 6
-            MySettingsProperty.Settings("P3Code" & lCode & "Name") = ""
+            SetSetting("P3Code" & lCode & "Name", "")
         Next
         Dim lProject As cDalreliaProject = NewProject()
         Answering(Sub() ReadExcelP3TasksDataSet(lProject, lFile, lProject.Bands, lProject.Tasks, lProject.Relationships, lProject.Properties, lProject.ChartRows))
@@ -345,6 +354,14 @@ Public Class ExcelP3Tests
 #End Region
 
 #Region " Projects, files and message boxes "
+
+    ''' <summary>
+    ''' Sets a setting for this test; Dispose puts the value before it back.
+    ''' </summary>
+    Private Sub SetSetting(ByVal pName As String, ByVal pValue As Object)
+        If Not mSettings.ContainsKey(pName) Then mSettings(pName) = MySettingsProperty.Settings(pName)
+        MySettingsProperty.Settings(pName) = pValue
+    End Sub
 
     Private Function NewProject() As cDalreliaProject
         Dim lProject As New cDalreliaProject(#3/2/2026#, #6/30/2026#)

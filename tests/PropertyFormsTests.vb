@@ -49,25 +49,27 @@ Public Class PropertyFormsTests
     End Function
 
     ''' <summary>
-    ''' Types pText into a box of a shown form and moves on, as Tab would: the box's Validating and
-    ''' Validated events run. Returns False when validation kept the focus in the box.
+    ''' Types pText into a box and leaves it with the keyboard: its Validating event runs and, when
+    ''' that does not cancel, Validated and LostFocus, in the order a Tab gives. Returns False when
+    ''' validation refused the text (the box would keep the focus).
     ''' </summary>
-    Private Function Enter(ByVal pForm As Form, ByVal pBox As TextBox, ByVal pText As String) As Boolean
-        pForm.Activate()
-        pBox.Focus()
-        Application.DoEvents()
+    Private Function Enter(ByVal pBox As TextBox, ByVal pText As String) As Boolean
         pBox.Text = pText
-        Dim lValid As Boolean = pForm.Validate()
-        Application.DoEvents()
-        Return lValid
+        Dim lArgs As New CancelEventArgs()
+        Raise(pBox, "OnValidating", lArgs)
+        If lArgs.Cancel Then Return False
+        Raise(pBox, "OnValidated", EventArgs.Empty)
+        Raise(pBox, "OnLostFocus", EventArgs.Empty)
+        Return True
     End Function
 
     ''' <summary>
     ''' Raises an event of a control the way a user action does (OnClick, OnScroll, ...).
     ''' </summary>
-    Private Sub Raise(ByVal pControl As Control, ByVal pOnEvent As String)
-        Dim lMethod As MethodInfo = pControl.GetType().GetMethod(pOnEvent, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, New Type() {GetType(EventArgs)}, Nothing)
-        lMethod.Invoke(pControl, New Object() {EventArgs.Empty})
+    Private Sub Raise(ByVal pControl As Control, ByVal pOnEvent As String, Optional ByVal pArgs As EventArgs = Nothing)
+        If pArgs Is Nothing Then pArgs = EventArgs.Empty
+        Dim lMethod As MethodInfo = pControl.GetType().GetMethod(pOnEvent, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, New Type() {pArgs.GetType()}, Nothing)
+        lMethod.Invoke(pControl, New Object() {pArgs})
         Application.DoEvents()
     End Sub
 
@@ -87,7 +89,7 @@ Public Class PropertyFormsTests
     Public Sub AnActivitysPlannedValueAccrualDateAndAccountNumberTypedInTheCostWindowAreKept()
         Dim lForm As frmAccountingCost3 = ShowCostWindow(mTaskA)
         Try
-            Assert.True(Enter(lForm, lForm.txtTaskPlannedValue, "1500"))
+            Assert.True(Enter(lForm.txtTaskPlannedValue, "1500"))
             Assert.Equal(1500.0F, mTaskA.PlannedTaskValue)
 
             ' The band and project totals take the new planned value.
@@ -98,10 +100,10 @@ Public Class PropertyFormsTests
             lForm.cboTaskEarnedOn.SelectedIndex = CInt(eAccrualMethod.OnSpecifiedDate)
             Assert.Equal(eAccrualMethod.OnSpecifiedDate, mTaskA.AccrualMethod)
             Assert.False(lForm.txtTaskAccrualDate.ReadOnly)
-            Assert.True(Enter(lForm, lForm.txtTaskAccrualDate, "2026-03-20"))
+            Assert.True(Enter(lForm.txtTaskAccrualDate, "2026-03-20"))
             Assert.Equal(#3/20/2026#, mTaskA.AccrualDay.DayDate)
 
-            Assert.True(Enter(lForm, lForm.txtTaskAccountNumber, " 4711 "))
+            Assert.True(Enter(lForm.txtTaskAccountNumber, " 4711 "))
             Assert.Equal("4711", mTaskA.AccountNumber)
 
             ' Another activity shown in the window keeps its own values.
@@ -122,16 +124,16 @@ Public Class PropertyFormsTests
         mTaskA.AccrualDay = mProject.ProjSpan.Day(#3/12/2026#)
         Dim lForm As frmAccountingCost3 = ShowCostWindow(mTaskA)
         Try
-            Assert.False(Enter(lForm, lForm.txtTaskPlannedValue, "12x"))
+            Assert.False(Enter(lForm.txtTaskPlannedValue, "12x"))
             Assert.Equal("Planned Value must be numeric", GetError(lForm, lForm.txtTaskPlannedValue))
             Assert.Equal(200.0F, mTaskA.PlannedTaskValue)
-            Assert.True(Enter(lForm, lForm.txtTaskPlannedValue, "200"))
+            Assert.True(Enter(lForm.txtTaskPlannedValue, "200"))
             Assert.Equal("", GetError(lForm, lForm.txtTaskPlannedValue))
 
             ' A date outside the project and a text that is no date are both refused.
-            Assert.False(Enter(lForm, lForm.txtTaskAccrualDate, "2027-01-04"))
+            Assert.False(Enter(lForm.txtTaskAccrualDate, "2027-01-04"))
             Assert.Contains("<= Project Finish Date", GetError(lForm, lForm.txtTaskAccrualDate))
-            Assert.False(Enter(lForm, lForm.txtTaskAccrualDate, "3/40"))
+            Assert.False(Enter(lForm.txtTaskAccrualDate, "3/40"))
             Assert.StartsWith("Invalid Date", GetError(lForm, lForm.txtTaskAccrualDate))
             Assert.Equal(#3/12/2026#, mTaskA.AccrualDay.DayDate)
         Finally
@@ -148,9 +150,9 @@ Public Class PropertyFormsTests
         Application.DoEvents()
         Try
             Assert.Equal("tabBand", lForm.TabControl1.SelectedTab.Name)
-            Assert.True(Enter(lForm, lForm.txtBandPlannedValue, "2,000"))
-            Assert.True(Enter(lForm, lForm.txtBandActualCost, "750.5"))
-            Assert.False(Enter(lForm, lForm.txtBandResourceActualCost, "none"))
+            Assert.True(Enter(lForm.txtBandPlannedValue, "2,000"))
+            Assert.True(Enter(lForm.txtBandActualCost, "750.5"))
+            Assert.False(Enter(lForm.txtBandResourceActualCost, "none"))
             Assert.Equal("Actual Cost must be numeric", GetError(lForm, lForm.txtBandResourceActualCost))
 
             Assert.Equal(2000.0F, mBand.PlannedBandValue)

@@ -1,0 +1,199 @@
+Imports System.IO
+
+''' <summary>
+''' Rules computed by the model records: activity search codes, actual costs and accounting costs.
+''' </summary>
+Public Class ModelRulesTests
+
+    Public Sub New()
+        ' The main window sets the screen DPI at start; the classes size everything from it.
+        If MainModule.sPixelsXPerInch = 0 Then
+            MainModule.sPixelsXPerInch = 96
+            MainModule.sPixelsXPerPoint = 96 / 72.0F
+        End If
+        If MainModule.sPixelsYPerInch = 0 Then
+            MainModule.sPixelsYPerInch = 96
+            MainModule.sPixelsYPerPoint = 96 / 72.0F
+        End If
+    End Sub
+
+    Private Shared Function LoadedProject() As cDalreliaProject
+        Dim lProject As New cDalreliaProject()
+        ' Files of build 169 and later carry every field and end marker.
+        lProject.sLoadFileVersion = New Version(3, 2, 169, 0)
+        Return lProject
+    End Function
+
+#Region " Activity search codes "
+
+    <Fact>
+    Public Sub ActivityCodes_SaveLoad_RoundTripKeepsCodesInNameOrder()
+        Dim lCodes As New colActivityCodes
+        Dim lArea As New cActivitySearchCode(Nothing, "AREA", "N", "North area")
+        lArea.DisplayIndex = 2
+        lCodes.Add(New cActivitySearchCode(Nothing, "PHASE", "1", "First phase"))
+        lCodes.Add(lArea)
+
+        Dim lStream As New MemoryStream
+        Assert.True(lCodes.Save(New BinaryWriter(lStream)))
+        lStream.Position = 0
+        Dim lLoaded As New colActivityCodes
+        Assert.True(lLoaded.Load(LoadedProject(), New BinaryReader(lStream)))
+
+        Assert.Equal(2, lLoaded.Count)
+        Assert.Equal(lStream.Length, lStream.Position)
+        Dim lFirst As cActivitySearchCode = lLoaded.ItemIndexOf(1)
+        Assert.Equal("AREA:N", lFirst.NameValue)
+        Assert.Equal("North area", lFirst.Description)
+        Assert.Equal(2, lFirst.DisplayIndex)
+        Assert.Equal(lArea.ID, lFirst.ID)
+        Assert.Same(lFirst, lLoaded.ItemIDof(lArea.ID))
+        Assert.Equal("PHASE:1", lLoaded.ItemIndexOf(2).NameValue)
+        Assert.Equal(lCodes.MaxID, lLoaded.MaxID)
+    End Sub
+
+    <Fact>
+    Public Sub ActivityCode_SavedInSearchCriteria_IsFoundByItsLeadingMarker()
+        ' cSearchActCodeCriteria peeks the next character to tell a saved code ("D") from an
+        ' empty slot (0).
+        Dim lCode As New cActivitySearchCode(Nothing, "AREA", "S", "South")
+        lCode.ID = 7
+        Dim lCriteria As New cSearchActCodeCriteria(True, lCode, Nothing, Nothing, DalreliaSearch.eSearchMethod.InSequence, True)
+
+        Dim lStream As New MemoryStream
+        Assert.True(lCriteria.Save(New BinaryWriter(lStream)))
+        lStream.Position = 0
+        Dim lLoaded As New cSearchActCodeCriteria
+        Assert.True(lLoaded.Load(LoadedProject(), New BinaryReader(lStream)))
+
+        Assert.Equal("AREA:S", lLoaded.SearchCode1.NameValue)
+        Assert.Equal(7L, lLoaded.SearchCode1.ID)
+        Assert.Null(lLoaded.SearchCode2)
+    End Sub
+
+    <Fact>
+    Public Sub ActivityCode_Load_RejectsWrongMarker()
+        Dim lStream As New MemoryStream(New Byte() {69, 0, 0, 0})
+        Assert.False(New cActivitySearchCode().Load(LoadedProject(), New BinaryReader(lStream)))
+    End Sub
+
+    <Fact>
+    Public Sub ActivityCodes_Add_NumbersNewCodesAndRefusesASecondCodeOfTheSameNameValue()
+        Dim lCodes As New colActivityCodes
+        Dim lFirst As cActivitySearchCode = lCodes.Add(New cActivitySearchCode(Nothing, "AREA", "N", "North"))
+        Dim lSecond As cActivitySearchCode = lCodes.Add(New cActivitySearchCode(Nothing, "AREA", "S", "South"))
+
+        Assert.Equal(1L, lFirst.ID)
+        Assert.Equal(2L, lSecond.ID)
+        Assert.Null(lCodes.Add(New cActivitySearchCode(Nothing, "AREA", "N", "Again")))
+        Assert.Equal("North", lCodes.Item("AREA:N").Description)
+        Assert.Equal(2, lCodes.Count)
+    End Sub
+
+    <Fact>
+    Public Sub ActivityCodes_Clone_CopiesCodesWithoutSharingThem()
+        Dim lCodes As New colActivityCodes
+        Dim lCode As cActivitySearchCode = lCodes.Add(New cActivitySearchCode(Nothing, "AREA", "N", "North"))
+        lCode.DisplayIndex = 3
+
+        Dim lClone As colActivityCodes = lCodes.Clone
+        Dim lCopy As cActivitySearchCode = lClone.Item("AREA:N")
+        lCopy.Description = "Changed"
+
+        Assert.NotSame(lCode, lCopy)
+        Assert.Equal(lCode.ID, lCopy.ID)
+        Assert.Equal(3, lCopy.DisplayIndex)
+        Assert.Equal("North", lCode.Description)
+    End Sub
+
+#End Region
+
+#Region " Actual costs "
+
+    <Fact>
+    Public Sub ActualCosts_SaveLoad_RoundTripKeepsEntriesTotalAndNumbering()
+        Dim lCosts As New colActualCosts
+        Dim lDate As New Date(2024, 3, 5)
+        Dim lFirst As New cActualCost(100.5F, lDate, "INV-1", "4000", "Steel", "ann")
+        lCosts.Add(lFirst)
+        Dim lSecond As New cActualCost(50.0F, lDate.AddDays(1), "INV-2", "4010", Nothing, "bob")
+        lCosts.Add(lSecond)
+        lCosts.Remove(lSecond)
+
+        Dim lStream As New MemoryStream
+        Assert.True(lCosts.Save(New BinaryWriter(lStream)))
+        lStream.Position = 0
+        Dim lLoaded As New colActualCosts
+        Assert.True(lLoaded.Load(LoadedProject(), New BinaryReader(lStream)))
+
+        Assert.Equal(lStream.Length, lStream.Position)
+        Assert.Equal(1, lLoaded.Count)
+        Dim lCost As cActualCost = lLoaded(1)
+        Assert.Equal(100.5F, lCost.ActualCost)
+        Assert.Equal(lDate, lCost.CostDate)
+        Assert.Equal("INV-1", lCost.InvoiceNumber)
+        Assert.Equal("4000", lCost.AccountNumber)
+        Assert.Equal("Steel", lCost.Description)
+        Assert.Equal("ann", lCost.EditedBy)
+        Assert.Equal(lFirst.EditDate, lCost.EditDate)
+        Assert.Equal(100.5F, lLoaded.TotalCost)
+        ' The removed entry's number is not handed out again.
+        Assert.Equal(3, lLoaded.Add(New cActualCost))
+    End Sub
+
+    <Fact>
+    Public Sub ActualCost_Load_ReadsFilesWithoutAccountNumber()
+        ' Before build 164 the record has no account number.
+        Dim lStream As New MemoryStream
+        Dim lWriter As New BinaryWriter(lStream)
+        lWriter.Write(CByte(73))
+        lWriter.Write(4)
+        SaveString(lWriter, "INV-9")
+        SaveString(lWriter, "Old")
+        lWriter.Write(12.0F)
+        lWriter.Write(New Date(2010, 1, 2).ToBinary)
+        lWriter.Write(New Date(2010, 1, 3).ToBinary)
+        SaveString(lWriter, "eve")
+        lWriter.Write(1072)
+        lStream.Position = 0
+        Dim lProject As cDalreliaProject = LoadedProject()
+        lProject.sLoadFileVersion = New Version(3, 2, 150, 0)
+
+        Dim lCost As New cActualCost
+        Assert.True(lCost.Load(lProject, New BinaryReader(lStream)))
+        Assert.Equal("", lCost.AccountNumber)
+        Assert.Equal("Old", lCost.Description)
+        Assert.Equal(12.0F, lCost.ActualCost)
+        Assert.Equal(New Date(2010, 1, 2), lCost.CostDate)
+    End Sub
+
+#End Region
+
+#Region " Accounting costs "
+
+    <Fact>
+    Public Sub AccountingCost_IsAddedToItsAccrualDayOnly()
+        Dim lProject As New cDalreliaProject(#1/5/2026#, #3/27/2026#)
+        Dim lSpan As cProjectSpan = lProject.ProjSpan
+        Dim lDay As cCalendarDay = lSpan.Day(#2/10/2026#)
+        Dim lOtherDay As cCalendarDay = lSpan.Day(#2/11/2026#)
+        Dim lCost As New cAccountingCost
+        lCost.PlannedValue = 100
+        lCost.EarnedValue = 40
+        lCost.ActualCost = 55
+
+        ' Without an accrual day the values go nowhere.
+        lSpan.AccountingCostAdd(lCost)
+        lCost.AccrualDay = lDay
+        lSpan.AccountingCostAdd(lCost)
+        lSpan.AccountingCostAdd(lCost)
+
+        Assert.Equal(200.0, lDay.PlannedValue)
+        Assert.Equal(80.0, lDay.EarnedValue)
+        Assert.Equal(110.0, lDay.ActualCost)
+        Assert.Equal(0.0, lOtherDay.PlannedValue)
+    End Sub
+
+#End Region
+
+End Class
