@@ -449,7 +449,7 @@ Partial Public Class cDalreliaProject
     ''' (a day or a row) of overflow. For example: 30 days of 0.4 inch at scale 1 on 10 inch pages
     ''' need 2 pages; 25.5 days need 1.
     ''' </summary>
-    Private Function PrintPagesFor(ByVal pChartInches As Single, ByVal pUnitInches As Single, _
+    Public Shared Function PrintPagesFor(ByVal pChartInches As Single, ByVal pUnitInches As Single, _
                                    ByVal pScale As Single, ByVal pPageInches As Single) As Integer
         If pPageInches <= 0 Or pScale <= 0 Then Return 1
         Dim lPages As Integer = CInt(Math.Ceiling((pChartInches - pUnitInches / 2) * pScale / pPageInches))
