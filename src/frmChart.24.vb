@@ -161,6 +161,9 @@ Partial Public Class frmChart
         MainModule.ofMain.SetActiveProject(mProject)
 
         UpdateToolBars()
+        ' The near-critical box must hold a number: its Validating refuses any other text, which
+        ' would refuse closing the chart.
+        txtDisplayNearCritical.Text = mDisplayNearCritical.ToString
 
     End Sub
 

@@ -281,6 +281,27 @@ Partial Public Class frmResourcesEdit
         Next
     End Sub
 
+    ''' <summary>
+    ''' The tree draws its own labels (DrawMode OwnerDrawText): categories in bold, resources with a
+    ''' bar of their fill colour under the name, the selected node highlighted.
+    ''' </summary>
+    Private Sub tvwResources_DrawNode(ByVal sender As Object, ByVal e As System.Windows.Forms.DrawTreeNodeEventArgs) Handles tvwResources.DrawNode
+        If e.Bounds.IsEmpty Then Exit Sub
+        Dim lFont As Font = e.Node.NodeFont
+        If lFont Is Nothing Then lFont = tvwResources.Font
+        Dim lTextColor As Color = tvwResources.ForeColor
+        If (e.State And TreeNodeStates.Selected) <> 0 Then
+            e.Graphics.FillRectangle(SystemBrushes.Highlight, e.Bounds)
+            lTextColor = SystemColors.HighlightText
+        End If
+        TextRenderer.DrawText(e.Graphics, e.Node.Text, lFont, e.Bounds, lTextColor, TextFormatFlags.VerticalCenter Or TextFormatFlags.Left Or TextFormatFlags.NoPrefix)
+        If TypeOf e.Node.Tag Is cResource Then
+            Using lBrush As New SolidBrush(CType(e.Node.Tag, cResource).FillColor)
+                e.Graphics.FillRectangle(lBrush, e.Bounds.X, e.Bounds.Bottom - 3, e.Bounds.Width, 3)
+            End Using
+        End If
+    End Sub
+
     Private Sub tvwResources_AfterSelect(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles tvwResources.AfterSelect
         If e.Node Is Nothing Then Exit Sub
         If TypeOf e.Node.Tag Is cResource Then

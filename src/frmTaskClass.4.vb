@@ -373,6 +373,9 @@ Partial Public Class frmTaskClass
 
 #Region "Form and Buttons"
 
+    ''' <summary>
+    ''' The dialog is loaded once it is shown: from then on the change handlers act.
+    ''' </summary>
     Private Sub frmTaskClass_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         If ofMain IsNot Nothing Then
             Me.Top = CInt(ofMain.Top + ofMain.Height / 2 - Me.Height / 2)
@@ -380,14 +383,14 @@ Partial Public Class frmTaskClass
         End If
         LoadDialogSettingsFromFile(Me, True, True, True)
         LoadToolTips()
+        bFormLoaded = True
     End Sub
 
     ''' <summary>
-    ''' The dialog is loaded once it is first shown: from then on the change handlers act.
+    ''' Coming back to the dialog puts the focus on OK, as after every edit.
     ''' </summary>
     Private Sub frmTaskClass_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
-        If bFormLoaded Then Exit Sub
-        bFormLoaded = True
+        If Not bFormLoaded Then Exit Sub
         btnOK.Focus()
     End Sub
 

@@ -106,10 +106,10 @@ Public Class StartTests
     <Fact>
     Public Sub OnTheThirtyFirstDayTheEvaluationCannotBeContinued()
         WriteEvaluationFirstDay(Today.AddDays(-30))
-        Dim lContinueStillOpen As Boolean = False
+        Dim lOpenAfterContinue As Boolean = False
         mSteps.Enqueue(Function() ClickOnDialog("btnContinue"))
         mSteps.Enqueue(Function()
-                           lContinueStillOpen = Not FindEvaluationDialog() Is Nothing
+                           lOpenAfterContinue = Not FindEvaluationDialog() Is Nothing
                            Return True
                        End Function)
         mSteps.Enqueue(Function() ClickOnDialog("btnExit"))
@@ -117,7 +117,7 @@ Public Class StartTests
         Dim lMain As frmMain = RunProgram()
 
         Assert.True(mEvaluationDialogShown)
-        Assert.True(lContinueStillOpen)
+        Assert.True(lOpenAfterContinue)
         Assert.False(MainModule.bValidEval)
         Assert.Null(lMain)
     End Sub
