@@ -19,6 +19,7 @@ Partial Public Class frmPrintZone
             mProperties = mProject.Properties
 
             mPrintZone = mChart.SelectedPrintZone
+            InitForm()
 
             ' A stored location that is empty takes the form's current position, and negative
             ' coordinates are pulled back to 10 so the window opens on screen.

@@ -303,6 +303,8 @@ Partial Public Class frmResourcesEdit
     End Sub
 
     Private Sub tvwResources_AfterSelect(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles tvwResources.AfterSelect
+        ' DisplayResources selects the node again while it rebuilds the tree.
+        If bFormUpdating Then Exit Sub
         If e.Node Is Nothing Then Exit Sub
         If TypeOf e.Node.Tag Is cResource Then
             mSelectedResource = CType(e.Node.Tag, cResource)
