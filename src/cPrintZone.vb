@@ -846,6 +846,8 @@ Imports System.Drawing.Drawing2D
                 mPrintProject.PrinterSettings.PrintToFile = False
             End If
 
+            ' Mono's preview leaves its preview controller on the document it showed.
+            If mPrintProject.PrintController.IsPreview Then mPrintProject.PrintController = New StandardPrintController
             mPrintProject.Print()
 
         Catch ex As Exception
@@ -883,6 +885,7 @@ Imports System.Drawing.Drawing2D
 
             PrintPreview.BringToFront()
             PrintPreview.TopLevel = True
+            JoinPreviewPrintButton(PrintPreview)
             PrintPreview.ShowDialog()
 
             PrintPreview = Nothing
@@ -894,6 +897,23 @@ Imports System.Drawing.Drawing2D
 
         End Try
 
+    End Sub
+
+    ''' <summary>
+    ''' Mono's print preview dialog leaves the Print button of its tool bar without action (it
+    ''' writes "do print here"), so the zone is printed from here when that button, the first of the
+    ''' tool bar, is clicked. The .NET dialog has a ToolStrip and no ToolBar, and nothing is joined.
+    ''' </summary>
+    Private Sub JoinPreviewPrintButton(ByVal pPreviewDialog As PrintPreviewDialog)
+        For Each lControl As Control In pPreviewDialog.Controls
+            If TypeOf lControl Is ToolBar Then
+                AddHandler CType(lControl, ToolBar).ButtonClick, AddressOf PreviewToolBar_ButtonClick
+            End If
+        Next
+    End Sub
+
+    Private Sub PreviewToolBar_ButtonClick(ByVal sender As Object, ByVal e As ToolBarButtonClickEventArgs)
+        If CType(sender, ToolBar).Buttons.IndexOf(e.Button) = 0 Then Print()
     End Sub
 
     Private Sub InitPrinterSettings()

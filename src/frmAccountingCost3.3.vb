@@ -123,7 +123,11 @@ Partial Public Class frmAccountingCost3
         Dim bHasTask As Boolean = mTask IsNot Nothing
         gbxTaskAccountingValues.Enabled = bHasTask
         txtTaskAccountNumber.Enabled = bHasTask
-        If Not bHasTask Then Exit Sub
+        If Not bHasTask Then
+            lblTaskPlannedValueTable.Visible = False
+            lblTaskActualCostTable.Visible = False
+            Exit Sub
+        End If
 
         With mTask
             txtTaskName.Text = .IDstr & ": " & .Name
@@ -167,7 +171,11 @@ Partial Public Class frmAccountingCost3
         Dim bHasBand As Boolean = mBand IsNot Nothing
         gbxBandAccountingValues.Enabled = bHasBand
         txtBandAccountNumber.Enabled = bHasBand
-        If Not bHasBand Then Exit Sub
+        If Not bHasBand Then
+            lblBandPlannedValueTable.Visible = False
+            lblBandActualCostTable.Visible = False
+            Exit Sub
+        End If
 
         With mBand
             txtBandName.Text = .Name
@@ -450,6 +458,11 @@ Partial Public Class frmAccountingCost3
         End If
     End Sub
 
+    Private Function HasOwner(ByVal pTextBox As TextBox) As Boolean
+        If pTextBox.Name.StartsWith("txtBand") Then Return mBand IsNot Nothing
+        Return mTask IsNot Nothing
+    End Function
+
     Private Function IsCostBox(ByVal pTextBox As TextBox) As Boolean
         Return pTextBox Is txtBandPlannedValue Or pTextBox Is txtBandActualCost Or pTextBox Is txtBandResourceActualCost _
             Or pTextBox Is txtTaskPlannedValue Or pTextBox Is txtTaskActualCost Or pTextBox Is txtTaskResourceActualCost
@@ -461,7 +474,7 @@ Partial Public Class frmAccountingCost3
     ''' </summary>
     Private Sub txtCost_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtBandActualCost.Validating, txtBandPlannedValue.Validating, txtBandResourceActualCost.Validating, txtTaskPlannedValue.Validating, txtTaskActualCost.Validating, txtTaskResourceActualCost.Validating
         Dim lTextBox As TextBox = CType(sender, TextBox)
-        If lTextBox.ReadOnly Then Exit Sub
+        If lTextBox.ReadOnly Or Not HasOwner(lTextBox) Then Exit Sub
 
         If Not IsNumeric(lTextBox.Text) Then
             If lTextBox Is txtBandPlannedValue Or lTextBox Is txtTaskPlannedValue Then
@@ -559,7 +572,7 @@ Partial Public Class frmAccountingCost3
     ''' </summary>
     Private Sub txtAccrualDate_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtBandAccrualDate.Validating, txtTaskAccrualDate.Validating
         Dim lTextBox As TextBox = CType(sender, TextBox)
-        If lTextBox.ReadOnly Then Exit Sub
+        If lTextBox.ReadOnly Or Not HasOwner(lTextBox) Then Exit Sub
 
         Dim sError As String = ""
         If lTextBox.Text.Trim = "" Then

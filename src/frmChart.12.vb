@@ -325,7 +325,7 @@ Partial Public Class frmChart
 
    End Sub
 
-   Private Sub cmuTaskNameProperties_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmuTaskPropertiesActivityName.Click
+   Private Sub cmuTaskNameProperties_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmuTaskPropertiesActivityName.Click, cmuTaskNameProperties.Click
       Dim ofProperties As frmPropertiesName
       Dim bMulti As Boolean
 

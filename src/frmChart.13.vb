@@ -704,7 +704,7 @@ Partial Public Class frmChart
 #Region " Link ToolBar "
 
   Private Sub tsiDefaultLinkSS_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsiDefaultLinkSS.Click, tsiDefaultLinkSF.Click,
-           tsiDefaultLinkFS.Click, tsiDefaultLinkFF.Click, cmuLinkSS.Click, cmuLinkSF.Click, cmuLinkFS.Click, cmuLinkFF.Click
+           tsiDefaultLinkFS.Click, tsiDefaultLinkFF.Click, cmuLinkSS.Click, cmuLinkSF.Click, cmuLinkFS.Click, cmuLinkFF.Click, mnuChartLinkTypeFF.Click, mnuChartLinkTypeFS.Click, mnuChartLinkTypeSF.Click, mnuChartLinkTypeSS.Click
 
     ' Every item wired here must carry an eRelationType in its Tag. A multi-selection of links
     ' takes precedence over the single selected link.

@@ -17,7 +17,7 @@ Partial Public Class frmChart
 
 #Region " Accounting Reports "
 
-    Private Sub mnuViewReportAccountingByQuarter_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuViewReportAccountingByQuarter.Click, mnuViewReportAccountingByQuarterGraph.Click
+    Private Sub mnuViewReportAccountingByQuarter_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuViewReportAccountingByQuarterGraph.Click
         Me.Cursor = Cursors.WaitCursor
         ' Assignments are updated before accounting values are set, so the report uses the current
         ' resource assignments.
@@ -924,7 +924,7 @@ Partial Public Class frmChart
     ''' each Tag must convert with CInt.
     ''' </summary>
     Private Sub tsiDisplayLinksFSLimitAll_Click(ByVal sender As System.Object, _
-            ByVal e As System.EventArgs) Handles tsiDisplayLinksFSLimitNone.Click, tsiDisplayLinksFSLimit002.Click, tsiDisplayLinksFSLimit003.Click, tsiDisplayLinksFSLimit004.Click, tsiDisplayLinksFSLimit005.Click
+            ByVal e As System.EventArgs) Handles tsiDisplayLinksFSLimitNone.Click, tsiDisplayLinksFSLimit002.Click, tsiDisplayLinksFSLimit003.Click, tsiDisplayLinksFSLimit004.Click, tsiDisplayLinksFSLimit005.Click, tsiDisplayLinksFSLimit010.Click, tsiDisplayLinksFSLimit015.Click, tsiDisplayLinksFSLimit030.Click, tsiDisplayLinksFSLimit060.Click, tsiDisplayLinksFSLimit090.Click, tsiDisplayLinksFSLimit120.Click, tsiDisplayLinksFSLimit180.Click, tsiDisplayLinksFSLimit365.Click
 
         Dim dayLim As Integer = 0
         Dim t As ToolStripMenuItem = CType(sender, ToolStripMenuItem)

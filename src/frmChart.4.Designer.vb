@@ -179,7 +179,7 @@ Partial Class frmChart
         Me.mnuSearchResourcesByName.Size = New System.Drawing.Size(178, 22)
         Me.mnuSearchResourcesByName.Text = "Resources by Name"
         Me.mnuSearchResourcesByName.ToolTipText = "Search Resources by Name"
-        Me.mnuSearchResourcesByName.Visible = False
+        Me.mnuSearchResourcesByName.Visible = True
         '
         'mnuSearchCombined
         '

@@ -217,7 +217,7 @@ Partial Public Class frmChart
     End Sub
 
 
-    Private Sub cmuChartPasteTask_Click(sender As Object, e As EventArgs) Handles cmuChartPasteTask.Click
+    Private Sub cmuChartPasteTask_Click(sender As Object, e As EventArgs) Handles cmuChartPasteTask.Click, cmuTaskPaste.Click, cmuPasteTasksBtn.Click
         If mChartRows.AllRowsExpanded Then
             ' A user restriction is checked first. Checkout is required only when the project
             ' demands check out and check in.
@@ -452,7 +452,7 @@ Partial Public Class frmChart
     ''' One handler serves the toolbar, context and main menu items. All of their check marks are
     ''' set from the project flag, so they agree whichever one was clicked.
     ''' </summary>
-    Private Sub tsbBandDisplaySummaryBar_Click(sender As Object, e As EventArgs) Handles tsbBandDisplaySummaryBar.Click, cmuBandDisplaySummaryBar.Click, cmuChartDisplayBandSummaryBars.Click
+    Private Sub tsbBandDisplaySummaryBar_Click(sender As Object, e As EventArgs) Handles tsbBandDisplaySummaryBar.Click, cmuBandDisplaySummaryBar.Click, cmuChartDisplayBandSummaryBars.Click, mnuChartDisplayBandSummaryTasks.Click
         If mProject.PropertiesChart.DisplayBandSummaryBars Then
             mProject.PropertiesChart.DisplayBandSummaryBars = False
             tsbBandDisplaySummaryBar.Checked = False

@@ -52,6 +52,7 @@ Partial Public Class frmPrintZone
             End If
             prtProjectPreViewDialog.TopLevel = True
             prtProjectPreViewDialog.BringToFront()
+            JoinPreviewPrintButton(prtProjectPreViewDialog)
             lPrinterDefaultsDialogResult = prtProjectPreViewDialog.ShowDialog()
             ' Re-shows this dialog once the modal preview returns.
             Me.Show()
@@ -70,6 +71,27 @@ Partial Public Class frmPrintZone
         Me.Cursor = lCursor
         lPrintZone = Nothing
     End Sub
+    ''' <summary>
+    ''' Mono's print preview dialog leaves the Print button of its tool bar without action (it
+    ''' writes "do print here"), so the zone shown is printed from here when that button, the first
+    ''' of the tool bar, is clicked. The dialog is kept for the next zone, so the handler is joined
+    ''' once. The .NET dialog has a ToolStrip and no ToolBar, and nothing is joined.
+    ''' </summary>
+    Private Sub JoinPreviewPrintButton(ByVal pPreviewDialog As PrintPreviewDialog)
+        For Each lControl As Control In pPreviewDialog.Controls
+            If TypeOf lControl Is ToolBar Then
+                RemoveHandler CType(lControl, ToolBar).ButtonClick, AddressOf PreviewToolBar_ButtonClick
+                AddHandler CType(lControl, ToolBar).ButtonClick, AddressOf PreviewToolBar_ButtonClick
+            End If
+        Next
+    End Sub
+
+    Private Sub PreviewToolBar_ButtonClick(ByVal sender As Object, ByVal e As ToolBarButtonClickEventArgs)
+        If CType(sender, ToolBar).Buttons.IndexOf(e.Button) <> 0 Then Exit Sub
+        If mPrintZone Is Nothing Then Exit Sub
+        mPrintZone.Print()
+    End Sub
+
     Public Sub SetPrintGlobals()
         ' With no chart, sPrinting stays False and the row mode is left unchanged.
         If mProject.ofChart Is Nothing Then Return

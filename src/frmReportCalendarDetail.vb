@@ -49,9 +49,10 @@ Public Class frmReportCalendarDetail
         Me.tableProjectsBindingSource.DataMember = Me.dsCalendar.Projects.TableName
 
         ' Boolean.ToString in the handlers yields "True" or "False", matching these literals.
-        Dim rp(1) As ReportParameter
+        Dim rp(2) As ReportParameter
         rp(0) = New ReportParameter("ReportIncludeWorkdays", "True")
         rp(1) = New ReportParameter("ReportIncludeHolidays", "True")
+        rp(2) = New ReportParameter("ReportIncludeNoWorkNonHolidays", "True")
         Me.ReportViewer1.LocalReport.SetParameters(rp)
 
         Me.ReportViewer1.RefreshReport()

@@ -37,6 +37,9 @@ Public Class frmReportResourceAssignments
         Me.ResourcesBindingSource.DataSource = Me.dsResources
         Me.ResourcesBindingSource.DataMember = "Resources"
 
+        Me.CategoriesBindingSource.DataSource = Me.dsResources
+        Me.CategoriesBindingSource.DataMember = "Categories"
+
         Me.BandAssignmentsBindingSource.DataSource = Me.dsResources
         Me.BandAssignmentsBindingSource.DataMember = "BandAssignments"
 

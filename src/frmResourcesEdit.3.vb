@@ -338,6 +338,7 @@ Partial Public Class frmResourcesEdit
 
         mProject.Resources.UpdateAssignments()
         DisplayResources()
+        DisplaySelectedResource()
         UpdateSelectedResourceAssignmentDisplay()
         mProject.ProjChart.pbxChartRefresh()
     End Sub

@@ -80,7 +80,7 @@ Partial Public Class frmTaskClass
         bFormLoaded = bWasLoaded
         bNeedToSaveChanges = False
         btnApply.Enabled = False
-        Me.Refresh()
+        RefreshPreviews()
     End Sub
 
     ''' <summary>
@@ -722,7 +722,18 @@ Partial Public Class frmTaskClass
             SetNeedToSaveChanges()
         End If
         btnOK.Focus()
-        Me.Refresh()
+        RefreshPreviews()
+    End Sub
+
+    ''' <summary>
+    ''' Repaints the five previews, which draw from the temporary values.
+    ''' </summary>
+    Private Sub RefreshPreviews()
+        pbxTaskLineStyle.Refresh()
+        pbxTaskProgressLineStyle.Refresh()
+        pbxTaskName.Refresh()
+        pbxMileStoneName.Refresh()
+        pbxMileStoneBorderLineStyle.Refresh()
     End Sub
 
     ''' <summary>

@@ -3,11 +3,11 @@ Imports System.Xml
 
 ''' <summary>
 ''' Writes a project as a Primavera P6 XML file, 6.2 or 7, in the shape moduleP6 reads back: a
-''' BusinessObjects root in the version's namespace holding one Project with its WBS, Activity and
-''' Relationship records, and a Calendar with the holidays. Durations and lags are written in the
-''' units of the P6 import settings (P6ActivityDurationUnits, P6RelationLagUnits), and 6.2 relation
-''' types as the numeric codes of those settings, so an import with the same settings gives the
-''' same activities and links.
+''' BusinessObjects (6.2) or APIBusinessObjects (7) root in the version's namespace holding one
+''' Project with its WBS, Activity and Relationship records, and a Calendar with the holidays.
+''' Durations and lags are written in the units of the P6 import settings (P6ActivityDurationUnits,
+''' P6RelationLagUnits), and 6.2 relation types as the numeric codes of those settings, so an
+''' import with the same settings gives the same activities and links.
 ''' </summary>
 Module moduleP6Export
     Private Const P6v2Namespace As String = "http://schemas.primavera.com/2008/API/6.2/prmbo"
@@ -64,7 +64,7 @@ Module moduleP6Export
     End Sub
 
     ''' <summary>
-    ''' Writes the BusinessObjects element. The first band is the project's own band: its
+    ''' Writes the root element. The first band is the project's own band: its
     ''' activities point to the project's WBS ObjectId and its name becomes the project Id, so the
     ''' import puts them back in its first band. Every other band is one WBS record whose ObjectId
     ''' is the band ID. Activities carry the task ID as ObjectId, which links refer to.
@@ -80,7 +80,12 @@ Module moduleP6Export
         tProjectObjectId += 1
 
         With pXmlTextWriter
-            .WriteStartElement("BusinessObjects", pNamespace)
+            ' P6 7 names its root APIBusinessObjects, where 6.2 has BusinessObjects.
+            If pNamespace = P6v7Namespace Then
+                .WriteStartElement("APIBusinessObjects", pNamespace)
+            Else
+                .WriteStartElement("BusinessObjects", pNamespace)
+            End If
             .WriteStartElement("Project")
             WriteXmlStringElement(pXmlTextWriter, "ObjectId", tProjectObjectId.ToString)
             If tRootBand IsNot Nothing Then

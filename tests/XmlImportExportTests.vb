@@ -1,4 +1,5 @@
 Imports System.Xml
+Imports Dalrelia.My
 
 ''' <summary>
 ''' The XML imports and exports: a project built in code is written as MS Project 2007 XML and as
@@ -12,6 +13,7 @@ Public Class XmlImportExportTests
 
     Private ReadOnly mFolder As String
     Private ReadOnly mMessages As New List(Of String)
+    Private ReadOnly mP3LinkLagDurationUnits As Integer
 
     Public Sub New()
         mFolder = Path.Combine(Path.GetTempPath(), "XmlImportExportTests-" & Guid.NewGuid().ToString("N"))
@@ -24,6 +26,9 @@ Public Class XmlImportExportTests
             MainModule.sPixelsYPerInch = 96
             MainModule.sPixelsYPerPoint = 96 / 72.0F
         End If
+        ' The P3 import reads its lag units from the settings; P3 lags here are in days.
+        mP3LinkLagDurationUnits = MySettingsProperty.Settings.P3LinkLagDurationUnits
+        MySettingsProperty.Settings.P3LinkLagDurationUnits = 0
         MainModule.ofMain = New frmMain
     End Sub
 
@@ -33,6 +38,7 @@ Public Class XmlImportExportTests
         Next
         MainModule.ofMain = Nothing
         MainModule.CasProj = Nothing
+        MySettingsProperty.Settings.P3LinkLagDurationUnits = mP3LinkLagDurationUnits
         Try
             Directory.Delete(mFolder, True)
         Catch ex As IOException
@@ -155,6 +161,48 @@ Public Class XmlImportExportTests
         Return lText
     End Function
 
+    ''' <summary>
+    ''' A P3 map with the P3 column names, the complete ACT as activity ID and no grouping, whatever
+    ''' an earlier test left in the settings the map loads from.
+    ''' </summary>
+    Private Shared Function NewP3Map() As cP3ImportMap
+        Dim lMap As New cP3ImportMap
+        With lMap
+            .ActivityIDName = "ACT"
+            .ActivityDescriptionName = "TITLE"
+            .OriginalDurationName = "OD"
+            .RemainingDurationName = "RD"
+            .EarlyStartName = "ES"
+            .EarlyFinishName = "EF"
+            .ActualStartName = "AS"
+            .ActualFinishName = "AF"
+            .Code1Name = ""
+            .Code2Name = ""
+            .Code3Name = ""
+            .Code4Name = ""
+            .Code5Name = ""
+            .Code6Name = ""
+            .UseActivityIDSubFields = False
+            .ActivityIDFromField = eP3ActivityIDFromField.CompleteField
+            .GroupByDescription = False
+            .GroupLevel1 = eP3GroupItem.NotSelected
+            .GroupLevel2 = eP3GroupItem.NotSelected
+            .GroupLevel3 = eP3GroupItem.NotSelected
+            .GroupLevel4 = eP3GroupItem.NotSelected
+            .GroupLevel5 = eP3GroupItem.NotSelected
+            .GroupLevel6 = eP3GroupItem.NotSelected
+            .P3SuccessorRecordName = "Row"
+            .P3SuccessorPredecessorActivityIDName = "ACT"
+            .P3SuccessorActivityIDName = "SUC"
+            .P3SuccessorRelationTypeName = "REL"
+            .P3SuccessorRelationLagDaysName = "LAG"
+            .P3SuccessorIncludeRelationships = True
+            .P3SuccessorsXMLDataLocation = eP6XMLDataLocation.EmbeddedInActivitiesXMLFile
+            .P3CodeIncludeActivityCodes = False
+        End With
+        Return lMap
+    End Function
+
     Private Function WriteFile(pName As String, pWrite As Action(Of XmlTextWriter)) As String
         Dim lFile As String = Path.Combine(mFolder, pName)
         Using lStream As FileStream = File.Create(lFile)
@@ -218,22 +266,24 @@ Public Class XmlImportExportTests
     End Sub
 
     <Fact>
-    Public Sub AP6v7ExportImportsBackWithoutTheWbsWithTheSameActivitiesAndLinks()
+    Public Sub AP6v7ExportImportsBackThroughTheWbsWithTheSameActivitiesLinksAndHoliday()
         Dim lSaved As cDalreliaProject = MakeProject()
         Dim lFile As String = WriteFile("Clinic7.xml", Sub(w) moduleP6Export.WriteDalreliaProjectAsP6XML(lSaved, w, "http://xmlns.oracle.com/Primavera/P6/V7/API/BusinessObjects"))
         Dim lNs As XNamespace = "http://xmlns.oracle.com/Primavera/P6/V7/API/BusinessObjects"
         Assert.Contains(XDocument.Load(lFile).Descendants(lNs + "Type"), Function(t) t.Value = "Start to Start")
 
         Dim lMap As New cP6v7ImportMap
-        lMap.UseWbsForActivityBands = False
-        lMap.UseCustomBandGroups = False
+        lMap.UseWbsForActivityBands = True
         lMap.P6SuccessorIncludeRelationships = True
         lMap.P6SuccessorsXMLDataLocation = eP6XMLDataLocation.EmbeddedInActivitiesXMLFile
         lMap.P6CodeIncludeActivityCodes = False
         Dim lImported As cDalreliaProject = RunImport(Sub() moduleP6.OpenP6v7XMLFile(lFile, lMap))
 
         Assert.NotNull(lImported)
+        Assert.Equal("Clinic Extension", lImported.Name)
         AssertSameActivitiesAndLinks(lSaved, lImported)
+        Assert.Equal("Build", lImported.Tasks.TaskList.Single(Function(t) t.Name = "Frame").Band.Name)
+        Assert.NotNull(lImported.ProjSpan.Calendars.FirstCalendar.Holidays(#2/16/2026#))
     End Sub
 
     <Fact>
@@ -247,11 +297,9 @@ Public Class XmlImportExportTests
             "<Row><ACT>A100</ACT><SUC>A110</SUC><REL>FS</REL><LAG>1</LAG></Row>" &
             "<Row><ACT>A110</ACT><SUC>A200</SUC><REL>SS</REL><LAG>0</LAG></Row>" &
             "</Activities>")
-        Dim lMap As New cP3ImportMap
+        Dim lMap As cP3ImportMap = NewP3Map()
         lMap.Code1Name = "AREA"
         lMap.GroupLevel1 = eP3GroupItem.Code1
-        lMap.P3SuccessorIncludeRelationships = True
-        lMap.P3SuccessorsXMLDataLocation = eP6XMLDataLocation.EmbeddedInActivitiesXMLFile
         Dim lImported As cDalreliaProject = RunImport(Sub() moduleP3Xml.OpenP3XMLFile(lFile, lMap))
 
         Assert.NotNull(lImported)
@@ -296,8 +344,16 @@ Public Class XmlImportExportTests
         lFrame.Element(lNs + "ObjectId").Value = "F-1"
         lDoc.Save(lFile)
 
+        ' Read without the WBS: all activities go to the first band.
         Dim lMap As New cP6v2ImportMap
-        lMap.UseWbsForActivityBands = True
+        lMap.UseWbsForActivityBands = False
+        lMap.UseCustomBandGroups = False
+        lMap.GroupLevel1 = eP6GroupItem.None
+        lMap.GroupLevel2 = eP6GroupItem.None
+        lMap.GroupLevel3 = eP6GroupItem.None
+        lMap.GroupLevel4 = eP6GroupItem.None
+        lMap.GroupLevel5 = eP6GroupItem.None
+        lMap.GroupLevel6 = eP6GroupItem.None
         lMap.P6SuccessorIncludeRelationships = True
         lMap.P6SuccessorsXMLDataLocation = eP6XMLDataLocation.EmbeddedInActivitiesXMLFile
         lMap.P6CodeIncludeActivityCodes = False
@@ -320,9 +376,7 @@ Public Class XmlImportExportTests
             "<Row><ACT>A100</ACT><SUC>A110</SUC><REL>XX</REL><LAG>0</LAG></Row>" &
             "<Row><ACT>A110</ACT><SUC>A200</SUC><REL>FS</REL><LAG>0</LAG></Row>" &
             "</Activities>")
-        Dim lMap As New cP3ImportMap
-        lMap.P3SuccessorIncludeRelationships = True
-        lMap.P3SuccessorsXMLDataLocation = eP6XMLDataLocation.EmbeddedInActivitiesXMLFile
+        Dim lMap As cP3ImportMap = NewP3Map()
         Dim lImported As cDalreliaProject = RunImport(Sub() moduleP3Xml.OpenP3XMLFile(lFile, lMap))
 
         Assert.NotNull(lImported)
