@@ -26,7 +26,7 @@ Module moduleP3Dbf
    ''' Maps a band name to its band for code grouping within one activity import. It is cleared at
    ''' the start of ReadP3DbfTasksDataSet, so a name maps to one band per import.
    ''' </summary>
-   Private mBandNames As New SortedList(Of String, cBand)
+   Friend mBandNames As New SortedList(Of String, cBand)
    Private mBandNameList As IList(Of cBand) = mBandNames.Values
 
    ''' <summary>
