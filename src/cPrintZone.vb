@@ -902,11 +902,14 @@ Imports System.Drawing.Drawing2D
     ''' <summary>
     ''' Mono's print preview dialog leaves the Print button of its tool bar without action (it
     ''' writes "do print here"), so the zone is printed from here when that button, the first of the
-    ''' tool bar, is clicked. The .NET dialog has a ToolStrip and no ToolBar, and nothing is joined.
+    ''' tool bar, is clicked. Mono's preview also asks for a file name when the document prints to
+    ''' file; Print sets print to file again. The .NET dialog has a ToolStrip and no ToolBar, and
+    ''' nothing is joined.
     ''' </summary>
     Private Sub JoinPreviewPrintButton(ByVal pPreviewDialog As PrintPreviewDialog)
         For Each lControl As Control In pPreviewDialog.Controls
             If TypeOf lControl Is ToolBar Then
+                pPreviewDialog.Document.PrinterSettings.PrintToFile = False
                 AddHandler CType(lControl, ToolBar).ButtonClick, AddressOf PreviewToolBar_ButtonClick
             End If
         Next

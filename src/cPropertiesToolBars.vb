@@ -10,7 +10,7 @@
 
         lSource = New cPropertiesToolBars
 
-        For Each lToolBar In mToolBars.ToolBarList
+        For Each lToolBar In ToolBars.ToolBarList
             lSource.ToolBars.Add(lToolBar)
         Next
 

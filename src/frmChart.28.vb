@@ -386,6 +386,29 @@ Partial Public Class frmChart
 #Region " Display Toggles "
 
     ''' <summary>
+    ''' The display, movement and snap items of the Chart menu show the project settings when
+    ''' their submenu opens, as the View menu's items do.
+    ''' </summary>
+    Private Sub mnuChartDisplay_DropDownOpening(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuChartDisplay.DropDownOpening, mnuChartSnaps.DropDownOpening
+        With mProject.PropertiesChart
+            mnuChartDisplayNoWorkVerticalHatch.Checked = .NoWorkVertHatch
+            mnuChartDisplayDayLines.Checked = .DisplayDayLines
+            mnuChartDisplayWeekLines.Checked = .DisplayWeekLines
+            mnuChartDisplayMonthLines.Checked = .DisplayMonthLines
+            mnuChartDisplayQuarterLines.Checked = .DisplayQuarterLines
+            mnuChartDisplayYearLines.Checked = .DisplayYearLines
+            mnuChartRowBackgroundStripes.Checked = .ChartRowBackGroundStrips
+            mnuChartDisplayBandSummaryTasks.Checked = .DisplayBandSummaryBars
+            mnuChartDisplayBandSummaryTaskBackgroundColor.Checked = .BandLineBackground
+            mnuAllowStartedTaskMove.Checked = .ChartAllowStartedTasksToBeMoved
+            mnuChartDisplayOnTaskMoveMaintainWorkDuration.Checked = .OnTaskMoveKeepDurationHours
+            mnuChartSnapsWorkDays.Checked = .ChartSnapsWorkdays
+        End With
+        mnuChartMaintainIntegrityPredecessors.Checked = mProject.sChartMaintainPredecessorIntegrity
+        mnuChartMaintainIntegritySuccessors.Checked = mProject.sChartMaintainSuccessorIntegrity
+    End Sub
+
+    ''' <summary>
     ''' The display toggles below serve the toolbar button, the Chart menu item and the context
     ''' menu items of one option. Each flips the project setting and sets every check mark of the
     ''' option, the View menu's included, from it.

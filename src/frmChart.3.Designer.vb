@@ -601,7 +601,7 @@ Partial Class frmChart
         Me.mnuEditProjectUsers.Name = "mnuEditProjectUsers"
         Me.mnuEditProjectUsers.Size = New System.Drawing.Size(247, 22)
         Me.mnuEditProjectUsers.Text = "Project Users"
-        Me.mnuEditProjectUsers.Visible = False
+        Me.mnuEditProjectUsers.Visible = True
         'mnuEditResources
         Me.mnuEditResources.Image = CType(resources.GetObject("mnuEditResources.Image"), System.Drawing.Image)
         Me.mnuEditResources.MergeAction = System.Windows.Forms.MergeAction.Insert

@@ -650,7 +650,7 @@ Partial Class frmChart
         Me.cmuBandPropertiesUserRestrictions.Size = New System.Drawing.Size(205, 22)
         Me.cmuBandPropertiesUserRestrictions.Text = "Authorized Users"
         Me.cmuBandPropertiesUserRestrictions.ToolTipText = "View / Select Authorized Users of the Selected Band"
-        Me.cmuBandPropertiesUserRestrictions.Visible = False
+        Me.cmuBandPropertiesUserRestrictions.Visible = True
         '
         'cmuTask
         '

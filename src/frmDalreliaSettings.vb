@@ -2,6 +2,10 @@ Public Class frmDalreliaSettings
 
     Dim bChangingChecks As Boolean = False
     Dim mProject As cDalreliaProject
+    ''' <summary>
+    ''' The one tab the dialog shows: 0 (Users and restrictions) unless the caller names another.
+    ''' </summary>
+    Dim mDisplayTab As Integer = 0
 
     Public Sub New(ByVal pProject As cDalreliaProject, ByVal pDisplayTab As Integer)
 
@@ -11,6 +15,7 @@ Public Class frmDalreliaSettings
         ' Add any initialization after the InitializeComponent() call.
         mProject = pProject
 
+        mDisplayTab = pDisplayTab
         tabPages.SelectTab(pDisplayTab)
 
     End Sub
@@ -58,8 +63,8 @@ Public Class frmDalreliaSettings
 
         LoadProjectUsers()
 
-        ' Any other tab selection is put back to index 1, the Auto Save tab.
-        tabPages.SelectedIndex = 1
+        ' Any other tab selection is put back to the tab the caller asked for.
+        tabPages.SelectedIndex = mDisplayTab
 
         bChangingChecks = False
 
@@ -210,18 +215,17 @@ Public Class frmDalreliaSettings
     End Sub
 
     ''' <summary>
-    ''' Any tab change is reverted to index 1, so the tab passed to the constructor does not stay
-    ''' shown.
+    ''' Any tab change is reverted to the tab passed to the constructor.
     ''' </summary>
     Private Sub tabPages_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles tabPages.SelectedIndexChanged
         ' In this (misguided) form, there is one tab page always selected
-        tabPages.SelectedIndex = 1
+        tabPages.SelectedIndex = mDisplayTab
         Refresh()
     End Sub
 
     Private Sub tabPages_TabIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles tabPages.TabIndexChanged
         ' In this (misguided) form, there is one tab page always selected
-        tabPages.SelectedIndex = 1
+        tabPages.SelectedIndex = mDisplayTab
         Refresh()
 
     End Sub

@@ -302,6 +302,11 @@ Public Class frmMain
             DeleteUserLogin()
             mnuLoginLogout.Text = "Login"
         End If
+        ' The bands the user may edit follow the login.
+        If Not CasProj Is Nothing Then
+            CasProj.CheckForRestrictedEditing()
+            If Not CasProj.ProjChart Is Nothing Then CasProj.ProjChart.pbxChartRefresh()
+        End If
     End Sub
 
 #End Region

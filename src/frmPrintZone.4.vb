@@ -75,11 +75,14 @@ Partial Public Class frmPrintZone
     ''' Mono's print preview dialog leaves the Print button of its tool bar without action (it
     ''' writes "do print here"), so the zone shown is printed from here when that button, the first
     ''' of the tool bar, is clicked. The dialog is kept for the next zone, so the handler is joined
-    ''' once. The .NET dialog has a ToolStrip and no ToolBar, and nothing is joined.
+    ''' once. Mono's preview also asks for a file name when the document prints to file; the zone's
+    ''' Print sets print to file again. The .NET dialog has a ToolStrip and no ToolBar, and nothing
+    ''' is joined.
     ''' </summary>
     Private Sub JoinPreviewPrintButton(ByVal pPreviewDialog As PrintPreviewDialog)
         For Each lControl As Control In pPreviewDialog.Controls
             If TypeOf lControl Is ToolBar Then
+                pPreviewDialog.Document.PrinterSettings.PrintToFile = False
                 RemoveHandler CType(lControl, ToolBar).ButtonClick, AddressOf PreviewToolBar_ButtonClick
                 AddHandler CType(lControl, ToolBar).ButtonClick, AddressOf PreviewToolBar_ButtonClick
             End If

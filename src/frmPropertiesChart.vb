@@ -169,7 +169,8 @@ Public Class frmPropertiesChart
         txtName.Text = tPropertiesChart.Name
         For Each lControl As Control In tlpColors.Controls
             If TypeOf lControl Is TextBox Then
-                lControl.BackColor = CType(CallByName(tPropertiesChart, CStr(lControl.Tag), CallType.Get), Color)
+                ' A swatch shows the colour without its transparency (a text box cannot be see-through).
+                lControl.BackColor = Color.FromArgb(255, CType(CallByName(tPropertiesChart, CStr(lControl.Tag), CallType.Get), Color))
             ElseIf TypeOf lControl Is FlowLayoutPanel Then
                 For Each lInner As Control In lControl.Controls
                     If TypeOf lInner Is NumericUpDown Then SetNumericValue(CType(lInner, NumericUpDown))

@@ -18,8 +18,8 @@ Public Class frmSelectDate
 
     Private Sub mvwCal_DateChanged(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DateRangeEventArgs) Handles mvwCal.DateChanged
         ' Re-selecting only e.Start turns a dragged range into its first day, so one date is
-        ' always selected.
-        mvwCal.SetDate(e.Start.Date)
+        ' always selected. A single day is left as it is: SetDate raises DateChanged again.
+        If e.End.Date <> e.Start.Date Then mvwCal.SetDate(e.Start.Date)
     End Sub
 
 
