@@ -377,7 +377,8 @@ Partial Public Class colTasks : Implements IComparer(Of String)
     Public Sub SetMilestonePropertiesForClass(ByVal pClassGUID As String, ByVal pMilestoneProperties As cPropertiesMileStone)
         For Each lTask As cTask In mTaskList
             Dim lFound As Boolean = lTask.Properties.globalID = pClassGUID
-            If lFound Then
+            ' A loaded activity that is no milestone has no milestone properties of its own.
+            If lFound AndAlso lTask.PropertiesMileStone IsNot Nothing Then
                 lTask.PropertiesMileStone.SetPropertiesEqual(pMilestoneProperties)
             End If
         Next

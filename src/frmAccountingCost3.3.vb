@@ -45,6 +45,8 @@ Partial Public Class frmAccountingCost3
     Public Sub DisplayTask(ByVal pTask As cTask, ByVal pSelect As Boolean)
         If pTask Is Nothing Then Exit Sub
 
+        ' A value still being typed belongs to the activity or band shown so far.
+        If bFormLoaded Then Me.ValidateChildren()
         mTask = pTask
         mLastTask = pTask
         If pTask.Band IsNot Nothing Then
@@ -70,6 +72,7 @@ Partial Public Class frmAccountingCost3
     Public Sub DisplayBand(ByVal pBand As cBand, ByVal pSelect As Boolean)
         If pBand Is Nothing Then Exit Sub
 
+        If bFormLoaded Then Me.ValidateChildren()
         mBand = pBand
         mLastBand = pBand
         mEditBand = True
@@ -301,7 +304,7 @@ Partial Public Class frmAccountingCost3
     ''' A value still being typed is validated and kept before the window closes.
     ''' </summary>
     Private Sub frmAccountingCost3_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        Me.Validate()
+        Me.ValidateChildren()
         SaveDialogSettingsToFile(Me)
     End Sub
 
@@ -311,7 +314,7 @@ Partial Public Class frmAccountingCost3
     ''' </summary>
     Private Sub frmAccountingCost3_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Leave, Me.LostFocus
         If Not bFormLoaded Then Exit Sub
-        Me.Validate()
+        Me.ValidateChildren()
     End Sub
 
     Private Sub btnTopmost_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTopmost.Click
@@ -404,7 +407,7 @@ Partial Public Class frmAccountingCost3
     ''' </summary>
     Private Sub btnTaskActualCostTable_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTaskActualCostTable.Click
         If mTask Is Nothing Then Exit Sub
-        Me.Validate()
+        Me.ValidateChildren()
         Dim lTable As New frmTaskActualCosts(mProject, mProject.Tasks, mTask)
         lTable.ShowDialog(Me)
         ValuesChanged()
@@ -412,7 +415,7 @@ Partial Public Class frmAccountingCost3
 
     Private Sub btnTaskPlannedValueTable_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTaskPlannedValueTable.Click
         If mTask Is Nothing Then Exit Sub
-        Me.Validate()
+        Me.ValidateChildren()
         Dim lTable As New frmTaskPlannedValues(mProject, mProject.Tasks, mTask)
         lTable.ShowDialog(Me)
         ValuesChanged()
@@ -420,7 +423,7 @@ Partial Public Class frmAccountingCost3
 
     Private Sub btnBandPlannedValueTable_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBandPlannedValueTable.Click
         If mBand Is Nothing Then Exit Sub
-        Me.Validate()
+        Me.ValidateChildren()
         Dim lTable As New frmBandPlannedValues(mProject, mProject.Bands, mBand)
         lTable.ShowDialog(Me)
         ValuesChanged()
@@ -494,7 +497,9 @@ Partial Public Class frmAccountingCost3
     Private Sub txtCost_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtBandActualCost.Validated, txtBandPlannedValue.Validated, txtBandResourceActualCost.Validated, txtTaskPlannedValue.Validated, txtTaskActualCost.Validated, txtTaskResourceActualCost.Validated
         If Not bFormLoaded Then Exit Sub
         Dim lTextBox As TextBox = CType(sender, TextBox)
-        If lTextBox.ReadOnly Then Exit Sub
+        ' Every box is validated when the window closes, so only an amount typed (Modified) for a
+        ' shown band or activity is kept; a shown amount may be rounded to whole units.
+        If lTextBox.ReadOnly Or Not lTextBox.Modified Or Not HasOwner(lTextBox) Or Not IsNumeric(lTextBox.Text) Then Exit Sub
 
         Dim lValue As Single = CSng(lTextBox.Text)
         Select Case lTextBox.Name
@@ -524,23 +529,34 @@ Partial Public Class frmAccountingCost3
 
     ''' <summary>
     ''' Leaving a cost box shows the typed amount in the cost format. With a mouse click this comes
-    ''' before validation, so the typed number itself is formatted, not the stored one.
+    ''' before validation, so the typed number itself is formatted, not the stored one: an amount
+    ''' with cents keeps them, and the box stays marked as typed.
     ''' </summary>
     Private Sub txtCost_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtBandActualCost.LostFocus, txtBandPlannedValue.LostFocus, txtTaskPlannedValue.LostFocus, txtTaskActualCost.LostFocus
         If Not bFormLoaded Then Exit Sub
         Dim lTextBox As TextBox = CType(sender, TextBox)
         If lTextBox.ReadOnly Or Not IsNumeric(lTextBox.Text) Then Exit Sub
 
+        Dim lDecimal As CheckBox
         Select Case lTextBox.Name
             Case "txtBandPlannedValue"
-                lTextBox.Text = CostText(CSng(lTextBox.Text), chkBandPlannedValueDecimal)
+                lDecimal = chkBandPlannedValueDecimal
             Case "txtBandActualCost"
-                lTextBox.Text = CostText(CSng(lTextBox.Text), chkBandActualCostDecimal)
+                lDecimal = chkBandActualCostDecimal
             Case "txtTaskPlannedValue"
-                lTextBox.Text = CostText(CSng(lTextBox.Text), chkTaskPlannedValueDecimal)
-            Case "txtTaskActualCost"
-                lTextBox.Text = CostText(CSng(lTextBox.Text), chkTaskActualCostDecimal)
+                lDecimal = chkTaskPlannedValueDecimal
+            Case Else
+                lDecimal = chkTaskActualCostDecimal
         End Select
+
+        Dim lValue As Single = CSng(lTextBox.Text)
+        Dim bModified As Boolean = lTextBox.Modified
+        If lValue <> Math.Round(lValue) Then
+            lTextBox.Text = lValue.ToString("#,0.00")
+        Else
+            lTextBox.Text = CostText(lValue, lDecimal)
+        End If
+        lTextBox.Modified = bModified
     End Sub
 
 #End Region
@@ -598,10 +614,10 @@ Partial Public Class frmAccountingCost3
     Private Sub txtAccrualDate_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtBandAccrualDate.Validated, txtTaskAccrualDate.Validated
         If Not bFormLoaded Then Exit Sub
         Dim lTextBox As TextBox = CType(sender, TextBox)
-        If lTextBox.ReadOnly Then Exit Sub
+        If lTextBox.ReadOnly Or Not lTextBox.Modified Or Not HasOwner(lTextBox) Then Exit Sub
 
         Dim lDay As cCalendarDay = Nothing
-        If lTextBox.Text.Trim <> "" Then lDay = mProject.ProjSpan.Day(CDate(lTextBox.Text))
+        If IsDate(lTextBox.Text) Then lDay = mProject.ProjSpan.Day(CDate(lTextBox.Text))
 
         If lTextBox Is txtTaskAccrualDate Then
             If mTask Is Nothing OrElse mTask.AccrualDay Is lDay Then Exit Sub

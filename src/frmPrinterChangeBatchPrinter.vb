@@ -139,6 +139,9 @@ Public Class frmPrinterChangeBatchPrinter
                                 'Set the New Page Size stored as a Name in the Combo and lvwItem.SubItem.
                                 'Get the new PageSize from the mPageSizes collection (which was loaded with both the Standard and Custom Page Sizes)
                                 objPrintZone.PageSize = mPageSizes.Item(CStr(cboPageSize.SelectedItem))
+                                ' As the zone dialog does on a new paper: the print area, then the spans and scales.
+                                objPrintZone.ResetPrintPageArea()
+                                objPrintZone.SetDayRowScale()
                                 ' Subitem 3 is the Printer column and 4 is PageSize, following the
                                 ' column order #, Batch, Name, Printer, PageSize.
                                 lvwItem.SubItems(3).Text = NewPrinterName

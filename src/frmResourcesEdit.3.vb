@@ -401,18 +401,6 @@ Partial Public Class frmResourcesEdit
         End If
     End Sub
 
-    ''' <summary>
-    ''' The chart calls this when another activity or band is selected while the window is open.
-    ''' </summary>
-    Public Sub SetAssignmentTarget(ByVal pTask As cTask, ByVal pBand As cBand)
-        mTask = pTask
-        mBand = pBand
-        If Not bFormLoaded Then Exit Sub
-        SetFormTitle()
-        DisplayResources()
-        UpdateSelectedResourceAssignmentDisplay()
-    End Sub
-
     Private Sub tvwResources_AfterLabelEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.NodeLabelEditEventArgs) Handles tvwResources.AfterLabelEdit
         tvwResources.LabelEdit = False
         If e.Label Is Nothing Then Exit Sub
@@ -718,18 +706,41 @@ Partial Public Class frmResourcesEdit
 
 #Region "Files"
 
+    ''' <summary>
+    ''' Resources and categories saved with Save as are read back into the project; the file
+    ''' saved as default (Resources.crf in the project folder) is offered first.
+    ''' </summary>
     Private Sub mnuFileOpen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFileOpen.Click
-        mResources.LoadResourcesFromFile(mProject, mResourceCategories)
+        OpenFileDialog.Filter = "Dalrelia Resource Files (*.crf)|*.crf|All Files (*.*)|*.*"
+        OpenFileDialog.InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\" & My.Settings.DalreliaProjectDefaultDirectory
+        OpenFileDialog.FileName = "Resources.crf"
+        If OpenFileDialog.ShowDialog <> DialogResult.OK Then Exit Sub
+        mResources.LoadResourcesFromFile(mProject, mResourceCategories, OpenFileDialog.FileName)
         DisplayResources()
         mProject.ProjChart.pbxChartRefresh()
     End Sub
 
     Private Sub mnuSaveAs_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSaveAs.Click
-        mResources.SaveResourcesToFile(mResourceCategories)
+        SaveFileDialog.Filter = "Dalrelia Resource Files (*.crf)|*.crf|All Files (*.*)|*.*"
+        SaveFileDialog.DefaultExt = "crf"
+        SaveFileDialog.InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.Personal) & "\" & My.Settings.DalreliaProjectDefaultDirectory
+        SaveFileDialog.FileName = GetFileNameFromProjectName(mProject) & "_Resources.crf"
+        If SaveFileDialog.ShowDialog <> DialogResult.OK Then Exit Sub
+        mResources.SaveResourcesToFile(mResourceCategories, SaveFileDialog.FileName)
     End Sub
 
+    ''' <summary>
+    ''' The same export as the chart's File > Export > Excel > Resources.
+    ''' </summary>
+    Private Sub mnuFileExport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFileExport.Click
+        mProject.ProjChart.mnuFileExportXlsResources.PerformClick()
+    End Sub
+
+    ''' <summary>
+    ''' The default resources file, which new projects can open (Resources.crf in the project folder).
+    ''' </summary>
     Private Sub mnuSaveAsDefault_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSaveAsDefault.Click
-        mResourceCategories.SaveResourcesToFile()
+        mResources.SaveResourcesToFile(mResourceCategories)
     End Sub
 
 #End Region

@@ -51,6 +51,7 @@ Partial Class frmSelectDateSpan
         Me.mvwStart.Location = New System.Drawing.Point(9, 28)
         Me.mvwStart.MaxSelectionCount = 1
         Me.mvwStart.Name = "mvwStart"
+        Me.mvwStart.Size = New System.Drawing.Size(227, 162)
         Me.mvwStart.TabIndex = 1
         '
         'mvwStop
@@ -58,6 +59,7 @@ Partial Class frmSelectDateSpan
         Me.mvwStop.Location = New System.Drawing.Point(249, 28)
         Me.mvwStop.MaxSelectionCount = 1
         Me.mvwStop.Name = "mvwStop"
+        Me.mvwStop.Size = New System.Drawing.Size(227, 162)
         Me.mvwStop.TabIndex = 3
         '
         'cmdOK

@@ -269,12 +269,10 @@ Module moduleXML
 #Enable Warning CC50 ' Code Contracts: Object creation without Dispose.
                         pXmlTextWriter.WriteStartElement("Resource")
                         WriteXmlStringElement(pXmlTextWriter, "UID", Format(.ID, "0"))
-                        WriteXmlStringElement(pXmlTextWriter, "IsNull", "0")
                         WriteXmlStringElement(pXmlTextWriter, "Name", .Name)
                         WriteXmlStringElement(pXmlTextWriter, "Type", "1")
+                        WriteXmlStringElement(pXmlTextWriter, "IsNull", "0")
                         WriteXmlStringElement(pXmlTextWriter, "Group", .Category.ID.ToString)
-                        WriteXmlStringElement(pXmlTextWriter, "StandardRate", .CostRate.ToString)
-                        WriteXmlStringElement(pXmlTextWriter, "StandardRateFormat", "2")
                         ' Quantities are turned into hours through conWorkHoursPerDay. At 8 hours
                         ' a day, 5 assigned and 2 worked give Work "PT40H0M0S" and RemainingWork
                         ' "PT24H0M0S".
@@ -282,6 +280,8 @@ Module moduleXML
                         WriteXmlStringElement(pXmlTextWriter, "Work", "PT" & Format(vWork, "0") & "H0M0S")
                         Dim vRemainingWork As Single = ((.TotalQuantityAssigned - .TotalQuantityWorked) * conWorkHoursPerDay)
                         WriteXmlStringElement(pXmlTextWriter, "RemainingWork", "PT" & Format(vRemainingWork, "0") & "H0M0S")
+                        WriteXmlStringElement(pXmlTextWriter, "StandardRate", .CostRate.ToString)
+                        WriteXmlStringElement(pXmlTextWriter, "StandardRateFormat", "2")
                         pXmlTextWriter.WriteEndElement()
                     End With
                 End While
@@ -319,6 +319,13 @@ Module moduleXML
                                     WriteXmlStringElement(pXmlTextWriter, "TaskUID", Format(_TasksEnumerator.Current.ID, "0"))
                                     WriteXmlStringElement(pXmlTextWriter, "ResourceUID", Format(.Resource.ID, "0"))
                                     WriteXmlStringElement(pXmlTextWriter, "PercentWorkComplete", _TasksEnumerator.Current.PercentComplete.ToString("0"))
+                                    ' Cost is the rate times DurationHours in hundredths, so a
+                                    ' rate of 45.5 over 8 hours gives 36400. A result beyond
+                                    ' Integer range throws, and the Catch below reports it and
+                                    ' returns False.
+                                    vCost = CInt((.Resource.CostRate * _TasksEnumerator.Current.DurationHours) * 100)
+                                    WriteXmlStringElement(pXmlTextWriter, "Cost", vCost.ToString("0"))
+                                    WriteXmlStringElement(pXmlTextWriter, "Finish", Format(_TasksEnumerator.Current.Finish, "yyyy-MM-ddT17:00:00"))
                                     ' Duration is read as minutes. Whole days are folded into
                                     ' hours, so 1500 minutes becomes 1 day 1 hour, which is
                                     ' written as "PT25H0M0S". CInt rounds half to even.
@@ -326,17 +333,10 @@ Module moduleXML
                                     Dim vWorkHours As Integer = vTimeSpan.Days * 24 + vTimeSpan.Hours
                                     Dim vWork As String = "PT" & vWorkHours.ToString("0H") & vTimeSpan.Minutes.ToString("0M") & vTimeSpan.Seconds.ToString("0S")
                                     WriteXmlStringElement(pXmlTextWriter, "RegularWork", vWork)
-                                    WriteXmlStringElement(pXmlTextWriter, "Work", vWork)
                                     ' Assignment times are fixed at 08:00 for the start and 17:00
                                     ' for the finish, whatever the task's hours are.
                                     WriteXmlStringElement(pXmlTextWriter, "Start", Format(_TasksEnumerator.Current.Start, "yyyy-MM-ddT08:00:00"))
-                                    WriteXmlStringElement(pXmlTextWriter, "Finish", Format(_TasksEnumerator.Current.Finish, "yyyy-MM-ddT17:00:00"))
-                                    ' Cost is the rate times DurationHours in hundredths, so a
-                                    ' rate of 45.5 over 8 hours gives 36400. A result beyond
-                                    ' Integer range throws, and the Catch below reports it and
-                                    ' returns False.
-                                    vCost = CInt((.Resource.CostRate * _TasksEnumerator.Current.DurationHours) * 100)
-                                    WriteXmlStringElement(pXmlTextWriter, "Cost", vCost.ToString("0"))
+                                    WriteXmlStringElement(pXmlTextWriter, "Work", vWork)
                                     pXmlTextWriter.WriteEndElement()
                                 End With
                             End While
@@ -394,12 +394,12 @@ Module moduleXML
                         Else
                             WriteXmlStringElement(pXmlTextWriter, "UID", Format(.MspUniqueID, "0"))
                         End If
-                        WriteXmlStringElement(pXmlTextWriter, "IsNull", "0")
                         WriteXmlStringElement(pXmlTextWriter, "Name", .Name)
                         WriteXmlStringElement(pXmlTextWriter, "Type", "0")
+                        WriteXmlStringElement(pXmlTextWriter, "IsNull", "0")
                         WriteXmlStringElement(pXmlTextWriter, "WBS", .MspOutlineNumber)
-                        WriteXmlStringElement(pXmlTextWriter, "OutlineLevel", .MspOutlineLevel.ToString)
                         WriteXmlStringElement(pXmlTextWriter, "OutlineNumber", .MspOutlineNumber)
+                        WriteXmlStringElement(pXmlTextWriter, "OutlineLevel", .MspOutlineLevel.ToString)
                         WriteXmlStringElement(pXmlTextWriter, "Start", Format(.SpanStart, "yyyy-MM-ddT08:00:00"))
                         WriteXmlStringElement(pXmlTextWriter, "Finish", Format(.SpanEnd, "yyyy-MM-ddT17:00:00"))
                         ' The span is counted as 24 hours per work day and then flattened to
@@ -446,12 +446,12 @@ Module moduleXML
                     Else
                         WriteXmlStringElement(pXmlTextWriter, "UID", Format(.MspUniqueID, "0"))
                     End If
-                    WriteXmlStringElement(pXmlTextWriter, "IsNull", "0")
                     WriteXmlStringElement(pXmlTextWriter, "Name", .Name)
                     WriteXmlStringElement(pXmlTextWriter, "Type", "0")
+                    WriteXmlStringElement(pXmlTextWriter, "IsNull", "0")
                     WriteXmlStringElement(pXmlTextWriter, "WBS", .MspOutlineNumber)
-                    WriteXmlStringElement(pXmlTextWriter, "OutlineLevel", .MspOutlineLevel.ToString)
                     WriteXmlStringElement(pXmlTextWriter, "OutlineNumber", .MspOutlineNumber)
+                    WriteXmlStringElement(pXmlTextWriter, "OutlineLevel", .MspOutlineLevel.ToString)
                     WriteXmlStringElement(pXmlTextWriter, "Start", Format(.SpanStart, "yyyy-MM-ddT08:00:00"))
                     WriteXmlStringElement(pXmlTextWriter, "Finish", Format(.SpanEnd, "yyyy-MM-ddT17:00:00"))
 
@@ -474,8 +474,8 @@ Module moduleXML
 
 #Region " Tasks "
     ''' <summary>
-    ''' Writes each task with its dates, durations, progress, links or start constraint, and any
-    ''' imported codes.
+    ''' Writes each task with its dates, durations, progress, links or start constraint. Activity
+    ''' codes are not written: the schema has no place for them that the import reads.
     ''' </summary>
     Private Sub WriteTasksAsXML(ByVal pTasks As colTasks, ByVal pXmlTextWriter As XmlTextWriter, Optional ByVal pRow As Integer = 1)
         Dim vRow As Integer = pRow + 1
@@ -489,30 +489,23 @@ Module moduleXML
             With vTasksStartDateKey
                 pXmlTextWriter.WriteStartElement("Task")
                 WriteXmlStringElement(pXmlTextWriter, "UID", Format(.ID, "0"))
-                WriteXmlStringElement(pXmlTextWriter, "IsNull", "0")
-                WriteXmlStringElement(pXmlTextWriter, "Name", .Name)
                 WriteXmlStringElement(pXmlTextWriter, "ID", Format(.ID, "0"))
+                WriteXmlStringElement(pXmlTextWriter, "Name", .Name)
                 WriteXmlStringElement(pXmlTextWriter, "Type", "0")
+                WriteXmlStringElement(pXmlTextWriter, "IsNull", "0")
                 WriteXmlStringElement(pXmlTextWriter, "WBS", .MspOutlineNumber)
-                WriteXmlStringElement(pXmlTextWriter, "OutlineLevel", .MspOutlineLevel().ToString)
                 WriteXmlStringElement(pXmlTextWriter, "OutlineNumber", .MspOutlineNumber)
+                WriteXmlStringElement(pXmlTextWriter, "OutlineLevel", .MspOutlineLevel().ToString)
                 WriteXmlStringElement(pXmlTextWriter, "Start", Format(.Start, "yyyy-MM-ddT08:00:00"))
                 WriteXmlStringElement(pXmlTextWriter, "Finish", Format(.Finish, "yyyy-MM-ddT17:00:00"))
 
-                ' The task calendar's ID is written as is. It points at a calendar only if it
-                ' falls within the UIDs 1 to CalendarCount written above.
-                WriteXmlStringElement(pXmlTextWriter, "CalendarUID", .TaskCalendar.ID.ToString)
                 Dim vDurationTimeSpan As New TimeSpan(0, CInt(.Duration), 0)
                 Dim vWorkHours As Integer = vDurationTimeSpan.Days * 24 + vDurationTimeSpan.Hours
                 Dim vDuration As String = "PT" & vWorkHours.ToString("0H") & vDurationTimeSpan.Minutes.ToString("0M") & vDurationTimeSpan.Seconds.ToString("0S")
                 WriteXmlStringElement(pXmlTextWriter, "Duration", vDuration)
                 WriteXmlStringElement(pXmlTextWriter, "DurationFormat", "7")
-                WriteXmlStringElement(pXmlTextWriter, "RegularWork", vDuration)
-                ' The remaining duration in minutes, the same way as Duration above.
-                vDurationTimeSpan = New TimeSpan(0, CInt(.DurationRemainingMinutes), 0)
-                vWorkHours = vDurationTimeSpan.Days * 24 + vDurationTimeSpan.Hours
-                vDuration = "PT" & vWorkHours.ToString("0H") & vDurationTimeSpan.Minutes.ToString("0M") & vDurationTimeSpan.Seconds.ToString("0S")
-                WriteXmlStringElement(pXmlTextWriter, "RemainingDuration", vDuration)
+                ' The schema puts Estimated before Milestone, and PercentComplete further down.
+                If .ActualStart = Date.MinValue Then WriteXmlStringElement(pXmlTextWriter, "Estimated", "0")
                 If .Milestone Then
                     WriteXmlStringElement(pXmlTextWriter, "Milestone", "1")
                 Else
@@ -522,17 +515,25 @@ Module moduleXML
                 If .Critical Then WriteXmlStringElement(pXmlTextWriter, "Critical", "1") Else WriteXmlStringElement(pXmlTextWriter, "Critical", "0")
                 vDurationValue = CInt(.Duration)
                 vDurationDays = .DurationDays
+                WriteXmlStringElement(pXmlTextWriter, "FixedCostAccrual", "3")
                 ' An ActualStart above Date.MinValue marks a started task. Unstarted tasks are
-                ' forced to 0 percent and flagged not estimated.
+                ' forced to 0 percent (and flagged not estimated above).
                 If .ActualStart > Date.MinValue Then
                     WriteXmlStringElement(pXmlTextWriter, "PercentComplete", Format(.PercentComplete, "0"))
                 Else
                     WriteXmlStringElement(pXmlTextWriter, "PercentComplete", "0")
-                    WriteXmlStringElement(pXmlTextWriter, "Estimated", "0")
                 End If
+                WriteXmlStringElement(pXmlTextWriter, "RegularWork", vDuration)
+                ' The remaining duration in minutes, the same way as Duration above.
+                vDurationTimeSpan = New TimeSpan(0, CInt(.DurationRemainingMinutes), 0)
+                vWorkHours = vDurationTimeSpan.Days * 24 + vDurationTimeSpan.Hours
+                vDuration = "PT" & vWorkHours.ToString("0H") & vDurationTimeSpan.Minutes.ToString("0M") & vDurationTimeSpan.Seconds.ToString("0S")
+                WriteXmlStringElement(pXmlTextWriter, "RemainingDuration", vDuration)
 
-                WriteXmlStringElement(pXmlTextWriter, "FixedCostAccrual", "3")
                 If .Predecessors.Count > 0 Then
+                    ' The task calendar's ID is written as is. It points at a calendar only if it
+                    ' falls within the UIDs 1 to CalendarCount written above.
+                    WriteXmlStringElement(pXmlTextWriter, "CalendarUID", .TaskCalendar.ID.ToString)
                     For Each vPred In .Predecessors.TaskList
                         pXmlTextWriter.WriteStartElement("PredecessorLink")
                         WriteXmlStringElement(pXmlTextWriter, "PredecessorUID", Format(vPred.ID, "0"))
@@ -540,69 +541,11 @@ Module moduleXML
                         pXmlTextWriter.WriteEndElement()
                     Next
                 Else
-                    ' No predecessors so write a constraint on the task's start
+                    ' No predecessors so write a constraint on the task's start; the schema puts the
+                    ' calendar between the constraint's type and date.
                     WriteXmlStringElement(pXmlTextWriter, "ConstraintType", "4")
+                    WriteXmlStringElement(pXmlTextWriter, "CalendarUID", .TaskCalendar.ID.ToString)
                     WriteXmlStringElement(pXmlTextWriter, "ConstraintDate", Format(.Start, "yyyy-MM-ddT08:00:00"))
-                End If
-
-                'Write Imported TaskCodes here....if any
-                If Not (.TaskSearchCode1 Is Nothing) Or _
-                    Not (.TaskSearchCode2 Is Nothing) Or _
-                    Not (.TaskSearchCode3 Is Nothing) Or _
-                    Not (.TaskSearchCode4 Is Nothing) Or _
-                    Not (.TaskSearchCode5 Is Nothing) Or _
-                    Not (.TaskSearchCode6 Is Nothing) Then
-                    pXmlTextWriter.WriteStartElement("Codes")
-                    If Not (.TaskSearchCode1 Is Nothing) Then
-                        pXmlTextWriter.WriteStartElement("Code1")
-                        ' Each code entry carries the task's ActivityID as its ID.
-                        WriteXmlStringElement(pXmlTextWriter, "ID", .ActivityID)
-                        WriteXmlStringElement(pXmlTextWriter, "Code", .TaskSearchCode1.Name)
-                        WriteXmlStringElement(pXmlTextWriter, "Value", .TaskSearchCode1.Value)
-                        WriteXmlStringElement(pXmlTextWriter, "Description", .TaskSearchCode1.Description)
-                        pXmlTextWriter.WriteEndElement()
-                    End If  'end Code 1
-                    If Not (.TaskSearchCode2 Is Nothing) Then
-                        pXmlTextWriter.WriteStartElement("Code2")
-                        WriteXmlStringElement(pXmlTextWriter, "ID", .ActivityID)
-                        WriteXmlStringElement(pXmlTextWriter, "Code", .TaskSearchCode2.Name)
-                        WriteXmlStringElement(pXmlTextWriter, "Value", .TaskSearchCode2.Value)
-                        WriteXmlStringElement(pXmlTextWriter, "Description", .TaskSearchCode2.Description)
-                        pXmlTextWriter.WriteEndElement()
-                    End If  'end Code 2
-                    If Not (.TaskSearchCode3 Is Nothing) Then
-                        pXmlTextWriter.WriteStartElement("Code3")
-                        WriteXmlStringElement(pXmlTextWriter, "ID", .ActivityID)
-                        WriteXmlStringElement(pXmlTextWriter, "Code", .TaskSearchCode3.Name)
-                        WriteXmlStringElement(pXmlTextWriter, "Value", .TaskSearchCode3.Value)
-                        WriteXmlStringElement(pXmlTextWriter, "Description", .TaskSearchCode3.Description)
-                        pXmlTextWriter.WriteEndElement()
-                    End If  'end Code 3
-                    If Not (.TaskSearchCode4 Is Nothing) Then
-                        pXmlTextWriter.WriteStartElement("Code4")
-                        WriteXmlStringElement(pXmlTextWriter, "ID", .ActivityID)
-                        WriteXmlStringElement(pXmlTextWriter, "Code", .TaskSearchCode4.Name)
-                        WriteXmlStringElement(pXmlTextWriter, "Value", .TaskSearchCode4.Value)
-                        WriteXmlStringElement(pXmlTextWriter, "Description", .TaskSearchCode4.Description)
-                        pXmlTextWriter.WriteEndElement()
-                    End If  'end Code 4
-                    If Not (.TaskSearchCode5 Is Nothing) Then
-                        pXmlTextWriter.WriteStartElement("Code5")
-                        WriteXmlStringElement(pXmlTextWriter, "ID", .ActivityID)
-                        WriteXmlStringElement(pXmlTextWriter, "Code", .TaskSearchCode5.Name)
-                        WriteXmlStringElement(pXmlTextWriter, "Value", .TaskSearchCode5.Value)
-                        WriteXmlStringElement(pXmlTextWriter, "Description", .TaskSearchCode5.Description)
-                        pXmlTextWriter.WriteEndElement()
-                    End If  'end Code5
-                    If Not (.TaskSearchCode6 Is Nothing) Then
-                        pXmlTextWriter.WriteStartElement("Code6")
-                        WriteXmlStringElement(pXmlTextWriter, "ID", .ActivityID)
-                        WriteXmlStringElement(pXmlTextWriter, "Code", .TaskSearchCode6.Name)
-                        WriteXmlStringElement(pXmlTextWriter, "Value", .TaskSearchCode6.Value)
-                        WriteXmlStringElement(pXmlTextWriter, "Description", .TaskSearchCode6.Description)
-                        pXmlTextWriter.WriteEndElement()
-                    End If  'end Code6
-                    pXmlTextWriter.WriteEndElement()
                 End If
 
                 pXmlTextWriter.WriteEndElement()
@@ -639,6 +582,8 @@ LinkInfoDone:
     Private Sub WriteDalreliaProjectInfoAsXML(ByVal pProject As cDalreliaProject, ByVal pFileName As String, ByVal pXmlTextWriter As XmlTextWriter)
         Try
             With pProject
+                ' The schema fixes the order of the elements below. SaveVersion 12 is Project 2007.
+                WriteXmlStringElement(pXmlTextWriter, "SaveVersion", "12")
                 ' pFileName carries the project name, because WriteDalreliaProjectAsXML passes
                 ' pProject.Name here.
                 WriteXmlStringElement(pXmlTextWriter, "Name", pFileName)
@@ -646,11 +591,6 @@ LinkInfoDone:
                 ' The creation date uses local time with no offset.
                 WriteXmlStringElement(pXmlTextWriter, "CreationDate", Format(Now, "yyyy-MM-ddTHH:mm:ss"))
                 WriteXmlStringElement(pXmlTextWriter, "ScheduleFromStart", "1")
-                WriteXmlStringElement(pXmlTextWriter, "MinutesPerDay", conWorkMinutesPerDay.ToString)
-                ' A five-day week is assumed, so 480 minutes per day gives 2400 per week.
-                WriteXmlStringElement(pXmlTextWriter, "MinutesPerWeek", CStr(conWorkMinutesPerDay * 5))
-                WriteXmlStringElement(pXmlTextWriter, "DurationFormat", "7")
-                WriteXmlStringElement(pXmlTextWriter, "CalendarUID", "1")
 
                 ' ProjectStartDay only decides whether StartDate is written (it falls back to the
                 ' span's first day when the project has no start line); the date itself comes from
@@ -659,6 +599,13 @@ LinkInfoDone:
                  WriteXmlStringElement(pXmlTextWriter, "StartDate", Format(.Tasks.SpanStart, "yyyy-MM-ddT08:00:00"))
                 If Not .ProjectEndDay Is Nothing Then _
                  WriteXmlStringElement(pXmlTextWriter, "FinishDate", Format(.Tasks.SpanEnd, "yyyy-MM-ddT17:00:00"))
+                ' The schema requires a currency code; costs are in the currency of the user's region.
+                WriteXmlStringElement(pXmlTextWriter, "CurrencyCode", Globalization.RegionInfo.CurrentRegion.ISOCurrencySymbol)
+                WriteXmlStringElement(pXmlTextWriter, "CalendarUID", "1")
+                WriteXmlStringElement(pXmlTextWriter, "MinutesPerDay", conWorkMinutesPerDay.ToString)
+                ' A five-day week is assumed, so 480 minutes per day gives 2400 per week.
+                WriteXmlStringElement(pXmlTextWriter, "MinutesPerWeek", CStr(conWorkMinutesPerDay * 5))
+                WriteXmlStringElement(pXmlTextWriter, "DurationFormat", "7")
                 If Not .mProjectUpdateDay Is Nothing Then _
                  WriteXmlStringElement(pXmlTextWriter, "StatusDate", Format(.mProjectUpdateDay.DayDate, "yyyy-MM-ddT08:00:00"))
             End With

@@ -55,6 +55,7 @@ Public Class PropertyFormsTests
     ''' </summary>
     Private Function Enter(ByVal pBox As TextBox, ByVal pText As String) As Boolean
         pBox.Text = pText
+        pBox.Modified = True
         Dim lArgs As New CancelEventArgs()
         Raise(pBox, "OnValidating", lArgs)
         If lArgs.Cancel Then Return False
@@ -106,11 +107,16 @@ Public Class PropertyFormsTests
             Assert.True(Enter(lForm.txtTaskAccountNumber, " 4711 "))
             Assert.Equal("4711", mTaskA.AccountNumber)
 
-            ' Another activity shown in the window keeps its own values.
+            ' Picking another activity on the chart while an amount is still being typed keeps the
+            ' amount on the activity it was typed for; the other activity keeps its own values.
+            lForm.txtTaskPlannedValue.Text = "1750"
+            lForm.txtTaskPlannedValue.Modified = True
             lForm.DisplayTask(mTaskB, False)
+            Assert.Equal(1750.0F, mTaskA.PlannedTaskValue)
             Assert.Equal("0", lForm.txtTaskPlannedValue.Text)
+            Assert.Equal(0.0F, mTaskB.PlannedTaskValue)
             lForm.DisplayTask(mTaskA, False)
-            Assert.Equal("1,500", lForm.txtTaskPlannedValue.Text)
+            Assert.Equal("1,750", lForm.txtTaskPlannedValue.Text)
             Assert.Equal("4711", lForm.txtTaskAccountNumber.Text)
         Finally
             lForm.Close()

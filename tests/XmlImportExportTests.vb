@@ -228,6 +228,12 @@ Public Class XmlImportExportTests
         Dim lFoundations As XElement = lRoot.Descendants(lNs + "Task").Single(Function(t) t.Element(lNs + "Name").Value = "Foundations")
         Assert.NotNull(lFoundations.Element(lNs + "ID"))
         Assert.EndsWith("." & lFoundations.Element(lNs + "UID").Value, lFoundations.Element(lNs + "WBS").Value)
+        ' The MS Project schema fixes the order of a task's elements and allows no others.
+        Dim lTaskOrder As String() = {"UID", "ID", "Name", "Type", "IsNull", "WBS", "OutlineNumber", "OutlineLevel", "Start", "Finish",
+            "Duration", "DurationFormat", "Estimated", "Milestone", "Summary", "Critical", "FixedCostAccrual", "PercentComplete",
+            "RegularWork", "RemainingDuration", "ConstraintType", "CalendarUID", "ConstraintDate", "PredecessorLink"}
+        Dim lWritten As List(Of String) = lFoundations.Elements().Select(Function(e) e.Name.LocalName).ToList()
+        Assert.Equal(lTaskOrder.Where(Function(n) lWritten.Contains(n)), lWritten)
 
         Dim lMap As New cMSP07ImportMap
         lMap.UseWbsForActivityBands = True

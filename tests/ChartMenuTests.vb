@@ -1,0 +1,510 @@
+Imports System.Reflection
+
+''' <summary>
+''' The chart window's menu, toolbar and context-menu items that change the project: create,
+''' delete, link, copy and paste, lock, link integrity and the defaults of new activities. Each
+''' item is clicked (PerformClick) on the chart of a project made in code; the context menus act
+''' on what a right button press on the chart picked, as they do in the program. Message boxes
+''' are answered by a timer.
+''' </summary>
+Public Class ChartMenuTests
+    Implements IDisposable
+
+    Private ReadOnly mProject As cDalreliaProject
+    Private ReadOnly mChart As frmChart
+    Private ReadOnly mPicture As PictureBox
+    Private ReadOnly mBand As cBand
+    Private ReadOnly mTaskA As cTask
+    Private ReadOnly mTaskB As cTask
+    Private ReadOnly mMessages As New List(Of String)
+
+    Public Sub New()
+        MainModule.OpenFileName = Nothing
+        Dim lMain As New frmMain
+        lMain.Show()
+        lMain.WindowState = FormWindowState.Normal
+        lMain.Size = New Size(1400, 1000)
+        Application.DoEvents()
+
+        lMain.CreateNewProject(#3/2/2026#, #6/30/2026#)
+        Application.DoEvents()
+        mChart = CType(lMain.ActiveMdiChild, frmChart)
+        mProject = mChart.Project
+        mChart.WindowState = FormWindowState.Normal
+        mChart.Size = New Size(1200, 800)
+        Application.DoEvents()
+
+        mProject.PropertiesChart.ChartSnapsWorkdays = False
+        mProject.PropertiesChart.ChartAllowStartedTasksToBeMoved = False
+        mProject.mMoveLockDay = False
+        mProject.mMoveLockRow = False
+        mProject.sProjectRequireCheckoutCheckin = False
+        mProject.sChartMaintainPredecessorIntegrity = False
+        mProject.sChartMaintainSuccessorIntegrity = False
+
+        mBand = mProject.Bands.FirstBand
+        mTaskA = AddActivity("A", #3/9/2026#, #3/13/2026#)
+        mTaskB = AddActivity("B", #3/23/2026#, #3/27/2026#)
+
+        mProject.ChartRows.AddRows(20)
+        mChart.SetChartStartDay(mProject.ProjSpan.Day(#3/2/2026#))
+        mProject.mChartStartRow = mProject.ChartRows.FirstRow
+        mChart.RedrawChart()
+        Application.DoEvents()
+
+        mPicture = CType(mChart.Controls.Find("pbxChart", True)(0), PictureBox)
+
+        ' New activities: calendar span, five days.
+        mChart.tsiDefaultTaskDurationTypeCal.PerformClick()
+        mChart.tsiDefaultTaskDurationUnitsDays.PerformClick()
+        mChart.tsbDefaultTaskDuration.SelectedItem = "5"
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        mChart.Dispose()
+        MainModule.ofMain.Dispose()
+        MainModule.ofMain = Nothing
+        MainModule.CasProj = Nothing
+    End Sub
+
+    Private Function AddActivity(ByVal pName As String, ByVal pStart As Date, ByVal pFinish As Date) As cTask
+        Dim lTask As New cTask(mProject, mProject.DefaultTaskProperties, 0, pName, pStart, pFinish, False)
+        lTask.DurationType = eDurationType.SpanTime
+        mProject.Tasks.Add(lTask, False)
+        mBand.AddTaskToBandAndRow(lTask, mProject.ChartRows, True, 0, False)
+        Return lTask
+    End Function
+
+    Private Function NewTasks() As List(Of cTask)
+        Return mProject.Tasks.TaskList.Where(Function(t) Not t Is mTaskA AndAlso Not t Is mTaskB).ToList()
+    End Function
+
+#Region " Mouse and message boxes "
+
+    Private Function PixelAt(ByVal pDate As Date, ByVal pRow As cChartRow) As Point
+        Dim lDay As cCalendarDay = mProject.ProjSpan.Day(pDate)
+        Dim lX As Single = (lDay.XStartPixels + lDay.XEndPixels) / 2.0F - mProject.mChartStartDay.XStartPixels
+        Dim lY As Single = (pRow.DisplayRowTop + pRow.DisplayRowBottom) / 2.0F - mProject.mChartStartRow.DisplayRowTop
+        Return New Point(CInt(lX * mChart.ZoomScale), CInt(lY * mChart.ZoomScale))
+    End Function
+
+    Private Sub Mouse(ByVal pEvent As String, ByVal pButton As MouseButtons, ByVal pAt As Point)
+        Dim lMethod As MethodInfo = GetType(Control).GetMethod(pEvent, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, New Type() {GetType(MouseEventArgs)}, Nothing)
+        lMethod.Invoke(mPicture, New Object() {New MouseEventArgs(pButton, 1, pAt.X, pAt.Y, 0)})
+        Application.DoEvents()
+    End Sub
+
+    Private Sub Click(ByVal pAt As Point, Optional ByVal pButton As MouseButtons = MouseButtons.Left)
+        Mouse("OnMouseDown", pButton, pAt)
+        Mouse("OnMouseUp", pButton, pAt)
+    End Sub
+
+    ''' <summary>
+    ''' A right button press, as when the context menu of what is under the mouse opens there.
+    ''' </summary>
+    Private Sub RightClick(ByVal pAt As Point)
+        Click(pAt, MouseButtons.Right)
+    End Sub
+
+    Private Sub Drag(ByVal pFrom As Point, ByVal pTo As Point)
+        Mouse("OnMouseDown", MouseButtons.Left, pFrom)
+        Mouse("OnMouseMove", MouseButtons.Left, New Point((pFrom.X + pTo.X) \ 2, (pFrom.Y + pTo.Y) \ 2))
+        Mouse("OnMouseMove", MouseButtons.Left, pTo)
+        Mouse("OnMouseUp", MouseButtons.Left, pTo)
+    End Sub
+
+    Private Function RowBelow(ByVal pRow As cChartRow, ByVal pRows As Integer) As cChartRow
+        Return mProject.ChartRows.Item(pRow.ID + pRows)
+    End Function
+
+    ''' <summary>
+    ''' Clicks pItem while a timer answers every message box with the button pAnswer, keeping the
+    ''' texts of the boxes it answered.
+    ''' </summary>
+    Private Sub ClickAnswering(ByVal pItem As ToolStripItem, ByVal pAnswer As String)
+        Using lTimer As New System.Windows.Forms.Timer()
+            lTimer.Interval = 100
+            AddHandler lTimer.Tick, Sub() AnswerMessageBoxes(pAnswer)
+            lTimer.Start()
+            pItem.PerformClick()
+            lTimer.Stop()
+        End Using
+        Application.DoEvents()
+    End Sub
+
+    Private Sub AnswerMessageBoxes(ByVal pAnswer As String)
+        For Each lForm As Form In Application.OpenForms.Cast(Of Form)().ToList()
+            If Not lForm.Visible OrElse TypeOf lForm Is frmMain OrElse TypeOf lForm Is frmChart Then Continue For
+            For Each lButton As Button In AllControls(lForm).OfType(Of Button)()
+                If lButton.Text.Replace("&", "") = pAnswer Then
+                    mMessages.Add(String.Join(" ", AllControls(lForm).Select(Function(c) c.Text)) & " " & MessageText(lForm))
+                    lButton.PerformClick()
+                    Exit For
+                End If
+            Next
+        Next
+    End Sub
+
+    Private Shared Function AllControls(ByVal pParent As Control) As IEnumerable(Of Control)
+        Return pParent.Controls.Cast(Of Control)().SelectMany(Function(c) New Control() {c}.Concat(AllControls(c)))
+    End Function
+
+    ''' <summary>
+    ''' The text a message box shows: the longest string field of its form.
+    ''' </summary>
+    Private Shared Function MessageText(ByVal pForm As Form) As String
+        Dim lText As String = pForm.Text
+        For Each lField As FieldInfo In pForm.GetType().GetFields(BindingFlags.Instance Or BindingFlags.NonPublic)
+            If lField.FieldType Is GetType(String) Then
+                Dim lValue As String = CStr(lField.GetValue(pForm))
+                If lValue IsNot Nothing AndAlso lValue.Length > lText.Length Then lText = lValue
+            End If
+        Next
+        Return lText
+    End Function
+
+    ''' <summary>
+    ''' A point on the drawn line of pLink that no activity bar covers, in screen pixels of the
+    ''' chart.
+    ''' </summary>
+    Private Function PointOnLink(ByVal pLink As cRelationship) As Point
+        Dim lWidth As Integer = CInt(mPicture.Width / mChart.ZoomScale)
+        Dim lHeight As Integer = CInt(mPicture.Height / mChart.ZoomScale)
+        For lY As Integer = 0 To lHeight Step 2
+            For lX As Integer = 0 To lWidth Step 2
+                Dim lPt As New Point(lX, lY)
+                If mProject.Relationships.Contains(lPt) Is pLink AndAlso mProject.Tasks.IsOverTaskBar(lPt) Is Nothing Then
+                    Return New Point(CInt(lX * mChart.ZoomScale), CInt(lY * mChart.ZoomScale))
+                End If
+            Next
+        Next
+        Throw New InvalidOperationException("The link is not drawn.")
+    End Function
+
+#End Region
+
+#Region " Create "
+
+    <Fact>
+    Public Sub CreateActivityMakesAnActivityOfTheActiveBandOnTheRowAndDayOfTheMenu()
+        Dim lRow As cChartRow = RowBelow(mTaskA.ChartRow, 5)
+        Click(PixelAt(#3/10/2026#, mTaskA.ChartRow))
+        RightClick(PixelAt(#4/6/2026#, lRow))
+
+        mChart.cmuChartCreateTask.PerformClick()
+
+        Dim lTask As cTask = NewTasks().Single()
+        Assert.Equal(#4/6/2026#, lTask.Start.Date)
+        Assert.Equal(#4/10/2026#, lTask.Finish.Date)
+        Assert.False(lTask.Milestone)
+        Assert.Same(mBand, lTask.Band)
+        Assert.Same(lRow, lTask.ChartRow)
+        Assert.Contains(lTask, mBand.Tasks.TaskList)
+        Assert.Contains(lTask, lRow.Tasks.TaskList)
+        Assert.Same(lTask, mChart.SelectedTask)
+
+        RightClick(PixelAt(#4/20/2026#, lRow))
+        mChart.cmuChartCreateMilestone.PerformClick()
+
+        Dim lMilestone As cTask = NewTasks().Single(Function(t) Not t Is lTask)
+        Assert.True(lMilestone.Milestone)
+        Assert.Equal(#4/20/2026#, lMilestone.Start.Date)
+        Assert.Equal(#4/20/2026#, lMilestone.Finish.Date)
+    End Sub
+
+    <Fact>
+    Public Sub NoActivityIsCreatedInAUserRestrictedBandOrPastTheActivityLimit()
+        Dim lRow As cChartRow = RowBelow(mTaskA.ChartRow, 5)
+        Click(PixelAt(#3/10/2026#, mTaskA.ChartRow))
+        RightClick(PixelAt(#4/6/2026#, lRow))
+
+        mBand.UserRestricted = True
+        ClickAnswering(mChart.cmuChartCreateTask, "OK")
+        Assert.Empty(NewTasks())
+        Assert.Contains("User Restricted", mMessages.Last())
+
+        mBand.UserRestricted = False
+        Dim lLimit As Integer = MainModule.DalreliaMaximumActivities
+        MainModule.DalreliaMaximumActivities = mProject.Tasks.Count
+        Try
+            ClickAnswering(mChart.cmuChartCreateMilestone, "OK")
+        Finally
+            MainModule.DalreliaMaximumActivities = lLimit
+        End Try
+        Assert.Empty(NewTasks())
+        Assert.Contains("Maximum Activity Count", mMessages.Last())
+    End Sub
+
+    ''' <summary>
+    ''' The units items show the default duration in their units, and a duration picked in the
+    ''' list is read in them. A duration of part of a day gives a one-day activity.
+    ''' </summary>
+    <Fact>
+    Public Sub TheNewActivityDurationIsPickedInTheUnitsChosenOnTheToolbar()
+        mChart.tsiDefaultTaskDurationUnitsWeeks7d.PerformClick()
+
+        Assert.Equal(eUnitsTime.Weeks7d, mProject.PropertiesChart.ChartDefaultTaskDurationUnits)
+        Assert.Equal("Weeks7d", mChart.tsbDefaultTaskDurationUnits.Text)
+        Assert.Equal(5.0 / 7.0, CDbl(mChart.tsbDefaultTaskDuration.Text), 2)
+
+        mChart.tsbDefaultTaskDuration.SelectedItem = "2"
+        Assert.Equal(14.0, mProject.PropertiesChart.ChartDefaultTaskDuration.Days, 6)
+
+        Dim lRow As cChartRow = RowBelow(mTaskA.ChartRow, 5)
+        Click(PixelAt(#3/10/2026#, mTaskA.ChartRow))
+        RightClick(PixelAt(#4/6/2026#, lRow))
+        mChart.cmuChartCreateTask.PerformClick()
+        Dim lTwoWeeks As cTask = NewTasks().Single()
+        Assert.Equal(#4/19/2026#, lTwoWeeks.Finish.Date)
+
+        mChart.tsiDefaultTaskDurationUnitsHours.PerformClick()
+        Assert.Equal("336", mChart.tsbDefaultTaskDuration.Text)
+        mChart.tsbDefaultTaskDuration.SelectedItem = "12"
+        Assert.Equal(0.5, mProject.PropertiesChart.ChartDefaultTaskDuration.Days, 6)
+
+        RightClick(PixelAt(#4/27/2026#, lRow))
+        mChart.cmuChartCreateTask.PerformClick()
+        Dim lHalfDay As cTask = NewTasks().Single(Function(t) Not t Is lTwoWeeks)
+        Assert.Equal(#4/27/2026#, lHalfDay.Start.Date)
+        Assert.Equal(#4/27/2026#, lHalfDay.Finish.Date)
+    End Sub
+
+#End Region
+
+#Region " Delete "
+
+    <Fact>
+    Public Sub DeleteOnTheActivityMenuRemovesTheActivityOnlyWhenTheUserAgrees()
+        Click(PixelAt(#3/10/2026#, mTaskA.ChartRow))
+        RightClick(PixelAt(#3/10/2026#, mTaskA.ChartRow))
+
+        ClickAnswering(mChart.cmuTaskDelete, "No")
+        Assert.Same(mTaskA, mProject.Tasks.Item(mTaskA.ID))
+
+        ClickAnswering(mChart.cmuTaskDelete, "Yes")
+        Assert.Null(mProject.Tasks.Item(mTaskA.ID))
+        Assert.DoesNotContain(mTaskA, mBand.Tasks.TaskList)
+        Assert.Same(mTaskB, mProject.Tasks.Item(mTaskB.ID))
+    End Sub
+
+    <Fact>
+    Public Sub DeleteOnTheBandMenuRemovesTheBandWithItsActivities()
+        RightClick(PixelAt(#3/10/2026#, mBand.ChartRow))
+        Assert.Same(mBand, mChart.SelectedBand)
+
+        ClickAnswering(mChart.cmuBandDelete, "Yes")
+
+        Assert.DoesNotContain(mBand, mProject.Bands.BandList)
+        Assert.Null(mProject.Tasks.Item(mTaskA.ID))
+        Assert.Null(mProject.Tasks.Item(mTaskB.ID))
+    End Sub
+
+#End Region
+
+#Region " Link "
+
+    ''' <summary>
+    ''' Link to Successor waits for the next activity clicked; the link takes the type set on the
+    ''' link type toolbar. Delete on the link menu removes it.
+    ''' </summary>
+    <Fact>
+    Public Sub LinkToSuccessorLinksTheNextActivityClickedAndDeleteOnTheLinkMenuRemovesTheLink()
+        mChart.tsbLinkSS.PerformClick()
+        Assert.Equal(eRelationType.StartToStart, mProject.PropertiesChart.ChartDefaultLinkType)
+        Assert.True(mChart.mnuChartLinkTypeSS.Checked)
+        Assert.False(mChart.tsbLinkFS.Checked)
+
+        Click(PixelAt(#3/10/2026#, mTaskA.ChartRow))
+        RightClick(PixelAt(#3/10/2026#, mTaskA.ChartRow))
+        mChart.cmuTaskLinkToSuccessor.PerformClick()
+        Click(PixelAt(#3/25/2026#, mTaskB.ChartRow))
+
+        Dim lLink As cRelationship = mProject.Relationships.RelationsList.Single()
+        Assert.Same(mTaskA, lLink.Predecessor)
+        Assert.Same(mTaskB, lLink.Successor)
+        Assert.Equal(eRelationType.StartToStart, lLink.RelationShipType)
+
+        ' The link mode ended with the link: another click makes no second link.
+        Click(PixelAt(#3/10/2026#, mTaskA.ChartRow))
+        Assert.Single(mProject.Relationships.RelationsList)
+
+        RightClick(PointOnLink(lLink))
+        mChart.cmuLinkDelete.PerformClick()
+
+        Assert.Empty(mProject.Relationships.RelationsList)
+        Assert.Equal(0, mTaskB.Predecessors.Count)
+    End Sub
+
+#End Region
+
+#Region " Copy and Paste "
+
+    <Fact>
+    Public Sub CopyAndCutOnTheActivityMenuPasteAtTheRowAndDayOfTheChartMenu()
+        Click(PixelAt(#3/10/2026#, mTaskA.ChartRow))
+        RightClick(PixelAt(#3/10/2026#, mTaskA.ChartRow))
+        mChart.cmuTaskCopy.PerformClick()
+
+        Dim lRow As cChartRow = RowBelow(mTaskA.ChartRow, 5)
+        RightClick(PixelAt(#4/6/2026#, lRow))
+        mChart.cmuChartPasteTask.PerformClick()
+
+        Dim lCopy As cTask = NewTasks().Single()
+        Assert.Equal("A", lCopy.Name)
+        Assert.Equal(#4/6/2026#, lCopy.Start.Date)
+        Assert.Equal(#4/10/2026#, lCopy.Finish.Date)
+        Assert.Same(lRow, lCopy.ChartRow)
+        Assert.Equal(#3/9/2026#, mTaskA.Start.Date)
+
+        Click(PixelAt(#3/25/2026#, mTaskB.ChartRow))
+        RightClick(PixelAt(#3/25/2026#, mTaskB.ChartRow))
+        ClickAnswering(mChart.cmuTaskCut, "Yes")
+        Assert.Null(mProject.Tasks.Item(mTaskB.ID))
+
+        RightClick(PixelAt(#4/20/2026#, lRow))
+        mChart.cmuChartPasteTask.PerformClick()
+        Dim lCutCopy As cTask = mProject.Tasks.TaskList.Single(Function(t) t.Name = "B")
+        Assert.Equal(#4/20/2026#, lCutCopy.Start.Date)
+        Assert.Equal(#4/24/2026#, lCutCopy.Finish.Date)
+    End Sub
+
+    <Fact>
+    Public Sub CopyOnTheBandMenuPastesTheBandWithItsActivities()
+        RightClick(PixelAt(#3/10/2026#, mBand.ChartRow))
+        Assert.Same(mBand, mChart.SelectedBand)
+        mChart.cmuBandCopy.PerformClick()
+
+        RightClick(PixelAt(#4/6/2026#, RowBelow(mTaskB.ChartRow, 5)))
+        mChart.cmuChartPasteBand.PerformClick()
+
+        Assert.Equal(2, mProject.Bands.Count)
+        Dim lPasted As cBand = mProject.Bands.BandList.Single(Function(b) Not b Is mBand)
+        Assert.Equal(New String() {"A", "B"}, lPasted.Tasks.TaskList.Select(Function(t) t.Name).OrderBy(Function(n) n).ToArray())
+        Assert.Equal(#4/6/2026#, lPasted.SpanStart.Date)
+        Assert.Equal(4, mProject.Tasks.Count)
+    End Sub
+
+#End Region
+
+#Region " Lock and Movement "
+
+    <Fact>
+    Public Sub LockActivityKeepsTheSelectedActivityInPlaceUntilItIsUnlocked()
+        Dim lRow As cChartRow = mTaskA.ChartRow
+        Click(PixelAt(#3/10/2026#, lRow))
+        RightClick(PixelAt(#3/10/2026#, lRow))
+        mChart.cmuTaskMovementLockTask.PerformClick()
+        Assert.True(mTaskA.Frozen)
+        Assert.False(mTaskB.Frozen)
+
+        Drag(PixelAt(#3/10/2026#, lRow), PixelAt(#3/12/2026#, lRow))
+        Assert.Equal(#3/9/2026#, mTaskA.Start.Date)
+
+        mChart.tsbLock.PerformClick()
+        Assert.False(mTaskA.Frozen)
+        Drag(PixelAt(#3/10/2026#, lRow), PixelAt(#3/12/2026#, lRow))
+        Assert.Equal(#3/11/2026#, mTaskA.Start.Date)
+    End Sub
+
+    ''' <summary>
+    ''' With no activity selected the lock button locks the selected band and its activities.
+    ''' </summary>
+    <Fact>
+    Public Sub TheLockButtonLocksTheSelectedBandWhenNoActivityIsSelected()
+        Click(PixelAt(#3/10/2026#, mBand.ChartRow))
+        Assert.Same(mBand, mChart.SelectedBand)
+
+        mChart.tsbLock.PerformClick()
+
+        Assert.True(mBand.Frozen)
+        Assert.True(mTaskA.Frozen)
+        Assert.True(mTaskB.Frozen)
+    End Sub
+
+    ''' <summary>
+    ''' Lock Activities with Progress is the reverse of Allow Started Activity to Move: both flip
+    ''' one setting, and a started activity moves only while it is allowed.
+    ''' </summary>
+    <Fact>
+    Public Sub LockActivitiesWithProgressIsTheReverseOfAllowStartedActivitiesToMove()
+        mTaskA.ActualStart = #3/9/2026#
+        Dim lRow As cChartRow = mTaskA.ChartRow
+
+        mChart.cmuTaskMovementLockTasksWithProgress.PerformClick()
+        Assert.True(mProject.PropertiesChart.ChartAllowStartedTasksToBeMoved)
+        Assert.True(mChart.tsbAllowStartedTaskMove.Checked)
+        Assert.True(mChart.mnuAllowStartedTaskMove.Checked)
+        Assert.False(mChart.cmuChartTaskMovementLockTasksWithProgress.Checked)
+        Drag(PixelAt(#3/10/2026#, lRow), PixelAt(#3/12/2026#, lRow))
+        Assert.Equal(#3/11/2026#, mTaskA.Start.Date)
+
+        mChart.mnuAllowStartedTaskMove.PerformClick()
+        Assert.False(mProject.PropertiesChart.ChartAllowStartedTasksToBeMoved)
+        Assert.True(mChart.cmuTaskMovementLockTasksWithProgress.Checked)
+        Drag(PixelAt(#3/12/2026#, lRow), PixelAt(#3/16/2026#, lRow))
+        Assert.Equal(#3/11/2026#, mTaskA.Start.Date)
+    End Sub
+
+#End Region
+
+#Region " Integrity "
+
+    ''' <summary>
+    ''' Maintain Succ Integrity on the activity menu, the Chart menu and the toolbar switch one
+    ''' setting: while it is on, a predecessor dragged into its successor pushes the successor.
+    ''' </summary>
+    <Fact>
+    Public Sub MaintainSuccessorIntegrityMakesADraggedPredecessorPushItsSuccessor()
+        mProject.Relationships.CreateRelationshipBetweenTasks(mTaskA, mTaskB, eRelationType.FinishToStart, 0)
+        Dim lRow As cChartRow = mTaskA.ChartRow
+
+        Click(PixelAt(#3/10/2026#, lRow))
+        RightClick(PixelAt(#3/10/2026#, lRow))
+        mChart.cmuTaskMovementMaintainSuccIntegrity.PerformClick()
+        Assert.True(mProject.sChartMaintainSuccessorIntegrity)
+        Assert.True(mChart.tsbMaintainSuccIntegrity.Checked)
+        Assert.True(mChart.mnuChartMaintainIntegritySuccessors.Checked)
+        Assert.True(mChart.cmuChartTaskMovementMaintainSuccIntegrity.Checked)
+
+        Drag(PixelAt(#3/10/2026#, lRow), PixelAt(#3/24/2026#, lRow))
+        Assert.Equal(#3/27/2026#, mTaskA.Finish.Date)
+        Assert.True(mTaskB.Start.Date > mTaskA.Finish.Date)
+        Dim lPushedStart As Date = mTaskB.Start.Date
+
+        mChart.tsbMaintainSuccIntegrity.PerformClick()
+        Assert.False(mProject.sChartMaintainSuccessorIntegrity)
+        Assert.False(mChart.cmuTaskMovementMaintainSuccIntegrity.Checked)
+        Drag(PixelAt(#3/24/2026#, lRow), PixelAt(#4/7/2026#, lRow))
+        Assert.Equal(lPushedStart, mTaskB.Start.Date)
+    End Sub
+
+#End Region
+
+#Region " Display "
+
+    ''' <summary>
+    ''' A toolbar toggle and its Chart and View menu twins flip one setting and show one check.
+    ''' The max band sub-level combo of the chart menu sets the level as the toolbar's items do.
+    ''' </summary>
+    <Fact>
+    Public Sub TwinDisplayItemsFlipOneSettingAndShowTheSameCheck()
+        Dim lWeekLines As Boolean = mProject.PropertiesChart.DisplayWeekLines
+
+        mChart.tsbDrawWeekLines.PerformClick()
+        Assert.Equal(Not lWeekLines, mProject.PropertiesChart.DisplayWeekLines)
+        Assert.Equal(Not lWeekLines, mChart.mnuChartDisplayWeekLines.Checked)
+        Assert.Equal(Not lWeekLines, mChart.mnuViewChartCalendarLinesWeek.Checked)
+
+        mChart.mnuChartDisplayWeekLines.PerformClick()
+        Assert.Equal(lWeekLines, mProject.PropertiesChart.DisplayWeekLines)
+        Assert.Equal(lWeekLines, mChart.tsbDrawWeekLines.Checked)
+
+        mChart.cmuChartDisplayMaxBandSubLevel.SelectedIndex = 3
+        Assert.Equal(3, mProject.mDisplayBandMaxSubLevel)
+        mChart.cmuBandDisplayMaxBandSubLevel.SelectedIndex = 0
+        Assert.Equal(100, mProject.mDisplayBandMaxSubLevel)
+    End Sub
+
+#End Region
+
+End Class

@@ -1,0 +1,394 @@
+Imports System.Reflection
+
+''' <summary>
+''' The rules the resource, user, search and undo forms apply, on projects built in code: which
+''' activities a search finds, which bands a login may edit, which move an undo takes back, and
+''' how much of a resource each day carries.
+''' </summary>
+Public Class FormsJobsTests
+    Implements IDisposable
+
+    Private ReadOnly mUserBefore As cUserForProject
+    Private ReadOnly mForms As New List(Of Form)
+
+    Public Sub New()
+        ' The main window sets the screen DPI at start; the classes size everything from it.
+        If MainModule.sPixelsXPerInch = 0 Then
+            MainModule.sPixelsXPerInch = 96
+            MainModule.sPixelsXPerPoint = 96 / 72.0F
+        End If
+        If MainModule.sPixelsYPerInch = 0 Then
+            MainModule.sPixelsYPerInch = 96
+            MainModule.sPixelsYPerPoint = 96 / 72.0F
+        End If
+        mUserBefore = MainModule.sDalreliaUser
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        MainModule.sDalreliaUser = mUserBefore
+        For Each lForm As Form In mForms
+            lForm.Dispose()
+        Next
+    End Sub
+
+#Region " Building a project in code "
+
+    Private Shared Function NewProject() As cDalreliaProject
+        Dim lProject As New cDalreliaProject(#3/2/2026#, #6/30/2026#)
+        lProject.ChartRows.AddRows(12)
+        Return lProject
+    End Function
+
+    Private Shared Function AddBand(ByVal pProject As cDalreliaProject, ByVal pName As String, ByVal pRow As Long, ByVal pStart As Date) As cBand
+        Dim lRow As cChartRow = pProject.ChartRows(pRow)
+        Dim lBand As New cBand(pName, pProject, pProject.Properties, pProject.ProjSpan.Day(pStart))
+        lBand.ChartRow = lRow
+        lBand.ID = 0
+        pProject.Bands.Add(lBand)
+        lRow.Bands.Add(lBand)
+        lBand.ResetLevels()
+        Return lBand
+    End Function
+
+    Private Shared Function AddTask(ByVal pProject As cDalreliaProject, ByVal pBand As cBand, ByVal pName As String, ByVal pStart As Date, ByVal pFinish As Date, ByVal pRow As Long) As cTask
+        Dim lTask As New cTask(pProject, 0, pName, pProject.ProjSpan.Day(pStart), pProject.ProjSpan.Day(pFinish), pProject.Properties)
+        lTask.Band = pBand
+        lTask.ChartRow = pProject.ChartRows(pRow)
+        pProject.Tasks.Add(lTask, False)
+        lTask.ChartRow.Tasks.Add(lTask, False)
+        pBand.TaskAdd(lTask, True)
+        Return lTask
+    End Function
+
+    Private Shared Function AddResource(ByVal pProject As cDalreliaProject, ByVal pName As String) As cResource
+        Dim lResource As New cResource(pProject)
+        lResource.Name = pName
+        lResource.CostInterval = eResourceCostInterval.perSpanWorkDay
+        pProject.Resources.Add(lResource, 1, "")
+        Return lResource
+    End Function
+
+    Private Shared Sub Assign(ByVal pResource As cResource, ByVal pTask As cTask, ByVal pQuantity As Single)
+        Dim lAssignment As New cResourceAssignment(pResource, pTask, eWorkType.WorkAmountFromDuration, 0, eFixedWorkAmountUnits.WorkAmountHours, pQuantity)
+        pTask.ResourceAssignments.Add(lAssignment)
+        pResource.ResourceAssignments.Add(lAssignment)
+    End Sub
+
+    Private Shared Function NewUser(ByVal pProject As cDalreliaProject, ByVal pName As String, ByVal pRole As eUserRoles) As cUserForProject
+        Dim lUser As New cUserForProject(pRole)
+        lUser.Name = pName
+        pProject.UsersForProject.Add(lUser)
+        Return lUser
+    End Function
+
+    Private Shared Function Names(ByVal pTasks As colTasks) As String
+        Return String.Join(",", pTasks.TaskList.Select(Function(t) t.Name).OrderBy(Function(n) n))
+    End Function
+
+#End Region
+
+#Region " Search "
+
+    <Fact>
+    Public Sub SearchByNameFindsActivitiesWithAllFragmentsOrWithAnyFragment()
+        Dim lProject As cDalreliaProject = NewProject()
+        Dim lBand As cBand = AddBand(lProject, "Structure", 1, #3/2/2026#)
+        AddTask(lProject, lBand, "Pour Slab L2", #3/2/2026#, #3/6/2026#, 2)
+        AddTask(lProject, lBand, "Pour Wall", #3/9/2026#, #3/13/2026#, 3)
+        AddTask(lProject, lBand, "Slab Edge", #3/16/2026#, #3/20/2026#, 4)
+        AddTask(lProject, lBand, "Roof", #3/23/2026#, #3/27/2026#, 5)
+
+        Dim lSearch As New frmSearchActivitiesByName(lProject.Tasks, New colTasks(lProject), lProject)
+        mForms.Add(lSearch)
+        lSearch.txtName1.Text = "pour"
+        lSearch.txtName2.Text = "SLAB"
+
+        lSearch.chkIgnoreCase.Checked = True
+        Assert.Equal("Pour Slab L2", Names(lSearch.GetActivitiesWithNameAll()))
+        Assert.Equal("Pour Slab L2,Pour Wall,Slab Edge", Names(lSearch.GetActivitiesWithNameAny()))
+
+        ' Without Ignore Case the fragments must match the letters exactly.
+        lSearch.chkIgnoreCase.Checked = False
+        Assert.Equal("", Names(lSearch.GetActivitiesWithNameAll()))
+        Assert.Equal("", Names(lSearch.GetActivitiesWithNameAny()))
+        lSearch.txtName1.Text = "Pour"
+        Assert.Equal("Pour Slab L2,Pour Wall", Names(lSearch.GetActivitiesWithNameAny()))
+
+        ' Empty boxes never block an all-of search and never satisfy an any-of search.
+        lSearch.txtName1.Text = ""
+        lSearch.txtName2.Text = ""
+        Assert.Equal(4, lSearch.GetActivitiesWithNameAll().Count)
+        Assert.Equal(0, lSearch.GetActivitiesWithNameAny().Count)
+    End Sub
+
+    <Fact>
+    Public Sub SearchByNumberTakesAnInclusiveRangeWithOpenOrSwappedBounds()
+        Dim lProject As cDalreliaProject = NewProject()
+        Dim lBand As cBand = AddBand(lProject, "Structure", 1, #3/2/2026#)
+        For i As Integer = 1 To 5
+            AddTask(lProject, lBand, "A" & i.ToString, #3/2/2026#, #3/6/2026#, 1 + i)
+        Next
+
+        Dim lSearch As New frmSearchActivitiesByNumber(lProject.Tasks, New colTasks(lProject), lProject)
+        mForms.Add(lSearch)
+        lSearch.txtNumberFrom.Text = "2"
+        lSearch.txtNumberTo.Text = "4"
+        Assert.Equal("A2,A3,A4", Names(lSearch.GetActivitiesWithNumber()))
+
+        lSearch.txtNumberFrom.Text = "4"
+        lSearch.txtNumberTo.Text = "2"
+        Assert.Equal("A2,A3,A4", Names(lSearch.GetActivitiesWithNumber()))
+
+        lSearch.txtNumberFrom.Text = ""
+        lSearch.txtNumberTo.Text = "2"
+        Assert.Equal("A1,A2", Names(lSearch.GetActivitiesWithNumber()))
+
+        lSearch.txtNumberFrom.Text = "4"
+        lSearch.txtNumberTo.Text = " "
+        Assert.Equal("A4,A5", Names(lSearch.GetActivitiesWithNumber()))
+
+        ' A bound that is not a whole number finds nothing rather than everything.
+        lSearch.txtNumberFrom.Text = "two"
+        lSearch.txtNumberTo.Text = ""
+        Assert.Equal(0, lSearch.GetActivitiesWithNumber().Count)
+    End Sub
+
+    <Fact>
+    Public Sub ASavedResourceNameCriterionLoadsBackTheSameCriterion()
+        Dim lProject As cDalreliaProject = NewProject()
+        Dim lSaved As New cSearchResourceNameCriteria(False, "Crew", "", "Crane", True, False, False)
+
+        Dim lStream As New MemoryStream
+        Dim lWriter As New BinaryWriter(lStream)
+        Assert.True(lSaved.Save(lWriter))
+        lWriter.Flush()
+        lStream.Position = 0
+        Dim lLoaded As New cSearchResourceNameCriteria
+        Assert.True(lLoaded.Load(lProject, New BinaryReader(lStream)))
+
+        Assert.Equal(DalreliaSearch.eSearchSource.CurrentSelection, lLoaded.SourceActivitiesToSearch)
+        Assert.Equal("Crew", lLoaded.SearchName1)
+        Assert.Equal("", lLoaded.SearchName2)
+        Assert.Equal("Crane", lLoaded.SearchName3)
+        Assert.True(lLoaded.SearchIgnoreCase)
+        Assert.False(lLoaded.SearchMethodAND)
+        Assert.False(lLoaded.OutputSelectActivities)
+        Assert.Equal(lStream.Length, lStream.Position)
+    End Sub
+
+#End Region
+
+#Region " Users and restrictions "
+
+    <Fact>
+    Public Sub ALoginLeavesEditableOnlyTheBandsItsRoleAllows()
+        Dim lProject As cDalreliaProject = NewProject()
+        Dim lDesign As cBand = AddBand(lProject, "Design", 1, #3/2/2026#)
+        Dim lBuild As cBand = AddBand(lProject, "Build", 4, #3/16/2026#)
+        AddTask(lProject, lDesign, "Survey", #3/2/2026#, #3/6/2026#, 2)
+        AddTask(lProject, lBuild, "Foundations", #3/16/2026#, #3/27/2026#, 5)
+        Dim lAnn As cUserForProject = NewUser(lProject, "Ann", eUserRoles.EditAssignedBands)
+        Dim lBob As cUserForProject = NewUser(lProject, "Bob", eUserRoles.ViewOnly)
+        Dim lManager As cUserForProject = NewUser(lProject, "Pat", eUserRoles.EditAll)
+        lDesign.UsersOfBand.Add(New cUserOfBand(lAnn, eUserRoles.EditAssignedBands))
+        lBuild.UsersOfBand.Add(New cUserOfBand(lBob, eUserRoles.ViewOnlyCanCopy))
+        lProject.sProjectRestrictEditing = True
+
+        ' Nobody logged in: every band is restricted.
+        MainModule.sDalreliaUser = Nothing
+        lProject.CheckForRestrictedEditing()
+        Assert.True(lDesign.UserRestricted)
+        Assert.True(lBuild.UserRestricted)
+
+        ' Ann may edit the band she is assigned to, and only that one.
+        MainModule.sDalreliaUser = lAnn
+        lProject.CheckForRestrictedEditing()
+        Assert.False(lDesign.UserRestricted)
+        Assert.True(lBuild.UserRestricted)
+        Assert.False(lDesign.Tasks.FirstXTask.UserRestricted)
+
+        ' Assigned with a view-only role is still restricted.
+        MainModule.sDalreliaUser = lBob
+        lProject.CheckForRestrictedEditing()
+        Assert.True(lDesign.UserRestricted)
+        Assert.True(lBuild.UserRestricted)
+
+        ' A project manager edits every band, assigned or not.
+        MainModule.sDalreliaUser = lManager
+        lProject.CheckForRestrictedEditing()
+        Assert.False(lDesign.UserRestricted)
+        Assert.False(lBuild.UserRestricted)
+
+        ' Without restricted editing the login does not matter.
+        MainModule.sDalreliaUser = Nothing
+        lProject.sProjectRestrictEditing = False
+        lProject.CheckForRestrictedEditing()
+        Assert.False(lDesign.UserRestricted)
+        Assert.False(lBuild.UserRestricted)
+    End Sub
+
+    <Fact>
+    Public Sub TheBandUsersDialogAddsCheckedUsersWithTheirRoleAndRemovesUncheckedOnes()
+        Dim lProject As cDalreliaProject = NewProject()
+        Dim lDesign As cBand = AddBand(lProject, "Design", 1, #3/2/2026#)
+        Dim lAnn As cUserForProject = NewUser(lProject, "Ann", eUserRoles.EditAssignedBands)
+        Dim lBob As cUserForProject = NewUser(lProject, "Bob", eUserRoles.ViewOnly)
+        lDesign.UsersOfBand.Add(New cUserOfBand(lBob, eUserRoles.ViewOnly))
+
+        Dim lDialog As New frmUsers(lProject, lDesign, True)
+        mForms.Add(lDialog)
+        lDialog.Show()
+        Application.DoEvents()
+
+        Dim lAnnItem As ListViewItem = lDialog.lvwUsers.Items.Cast(Of ListViewItem).Single(Function(i) i.Text = "Ann")
+        Dim lBobItem As ListViewItem = lDialog.lvwUsers.Items.Cast(Of ListViewItem).Single(Function(i) i.Text = "Bob")
+        Assert.False(lAnnItem.Checked)
+        Assert.True(lBobItem.Checked)
+
+        lAnnItem.Checked = True
+        lAnnItem.Selected = True
+        Application.DoEvents()
+        lDialog.cboRole.SelectedIndex = CInt(eUserRoles.ViewAndEditAccountingAndComments)
+        lBobItem.Checked = False
+        lDialog.btnOK.PerformClick()
+
+        Assert.True(lDesign.UsersOfBand.IsUserOfBand(lAnn))
+        Assert.Equal(eUserRoles.ViewAndEditAccountingAndComments, lDesign.UsersOfBand.Item(lAnn.globalID).BandEditRole)
+        Assert.False(lDesign.UsersOfBand.IsUserOfBand(lBob))
+        ' The default role of the project user stays as it was.
+        Assert.Equal(eUserRoles.EditAssignedBands, lAnn.DefaultUserRole)
+    End Sub
+
+    <Fact>
+    Public Sub AUserCanBeRemovedFromAListThatBelongsToNoProject()
+        ' The login list and a new project's users are not tied to a loaded project.
+        Dim lUsers As New colUsersForProject
+        Dim lAnn As New cUserForProject(eUserRoles.EditAll)
+        lAnn.Name = "Ann"
+        lUsers.Add(lAnn)
+
+        Assert.True(lUsers.Remove(lAnn))
+        Assert.Equal(0, lUsers.Count)
+        Assert.Null(lUsers.UserWithName("Ann"))
+    End Sub
+
+#End Region
+
+#Region " Undo "
+
+    <Fact>
+    Public Sub UndoTakesBackTheLastMoveOnlyAndRedoRepeatsIt()
+        Dim lProject As cDalreliaProject = NewProject()
+        Dim lBand As cBand = AddBand(lProject, "Structure", 1, #3/2/2026#)
+        Dim lA As cTask = AddTask(lProject, lBand, "A", #3/2/2026#, #3/6/2026#, 2)
+        Dim lB As cTask = AddTask(lProject, lBand, "B", #3/9/2026#, #3/13/2026#, 3)
+        Dim lUndo As New cUndoList
+
+        ' Move 1: A a week later.
+        lUndo.Add(lA, 1)
+        lA.Start = #3/9/2026#
+        lA.Finish = #3/13/2026#
+        ' Move 2: A and B together, two weeks later.
+        Dim lBoth As New colTasks(lProject)
+        lBoth.Add(lA, False)
+        lBoth.Add(lB, False)
+        lUndo.Add(lBoth, 2)
+        lA.Start = #3/23/2026#
+        lA.Finish = #3/27/2026#
+        lB.Start = #3/23/2026#
+        lB.Finish = #3/27/2026#
+        Assert.Equal(3, lUndo.Count)
+
+        lUndo.Undo(lProject.Tasks, lProject.Bands)
+        Assert.Equal(#3/9/2026#, lA.Start.Date)
+        Assert.Equal(#3/9/2026#, lB.Start.Date)
+        Assert.Equal(1, lUndo.Count)
+        Assert.Equal(2, lUndo.RedoCount)
+
+        lUndo.Undo(lProject.Tasks, lProject.Bands)
+        Assert.Equal(#3/2/2026#, lA.Start.Date)
+        Assert.Equal(#3/6/2026#, lA.Finish.Date)
+        Assert.Equal(0, lUndo.Count)
+
+        ' Redo repeats the earliest undone move first.
+        lUndo.Redo(lProject.Tasks, lProject.Bands)
+        Assert.Equal(#3/9/2026#, lA.Start.Date)
+        Assert.Equal(#3/9/2026#, lB.Start.Date)
+        lUndo.Redo(lProject.Tasks, lProject.Bands)
+        Assert.Equal(#3/23/2026#, lA.Start.Date)
+        Assert.Equal(#3/23/2026#, lB.Start.Date)
+        Assert.Equal(0, lUndo.RedoCount)
+    End Sub
+
+    <Fact>
+    Public Sub TheLastUndoIsNoActivityWhenABandMoveIsOnTop()
+        Dim lProject As cDalreliaProject = NewProject()
+        Dim lBand As cBand = AddBand(lProject, "Structure", 1, #3/2/2026#)
+        Dim lA As cTask = AddTask(lProject, lBand, "A", #3/2/2026#, #3/6/2026#, 2)
+        Dim lUndo As New cUndoList
+
+        lUndo.Add(lA, 1)
+        Assert.Equal(lA.ID, lUndo.LastUndo.TaskID)
+        lUndo.Add(lBand, 2)
+        Assert.Null(lUndo.LastUndo)
+        Assert.Equal(2, lUndo.LastUndoMoveID)
+    End Sub
+
+#End Region
+
+#Region " Resources "
+
+    <Fact>
+    Public Sub EachWorkDayCarriesTheQuantitiesOfTheActivitiesOnIt()
+        Dim lProject As cDalreliaProject = NewProject()
+        Dim lBand As cBand = AddBand(lProject, "Structure", 1, #3/2/2026#)
+        ' A runs Mon 2 - Fri 6 March, B Wed 4 - Tue 10 March (over a weekend).
+        Dim lA As cTask = AddTask(lProject, lBand, "A", #3/2/2026#, #3/6/2026#, 2)
+        Dim lB As cTask = AddTask(lProject, lBand, "B", #3/4/2026#, #3/10/2026#, 3)
+        Dim lCrew As cResource = AddResource(lProject, "Crew")
+        Dim lCrane As cResource = AddResource(lProject, "Crane")
+        Assign(lCrew, lA, 2)
+        Assign(lCrew, lB, 3)
+        Assign(lCrane, lB, 1)
+
+        lProject.Resources.UpdateAssignments()
+
+        Dim lTotals As New colResourcesAssignedDailyTotals
+        lTotals.AddResourceAssignedDays(lProject, lCrew.AssignedDays)
+        Assert.Equal(2, lTotals(#3/2/2026#).Count)
+        Assert.Equal(5, lTotals(#3/4/2026#).Count)
+        Assert.Equal(5, lTotals(#3/6/2026#).Count)
+        Assert.Null(lTotals.Day(#3/7/2026#))
+        Assert.Equal(3, lTotals(#3/9/2026#).Count)
+        Assert.Equal(#3/10/2026#, lTotals.LastDay.DayDate)
+        Assert.Equal(7, lTotals.Count)
+
+        ' The day totals over all resources add the crane on B's days.
+        lTotals.AddResourceAssignedDays(lProject, lCrane.AssignedDays)
+        Assert.Equal(6, lTotals(#3/4/2026#).Count)
+        Assert.Equal(2, lTotals(#3/3/2026#).Count)
+
+        ' The resource totals: 5 + 5 days, 2 x 5 + 3 x 5 units.
+        Assert.Equal(10, lCrew.TotalDaysAssigned)
+        Assert.Equal(25.0F, lCrew.TotalQuantityAssigned)
+    End Sub
+
+    <Fact>
+    Public Sub APerActivityQuantityIsSpreadOverTheActivitysWorkDays()
+        Dim lProject As cDalreliaProject = NewProject()
+        Dim lBand As cBand = AddBand(lProject, "Structure", 1, #3/2/2026#)
+        Dim lA As cTask = AddTask(lProject, lBand, "A", #3/2/2026#, #3/5/2026#, 2)
+        Dim lPermit As cResource = AddResource(lProject, "Permit")
+        lPermit.CostInterval = eResourceCostInterval.perActivity
+        Assign(lPermit, lA, 1)
+
+        lProject.Resources.UpdateAssignments()
+
+        Assert.Equal(4, lPermit.AssignedDays.Count)
+        Assert.Equal(0.25F, lPermit.AssignedDays(#3/3/2026#).AssignedQuantity)
+        Assert.Equal(1.0F, lPermit.TotalQuantityAssigned)
+    End Sub
+
+#End Region
+
+End Class
