@@ -543,6 +543,13 @@ Module moduleMSProject2007
                         Else
                             oCategory = oCategories.FirstCategory
                         End If
+                        ' A new project has no category yet: the first resource makes one, as the
+                        ' Excel resource import does.
+                        If oCategory Is Nothing Then
+                            oCategory = New cResourceCategory(pProject)
+                            oCategory.Name = "Resources"
+                            oCategories.Add(oCategory)
+                        End If
 
                         ' The resource is added both to its category and to the project list. Both
                         ' additions are needed for it to be found by category and by reference ID.
