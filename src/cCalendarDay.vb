@@ -657,7 +657,7 @@ Imports System.Math
 
     Public ReadOnly Property WeekOfProject() As Integer
         Get
-            Return mWeekOfProject
+            Return mWeek7dOfProject
         End Get
     End Property
     Public ReadOnly Property Week5dOfProject() As Integer

@@ -627,11 +627,13 @@ Partial Public Class cDalreliaProject
         ' The shadow resets look the shadow's objects up through mShadowProject.
         mShadowProject = lShadow
         ResetShadowCollectionsAfterLoad(lShadow)
+        mTasks.SyncWithShadowTasksAndGetShadowTasksNotInProject(lShadow.Tasks)
         SetSharedMemoryForProjectChange()
         Return True
     End Function
 
     Public Sub CloseShadowProject()
+        mTasks.ShadowTasksClose()
         mShadowProject = Nothing
         mDisplayShadowTasks = False
     End Sub

@@ -65,6 +65,22 @@ Partial Public Class cTask
         If lProps Is Nothing Then lProps = mProperties
         If lRow Is Nothing Then lRow = mChartRow
         mDisplayProperties = lProps
+
+        ' The linked shadow (baseline) task is drawn first, on this task's row or on its own.
+        If pDisplayShadowTasks And Not pDrawAsShadow And mShadowTask IsNot Nothing Then
+            Dim lShadowRow As cChartRow = lRow
+            If pShadowTaskDisplayLocation = DalreliaGeneral.eShadowTaskDisplayLocation.ShadowRow Then lShadowRow = Nothing
+            mShadowTask.Draw(pG, pProject, pProjCal, pXscale, pYscale, pXoffset, pYoffset, pNoWorkVertHatch, pDisplayTaskNonWorkedDays, _
+                             pDisplayTaskCodes, pDisplayResourceNames, pDisplayResourceLocation, pDisplayTaskAccounting, pDisplayTaskAccountingValue, _
+                             pChartStartXOffset, pChartZoomWidth, pChartZoomHeight, pViewPortBounds, pChartStartXPixels, pChartStartDayID, pChartEndDay, _
+                             pHideTasksForClassesNotSelected, pDisplayCriticalPath, pDisplayTrendEnabled, pDisplayTasksAtEarlyStart, pDisplayTasksAtLateStart, _
+                             pDisplayTasksAtProgress, pDisplayTasksAtCompleted, pDisplayTaskNoPredecessors, pDisplayTaskNoSuccessors, _
+                             pDisplayTaskText, pDisplayTaskNumbers, pDisplayTaskActivityIDs, pTaskMilestonesDisplayed, _
+                             pHighLightTasksWithSelectedBand, pDefaultCalendarZID, pDisplayTotalFloat, pDisplayShadowTasks, pShadowTaskDisplayLocation, _
+                             pShadowTextOffsetPixels, pTaskHighLightHeightPixels, pTaskHighLightHeightHalfPixels, pBandRowHeight, _
+                             pHideTaskName, True, pTopOfChart, pBottomOfChart, pPageOffset, True, Nothing, lShadowRow)
+        End If
+
         If lProps Is Nothing Or lRow Is Nothing Or mStartDay Is Nothing Or mFinishDay Is Nothing Then Return False
 
         ' Completed tasks are drawn only while the chart shows completed tasks.

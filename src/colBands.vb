@@ -989,7 +989,7 @@
     End Property
     Function PercentComplete(Optional ByVal pReCalc As Boolean = True) As Single
 
-        If pReCalc Then mProgress = Progress()
+        If pReCalc Then mProgress = Progress(pReCalc)
         Return mProgress.PercentComplete
 
     End Function

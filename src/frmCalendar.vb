@@ -410,6 +410,8 @@ Public Class frmCalendar
             mycalMonth.Invalidate()
             Me.Invalidate()
         End If
+        ' Checked before LoadCalInfo resets the baseline, so holiday edits count as work time changes.
+        If mCalendar.TimeWorking <> mCalTimeWorking Then mCalTimeWorkingUpdated = True
         LoadCalInfo()
     End Sub
     Private Sub ScreenCapture_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseDown, fraCalendarSpan.MouseDown

@@ -507,7 +507,7 @@ Partial Public Class frmChart
                     End If
                 End If
                 Me.mProject.mCalendarWasUpdated = True
-                .ProjChart.Refresh()
+                .ProjChart.RedrawChart()
             End If
         End With
 

@@ -419,7 +419,7 @@ Partial Public Class frmChart
             mRowLightPen = New Pen(.RowStripeLightColor)
             mRowDarkBrush = New SolidBrush(.RowStripeDarkColor)
             mRowLightBrush = New SolidBrush(.RowStripeLightColor)
-            mBandLineBrush = New SolidBrush(.BandLineBackgroundRGB)
+            mBandLineBrush = New SolidBrush(.BandLineBackgroundColor)
         End With
         mChartShowRowBackgroundStripes = mProject.PropertiesChart.ChartRowBackGroundStrips
         If Not mChartRows Is Nothing Then mChartRows.BandLineBrushUpdate(mBandLineBrush)

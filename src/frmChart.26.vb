@@ -166,6 +166,7 @@ Partial Public Class frmChart
         AddSelectedTaskToSelectedCollection()
         SetActiveBand(pTask.Band, False)
         DisplaySelectedTask(pTask)
+        If Not ofResourcesEdit Is Nothing AndAlso Not ofResourcesEdit.IsDisposed Then ofResourcesEdit.UpdateSelectedResourceAssignmentDisplay(pTask)
     End Sub
 
     Private Sub SelectLink(ByVal pLink As cRelationship)
@@ -184,6 +185,7 @@ Partial Public Class frmChart
         mSelectedBands.Add(pBand)
         SetActiveBand(pBand, False)
         DisplaySelectedBand(pBand)
+        If Not ofResourcesEdit Is Nothing AndAlso Not ofResourcesEdit.IsDisposed Then ofResourcesEdit.UpdateSelectedResourceAssignmentDisplay(pBand)
     End Sub
 
     ''' <summary>

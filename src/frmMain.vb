@@ -60,6 +60,7 @@ Public Class frmMain
 
     Private Sub frmMain_MdiChildActivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.MdiChildActivate
         Dim lChart As frmChart = TryCast(Me.ActiveMdiChild, frmChart)
+        MergeChartMenu(lChart)
         If lChart Is Nothing Then
             tsbSave.Enabled = False
             Exit Sub
@@ -67,6 +68,27 @@ Public Class frmMain
         If Not lChart.Project Is CasProj Then
             SetActiveProject(lChart.Project)
         End If
+    End Sub
+
+    ''' <summary>
+    ''' Merges the menu of pChart, the active chart, into msMain. Mono merges a chart's menu as it
+    ''' is activated but takes the previous chart's items back only two levels deep: its items in
+    ''' File > Import, File > Import > Primavera and File > Export stay (acting on its project) and
+    ''' those submenus take no items of the next chart. So each submenu gives back the items it
+    ''' holds for another menu, deepest first, before the active chart's menu is merged again.
+    ''' </summary>
+    Private Sub MergeChartMenu(ByVal pChart As frmChart)
+        If Not pChart Is Nothing Then ToolStripManager.RevertMerge(msMain, pChart.msMain)
+        RevertSubMenuMerges(msMain.Items)
+        If Not pChart Is Nothing Then ToolStripManager.Merge(pChart.msMain, msMain)
+    End Sub
+
+    Private Sub RevertSubMenuMerges(ByVal pItems As ToolStripItemCollection)
+        For Each lItem As ToolStripMenuItem In pItems.OfType(Of ToolStripMenuItem)().ToList()
+            RevertSubMenuMerges(lItem.DropDownItems)
+            Dim lSource As ToolStrip = lItem.DropDownItems.Cast(Of ToolStripItem)().Select(Function(i) i.Owner).FirstOrDefault(Function(o) Not o Is lItem.DropDown)
+            If Not lSource Is Nothing Then ToolStripManager.RevertMerge(lItem.DropDown, lSource)
+        Next
     End Sub
 
 #End Region
