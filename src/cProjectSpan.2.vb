@@ -267,7 +267,7 @@ Partial Public Class cProjectSpan
     Public Function AddCalendar(ByVal pCalID As Integer, _
                                 ByVal pCalendarName As String, _
                                 ByVal pCalendarNoWorkDays As colNoWorkDays) As cCalendar
-        Dim TempCalendar As New cCalendar(pCalID, pCalendarName, DefaultHolidays, NoWorkDays)
+        Dim TempCalendar As New cCalendar(pCalID, pCalendarName, DefaultHolidays, pCalendarNoWorkDays)
         mCalendars.Add(TempCalendar)
         Return TempCalendar
     End Function
