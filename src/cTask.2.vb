@@ -264,6 +264,8 @@ Partial Public Class cTask
                 .mDwgXEnd = Me.mDwgXEnd
                 .mDwgYLoc = Me.mDwgYLoc
                 .mBandYLoc = Me.mBandYLoc
+                ' The row found above, as Copy stores it.
+                .mChartRow = tskRow
                 .mTaskRow = Me.mTaskRow
                 .mDwgPage = Me.mDwgPage
                 .mDwgBand = Me.mDwgBand

@@ -167,6 +167,11 @@ Partial Public Class frmChart
                 Exit Sub
             End If
         End If
+        ' A right click while a fence is drawn opens the fence menu (select inside/outside, zoom).
+        If mouseRightClick And Not mFenceBox Is Nothing Then
+            pbxChart.ContextMenuStrip = cmuFence
+            Exit Sub
+        End If
         If tsbFence.Checked And Not mouseRightClick Then
             ResetSelections()
             mFenceBox = New cFenceBox
@@ -512,7 +517,7 @@ Partial Public Class frmChart
 
         If Not mProject.mMoveLockDay Then
             If Not mouseAtDay Is Nothing And Not mouseStartDay Is Nothing Then
-                lDeltaDays = mouseAtDay.DayDate.Subtract(mouseStartDay.DayDate).Days
+                lDeltaDays = TaskMoveDays(mSelectedTask, mouseStartDay, mouseAtDay)
             End If
         End If
         If Not mProject.mMoveLockRow Then
@@ -547,6 +552,22 @@ Partial Public Class frmChart
         If Not mSelectedTask Is Nothing Then DisplaySelectedTask(mSelectedTask)
         pbxChart.Refresh()
     End Sub
+
+    ''' <summary>
+    ''' The days MoveStart takes to bring pTask's start on from pFromDay to pToDay. A calendar-time
+    ''' activity on a chart that does not snap to workdays counts calendar days; any other counts
+    ''' the work days of its own calendar, while the mouse crosses the days off as well. Without
+    ''' an activity the calendar days are given.
+    ''' </summary>
+    Private Function TaskMoveDays(ByVal pTask As cTask, ByVal pFromDay As cCalendarDay, ByVal pToDay As cCalendarDay) As Integer
+        Dim lDays As Integer = pToDay.DayDate.Subtract(pFromDay.DayDate).Days
+        If pTask Is Nothing Then Return lDays
+        If pTask.DurationType = eDurationType.SpanTime And Not mProject.PropertiesChart.ChartSnapsWorkdays Then Return lDays
+        ' The count includes both ends, a day off counting as the next work day.
+        If lDays > 0 Then Return mProjSpan.WorkDaysBetweenDays(pTask.TaskCalendarZid, pFromDay, pToDay) - 1
+        If lDays < 0 Then Return 1 - mProjSpan.WorkDaysBetweenDays(pTask.TaskCalendarZid, pToDay, pFromDay)
+        Return 0
+    End Function
 
     ''' <summary>
     ''' Drags the start or the finish handle of the selected activity to the day under the mouse.

@@ -218,7 +218,9 @@ Partial Public Class frmChart
             sslTaskID.Text = .ID.ToString
             sslTaskStart.Text = .Start.ToShortDateString
             sslTaskFinish.Text = .Finish.ToShortDateString
-            sslTaskDuration.Text = Format(.DurationDays, "0.##")
+            ' Duration works the minutes out from the dates; DurationDays only divides the minutes
+            ' last worked out, which a drag of the finish leaves behind.
+            sslTaskDuration.Text = Format(.Duration / If(.DurationType = eDurationType.WorkTime, conWorkMinutesPerDay, conMinutesPerDay), "0.##")
             If .DurationType = eDurationType.SpanTime Then
                 sslTaskDurationType.Text = "Cal"
             Else
@@ -391,11 +393,15 @@ Partial Public Class frmChart
 
         Dim lNewTasks As colTasks = pProject.Tasks.Add(pProject, mCopiedTasks, mActiveBand, mouseAtRow, mCopiedLinks, Me)
         Dim lFirstStart As Date = Date.MaxValue
+        Dim lFirstTask As cTask = Nothing
         Dim lTopRowID As Long = Long.MaxValue
 
         For Each lTask As cTask In lNewTasks.TaskList
             lTask.ChangeBand(mActiveBand)
-            If lTask.Start < lFirstStart Then lFirstStart = lTask.Start
+            If lTask.Start < lFirstStart Then
+                lFirstStart = lTask.Start
+                lFirstTask = lTask
+            End If
             If Not lTask.ChartRow Is Nothing Then
                 If lTask.ChartRow.ID < lTopRowID Then lTopRowID = lTask.ChartRow.ID
             ElseIf Not mouseAtRow Is Nothing Then
@@ -404,11 +410,13 @@ Partial Public Class frmChart
         Next
 
         If Not mouseAtDay Is Nothing And lFirstStart <> Date.MaxValue Then
-            lNewTasks.MoveStart(mProjSpan, mouseAtDay.DayDate.Subtract(lFirstStart.Date).Days, True, True)
+            lNewTasks.MoveStart(mProjSpan, TaskMoveDays(lFirstTask, lFirstTask.StartDay, mouseAtDay), True, True)
         End If
         If Not mouseAtRow Is Nothing And lTopRowID <> Long.MaxValue Then
             lNewTasks.PasteToNewRows(CInt(mouseAtRow.ID - lTopRowID), mChartRows)
         End If
+        ' Off the rows (below the last one) the activities go on the rows they were copied from.
+        If mouseAtRow Is Nothing And lTopRowID <> Long.MaxValue Then lNewTasks.PasteToNewRows(0, mChartRows)
 
         mActiveBand.ResetSpanFromRootBand()
         pbxChartRefresh()

@@ -8,6 +8,11 @@
 ''' </summary>
 Public Class frmMain
 
+    ''' <summary>
+    ''' The chart whose menu items the File submenus hold (MergeChartMenu).
+    ''' </summary>
+    Private mMenuChart As frmChart
+
     Public Sub New()
         InitializeComponent()
         ' Dialogs centre themselves on ofMain in their Load, so it is set before any of them opens.
@@ -71,6 +76,14 @@ Public Class frmMain
     End Sub
 
     ''' <summary>
+    ''' Mono raises MdiChildActivate only the first time a chart is activated, not when a chart
+    ''' comes to the front again (from the Window list or a click on it): the menu raises it then.
+    ''' </summary>
+    Private Sub msMain_MenuActivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles msMain.MenuActivate
+        If Not Me.ActiveMdiChild Is mMenuChart Then OnMdiChildActivate(e)
+    End Sub
+
+    ''' <summary>
     ''' Merges the menu of pChart, the active chart, into msMain. Mono merges a chart's menu as it
     ''' is activated but takes the previous chart's items back only two levels deep: its items in
     ''' File > Import, File > Import > Primavera and File > Export stay (acting on its project) and
@@ -78,6 +91,8 @@ Public Class frmMain
     ''' holds for another menu, deepest first, before the active chart's menu is merged again.
     ''' </summary>
     Private Sub MergeChartMenu(ByVal pChart As frmChart)
+        If pChart Is mMenuChart Then Exit Sub
+        mMenuChart = pChart
         If Not pChart Is Nothing Then ToolStripManager.RevertMerge(msMain, pChart.msMain)
         RevertSubMenuMerges(msMain.Items)
         If Not pChart Is Nothing Then ToolStripManager.Merge(pChart.msMain, msMain)

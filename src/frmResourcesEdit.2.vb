@@ -710,6 +710,7 @@ Partial Public Class frmResourcesEdit
 
         ' mTask is not cleared here, so a task set earlier still takes precedence over this band.
         mBand = pBand
+        SetFormTitle()
 
         UpdateSelectedResourceAssignmentDisplay()
     End Sub
@@ -721,6 +722,7 @@ Partial Public Class frmResourcesEdit
         End If
 
         mTask = pTask
+        SetFormTitle()
 
         UpdateSelectedResourceAssignmentDisplay()
 

@@ -202,4 +202,52 @@ Public Class ChartTests
         Assert.Equal(#3/11/2026#, mTaskA.Start.Date)
     End Sub
 
+#Region " Band rows and the resources window "
+
+    ''' <summary>
+    ''' The band rows are painted with the chart's band row colour and its transparency from the
+    ''' start, as a properties save paints them.
+    ''' </summary>
+    <Fact>
+    Public Sub BandRowsStartWithTheTransparencyAPropertiesSaveGivesThem()
+        Dim lColor As Color = mProject.PropertiesChart.BandLineBackgroundColor
+        Assert.True(lColor.A < 255)
+        Assert.Equal(lColor.ToArgb, mProject.ChartRows.FirstRow.BandLineBrush.Color.ToArgb)
+
+        mProject.Properties.UpdatePensAndBrushes()
+        Assert.Equal(lColor.ToArgb, mProject.ChartRows.FirstRow.BandLineBrush.Color.ToArgb)
+    End Sub
+
+    ''' <summary>
+    ''' An open resources window edits the activity clicked on the chart after it was opened.
+    ''' </summary>
+    <Fact>
+    Public Sub AnOpenResourcesWindowEditsTheActivityClickedNext()
+        Dim lCrew As New cResource(mProject)
+        lCrew.Name = "Crew"
+        mProject.Resources.Add(lCrew, 1, "")
+        Dim lOnB As New cResourceAssignment(lCrew, mTaskB, eWorkType.WorkAmountFromDuration, 0, eFixedWorkAmountUnits.WorkAmountHours, 3)
+        mTaskB.ResourceAssignments.Add(lOnB)
+        lCrew.ResourceAssignments.Add(lOnB)
+        Dim lEnabled As Boolean = MainModule.sFeatureResoursesEnabled
+        MainModule.sFeatureResoursesEnabled = True
+
+        Click(PixelAt(#3/11/2026#, mTaskA.ChartRow))
+        mChart.mnuEditResources.PerformClick()
+        Application.DoEvents()
+        Dim lWindow As frmResourcesEdit = CType(GetType(frmChart).GetField("ofResourcesEdit", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(mChart), frmResourcesEdit)
+        lWindow.tvwResources.SelectedNode = lWindow.tvwResources.Nodes(0)
+        Assert.Equal(" ", lWindow.txtSelectedAssignmentQtyAssigned.Text)
+
+        Click(PixelAt(#3/25/2026#, mTaskB.ChartRow))
+        Assert.Equal("3", lWindow.txtSelectedAssignmentQtyAssigned.Text)
+        Assert.Contains("Activity:" & mTaskB.ID & "-", lWindow.Text)
+        Assert.True(lWindow.tvwResources.Nodes(0).Checked)
+
+        lWindow.Close()
+        MainModule.sFeatureResoursesEnabled = lEnabled
+    End Sub
+
+#End Region
+
 End Class

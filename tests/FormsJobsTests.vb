@@ -391,4 +391,40 @@ Public Class FormsJobsTests
 
 #End Region
 
+#Region " Calendars "
+
+    ''' <summary>
+    ''' A holiday added in the calendar's holiday list (Edit Holidays, then OK) counts as a change of
+    ''' work time, so the chart keeps work durations and the finish of an activity over the holiday
+    ''' moves a day later.
+    ''' </summary>
+    <Fact>
+    Public Sub AHolidayFromTheHolidayListMovesTheFinishOfAnActivityOverIt()
+        Dim lProject As cDalreliaProject = NewProject()
+        Dim lBand As cBand = AddBand(lProject, "Structure", 1, #3/2/2026#)
+        ' A runs Mon 2 - Fri 6 March, five work days.
+        Dim lA As cTask = AddTask(lProject, lBand, "A", #3/2/2026#, #3/6/2026#, 2)
+        lA.DurationType = eDurationType.WorkTime
+        ' Reading Duration stores the work duration the finish is worked out from.
+        Dim lDuration As Long = lA.Duration
+        Dim lForm As New frmCalendar(lProject, lProject.ProjSpan)
+        mForms.Add(lForm)
+        lForm.LoadCalInfo()
+
+        Dim lHoliday As New cHoliday
+        lHoliday.HolidayDate = #3/4/2026#
+        lHoliday.Name = "Closed"
+        Dim lCalendar As cCalendar = lProject.ProjSpan.Calendars(1)
+        lCalendar.Holidays = New colHolidays
+        lCalendar.Holidays.Add(lHoliday)
+        lProject.ProjSpan.ResetCalendarHolidays(-1)
+        lForm.Update_Calendar()
+
+        Assert.True(lForm.mCalTimeWorkingUpdated)
+        lProject.Tasks.ResetEndDayFromDuration()
+        Assert.Equal(#3/9/2026#, lA.Finish.Date)
+    End Sub
+
+#End Region
+
 End Class

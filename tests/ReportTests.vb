@@ -293,6 +293,22 @@ Public Class ReportTests
         Assert.Equal(mProject.Name, lReport.Rows("ShadowReport_Projects").First()("ProjectName"))
     End Sub
 
+    <Fact>
+    Public Sub ActivityReport_ShowsEachActivitysShadowCopyUntilTheShadowIsClosed()
+        ChangeAgainstShadow()
+
+        Dim lRows As List(Of cTaskForReport) = ReportFrom("mnuViewActivityReport").Sources("Dalrelia_cTaskForReport").List.Cast(Of cTaskForReport)().ToList()
+        Dim lB As cTaskForReport = lRows.Single(Function(t) t.Name = "B")
+        Assert.Equal("B", lB.ShadowName)
+        Assert.Equal(#3/23/2026#, lB.ShadowStart.Date)
+        Assert.True(lB.Start.Date > lB.ShadowStart.Date)
+        Assert.Equal("", lRows.Single(Function(t) t.Name = "E").ShadowName)
+
+        MenuItem("mnuFileCloseShadowProject").PerformClick()
+        lRows = ReportFrom("mnuViewActivityReport").Sources("Dalrelia_cTaskForReport").List.Cast(Of cTaskForReport)().ToList()
+        Assert.All(lRows, Sub(t) Assert.Equal("", t.ShadowName))
+    End Sub
+
 #End Region
 
 #Region " Calendars and resources "
