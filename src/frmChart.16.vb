@@ -755,7 +755,7 @@ Partial Public Class frmChart
         mProject.OpenShadowProject()
     End Sub
 
-    Private Sub mnuFile_DropDownOpening(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuFile.DropDownOpening
+    Friend Sub mnuFile_DropDownOpening(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuFile.DropDownOpening
         ' Exactly one of the open and close shadow-project items is shown, depending on whether a
         ' shadow project is loaded.
         If mProject.mShadowProject Is Nothing Then

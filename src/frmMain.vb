@@ -396,6 +396,14 @@ Public Class frmMain
 
 #End Region
 
+    ''' <summary>
+    ''' Once merged, the chart's File items stand in this menu and the chart's own File menu never
+    ''' opens, so the active chart sets them as this menu opens.
+    ''' </summary>
+    Private Sub mnuFile_DropDownOpening(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuFile.DropDownOpening
+        If Not mMenuChart Is Nothing Then mMenuChart.mnuFile_DropDownOpening(sender, e)
+    End Sub
+
 #Region " Edit Menu "
 
     Private Sub mnuEdit_DropDownOpening(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuEdit.DropDownOpening

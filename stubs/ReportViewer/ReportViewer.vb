@@ -97,6 +97,7 @@ Namespace Global.Microsoft.Reporting.WinForms
             lGrid.AutoGenerateColumns = True
             ' A value that cannot be shown in its cell stays blank instead of raising a message box.
             AddHandler lGrid.DataError, AddressOf Grid_DataError
+            AddHandler lGrid.CellFormatting, AddressOf Grid_CellFormatting
             lGrid.DataSource = GridSource(pValue)
 
             Dim lPage As New TabPage(pName)
@@ -123,6 +124,19 @@ Namespace Global.Microsoft.Reporting.WinForms
 
         Private Sub Grid_DataError(ByVal sender As Object, ByVal e As DataGridViewDataErrorEventArgs)
             e.ThrowException = False
+        End Sub
+
+        ''' <summary>
+        ''' A structure such as a Rectangle is shown as its text: Mono's type converters for them
+        ''' throw while a cell is painted.
+        ''' </summary>
+        Private Sub Grid_CellFormatting(ByVal sender As Object, ByVal e As DataGridViewCellFormattingEventArgs)
+            If e.Value Is Nothing OrElse TypeOf e.Value Is String Then Exit Sub
+            Dim lType As Type = e.Value.GetType()
+            If lType.IsPrimitive OrElse lType.IsEnum OrElse TypeOf e.Value Is Date OrElse TypeOf e.Value Is Decimal _
+                OrElse TypeOf e.Value Is DBNull OrElse TypeOf e.Value Is Image Then Exit Sub
+            e.Value = e.Value.ToString()
+            e.FormattingApplied = True
         End Sub
 
     End Class
