@@ -400,6 +400,16 @@ Partial Public Class frmChart
     ''' Day positions are rebuilt for the displayed calendar before the calendar strip and the
     ''' chart repaint, as after a change of hidden days, day width or span.
     ''' </summary>
+    ''' <summary>
+    ''' Callers refresh the chart window to repaint its chart. Mono's Refresh repaints only the
+    ''' window's direct children, not the calendar strip and chart inside their panels.
+    ''' </summary>
+    Public Overrides Sub Refresh()
+        MyBase.Refresh()
+        pbxCalendarRefresh()
+        pbxChartRefresh()
+    End Sub
+
     Public Sub RedrawChart()
         If mProject Is Nothing Then Exit Sub
         If Not mProjSpan Is Nothing Then
