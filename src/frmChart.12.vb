@@ -620,6 +620,8 @@ Partial Public Class frmChart
    Private Sub frmChart_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
       Dim ofSave As DialogResult
+      ' Closing the main window asks each chart in turn; after one answer cancelled it the others stay as they are.
+      If e.Cancel Then Exit Sub
       ' Location, size and maximized state are recorded before the save prompt, so they change
       ' even if closing is cancelled.
       mProject.ChartLocation = Me.Location

@@ -322,7 +322,7 @@ Partial Public Class frmChart
                     lLinkDisplayState = DalreliaGeneral.eDisplay.All
                 End If
                 If Not mSelectedBand Is Nothing Then lActiveBandID = mSelectedBand.ID
-                mLinks.Draw(gChart, mProjSpan, .mScaleX, mYscale, 0, .mChartStartYoffset, CInt(mProperties.TaskLineEndRadiusPixels), lLinkDisplayState, lActiveBandID)
+                mLinks.Draw(gChart, mProjSpan, .mScaleX, mYscale, .mChartStartXOffset, .mChartStartYoffset, CInt(mProperties.TaskLineEndRadiusPixels), lLinkDisplayState, lActiveBandID)
             End If
 
             If Not mMarkerLines Is Nothing Then
@@ -397,10 +397,6 @@ Partial Public Class frmChart
     End Sub
 
     ''' <summary>
-    ''' Day positions are rebuilt for the displayed calendar before the calendar strip and the
-    ''' chart repaint, as after a change of hidden days, day width or span.
-    ''' </summary>
-    ''' <summary>
     ''' Callers refresh the chart window to repaint its chart. Mono's Refresh repaints only the
     ''' window's direct children, not the calendar strip and chart inside their panels.
     ''' </summary>
@@ -410,6 +406,10 @@ Partial Public Class frmChart
         pbxChartRefresh()
     End Sub
 
+    ''' <summary>
+    ''' Day positions are rebuilt for the displayed calendar before the calendar strip and the
+    ''' chart repaint, as after a change of hidden days, day width or span.
+    ''' </summary>
     Public Sub RedrawChart()
         If mProject Is Nothing Then Exit Sub
         If Not mProjSpan Is Nothing Then

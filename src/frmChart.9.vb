@@ -28,7 +28,8 @@ Partial Public Class frmChart
 		If mFenceBox Is Nothing Then Exit Sub 'no fence, no fence 
 
 		oXloc = CType(mProject.mChartStartXOffset, Integer)
-		oRowTop = CType(mProject.mChartStartYoffset, Integer)
+		' The Y offset is the negative of the start row's top; YLoc counts from the first row.
+		oRowTop = -CType(mProject.mChartStartYoffset, Integer)
 
 		For Each oTask In mTasks.TaskList
 			With oTask

@@ -76,14 +76,6 @@ Public Class frmMain
     End Sub
 
     ''' <summary>
-    ''' Mono raises MdiChildActivate only the first time a chart is activated, not when a chart
-    ''' comes to the front again (from the Window list or a click on it): the menu raises it then.
-    ''' </summary>
-    Private Sub msMain_MenuActivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles msMain.MenuActivate
-        If Not Me.ActiveMdiChild Is mMenuChart Then OnMdiChildActivate(e)
-    End Sub
-
-    ''' <summary>
     ''' Merges the menu of pChart, the active chart, into msMain. Mono merges a chart's menu as it
     ''' is activated but takes the previous chart's items back only two levels deep: its items in
     ''' File > Import, File > Import > Primavera and File > Export stay (acting on its project) and
@@ -242,6 +234,12 @@ Public Class frmMain
         Dim lChart As New frmChart(pProject)
         lChart.MdiParent = Me
         AddHandler lChart.FormClosed, AddressOf Chart_FormClosed
+        ' Mono raises MdiChildActivate only now and then when a chart comes to the front again (from
+        ' the Window list or a click on it); the chart's Activated comes each time.
+        AddHandler lChart.Activated, AddressOf frmMain_MdiChildActivate
+        ' After a dialog Mono enables the main window (and paints its menu) before the charts, so the
+        ' chart's items in that menu would stay drawn greyed.
+        AddHandler lChart.EnabledChanged, Sub() msMain.Invalidate()
         lChart.Show()
     End Sub
 

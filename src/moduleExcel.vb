@@ -443,8 +443,8 @@ Module moduleExcel
 
     ''' <summary>
     ''' Reads the activities sheet: ActivityID, ActivityName (TaskName in the data export),
-    ''' StartDate and DurationDays are required; TaskID, DaysComplete, PercentComplete and BandID
-    ''' are read when present. One task is created per row with a duration, placed in its band and
+    ''' StartDate and DurationDays are required; TaskID, DaysComplete, PercentComplete, BandID and
+    ''' Milestone are read when present. One task is created per row with a duration, placed in its band and
     ''' registered under its key for the links.
     ''' </summary>
     Private Sub ReadActivities(ByVal pProject As cDalreliaProject, _
@@ -476,6 +476,7 @@ Module moduleExcel
         Dim lHasDaysComplete As Boolean = lTable.Columns.Contains("DaysComplete")
         Dim lHasPercentComplete As Boolean = lTable.Columns.Contains("PercentComplete")
         Dim lHasBandID As Boolean = lTable.Columns.Contains("BandID")
+        Dim lHasMilestone As Boolean = lTable.Columns.Contains("Milestone")
 
         Try
             Dim lProjectSpan As cProjectSpan = pProject.ProjSpan
@@ -507,9 +508,10 @@ Module moduleExcel
                 If lStartDay.Workday(0) = False Then lStartDay = lProjectSpan.NextWorkDayFromDay(0, lStartDay)
                 lStartDate = lStartDay.DayDate
 
-                ' A duration of 0 is a milestone. The start day counts as the first working day,
-                ' so a 5-day task that starts on a Monday finishes on the Friday.
-                Dim lMilestone As Boolean = (lDuration <= 0)
+                ' A duration of 0 is a milestone, as is a row the data export marks Milestone (it
+                ' gives a milestone one day). The start day counts as the first working day, so a
+                ' 5-day task that starts on a Monday finishes on the Friday.
+                Dim lMilestone As Boolean = (lDuration <= 0) OrElse (lHasMilestone AndAlso TypeOf lRow("Milestone") Is Boolean AndAlso CBool(lRow("Milestone")))
                 If lDuration < 1 Then lDuration = 1
                 Dim lFinishDate As Date
                 If lDuration = 1 Then

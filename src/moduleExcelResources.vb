@@ -348,9 +348,10 @@ Module moduleExcelResources
                     myCategory = ReadExcelCategory(pProject, resourceCats, myRow)
 
                 Else
-                    ' Without a CategoryName column every resource goes into the first category.
-                    ' When the project has none, the row is skipped by the check below.
+                    ' Without a CategoryName column every resource goes into the first category; a
+                    ' project without one gets the category "Resources", as a blank name does.
                     myCategory = resourceCats.FirstCategory
+                    If myCategory Is Nothing Then myCategory = AddCategory(pProject, "Resources", resourceCats, "")
                 End If
 
                 If myCategory IsNot Nothing Then

@@ -2516,13 +2516,12 @@ Module moduleP3Dbf
 
          Dim sValue As String
 
-         ' Date.MinValue is recognised by its short-date text, which is "1/1/0001" only where the
-         ' short date pattern is M/d/yyyy. No actual start writes neither AS nor AF; an actual
-         ' start without a finish writes AS only.
-         If sASValue = "1/1/0001" Then
+         ' Date.MinValue is recognised by its short-date text in the current culture. No actual
+         ' start writes neither AS nor AF; an actual start without a finish writes AS only.
+         If sASValue = Date.MinValue.ToShortDateString Then
             sInsertCommandText = "INSERT INTO  [" & pFilename & "] ([ACT], [TITLE], [ES], [ESA], [EF], [EFA], [OD], [RD], [PCT], [BC], [WBS]) VALUES ('"
 
-         ElseIf sAFValue = "1/1/0001" Then
+         ElseIf sAFValue = Date.MinValue.ToShortDateString Then
             sInsertCommandText = "INSERT INTO  [" & pFilename & "] ([ACT], [TITLE], [ES], [ESA], [EF], [EFA], [AS], [OD], [RD], [PCT], [BC], [WBS]) VALUES ('"
 
          Else

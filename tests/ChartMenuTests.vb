@@ -335,6 +335,52 @@ Public Class ChartMenuTests
         Assert.Equal(0, mTaskB.Predecessors.Count)
     End Sub
 
+    ''' <summary>
+    ''' On a chart scrolled to a later day the link is drawn from its predecessor's finish.
+    ''' </summary>
+    <Fact>
+    Public Sub ALinkIsDrawnFromThePredecessorOnAChartScrolledToALaterDay()
+        mChart.SetChartStartDay(mProject.ProjSpan.Day(#3/9/2026#))
+        mChart.RedrawChart()
+        Click(PixelAt(#3/10/2026#, mTaskA.ChartRow))
+        RightClick(PixelAt(#3/10/2026#, mTaskA.ChartRow))
+        mChart.cmuTaskLinkToSuccessor.PerformClick()
+        Click(PixelAt(#3/25/2026#, mTaskB.ChartRow))
+        mChart.pbxChartRefresh()
+
+        ' The topmost point of the link lies at the predecessor's finish.
+        Dim lAt As Point = PointOnLink(mProject.Relationships.RelationsList.Single())
+        Assert.InRange(lAt.X, PixelAt(#3/13/2026#, mTaskA.ChartRow).X, PixelAt(#3/14/2026#, mTaskA.ChartRow).X)
+    End Sub
+
+#End Region
+
+#Region " Fence "
+
+    ''' <summary>
+    ''' A right click on a drawn fence opens the fence menu; Select All Outside then selects the
+    ''' activities outside the fence, also on a chart scrolled down.
+    ''' </summary>
+    <Fact>
+    Public Sub TheFenceMenuSelectsTheActivitiesOutsideTheFenceOnAScrolledChart()
+        mProject.mChartStartRow = mProject.ChartRows.Item(mTaskA.ChartRow.ID - 1)
+        mChart.pbxChartRefresh()
+        Dim lHalfRow As Integer = CInt(mTaskA.ChartRow.DisplayRowHeight * mChart.ZoomScale / 2) - 2
+        Dim lFrom As Point = PixelAt(#3/8/2026#, mTaskA.ChartRow)
+        Dim lTo As Point = PixelAt(#3/14/2026#, mTaskA.ChartRow)
+        lFrom.Y -= lHalfRow
+        lTo.Y += lHalfRow
+
+        mChart.tsbFence.PerformClick()
+        Drag(lFrom, lTo)
+        RightClick(PixelAt(#4/20/2026#, RowBelow(mTaskA.ChartRow, 6)))
+        Assert.Same(mChart.cmuFence, mPicture.ContextMenuStrip)
+
+        mChart.tsiFenceSelectAllOutside.PerformClick()
+        Assert.False(mTaskA.Selected)
+        Assert.True(mTaskB.Selected)
+    End Sub
+
 #End Region
 
 #Region " Copy and Paste "
@@ -366,6 +412,31 @@ Public Class ChartMenuTests
         Dim lCutCopy As cTask = mProject.Tasks.TaskList.Single(Function(t) t.Name = "B")
         Assert.Equal(#4/20/2026#, lCutCopy.Start.Date)
         Assert.Equal(#4/24/2026#, lCutCopy.Finish.Date)
+    End Sub
+
+    ''' <summary>
+    ''' Pasted below the last row, the activity goes on the row it was copied from.
+    ''' </summary>
+    <Fact>
+    Public Sub PastedBelowTheLastRowTheActivityKeepsItsRow()
+        Dim lLast As cChartRow = mProject.ChartRows.LastRow
+        Click(PixelAt(#3/10/2026#, mTaskA.ChartRow))
+        RightClick(PixelAt(#3/10/2026#, mTaskA.ChartRow))
+        mChart.cmuTaskCopy.PerformClick()
+        ' Scrolled to the bottom, the chart shows space below the last row.
+        With mChart.vsBarChart
+            .Value = .Maximum - .LargeChange + 1
+        End With
+
+        Dim lBelow As Point = PixelAt(#4/6/2026#, lLast)
+        lBelow.Y += CInt(lLast.DisplayRowHeight * 2 * mChart.ZoomScale)
+        RightClick(lBelow)
+        mChart.cmuChartPasteTask.PerformClick()
+
+        Dim lCopy As cTask = NewTasks().Single()
+        Assert.Equal(#4/6/2026#, lCopy.Start.Date)
+        Assert.Same(mTaskA.ChartRow, lCopy.ChartRow)
+        Assert.Contains(lCopy, lCopy.ChartRow.Tasks.TaskList)
     End Sub
 
     <Fact>

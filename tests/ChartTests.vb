@@ -202,6 +202,42 @@ Public Class ChartTests
         Assert.Equal(#3/11/2026#, mTaskA.Start.Date)
     End Sub
 
+#Region " Work time and the status strip "
+
+    ''' <summary>
+    ''' A work-time activity moves by work days: dragged a week on, across a weekend, it starts a
+    ''' week later, where the mouse took it.
+    ''' </summary>
+    <Fact>
+    Public Sub AWorkTimeActivityDraggedAcrossAWeekendFollowsTheMouse()
+        mTaskA.DurationType = eDurationType.WorkTime
+        Dim lRow As cChartRow = mTaskA.ChartRow
+
+        Drag(PixelAt(#3/10/2026#, lRow), PixelAt(#3/17/2026#, lRow))
+
+        Assert.Equal(#3/16/2026#, mTaskA.Start.Date)
+        Assert.Equal(#3/20/2026#, mTaskA.Finish.Date)
+    End Sub
+
+    ''' <summary>
+    ''' Dragging the finish handle shows the new duration in the selected activity's strip.
+    ''' </summary>
+    <Fact>
+    Public Sub DraggingTheFinishShowsTheNewDurationInTheStatusStrip()
+        Dim lRow As cChartRow = mTaskA.ChartRow
+        Dim lFinish As Point = PixelAt(#3/13/2026#, lRow)
+        lFinish.X += CInt(mProject.mDayWidthPixels * mChart.ZoomScale / 2)
+        Click(PixelAt(#3/11/2026#, lRow))
+        Assert.Equal("5", mChart.sslTaskDuration.Text)
+
+        Drag(lFinish, PixelAt(#3/19/2026#, lRow))
+
+        Assert.Equal(#3/19/2026#, mTaskA.Finish.Date)
+        Assert.Equal("11", mChart.sslTaskDuration.Text)
+    End Sub
+
+#End Region
+
 #Region " Band rows and the resources window "
 
     ''' <summary>

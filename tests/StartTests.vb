@@ -104,6 +104,57 @@ Public Class StartTests
     End Sub
 
     <Fact>
+    Public Sub AChartBroughtToTheFrontAgainMakesItsProjectTheActiveOne()
+        Dim lFirst As frmChart = Nothing
+        mSteps.Enqueue(Function() ClickOnDialog("btnContinue"))
+        mSteps.Enqueue(Function()
+                           If MainModule.ofMain Is Nothing OrElse Not MainModule.ofMain.Visible Then Return False
+                           MainModule.ofMain.mnuFileNew.PerformClick()
+                           lFirst = CType(MainModule.ofMain.ActiveMdiChild, frmChart)
+                           MainModule.ofMain.mnuFileNew.PerformClick()
+                           ' Window > first chart, as a user picks it from the list.
+                           MainModule.ofMain.mnuWindow.DropDownItems.Cast(Of ToolStripItem)().Last(Function(i) i.Text.EndsWith(lFirst.Text)).PerformClick()
+                           Return True
+                       End Function)
+        mSteps.Enqueue(AddressOf EndProgram)
+
+        RunProgram()
+
+        ' The main toolbar's Save and Edit > Undo act on CasProj.
+        Assert.Same(lFirst.Project, MainModule.CasProj)
+    End Sub
+
+    <Fact>
+    Public Sub ExitCancelledAtTheFirstChartsSavePromptAsksNoOtherChart()
+        Dim lPrompts As Integer = 0
+        Dim lClosed As Boolean = False
+        mSteps.Enqueue(Function() ClickOnDialog("btnContinue"))
+        mSteps.Enqueue(Function()
+                           If MainModule.ofMain Is Nothing OrElse Not MainModule.ofMain.Visible Then Return False
+                           MainModule.ofMain.mnuFileNew.PerformClick()
+                           MainModule.ofMain.mnuFileNew.PerformClick()
+                           MainModule.ofMain.BeginInvoke(New MethodInvoker(Sub()
+                                                                               MainModule.ofMain.mnuFileExit.PerformClick()
+                                                                               lClosed = True
+                                                                           End Sub))
+                           Return True
+                       End Function)
+        ' Each chart's "Save … Changes?" box is answered Cancel.
+        mSteps.Enqueue(Function()
+                           Dim lBox As Form = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.Visible AndAlso f.GetType().Name = "MessageBoxForm")
+                           If lBox Is Nothing Then Return lClosed
+                           lPrompts += 1
+                           lBox.Controls.OfType(Of Button)().First(Function(b) b.Text = "Cancel").PerformClick()
+                           Return False
+                       End Function)
+        mSteps.Enqueue(AddressOf EndProgram)
+
+        RunProgram()
+
+        Assert.Equal(1, lPrompts)
+    End Sub
+
+    <Fact>
     Public Sub OnTheThirtyFirstDayTheEvaluationCannotBeContinued()
         WriteEvaluationFirstDay(Today.AddDays(-30))
         Dim lOpenAfterContinue As Boolean = False
