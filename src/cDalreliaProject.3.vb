@@ -573,7 +573,7 @@ Partial Public Class cDalreliaProject
             mBands.DrawBandRect(pG, mScaleX, mScaleY, 0, mChartStartYoffset, mChartStartXOffset, mChartZoomWidth, mChartBoundsPixels, _
                                 mChartStartDay.XStartPixels, lPropertiesChart.DisplayBandLineToParent, _
                                 lPropertiesChart.DisplayBandAuthorizedUsers, 0)
-            mRelationships.Draw(pG, mProjSpan, mScaleX, mScaleY, 0, mChartStartYoffset, _
+            mRelationships.Draw(pG, mProjSpan, mScaleX, mScaleY, mChartStartXOffset, mChartStartYoffset, _
                                 CInt(mProperties.TaskLineEndRadiusPixels), DalreliaGeneral.eDisplay.All)
             mMarkerLines.Draw(pG, mScaleX, mScaleY, CInt(mChartStartYoffset), mChartStartDay, mChartEndDay, _
                               mChartZoomWidth, mChartZoomHeight, mChartBoundsPixels)
