@@ -376,6 +376,12 @@ Public Class frmPropertiesName
                     mNote.PropertiesNote = tPropertiesName
                 End If
             Case DalreliaGeneral.eNoteType.MileStoneName
+                If chkApplyToClassSettings.Checked Then
+                    tPropertiesClass.MileStoneNameDefault.SetPropertiesEqual(tPropertiesName)
+                    mProject.Tasks.SetMilestoneNamePropertiesToClassDefault(tPropertiesClass)
+                Else
+                    mNote.PropertiesNote = tPropertiesName
+                End If
             Case Else
                 mNote.PropertiesNote.SetPropertiesEqual(pPropertiesName)
         End Select

@@ -277,9 +277,10 @@ Partial Public Class frmTask3
             End If
 
             ' CSng throws InvalidCastException on text that is not a number, including an empty
-            ' box.
-            .PlannedTaskValue = CSng(txtPlannedValue.Text)
-            .ActualTaskCost = CSng(txtActualValue.Text)
+            ' box. The "$" that DisplayTask writes is dropped first, since it parses only where "$"
+            ' is the culture's currency symbol.
+            .PlannedTaskValue = CSng(Replace(txtPlannedValue.Text, "$", ""))
+            .ActualTaskCost = CSng(Replace(txtActualValue.Text, "$", ""))
 
             ' The accrual method is written only for tasks with a Band. When none of the first
             ' three buttons is checked, the task gets OnPercentWorkComplete.

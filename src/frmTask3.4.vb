@@ -617,9 +617,10 @@ Partial Public Class frmTask3
     ' The form is marked as needing a save before the text is parsed, so invalid input marks it
     ' too.
     bNeedToSave = True
-    If IsNumeric(txtBox.Text) Then
+    ' The "$" that DisplayTask writes is dropped before the text is read as a number.
+    If IsNumeric(Replace(txtBox.Text, "$", "")) Then
       ' The text is converted to Single before being stored.
-      sngInputValue = txtBox.Text
+      sngInputValue = Replace(txtBox.Text, "$", "")
       Select Case txtBox.Name
         Case "txtPlannedValue"
           mDisplayedTask.PlannedTaskValue = sngInputValue
@@ -643,13 +644,12 @@ Partial Public Class frmTask3
     ' If the value is not in the correct format, tell the user.
     errProvider.SetError(txtBox, sErr)
   End Sub
-  ''' <summary>
-  ''' There is no bFormLoaded guard here, so CheckedChanged during loading also sets the save flag.
-  ''' </summary>
   Private Sub rbnAccrualOnHalfComplete_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles rbnAccrualOnComlete.CheckedChanged, rbnAccrualOnHalfComplete.CheckedChanged, rbnAccrualOnPercentComplete.CheckedChanged, rbnAccrualOnStart.CheckedChanged
+    If Not bFormLoaded Then Exit Sub
     bNeedToSave = True
   End Sub
   Private Sub txtActivityID_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtActivityID.TextChanged
+    If Not bFormLoaded Then Exit Sub
     bNeedToSave = True
   End Sub
 

@@ -2604,11 +2604,11 @@ Module moduleP3Dbf
             sInsertCommandText = sInsertCommandText & "', '"
          End If
 
-         If Not sASValue = "1/1/0001" Then
+         If Not sASValue = Date.MinValue.ToShortDateString Then
             sInsertCommandText = sInsertCommandText & sASValue & "', '"
          End If
 
-         If Not sAFValue = "1/1/0001" Then
+         If Not sAFValue = Date.MinValue.ToShortDateString Then
             sInsertCommandText = sInsertCommandText & sAFValue & "', '"
          End If
 

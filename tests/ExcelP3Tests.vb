@@ -54,6 +54,10 @@ Public Class ExcelP3Tests
     <Fact>
     Public Sub ActivitiesExportedToXlsImportIntoANewProject()
         Dim lSource As cDalreliaProject = SampleProject()
+        Dim lHandover As New cTask(lSource, lSource.Properties, 0, "Handover", #3/30/2026#, #3/30/2026#, True)
+        lHandover.ActivityID = "A130"
+        lSource.Tasks.Add(lHandover, False)
+        lSource.Bands.FirstBand.AddTaskToBandAndRow(lHandover, lSource.ChartRows, False, 0, False)
         Dim lFile As String = FileIn("Activities.xls")
         Dim lData As New DataSet("ActivityData")
         lData.Tables.Add(New cDataTableTasks(lSource.Tasks, "Activities").TableTasks)
@@ -64,12 +68,13 @@ Public Class ExcelP3Tests
         Dim lTarget As cDalreliaProject = NewProject()
         Answering(Sub() ReadExcelTasksDataSet(lTarget, lFile, lTarget.Bands, lTarget.Tasks, lTarget.Relationships, lTarget.Properties, lTarget.ChartRows))
 
-        Assert.Equal(3, lTarget.Tasks.TaskList.Count)
+        Assert.Equal(4, lTarget.Tasks.TaskList.Count)
         For Each lTask As cTask In lSource.Tasks.TaskList
             Dim lCopy As cTask = TaskWithActivityID(lTarget, lTask.ActivityID)
             Assert.Equal(lTask.Name, lCopy.Name)
             Assert.Equal(lTask.Start.Date, lCopy.Start.Date)
             Assert.Equal(lTask.WorkDurationDays, lCopy.WorkDurationDays)
+            Assert.Equal(lTask.Milestone, lCopy.Milestone)
         Next
         ' The sheet's bands are not read here: the activities go into the new project's first band.
         Assert.Same(lTarget.Bands.FirstBand, TaskWithActivityID(lTarget, "A110").Band)
@@ -208,6 +213,11 @@ Public Class ExcelP3Tests
         Assert.Equal(45.5F, lCrew.CostRate)
         Assert.Equal("5100", lCrew.AccountNumber)
         Assert.Equal("Imported", lCrew.Category.Name)
+
+        ' A project without a category, as File > New makes it, gets one for them.
+        Dim lNew As cDalreliaProject = NewProject()
+        Answering(Sub() ReadExcelResourceDataSet(lNew, lFile))
+        Assert.Same(lNew.ResourceCategories.FirstCategory, lNew.Resources.ItemWithResourceName("CREW").Category)
     End Sub
 
     <Fact>
@@ -293,6 +303,9 @@ Public Class ExcelP3Tests
         For Each lName As String In New String() {"P3ACT.DBF", "P3SUC.DBF", "P3RES.DBF"}
             AssertFileKind(Path.Combine(mFolder, lName), New Byte() {3})
         Next
+        ' No activity has started: P3ACT holds no actual start or finish.
+        Dim lP3Act As DataTable = Query("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & mFolder & ";Extended Properties=dBase III;", "SELECT * FROM P3ACT.DBF")
+        Assert.All(lP3Act.Rows.Cast(Of DataRow)(), Sub(r) Assert.True(r.IsNull("AS") AndAlso r.IsNull("AF")))
 
         SetSetting("P3BandGroupMethod", 0)
         SetSetting("P3ActivityDurationUnits", 0)
@@ -481,6 +494,23 @@ Public Class ExcelP3Tests
             End Using
         End Using
     End Sub
+
+    ''' <summary>
+    ''' The rows a SELECT gives through the System.Data.OleDb provider.
+    ''' </summary>
+    Private Shared Function Query(ByVal pConnectionString As String, ByVal pStatement As String) As DataTable
+        moduleExcel.UseConfiguredOleDbProvider()
+        Dim lFactory As DbProviderFactory = DbProviderFactories.GetFactory("System.Data.OleDb")
+        Using lConnection As DbConnection = lFactory.CreateConnection()
+            lConnection.ConnectionString = pConnectionString
+            Dim lAdapter As DbDataAdapter = lFactory.CreateDataAdapter()
+            lAdapter.SelectCommand = lConnection.CreateCommand()
+            lAdapter.SelectCommand.CommandText = pStatement
+            Dim lTable As New DataTable
+            lAdapter.Fill(lTable)
+            Return lTable
+        End Using
+    End Function
 
     ''' <summary>
     ''' Adds a row to a sheet, as a user filling in a form would.

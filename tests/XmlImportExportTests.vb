@@ -69,8 +69,8 @@ Public Class XmlImportExportTests
     End Function
 
     ''' <summary>
-    ''' Two bands, four activities, three links (one with a one-day lag, one start-to-start) and a
-    ''' holiday on the first calendar.
+    ''' Two bands, four activities, three links (one with a one-day lag, one start-to-start), a
+    ''' holiday on the first calendar and a resource.
     ''' </summary>
     Private Shared Function MakeProject() As cDalreliaProject
         Dim lProject As New cDalreliaProject(#1/5/2026#, #6/30/2026#)
@@ -88,6 +88,15 @@ Public Class XmlImportExportTests
         lProject.Relationships.CreateRelationshipBetweenTasks(lSurvey, lDrawings, eRelationType.FinishToStart, 0)
         lProject.Relationships.CreateRelationshipBetweenTasks(lDrawings, lFoundations, eRelationType.FinishToStart, 480)
         lProject.Relationships.CreateRelationshipBetweenTasks(lFoundations, lFrame, eRelationType.StartToStart, 0)
+
+        Dim lTrades As New cResourceCategory(lProject)
+        lTrades.Name = "Trades"
+        lProject.ResourceCategories.Add(lTrades)
+        Dim lCrew As New cResource(lProject)
+        lCrew.Name = "Crew"
+        lCrew.Category = lTrades
+        lProject.Resources.Add(lCrew, 1, "")
+        lTrades.Resources.Add(lCrew, 1, "")
         Return lProject
     End Function
 #End Region
@@ -249,6 +258,24 @@ Public Class XmlImportExportTests
         Dim lFrame As cTask = lImported.Tasks.TaskList.Single(Function(t) t.Name = "Frame")
         Assert.Equal("Build", lFrame.Band.Name)
         Assert.DoesNotContain("Error", lStatus.txtErrorMsg.Text)
+        ' The new project has no resource category yet: the resource gets one.
+        Assert.Same(lImported.ResourceCategories.FirstCategory, lImported.Resources.ItemWithResourceName("Crew").Category)
+    End Sub
+
+    <Fact>
+    Public Sub FileExportOfTheMainMenuHoldsTheItemsOfTheChartInFront()
+        Dim lMain As New frmMain
+        lMain.Show()
+        lMain.CreateNewProject(#3/2/2026#, #6/30/2026#)
+        Application.DoEvents()
+        Dim lFirst As frmChart = CType(lMain.ActiveMdiChild, frmChart)
+        lMain.CreateNewProject(#3/2/2026#, #6/30/2026#)
+        Application.DoEvents()
+        Dim lSecond As frmChart = CType(lMain.ActiveMdiChild, frmChart)
+
+        Dim lItems As List(Of ToolStripItem) = lMain.mnuFileExport.DropDownItems.Cast(Of ToolStripItem)().ToList()
+        Assert.Contains(lSecond.mnuFileExportMSP2007XML, lItems)
+        Assert.DoesNotContain(lFirst.mnuFileExportMSP2007XML, lItems)
     End Sub
 
     <Fact>
