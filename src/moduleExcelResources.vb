@@ -393,7 +393,10 @@ Module moduleExcelResources
                             strTemp = strTemp.ToLower
                             ' Values are compared lower-cased, so "PerDay" matches. Blank or
                             ' unrecognised text falls back to per work hour.
-                            If strTemp = "peractivity" Then
+                            ' The data export writes the interval as its number.
+                            If IsNumeric(strTemp) Then
+                                myResource.CostInterval = CType(CInt(strTemp), DalreliaGeneral.eResourceCostInterval)
+                            ElseIf strTemp = "peractivity" Then
                                 myResource.CostInterval = DalreliaGeneral.eResourceCostInterval.perActivity
                             ElseIf strTemp = "perday" Then
 

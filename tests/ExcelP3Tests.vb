@@ -211,6 +211,7 @@ Public Class ExcelP3Tests
         Dim lCrew As cResource = lTarget.Resources.ItemWithResourceName("CREW")
         Assert.NotNull(lCrew)
         Assert.Equal(45.5F, lCrew.CostRate)
+        Assert.Equal(eResourceCostInterval.perSpanWorkDay, lCrew.CostInterval)
         Assert.Equal("5100", lCrew.AccountNumber)
         Assert.Equal("Imported", lCrew.Category.Name)
 
@@ -413,6 +414,7 @@ Public Class ExcelP3Tests
         Dim lCrew As New cResource(lProject)
         lCrew.Name = "CREW"
         lCrew.CostRate = 45.5F
+        lCrew.CostInterval = eResourceCostInterval.perSpanWorkDay
         lCrew.AccountNumber = "5100"
         lCrew.QuantityUnits = "D"
         lCrew.Category = lCategory
