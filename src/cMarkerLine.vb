@@ -503,7 +503,7 @@
             Return mSelected
         End Get
         Set(ByVal value As Boolean)
-            mSelected = False
+            mSelected = value
         End Set
     End Property
 

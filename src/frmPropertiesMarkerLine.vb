@@ -169,7 +169,7 @@ Public Class frmPropertiesMarkerLine
 
             txtFillColor.BackColor = .FillColor
             tFillTransparency = .FillColorTransparency
-            tFillColor = Color.FromArgb(tFillTransparency, .FillColor)
+            tFillColor = Color.FromArgb(255 - tFillTransparency, .FillColor)
             tFillBrush.Color = tFillColor
             tFillWidthInches = .FillWidthInches
             ' NumericUpDown throws if the value is outside its range. The range here is 0.02 to

@@ -61,45 +61,45 @@ Public Class frmTaskSearchCodes
         txtCalendar.Text = aTask.TaskCalendar.ToString
         txtClass.Text = aTask.Properties.ToString
 
-        ' The lists are rebuilt before any index is set. DisplayIndex is used directly as the
-        ' combo position, so it must count the placeholder. For example, the first code in
-        ' ActivityCodeList sits at index 1.
+        ' The lists are rebuilt before any selection is set. Each code is selected as the item
+        ' itself, since its DisplayIndex follows the codes window's sorted rows (or is 0 for
+        ' imported codes) and not the combo's ActivityCodeList order.
         LoadSearchCodes()
 
         If aTask.TaskSearchCode1 Is Nothing Then
             cboSearchCode1.SelectedIndex = 0
         Else
-            cboSearchCode1.SelectedIndex = aTask.TaskSearchCode1.DisplayIndex
+            cboSearchCode1.SelectedItem = aTask.TaskSearchCode1
         End If
 
         If aTask.TaskSearchCode2 Is Nothing Then
             cboSearchCode2.SelectedIndex = 0
         Else
-            cboSearchCode2.SelectedIndex = aTask.TaskSearchCode2.DisplayIndex
+            cboSearchCode2.SelectedItem = aTask.TaskSearchCode2
         End If
 
         If aTask.TaskSearchCode3 Is Nothing Then
             cboSearchCode3.SelectedIndex = 0
         Else
-            cboSearchCode3.SelectedIndex = aTask.TaskSearchCode3.DisplayIndex
+            cboSearchCode3.SelectedItem = aTask.TaskSearchCode3
         End If
 
         If aTask.TaskSearchCode4 Is Nothing Then
             cboSearchCode4.SelectedIndex = 0
         Else
-            cboSearchCode4.SelectedIndex = aTask.TaskSearchCode4.DisplayIndex
+            cboSearchCode4.SelectedItem = aTask.TaskSearchCode4
         End If
 
         If aTask.TaskSearchCode5 Is Nothing Then
             cboSearchCode5.SelectedIndex = 0
         Else
-            cboSearchCode5.SelectedIndex = aTask.TaskSearchCode5.DisplayIndex
+            cboSearchCode5.SelectedItem = aTask.TaskSearchCode5
         End If
 
         If aTask.TaskSearchCode6 Is Nothing Then
             cboSearchCode6.SelectedIndex = 0
         Else
-            cboSearchCode6.SelectedIndex = aTask.TaskSearchCode6.DisplayIndex
+            cboSearchCode6.SelectedItem = aTask.TaskSearchCode6
         End If
 
         aTask = Nothing
@@ -217,37 +217,37 @@ Public Class frmTaskSearchCodes
         If aTask.TaskSearchCode1 Is Nothing Then
             cboSearchCode1.SelectedIndex = 0
         Else
-            cboSearchCode1.SelectedIndex = aTask.TaskSearchCode1.DisplayIndex
+            cboSearchCode1.SelectedItem = aTask.TaskSearchCode1
         End If
 
         If aTask.TaskSearchCode2 Is Nothing Then
             cboSearchCode2.SelectedIndex = 0
         Else
-            cboSearchCode2.SelectedIndex = aTask.TaskSearchCode2.DisplayIndex
+            cboSearchCode2.SelectedItem = aTask.TaskSearchCode2
         End If
 
         If aTask.TaskSearchCode3 Is Nothing Then
             cboSearchCode3.SelectedIndex = 0
         Else
-            cboSearchCode3.SelectedIndex = aTask.TaskSearchCode3.DisplayIndex
+            cboSearchCode3.SelectedItem = aTask.TaskSearchCode3
         End If
 
         If aTask.TaskSearchCode4 Is Nothing Then
             cboSearchCode4.SelectedIndex = 0
         Else
-            cboSearchCode4.SelectedIndex = aTask.TaskSearchCode4.DisplayIndex
+            cboSearchCode4.SelectedItem = aTask.TaskSearchCode4
         End If
 
         If aTask.TaskSearchCode5 Is Nothing Then
             cboSearchCode5.SelectedIndex = 0
         Else
-            cboSearchCode5.SelectedIndex = aTask.TaskSearchCode5.DisplayIndex
+            cboSearchCode5.SelectedItem = aTask.TaskSearchCode5
         End If
 
         If aTask.TaskSearchCode6 Is Nothing Then
             cboSearchCode6.SelectedIndex = 0
         Else
-            cboSearchCode6.SelectedIndex = aTask.TaskSearchCode6.DisplayIndex
+            cboSearchCode6.SelectedItem = aTask.TaskSearchCode6
         End If
 
         aTask = Nothing
@@ -289,6 +289,24 @@ Public Class frmTaskSearchCodes
             aTask.TaskSearchCode3 = Nothing
         Else
             aTask.TaskSearchCode3 = cboSearchCode3.SelectedItem
+        End If
+
+        If cboSearchCode4.SelectedIndex = 0 Then
+            aTask.TaskSearchCode4 = Nothing
+        Else
+            aTask.TaskSearchCode4 = cboSearchCode4.SelectedItem
+        End If
+
+        If cboSearchCode5.SelectedIndex = 0 Then
+            aTask.TaskSearchCode5 = Nothing
+        Else
+            aTask.TaskSearchCode5 = cboSearchCode5.SelectedItem
+        End If
+
+        If cboSearchCode6.SelectedIndex = 0 Then
+            aTask.TaskSearchCode6 = Nothing
+        Else
+            aTask.TaskSearchCode6 = cboSearchCode6.SelectedItem
         End If
 
         aTask = Nothing
@@ -402,7 +420,7 @@ Public Class frmTaskSearchCodes
         Me.Close()
     End Sub
 
-    Private Sub cboSearchCode_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboSearchCode1.Click, cboSearchCode2.Click, cboSearchCode3.Click
+    Private Sub cboSearchCode_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboSearchCode1.Click, cboSearchCode2.Click, cboSearchCode3.Click, cboSearchCode4.Click, cboSearchCode5.Click, cboSearchCode6.Click
         ' Any click marks the form dirty, even if the selection is left unchanged.
         bNeedToSave = True
     End Sub

@@ -24,6 +24,7 @@ Public Class frmTasksChangeBand
             Dim iBandFirst As cTask = mDisplayedTask
             iBandFirst = Nothing
 
+            mChart = mDisplayedTask.Properties.DalreliaProject.ProjChart
             LoadBandsCombo(mChart.Bands)
 
             btnCancel.Focus()
