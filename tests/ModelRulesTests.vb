@@ -50,6 +50,10 @@ Public Class ModelRulesTests
         Assert.Same(lFirst, lLoaded.ItemIDof(lArea.ID))
         Assert.Equal("PHASE:1", lLoaded.ItemIndexOf(2).NameValue)
         Assert.Equal(lCodes.MaxID, lLoaded.MaxID)
+
+        ' A record that does not start with the code's marker is refused.
+        Dim lWrongMarker As New MemoryStream(New Byte() {69, 0, 0, 0})
+        Assert.False(New cActivitySearchCode().Load(LoadedProject(), New BinaryReader(lWrongMarker)))
     End Sub
 
     <Fact>
@@ -72,13 +76,7 @@ Public Class ModelRulesTests
     End Sub
 
     <Fact>
-    Public Sub ActivityCode_Load_RejectsWrongMarker()
-        Dim lStream As New MemoryStream(New Byte() {69, 0, 0, 0})
-        Assert.False(New cActivitySearchCode().Load(LoadedProject(), New BinaryReader(lStream)))
-    End Sub
-
-    <Fact>
-    Public Sub ActivityCodes_Add_NumbersNewCodesAndRefusesASecondCodeOfTheSameNameValue()
+    Public Sub ActivityCodes_Add_NumbersNewCodesRefusesASecondOfTheSameNameValueAndCloneCopiesThem()
         Dim lCodes As New colActivityCodes
         Dim lFirst As cActivitySearchCode = lCodes.Add(New cActivitySearchCode(Nothing, "AREA", "N", "North"))
         Dim lSecond As cActivitySearchCode = lCodes.Add(New cActivitySearchCode(Nothing, "AREA", "S", "South"))
@@ -88,22 +86,15 @@ Public Class ModelRulesTests
         Assert.Null(lCodes.Add(New cActivitySearchCode(Nothing, "AREA", "N", "Again")))
         Assert.Equal("North", lCodes.Item("AREA:N").Description)
         Assert.Equal(2, lCodes.Count)
-    End Sub
 
-    <Fact>
-    Public Sub ActivityCodes_Clone_CopiesCodesWithoutSharingThem()
-        Dim lCodes As New colActivityCodes
-        Dim lCode As cActivitySearchCode = lCodes.Add(New cActivitySearchCode(Nothing, "AREA", "N", "North"))
-        lCode.DisplayIndex = 3
-
-        Dim lClone As colActivityCodes = lCodes.Clone
-        Dim lCopy As cActivitySearchCode = lClone.Item("AREA:N")
+        ' A clone holds copies: editing one leaves the original as it was.
+        lFirst.DisplayIndex = 3
+        Dim lCopy As cActivitySearchCode = lCodes.Clone.Item("AREA:N")
         lCopy.Description = "Changed"
-
-        Assert.NotSame(lCode, lCopy)
-        Assert.Equal(lCode.ID, lCopy.ID)
+        Assert.NotSame(lFirst, lCopy)
+        Assert.Equal(lFirst.ID, lCopy.ID)
         Assert.Equal(3, lCopy.DisplayIndex)
-        Assert.Equal("North", lCode.Description)
+        Assert.Equal("North", lFirst.Description)
     End Sub
 
 #End Region

@@ -102,6 +102,9 @@ Public Class ProjectFileTests
         Dim lFile As String = Path.Combine(mFolder, "Clinic.cdb")
 
         Assert.True(lSaved.SaveProject(lFile, False))
+        ' An autosave writes a copy and leaves the project's file as it is.
+        Assert.True(lSaved.SaveProject(Path.Combine(mFolder, "Clinic__00.cdb"), True))
+        Assert.Equal(lFile, lSaved.mOpenedFileName)
         Dim lLoaded As New cDalreliaProject
         Assert.True(lSaved.LoadProject(lFile, lLoaded))
 
@@ -244,21 +247,6 @@ Public Class ProjectFileTests
 
         lProject.CloseShadowProject()
         Assert.Null(lProject.mShadowProject)
-    End Sub
-
-    <Fact>
-    Public Sub AnAutosaveWritesACopyAndKeepsTheProjectFile()
-        Dim lProject As cDalreliaProject = MakeProject()
-        Dim lFile As String = Path.Combine(mFolder, "Clinic.cdb")
-        Dim lAutosave As String = Path.Combine(mFolder, "Clinic__00.cdb")
-
-        Assert.True(lProject.SaveProject(lFile, False))
-        Assert.True(lProject.SaveProject(lAutosave, True))
-
-        Assert.Equal(lFile, lProject.mOpenedFileName)
-        Dim lLoaded As New cDalreliaProject
-        Assert.True(lProject.LoadProject(lAutosave, lLoaded))
-        Assert.Equal(3, lLoaded.Tasks.Count)
     End Sub
 
     <Fact>

@@ -8,7 +8,8 @@ Public Class SettingsTests
 
     <Fact>
     Public Sub ASavedSettingAndTheSettingsLeftAtTheirDefaultsAreReadBackByTheNextRun()
-        Dim lSettings As MySettings = MySettingsProperty.Settings
+        ' An instance of its own, so that settings other tests changed in memory are not saved with it.
+        Dim lSettings As New MySettings()
         Dim lOldSize As Size = lSettings.DalreLiaProjectMainFormSize
         Dim lBorderColor As Color = lSettings.BandNoteDefaultBorderColor
         Try
