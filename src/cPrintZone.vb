@@ -1241,7 +1241,7 @@ Imports System.Drawing.Drawing2D
     End Property
     ''' <summary>
     ''' The header sits above pYStart, with its text bottom 4 units above it. Center text is placed
-    ''' about fXWidth / 2 measured from 0, not from pXStart. Nothing is drawn when all three texts
+    ''' about the middle between pXStart and pXStop. Nothing is drawn when all three texts
     ''' are empty.
     ''' </summary>
     Public Sub PrintHeader(ByVal pG As Graphics, ByVal pXStart As Single, ByVal pYStart As Single, ByVal pXStop As Single)
@@ -1256,7 +1256,7 @@ Imports System.Drawing.Drawing2D
             .HeightReset(pG)
             Dim oModSize As New SizeF(fXWidth, .Height)
 
-            Dim fCenter As Single = fXWidth / 2
+            Dim fCenter As Single = pXStart + fXWidth / 2
 
             Dim tText As String = StdText(.LeftText)
             Dim oSizeLeft As SizeF = pG.MeasureString(tText, .LeftFont, oModSize)
@@ -1315,7 +1315,7 @@ Imports System.Drawing.Drawing2D
             Dim oFontBrush As New SolidBrush(Color.Black)
 
             Dim fXWidth As Single = pXStop - pXStart
-            Dim fCenter As Single = fXWidth / 2
+            Dim fCenter As Single = pXStart + fXWidth / 2
 
             .HeightReset(pG)
             Dim fYLoc As Single = pYStart

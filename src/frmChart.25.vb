@@ -372,6 +372,8 @@ Partial Public Class frmChart
                 Me.Cursor = Cursors.Cross
             ElseIf Not mSelectedTextBox Is Nothing AndAlso mSelectedTextBox.IsOver(MouseLocation) Then
                 Me.Cursor = mSelectedTextBox.OverHandle(MouseLocation)
+            ElseIf Not mSelectedPrintZone Is Nothing AndAlso mSelectedPrintZone.Over(mouseX, mouseY) IsNot Cursors.Default Then
+                Me.Cursor = mSelectedPrintZone.PrintZoneCursor()
             Else
                 MouseOverBandTaskLinkCursor(mProject.sProjectRequireCheckoutCheckin, mProject.mMoveLockRow, mProject.mMoveLockDay)
             End If
@@ -448,6 +450,7 @@ Partial Public Class frmChart
                 mSelectedImage.MoveCompleteSetOffsetFromDayRow(CInt(mProject.mChartStartXOffset), CInt(mProject.mChartStartYoffset))
             ElseIf Not mSelectedPrintZone Is Nothing Then
                 mSelectedPrintZone.Moving = False
+                PrintZoneUpdateDisplay()
             End If
         End If
 

@@ -244,7 +244,7 @@ Public Class PrintingTests
     Public Sub TheHeaderIsPrintedAboveThePrintAreaAndTheFooterBelowIt()
         Dim lZone As cPrintZone = NewZone(#3/2/2026#, #3/21/2026#, 1, 8)
         Dim lBare As Bitmap = CType(PreviewPages(lZone)(0).Image, Bitmap)
-        lZone.Header.LeftText = "Project Alpha"
+        lZone.Header.CenterText = "Project Alpha"
         lZone.Footer.RightText = "Zone One"
 
         Dim lPage As Bitmap = CType(PreviewPages(lZone)(0).Image, Bitmap)
@@ -256,6 +256,15 @@ Public Class PrintingTests
         Assert.Equal(0, DarkPixels(lBare, lBottom + 1, lPage.Height - 1))
         Assert.True(DarkPixels(lPage, lTop - 40, lTop - 1) > 20)
         Assert.True(DarkPixels(lPage, lBottom + 1, lBottom + 40) > 20)
+        ' The centred header sits about the middle of the print area, here the middle of the page.
+        Dim lLeft As Integer = lPage.Width
+        Dim lRight As Integer = 0
+        For lY As Integer = Math.Max(0, lTop - 40) To lTop - 1
+            For lX As Integer = 0 To lPage.Width - 1
+                If lPage.GetPixel(lX, lY).GetBrightness() < 0.5 Then lLeft = Math.Min(lLeft, lX) : lRight = Math.Max(lRight, lX)
+            Next
+        Next
+        Assert.InRange((lLeft + lRight) / 2, lPage.Width / 2 - 10, lPage.Width / 2 + 10)
     End Sub
 
     Private Shared Function DarkPixels(ByVal pPage As Bitmap, ByVal pFromY As Integer, ByVal pToY As Integer) As Integer
@@ -273,7 +282,7 @@ Public Class PrintingTests
 #Region " Zones, zone files and dialogs "
 
     <Fact>
-    Public Sub ANewZoneDrawnOnTheChartOpensItsDialogWithThePrinterAndPaperOfTheZone()
+    Public Sub ANewZoneDrawnOnTheChartOpensItsDialogAndItsRightEdgeDraggedWidensIt()
         Dim lPicture As Control = mChart.Controls.Find("pbxChart", True)(0)
         Dim lStrip As ToolStrip = CType(mChart.Controls.Find("tsPrintZones", True)(0), ToolStrip)
 
@@ -291,6 +300,16 @@ Public Class PrintingTests
         Assert.Equal(lZone.PrinterName, ComboText(lDialog, "cboPrinter"))
         Assert.Equal(lZone.PageSize.PaperName, ComboText(lDialog, "cboPageSize"))
         Assert.Equal(lZone.Name, ComboText(lDialog, "cboZone"))
+
+        ' The mouse over the right edge of the zone, then dragged to the right, widens the zone.
+        Dim lEnd As Date = lZone.EndDay.DayDate
+        Dim lEdge As New Point(lZone.Box.Right, lZone.Box.Top + lZone.Box.Height \ 2)
+        Mouse(lPicture, "OnMouseMove", lEdge)
+        Mouse(lPicture, "OnMouseDown", lEdge)
+        Mouse(lPicture, "OnMouseMove", New Point(lEdge.X + 100, lEdge.Y))
+        Mouse(lPicture, "OnMouseUp", New Point(lEdge.X + 100, lEdge.Y))
+        Assert.True(lZone.EndDay.DayDate > lEnd)
+        Assert.Equal(CStr(lZone.SpanDays), CType(lDialog.Controls.Find("txtTotalDays", True)(0), TextBox).Text)
     End Sub
 
     <Fact>
