@@ -149,8 +149,11 @@ Partial Public Class dsDayAccounting
             NewRow("ProjectFinish") = master.Bands.SpanEnd
             ' The span counts both end days, so a span from 1 March to 3 March gives 2 + 1 = 3.
             NewRow("ProjectSpanDays") = master.Bands.SpanEnd.Subtract(master.Bands.SpanStart).Days + 1
-            NewRow("ProjectStartDayOfProject") = master.Bands.SpanStartDay.DayOfProject
-            NewRow("ProjectFinishDayOfProject") = master.Bands.SpanEndDay.DayOfProject
+            ' Bands without activities have no span days: the day numbers stay DBNull.
+            If Not master.Bands.SpanStartDay Is Nothing Then
+                NewRow("ProjectStartDayOfProject") = master.Bands.SpanStartDay.DayOfProject
+                NewRow("ProjectFinishDayOfProject") = master.Bands.SpanEndDay.DayOfProject
+            End If
         End If
         NewRow("ProjectCalendarSequential") = mDefCalSeq
         NewRow("ProjectPlannedValue") = master.PlannedTotalValue

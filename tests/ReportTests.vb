@@ -118,8 +118,8 @@ Public Class ReportTests
 
 #Region " Menus and dialogs "
 
-    Private Function MenuItem(ByVal pName As String) As ToolStripMenuItem
-        Return CType(GetType(frmChart).GetProperty(pName, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(mChart), ToolStripMenuItem)
+    Private Function MenuItem(ByVal pName As String, Optional ByVal pChart As frmChart = Nothing) As ToolStripMenuItem
+        Return CType(GetType(frmChart).GetProperty(pName, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(If(pChart, mChart)), ToolStripMenuItem)
     End Function
 
     ''' <summary>
@@ -127,7 +127,7 @@ Public Class ReportTests
     ''' with its first button (Yes), the date dialog with mSelectDate, and each report form is read
     ''' and closed. Returns the reports in the order they were shown.
     ''' </summary>
-    Private Function Click(ByVal pItem As String) As List(Of ShownReport)
+    Private Function Click(ByVal pItem As String, Optional ByVal pChart As frmChart = Nothing) As List(Of ShownReport)
         Dim lShown As New List(Of ShownReport)
         Dim lHandled As New HashSet(Of Form)
         Using lTimer As New System.Windows.Forms.Timer()
@@ -151,7 +151,7 @@ Public Class ReportTests
                     Next
                 End Sub
             lTimer.Start()
-            MenuItem(pItem).PerformClick()
+            MenuItem(pItem, pChart).PerformClick()
             lTimer.Stop()
         End Using
         Return lShown
@@ -237,6 +237,19 @@ Public Class ReportTests
         Assert.Equal("False", lReport.Parameters("ReportBandDetails"))
         Assert.Equal("True", lReport.Parameters("ReportActivityDetails"))
         Assert.False(lActivityDetailEnabled)
+    End Sub
+
+    <Fact>
+    Public Sub AccountingByWeek_OfAProjectWithoutActivities_OpensWithTheProjectRowAndNoDays()
+        ' File > New once more: a chart whose band has no activity yet.
+        MainModule.ofMain.CreateNewProject(#3/2/2026#, #6/30/2026#)
+        Application.DoEvents()
+        Dim lChart As frmChart = CType(MainModule.ofMain.ActiveMdiChild, frmChart)
+
+        Dim lReport As ShownReport = Click("mnuViewReportAccountingByWeek", lChart).Single()
+
+        Assert.Empty(lReport.Rows("dsDayAccounting_tableAccountingByDate"))
+        Assert.Equal(0.0, CDbl(lReport.Rows("dsDayAccounting_tableProjects").Single()("ProjectPlannedValue")), 3)
     End Sub
 
     <Fact>
