@@ -897,7 +897,7 @@ Module moduleMSProject2007
     End Function
 
     ''' <summary>
-    ''' Adds every non-null activity with a positive UID to the first band, summary tasks included.
+    ''' Adds every non-summary, non-null activity with a positive UID to the first band.
     ''' Calendars are not resolved here; only the import calendar ID is stored.
     ''' </summary>
     Private Function AddMSP07TaskRecordsToFirstBand(ByVal pProject As cDalreliaProject, _
@@ -945,7 +945,7 @@ Module moduleMSProject2007
                 For Each xXmlElement As XElement In pXMLRecords
                     ' The map reads every activity property from the record set here.
                     .XmlActivityRec = xXmlElement
-                    If Not (.IsNull) Then
+                    If Not (.WbsSummaryTask) And Not (.IsNull) Then
                         Dim lID As Long = .ActivityUID
                         If lID > 0 Then
                             ' MaxValue and MinValue mean the date was missing. If one date is

@@ -32,7 +32,7 @@ Module moduleP3Dbf
    ''' <summary>
    ''' Last band used at each grouping level. GetBandFromP3SearchCode keeps it while the next row
    ''' builds the same name, and only looks a band up again when the name changes. These fields are
-   ''' not cleared between imports.
+   ''' cleared when an import starts.
    ''' </summary>
    Private oBandLevel1 As cBand = Nothing
    Private oBandLevel2 As cBand = Nothing
@@ -102,9 +102,10 @@ Module moduleP3Dbf
          oDbfCn.ConnectionString = sConnectionString
 
          ' Cleared before reading, so links and resources imported later resolve only against this
-         ' file's activities.
+         ' file's activities, and code bands only against this project's bands.
          mActivityIDs.Clear()
          mBandNames.Clear()
+         oBandLevel1 = Nothing : oBandLevel2 = Nothing : oBandLevel3 = Nothing : oBandLevel4 = Nothing : oBandLevel5 = Nothing : oBandLevel6 = Nothing
 
          ReadP3DbfActivities(pProject, oDbfCn, pFileInfo, oFactory, pBands, pTasks, pRows)
 

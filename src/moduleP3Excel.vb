@@ -37,8 +37,8 @@ Module moduleP3Excel
 
     ''' <summary>
     ''' These six fields cache the band last used at each code level. They survive between rows and
-    ''' between imports; only mBandNames is cleared when an import starts. Consecutive rows with the
-    ''' same code path reuse the cached band without a lookup.
+    ''' are cleared with mBandNames when an import starts. Consecutive rows with the same code path
+    ''' reuse the cached band without a lookup.
     ''' </summary>
     Private oBandLevel1 As cBand = Nothing
     Private oBandLevel2 As cBand = Nothing
@@ -116,10 +116,11 @@ Module moduleP3Excel
 
             bTables = GetTables(table)
 
-            ' Clearing both lists stops IDs and code bands from an earlier import from matching
-            ' rows in this file.
+            ' Clearing both lists and the level bands stops IDs and code bands from an earlier
+            ' import from matching rows in this file.
             mActivityIDs.Clear()
             mBandNames.Clear()
+            oBandLevel1 = Nothing : oBandLevel2 = Nothing : oBandLevel3 = Nothing : oBandLevel4 = Nothing : oBandLevel5 = Nothing : oBandLevel6 = Nothing
 
 
             If bTables(1) Then

@@ -773,8 +773,9 @@ Module moduleP6
     ''' <remarks></remarks>
     Public Sub OpenP6v2XMLFile(ByVal pFileName As String, ByVal pP6XmlMap As cP6v2ImportMap)
         Dim tXdoc As XDocument
-        ' The code-named bands are looked up per import, as the P3 import does.
-        mBandNames.Clear()
+        ' The code-named bands are looked up per import through the P3 DBF import's list, which
+        ' GetBandFromCodeName reads.
+        moduleP3Dbf.mBandNames.Clear()
         ' File.Exists is also False for an empty or invalid path or for one the process may not
         ' read, so those paths get this message too.
         If System.IO.File.Exists(pFileName) = False Then
@@ -821,8 +822,9 @@ Module moduleP6
     ''' <remarks></remarks>
     Public Sub OpenP6v7XMLFile(ByVal pFileName As String, ByVal pP6XmlMap As cP6v7ImportMap)
         Dim tXdoc As XDocument
-        ' The code-named bands are looked up per import, as the P3 import does.
-        mBandNames.Clear()
+        ' The code-named bands are looked up per import through the P3 DBF import's list, which
+        ' GetBandFromCodeName reads.
+        moduleP3Dbf.mBandNames.Clear()
         ' File.Exists is False for empty, invalid or unreadable paths as well as missing files.
         If System.IO.File.Exists(pFileName) = False Then
             MsgBox("Cannot Open File: " & pFileName, MsgBoxStyle.Information)

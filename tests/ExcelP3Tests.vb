@@ -365,6 +365,57 @@ Public Class ExcelP3Tests
         Assert.Equal(2, lProject.Relationships.Count)
     End Sub
 
+    <Fact>
+    Public Sub P3ExcelImportGroupedByCodeGivesTheNextProjectItsOwnBands()
+        Dim lFile As String = FileIn("P3Codes.xls")
+        Execute(lFile, "CREATE TABLE Activities (ACT TEXT(10), TITLE TEXT(48), ES DATETIME, EF DATETIME, OD INTEGER, RD INTEGER, PCT REAL, AREA TEXT(10))")
+        Execute(lFile, "CREATE TABLE Relationships (ACT TEXT(10), SUC TEXT(10), REL TEXT(2), LAG INTEGER)")
+        AddRow(lFile, "Activities", "ACT, TITLE, ES, EF, OD, RD, PCT, AREA", "1000", "Survey", #3/9/2026#, #3/13/2026#, 5.0, 5.0, 0.0, "N")
+        AddRow(lFile, "Activities", "ACT, TITLE, ES, EF, OD, RD, PCT, AREA", "1020", "Pipe", #3/23/2026#, #3/24/2026#, 2.0, 2.0, 0.0, "S")
+        AddRow(lFile, "Activities", "ACT, TITLE, ES, EF, OD, RD, PCT, AREA", "1030", "Backfill", #3/25/2026#, #3/26/2026#, 2.0, 2.0, 0.0, "N")
+        AddRow(lFile, "Relationships", "ACT, SUC, REL, LAG", "1000", "1020", "FS", 0.0)
+
+        GroupP3ByAreaCode()
+        ' The second import starts with the group the first one ended with.
+        For Each lProject As cDalreliaProject In {NewProject(), NewProject()}
+            Answering(Sub() ReadExcelP3TasksDataSet(lProject, lFile, lProject.Bands, lProject.Tasks, lProject.Relationships, lProject.Properties, lProject.ChartRows))
+            Assert.Equal("AREA-N", TaskWithActivityID(lProject, "1000").Band.Name)
+            Assert.All(lProject.Tasks.TaskList, Sub(t) Assert.Contains(lProject.Bands.BandList, Function(b) b Is t.Band))
+            Assert.Equal(1, lProject.Relationships.Count)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub P3DbfImportGroupedByCodeGivesTheNextProjectItsOwnBands()
+        Dim lFile As String = FileIn("P3CODE.DBF")
+        Execute(lFile, "CREATE TABLE P3CODE (ACT TEXT(10), TITLE TEXT(48), ES DATETIME, EF DATETIME, OD FLOAT, RD FLOAT, PCT FLOAT, AREA TEXT(10))")
+        For Each lRow As Object() In {New Object() {"1000", "Survey", #3/9/2026#, #3/13/2026#, 5.0, 5.0, 0.0, "N"},
+                                      New Object() {"1020", "Pipe", #3/23/2026#, #3/24/2026#, 2.0, 2.0, 0.0, "S"},
+                                      New Object() {"1030", "Backfill", #3/25/2026#, #3/26/2026#, 2.0, 2.0, 0.0, "N"}}
+            Execute(lFile, "INSERT INTO [P3CODE] (ACT, TITLE, ES, EF, OD, RD, PCT, AREA) VALUES (?, ?, ?, ?, ?, ?, ?, ?)", lRow)
+        Next
+
+        GroupP3ByAreaCode()
+        For Each lProject As cDalreliaProject In {NewProject(), NewProject()}
+            Answering(Sub() ReadP3DbfTasksDataSet(lProject, New FileInfo(lFile), lProject.Bands, lProject.Tasks, lProject.Relationships, lProject.Properties, lProject.ChartRows))
+            Assert.Equal("AREA-N", TaskWithActivityID(lProject, "1000").Band.Name)
+            Assert.All(lProject.Tasks.TaskList, Sub(t) Assert.Contains(lProject.Bands.BandList, Function(b) b Is t.Band))
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' The P3 imports group activities into bands by the code column AREA alone.
+    ''' </summary>
+    Private Sub GroupP3ByAreaCode()
+        SetSetting("P3BandGroupMethod", 1)
+        SetSetting("P3Code1Name", "AREA")
+        SetSetting("P3GroupLevel1", 1)
+        For lLevel As Integer = 2 To 6
+            SetSetting("P3Code" & lLevel & "Name", "")
+            SetSetting("P3GroupLevel" & lLevel, 0)
+        Next
+    End Sub
+
 #End Region
 
 #Region " Projects, files and message boxes "
@@ -481,6 +532,8 @@ Public Class ExcelP3Tests
         Using lConnection As DbConnection = lFactory.CreateConnection()
             If pFile.EndsWith(".xlsx") Then
                 lConnection.ConnectionString = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & pFile & ";Extended Properties=""Excel 12.0 Xml;HDR=YES;"""
+            ElseIf pFile.EndsWith(".DBF") Then
+                lConnection.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Path.GetDirectoryName(pFile) & ";Extended Properties=dBase III;"
             Else
                 lConnection.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & pFile & ";Extended Properties=""Excel 8.0;HDR=YES;"""
             End If

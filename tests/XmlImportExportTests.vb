@@ -263,6 +263,21 @@ Public Class XmlImportExportTests
     End Sub
 
     <Fact>
+    Public Sub AnMSProjectFileReadIntoTheFirstBandSkipsItsSummaryTasks()
+        Dim lSaved As cDalreliaProject = MakeProject()
+        Dim lFile As String = WriteFile("Clinic.xml", Sub(w) moduleXML.WriteDalreliaProjectAsXML(lSaved, w))
+
+        Dim lMap As New cMSP07ImportMap
+        lMap.UseWbsForActivityBands = False
+        lMap.PredecessorIncludeRelationships = True
+        Dim lImported As cDalreliaProject = RunImport(Sub() moduleMSProject2007.OpenMSP07XMLFile(lFile, lMap, New frmImportStatus))
+
+        ' The summary task of the second band follows an activity: it adds no copy of it.
+        AssertSameActivitiesAndLinks(lSaved, lImported)
+        Assert.True(lImported.Tasks.TaskList.All(Function(t) t.Band Is lImported.Bands.FirstBand))
+    End Sub
+
+    <Fact>
     Public Sub FileExportOfTheMainMenuHoldsTheItemsOfTheChartInFront()
         Dim lMain As New frmMain
         lMain.Show()
@@ -396,6 +411,25 @@ Public Class XmlImportExportTests
         Assert.Contains(mMessages, Function(m) m.Contains("P6 Activity Record Import Error"))
         Assert.Equal({"Drawings", "Foundations", "Survey"}, lImported.Tasks.TaskList.Select(Function(t) t.Name).OrderBy(Function(n) n).ToArray())
         Assert.Equal({"Drawings>Foundations FinishToStart 480", "Survey>Drawings FinishToStart 0"}, LinkList(lImported))
+    End Sub
+
+    <Fact>
+    Public Sub AP6FileGroupedByNameAgainGetsBandsOfItsOwnProject()
+        Dim lFile As String = WriteFile("Clinic7.xml", Sub(w) moduleP6Export.WriteDalreliaProjectAsP6XML(MakeProject(), w, "http://xmlns.oracle.com/Primavera/P6/V7/API/BusinessObjects"))
+        Dim lMap As New cP6v7ImportMap
+        lMap.UseWbsForActivityBands = False
+        lMap.UseCustomBandGroups = True
+        lMap.GroupLevel1 = eP6GroupItem.ActivityDescription
+        lMap.GroupDescriptionCharacters = 3
+        lMap.GroupLevel2 = eP6GroupItem.None
+        lMap.P6SuccessorIncludeRelationships = False
+        lMap.P6CodeIncludeActivityCodes = False
+        Dim lFirst As cDalreliaProject = RunImport(Sub() moduleP6.OpenP6v7XMLFile(lFile, lMap))
+        Dim lSecond As cDalreliaProject = RunImport(Sub() moduleP6.OpenP6v7XMLFile(lFile, lMap))
+
+        Assert.NotSame(lFirst, lSecond)
+        Assert.Equal("Fra", lSecond.Tasks.TaskList.Single(Function(t) t.Name = "Frame").Band.Name)
+        Assert.All(lSecond.Tasks.TaskList, Sub(t) Assert.Contains(lSecond.Bands.BandList, Function(b) b Is t.Band))
     End Sub
 
     <Fact>
