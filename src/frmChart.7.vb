@@ -383,6 +383,7 @@ Partial Public Class frmChart
             pbxCalendar.BackColor = mProjSpan.PropertiesCalendar.CalendarFillColor
             ' The width passed to Draw is in unzoomed units, to match the X-only ScaleTransform.
             ' For example, 800 pixels at zoom 2 is 400 units.
+            mProject.mChartZoomWidth = pbxChart.ClientRectangle.Width / mZoomScale
             mProjSpan.Draw(mProject.mDisplayedCalendarZID, gCalendar, mProject.mScaleX, mYscale, mProject.mChartStartDay, 0, pbxChart.Bounds.Width / mZoomScale, mProject, mZoomScale, mProject.mDayWidthPixels, False)
             ChartHorizontalScroll()
         End If

@@ -161,7 +161,9 @@ Public Class frmMain
 #Region " Projects "
 
     ''' <summary>
-    ''' Makes pProject the one the main window, the module globals and the dialogs act on.
+    ''' Makes pProject the one the main window, the module globals and the dialogs act on; the main
+    ''' window and the project's chart are titled with its name (an import names the project after
+    ''' its chart opened).
     ''' </summary>
     Public Sub SetActiveProject(ByVal pProject As cDalreliaProject)
         If pProject Is Nothing Then Exit Sub
@@ -170,6 +172,7 @@ Public Class frmMain
         CasProj = pProject
         pProject.SetSharedMemoryForProjectChange()
         Me.Text = "DalreLia - " & pProject.Name
+        pProject.SetChartName()
         tsbSave.Enabled = True
     End Sub
 
@@ -357,6 +360,7 @@ Public Class frmMain
         Dim lStatus As New frmImportStatus
         Me.Cursor = Cursors.WaitCursor
         OpenMSP07XMLFile(lMap.ActivitysLastXMLFilePath, lMap, lStatus)
+        SetActiveProject(CasProj)
         Me.Cursor = Cursors.Default
         lStatus.ShowDialog(Me)
     End Sub
@@ -368,6 +372,7 @@ Public Class frmMain
         If lMapForm.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
             Me.Cursor = Cursors.WaitCursor
             OpenP6v2XMLFile(lMap.P6ActivitysLastXMLFilePath, lMap)
+            SetActiveProject(CasProj)
             Me.Cursor = Cursors.Default
         End If
     End Sub
@@ -378,6 +383,7 @@ Public Class frmMain
         If lMapForm.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
             Me.Cursor = Cursors.WaitCursor
             OpenP6v7XMLFile(lMap.P6ActivitysLastXMLFilePath, lMap)
+            SetActiveProject(CasProj)
             Me.Cursor = Cursors.Default
         End If
     End Sub
@@ -388,6 +394,7 @@ Public Class frmMain
         If lMapForm.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
             Me.Cursor = Cursors.WaitCursor
             OpenP3XMLFile(lMap.P3ActivitysLastXMLFilePath, lMap)
+            SetActiveProject(CasProj)
             Me.Cursor = Cursors.Default
         End If
     End Sub

@@ -202,6 +202,21 @@ Public Class ChartTests
         Assert.Equal(#3/11/2026#, mTaskA.Start.Date)
     End Sub
 
+    ''' <summary>
+    ''' The calendar strip paints before the chart: zoomed out, it lays its month names out over the
+    ''' chart width of the new zoom, not over the width of the last chart paint.
+    ''' </summary>
+    <Fact>
+    Public Sub AZoomOutLaysTheCalendarStripOutOverTheNewChartWidth()
+        Dim lCalendar As PictureBox = CType(mChart.Controls.Find("pbxCalendar", True)(0), PictureBox)
+        Dim lWidthAtCalendarPaint As Integer = 0
+        AddHandler lCalendar.Paint, Sub() lWidthAtCalendarPaint = mProject.mChartZoomWidth
+
+        mChart.tsiZoomScale50.PerformClick()
+
+        Assert.Equal(mPicture.ClientRectangle.Width * 2, lWidthAtCalendarPaint)
+    End Sub
+
 #Region " Work time and the status strip "
 
     ''' <summary>

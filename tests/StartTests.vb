@@ -124,6 +124,58 @@ Public Class StartTests
         Assert.Same(lFirst.Project, MainModule.CasProj)
     End Sub
 
+    ''' <summary>
+    ''' File > Import > MS Project 2007 XML: the project takes the file's name after its chart
+    ''' opened, and the chart and the main window are titled with that name.
+    ''' </summary>
+    <Fact>
+    Public Sub AnImportedProjectsNameTitlesItsChartAndTheMainWindow()
+        Dim lFile As String = Path.Combine(mFolder, "Harbour.xml")
+        ' Work minutes as the program's defaults: the import makes them the shared values.
+        File.WriteAllText(lFile, "<Project xmlns=""http://schemas.microsoft.com/project""><Name>Harbour Wall</Name>" &
+            "<MinutesPerDay>480</MinutesPerDay><MinutesPerWeek>3360</MinutesPerWeek>" &
+            "<StartDate>2026-04-06T08:00:00</StartDate><FinishDate>2026-04-17T17:00:00</FinishDate><Tasks><Task><UID>1</UID>" &
+            "<ID>1</ID><Name>Piling</Name><Start>2026-04-06T08:00:00</Start><Finish>2026-04-17T17:00:00</Finish></Task></Tasks></Project>")
+        ' The map dialog keeps its choices in the settings; they are put back afterwards.
+        Dim lSettings As New cMSP07ImportMap
+        Dim lChartTitle As String = Nothing
+        Dim lMainTitle As String = Nothing
+        mSteps.Enqueue(Function() ClickOnDialog("btnContinue"))
+        mSteps.Enqueue(Function()
+                           If MainModule.ofMain Is Nothing OrElse Not MainModule.ofMain.Visible Then Return False
+                           MainModule.ofMain.BeginInvoke(New MethodInvoker(AddressOf MainModule.ofMain.mnuFileImportMSP2007XML.PerformClick))
+                           Return True
+                       End Function)
+        mSteps.Enqueue(Function()
+                           Dim lMap As frmImportMSP07Map = Application.OpenForms.OfType(Of frmImportMSP07Map)().FirstOrDefault(Function(f) f.Visible)
+                           If lMap Is Nothing Then Return False
+                           lMap.txtActivitiesXMLFileLocation.Text = lFile
+                           lMap.rbnBandsFirstBand.Checked = True
+                           lMap.btnImportWithMap.PerformClick()
+                           Return True
+                       End Function)
+        ' The import's summary box is answered OK; the status window shows once it is done.
+        mSteps.Enqueue(Function()
+                           Dim lStatus As frmImportStatus = Application.OpenForms.OfType(Of frmImportStatus)().FirstOrDefault(Function(f) f.Visible)
+                           If lStatus Is Nothing Then
+                               Dim lBox As Form = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.Visible AndAlso f.GetType().Name = "MessageBoxForm")
+                               If Not lBox Is Nothing Then lBox.Controls.OfType(Of Button)().First(Function(b) b.Text = "OK").PerformClick()
+                               Return False
+                           End If
+                           lChartTitle = MainModule.CasProj.ProjChart.Text
+                           lMainTitle = MainModule.ofMain.Text
+                           lStatus.btnOK.PerformClick()
+                           Return True
+                       End Function)
+        mSteps.Enqueue(AddressOf EndProgram)
+
+        RunProgram()
+        lSettings.SaveSettings()
+
+        Assert.StartsWith("Harbour Wall  (", lChartTitle)
+        Assert.Equal("DalreLia - Harbour Wall", lMainTitle)
+    End Sub
+
     <Fact>
     Public Sub ExitCancelledAtTheFirstChartsSavePromptAsksNoOtherChart()
         Dim lPrompts As Integer = 0
