@@ -1,5 +1,5 @@
 ''' <summary>
-''' Dialog editing one chart picture. Changes reach mImage only when Apply is clicked.
+''' Dialog editing one chart picture. Changes reach mImage when Apply or OK is clicked.
 ''' </summary>
 Public Class frmPropertiesImage
     Private mImage As cImage
@@ -75,6 +75,8 @@ Public Class frmPropertiesImage
     End Sub
 
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
+        ' Apply stays enabled while an edit is not yet written.
+        If btnApply.Enabled Then btnApply_Click(sender, e)
         Me.Close()
     End Sub
 

@@ -266,6 +266,8 @@ Public Class frmPropertiesMilestone
             End If
         End If
         mChart.Refresh()
+        ' The chart rebuilds the milestone's symbol path when the dialog returns OK.
+        Me.DialogResult = Windows.Forms.DialogResult.OK
         Me.Close()
     End Sub
 

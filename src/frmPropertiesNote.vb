@@ -107,7 +107,8 @@ Public Class frmPropertiesNote
     ''' </summary>
     Private Sub SaveProperties()
         If txtNoteText.Enabled Then mNote.Text = txtNoteText.Text
-        mNote.PropertiesNote.SetPropertiesEqual(tPropertiesNote)
+        ' A new note shares its type's project default, so it takes a copy of its own.
+        mNote.PropertiesNote = tPropertiesNote.Clone
         mNote.PropertiesNote.UpdatePensAndBrushes()
         If chkApplyToProjectDefault.Checked Then
             Dim lDefault As cPropertiesTextBox = ProjectDefaultForNote()

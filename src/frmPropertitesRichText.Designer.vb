@@ -215,8 +215,8 @@ Partial Class frmPropertitesRichText
         Me.tbarNoteBackgroundTransparency.AutoSize = False
         Me.tbarNoteBackgroundTransparency.LargeChange = 10
         Me.tbarNoteBackgroundTransparency.Location = New System.Drawing.Point(4, 14)
-        Me.tbarNoteBackgroundTransparency.Maximum = 100
-        Me.tbarNoteBackgroundTransparency.Minimum = 1
+        Me.tbarNoteBackgroundTransparency.Maximum = 255
+        Me.tbarNoteBackgroundTransparency.Minimum = 0
         Me.tbarNoteBackgroundTransparency.Name = "tbarNoteBackgroundTransparency"
         Me.tbarNoteBackgroundTransparency.Size = New System.Drawing.Size(159, 35)
         Me.tbarNoteBackgroundTransparency.SmallChange = 5

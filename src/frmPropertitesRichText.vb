@@ -43,7 +43,7 @@ Public Class frmPropertitesRichText
         ' Add any initialization after the InitializeComponent() call.
         mNote = pNote
         mProject = pProject
-        mPropertiesNote = pNote.PropertiesNote
+        mPropertiesNote = pNote.PropertiesNote.Clone
         ' At 96 pixels per inch this gives dot 1.92, dot space 3.84, dash 12 and dash space 5.88
         ' pixels.
         tDotLen = 0.02F * sPixelsYPerInch 'Approximately 1/50 of an inch
@@ -234,8 +234,8 @@ Public Class frmPropertitesRichText
             txtNoteBackColor.BackColor = .BackColor
             txtNoteBorderColor.BackColor = .BorderLineStyle.LineColor
             txtNoteHiddenColor.BackColor = .HiddenColor
-            ' The TrackBar range is 1 to 100, and an out-of-range stored value throws here. The
-            ' same applies to the width box, whose range is 0.01 to 0.5 inches.
+            ' The TrackBar range is 0 to 255, the scale of BackColorTransparency. An out-of-range
+            ' stored width throws in the width box, whose range is 0.01 to 0.5 inches.
             tbarNoteBackgroundTransparency.Value = .BackColorTransparency
             chkNoteDisplayBorder.Checked = .DisplayBorderLine
 
@@ -292,6 +292,8 @@ Public Class frmPropertitesRichText
             ' This is called last so it sees every value assigned above.
             .UpdatePensAndBrushes()
         End With
+        ' A new note shares the project's chart note default, so it takes the copy as its own.
+        mNote.PropertiesNote = mPropertiesNote
 
     End Sub
 

@@ -157,11 +157,15 @@ Partial Public Class frmTask3
         bFormLoaded = False
 
         ' This needs a task already displayed, so the form must have gone through DisplayTask
-        ' first. Unlike DisplayTask, this method saves no pending edits and leaves the earned
-        ' value and accrual controls untouched.
+        ' first. Unlike DisplayTask, this method saves no pending edits. The value and accrual
+        ' controls are reloaded only for another task, since SaveTaskChanges writes them back.
         If Not mDisplayedTask.Equals(pTask) Then
             Me.mDisplayedTask = pTask
             Me.mChart = mProject.ProjChart
+            txtPlannedValue.Text = Format(pTask.PlannedTaskValue, "$0,000")
+            txtEarnedValue.Text = Format(pTask.EarnedTaskValue, "$0,000")
+            txtActualValue.Text = Format(pTask.ActualTaskCost, "$0,000")
+            LoadAccrualMethod(pTask.AccrualMethod)
         End If
 
         With pTask

@@ -4,7 +4,8 @@ Imports System.Reflection
 ''' <summary>
 ''' The property forms on a project with a chart, one band and two activities: the cost values
 ''' window (frmAccountingCost3), the band properties (frmPropertiesBand), the class properties
-''' (frmTaskClass) and the P3 XML map (frmImportP3Map). Each form is shown, edited through its
+''' (frmTaskClass), the P3 XML map (frmImportP3Map), the activity details (frmTask3) and the
+''' note, image and milestone properties the chart opens. Each form is shown, edited through its
 ''' controls' own events and its edits are read back from the project.
 ''' </summary>
 Public Class PropertyFormsTests
@@ -376,6 +377,184 @@ Public Class PropertyFormsTests
         Finally
             lAgain.Close()
         End Try
+    End Sub
+
+#End Region
+
+#Region " Activity details (frmTask3) "
+
+    ''' <summary>
+    ''' Opens Activity Details for pTask as the chart's context menu does.
+    ''' </summary>
+    Private Function ShowActivityDetails(ByVal pTask As cTask) As frmTask3
+        mChart.SelectedTask = pTask
+        mChart.cmuTaskDetails.PerformClick()
+        Application.DoEvents()
+        Return Application.OpenForms.OfType(Of frmTask3)().Single()
+    End Function
+
+    ''' <summary>
+    ''' Clicks pButton while a timer answers each message box with its button pAnswer; returns the
+    ''' number of boxes answered.
+    ''' </summary>
+    Private Function ClickAnswering(ByVal pButton As Button, ByVal pAnswer As String) As Integer
+        Dim lAnswered As New HashSet(Of Form)
+        Using lTimer As New System.Windows.Forms.Timer()
+            lTimer.Interval = 50
+            AddHandler lTimer.Tick,
+                Sub()
+                    For Each lForm As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                        If lForm.GetType().Name <> "MessageBoxForm" OrElse Not lForm.Visible OrElse lAnswered.Contains(lForm) Then Continue For
+                        lAnswered.Add(lForm)
+                        lForm.Controls.OfType(Of Button)().First(Function(b) b.Text.Replace("&", "") = pAnswer).PerformClick()
+                    Next
+                End Sub
+            lTimer.Start()
+            pButton.PerformClick()
+            lTimer.Stop()
+        End Using
+        Application.DoEvents()
+        Return lAnswered.Count
+    End Function
+
+    <Fact>
+    Public Sub ActivityDetailsClosesUnaskedWhenNothingChangedAndCloseAsksToSaveAnEdit()
+        ' Loading the activity's values (accrual method, activity ID) is no change.
+        Dim lForm As frmTask3 = ShowActivityDetails(mTaskA)
+        Assert.Equal("$0,000", lForm.txtPlannedValue.Text)
+        Assert.Equal(0, ClickAnswering(lForm.btnCancel, "Yes"))
+        Assert.True(lForm.IsDisposed)
+
+        ' An edit closed with No is dropped and the window closes.
+        lForm = ShowActivityDetails(mTaskA)
+        lForm.txtActivityID.Text = "X-1"
+        Assert.Equal(1, ClickAnswering(lForm.btnCancel, "No"))
+        Assert.True(lForm.IsDisposed)
+        Assert.Null(mTaskA.ActivityID)
+
+        ' With Yes the activity ID is kept and the cost boxes, as shown in currency, read back.
+        lForm = ShowActivityDetails(mTaskA)
+        lForm.txtActivityID.Text = "X-1"
+        Assert.Equal(1, ClickAnswering(lForm.btnCancel, "Yes"))
+        Assert.True(lForm.IsDisposed)
+        Assert.Equal("X-1", mTaskA.ActivityID)
+        Assert.Equal(0.0F, mTaskA.PlannedTaskValue)
+        Assert.Equal(0.0F, mTaskA.ActualTaskCost)
+    End Sub
+
+    <Fact>
+    Public Sub ActivityDetailsShowingTheNextSelectedActivitySaveItsOwnValues()
+        mTaskA.PlannedTaskValue = 1500
+        Dim lForm As frmTask3 = ShowActivityDetails(mTaskA)
+        ' A click on another bar shows that activity in the open window, as the chart's mouse-up does.
+        mChart.SelectedTask = mTaskB
+        lForm.DisplayTaskDetail(mTaskB)
+        Assert.Equal("$0,000", lForm.txtPlannedValue.Text)
+        lForm.txtActivityID.Text = "B-1"
+        Assert.Equal(1, ClickAnswering(lForm.btnCancel, "Yes"))
+        Assert.Equal("B-1", mTaskB.ActivityID)
+        Assert.Equal(0.0F, mTaskB.PlannedTaskValue)
+        Assert.Equal(1500.0F, mTaskA.PlannedTaskValue)
+    End Sub
+
+#End Region
+
+#Region " Item properties opened from the chart "
+
+    ''' <summary>
+    ''' Runs pOpen, which shows a dialog of type T modally, and does pAct on the dialog once it
+    ''' shows; message boxes are answered with their first button (Yes, OK).
+    ''' </summary>
+    Private Sub WithDialog(Of T As Form)(ByVal pOpen As Action, ByVal pAct As Action(Of T))
+        Dim lActed As Boolean = False
+        ' An error in the dialog's events is kept and thrown here instead of Mono's error window.
+        Dim lError As Exception = Nothing
+        Dim lOnError As Threading.ThreadExceptionEventHandler = Sub(s, e) lError = e.Exception
+        AddHandler Application.ThreadException, lOnError
+        Using lTimer As New System.Windows.Forms.Timer()
+            lTimer.Interval = 50
+            AddHandler lTimer.Tick,
+                Sub()
+                    For Each lForm As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                        If lError IsNot Nothing AndAlso TypeOf lForm Is T Then lForm.Close()
+                        If Not lForm.Visible Then Continue For
+                        If lForm.GetType().Name = "MessageBoxForm" Then
+                            lForm.Controls.OfType(Of Button)().OrderBy(Function(b) b.Left).First().PerformClick()
+                        ElseIf TypeOf lForm Is T AndAlso Not lActed Then
+                            lActed = True
+                            Dim lDialog As T = CType(lForm, T)
+                            lForm.BeginInvoke(New Action(Sub() pAct(lDialog)))
+                        End If
+                    Next
+                End Sub
+            lTimer.Start()
+            pOpen()
+            lTimer.Stop()
+        End Using
+        Application.DoEvents()
+        RemoveHandler Application.ThreadException, lOnError
+        If lError IsNot Nothing Then Throw New InvalidOperationException("The dialog failed.", lError)
+    End Sub
+
+    <Fact>
+    Public Sub ANoteEditedInItsPropertiesTakesItsOwnLookAndTheOtherNotesKeepTheDefault()
+        Dim lNote As New cTextBox(mProject, mTaskA.StartDay, mTaskA.ChartRow, mProject.DefaultTaskProperties, False)
+        Dim lOther As New cTextBox(mProject, mTaskA.StartDay, mTaskA.ChartRow, mProject.DefaultTaskProperties, False)
+        Dim lRich As New cTextBox(mProject, mTaskA.StartDay, mTaskA.ChartRow, mProject.DefaultTaskProperties, True)
+        Dim lDefault As cPropertiesTextBox = mProject.Properties.NotesDefaultChart
+        Dim lCaps As Boolean = lDefault.AllCaps
+        Dim lBorder As Boolean = lDefault.DisplayBorderLine
+
+        mChart.mSelectedTextBox = lNote
+        WithDialog(Of frmPropertiesNote)(Sub() mChart.cmuTextBoxProperties.PerformClick(),
+                                         Sub(d)
+                                             d.chkNoteAllCaps.Checked = Not lCaps
+                                             d.btnOK.PerformClick()
+                                         End Sub)
+        ' The rich note opens its own dialog, on the default's transparency.
+        mChart.mSelectedTextBox = lRich
+        WithDialog(Of frmPropertitesRichText)(Sub() mChart.cmuTextBoxProperties.PerformClick(),
+                                              Sub(d)
+                                                  d.chkNoteDisplayBorder.Checked = Not lBorder
+                                                  d.btnOK.PerformClick()
+                                              End Sub)
+
+        Assert.Equal(Not lCaps, lNote.PropertiesNote.AllCaps)
+        Assert.Equal(Not lBorder, lRich.PropertiesNote.DisplayBorderLine)
+        Assert.Equal(lCaps, lOther.PropertiesNote.AllCaps)
+        Assert.Equal(lBorder, lOther.PropertiesNote.DisplayBorderLine)
+        Assert.Equal(lCaps, lDefault.AllCaps)
+        Assert.Equal(lBorder, lDefault.DisplayBorderLine)
+    End Sub
+
+    <Fact>
+    Public Sub AnImageBorderChangedInItsPropertiesIsKeptByOK()
+        Dim lImage As New cImage(mProject, mTaskA.StartDay, mTaskA.ChartRow)
+        mProject.Images.AddByGUID(lImage)
+        Dim lBorder As Boolean = lImage.DisplayBorderLine
+        mChart.mSelectedImage = lImage
+        WithDialog(Of frmPropertiesImage)(Sub() mChart.cmuImageProperties.PerformClick(),
+                                          Sub(d)
+                                              d.chkDisplayBorder.Checked = Not lBorder
+                                              d.btnOK.PerformClick()
+                                          End Sub)
+        Assert.Equal(Not lBorder, lImage.DisplayBorderLine)
+    End Sub
+
+    <Fact>
+    Public Sub TheMilestoneDialogKeepsAnEditOnOKAndReturnsOKToTheChart()
+        Dim lMilestone As New cTask(mProject, mProject.DefaultTaskProperties, 0, "M", #3/20/2026#, #3/20/2026#, True)
+        mProject.Tasks.Add(lMilestone, False)
+        mBand.AddTaskToBandAndRow(lMilestone, mProject.ChartRows, True, 0, False)
+        Dim lResult As DialogResult
+        Dim lDialog As New frmPropertiesMilestone(mProject, lMilestone, mChart, mProject.ProjSpan)
+        WithDialog(Of frmPropertiesMilestone)(Sub() lResult = lDialog.ShowDialog(),
+                                              Sub(d)
+                                                  d.nudMileStoneHeight.Value = 0.5D
+                                                  d.btnOK.PerformClick()
+                                              End Sub)
+        Assert.Equal(DialogResult.OK, lResult)
+        Assert.Equal(0.5F, lMilestone.PropertiesMileStone.HeightInches)
     End Sub
 
 #End Region
