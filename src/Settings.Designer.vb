@@ -147,6 +147,18 @@ Friend NotInheritable Class SettingsResource
         End Get
     End Property
 
+    ''' <summary>
+    ''' As My.Settings.Save: under Mono a value still at its default would be written as an empty
+    ''' string (the resource name colour then reads back as Color.Empty), so each loaded value is
+    ''' handed back to itself before the save.
+    ''' </summary>
+    Public Overrides Sub Save()
+        For Each lValue As Global.System.Configuration.SettingsPropertyValue In Me.PropertyValues
+            lValue.PropertyValue = lValue.PropertyValue
+        Next
+        MyBase.Save()
+    End Sub
+
     <Global.System.Configuration.UserScopedSettingAttribute(), _
      Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _
      Global.System.Configuration.DefaultSettingValueAttribute("0")> _

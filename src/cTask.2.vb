@@ -123,8 +123,8 @@ Partial Public Class cTask
                 ' are offsets in its own project span. Recomputing them from the dates against
                 ' pProject's span gives the clone day numbers that fit the target, and the
                 ' copy below then reads them from here.
-                Me.mStartDay = pProject.ProjSpan.Day(Me.mStartDate)
-                Me.mFinishDay = pProject.ProjSpan.Day(Me.mFinishDate)
+                Me.mStartDay = pProject.ProjSpan.Day(Me.mStartDay.DayDate)
+                Me.mFinishDay = pProject.ProjSpan.Day(Me.mFinishDay.DayDate)
 
                 mDisplayStartDay = Me.mStartDay
                 mDisplayFinishDay = Me.mFinishDay

@@ -109,8 +109,8 @@ Partial Public Class frmChart
     ''' <summary>
     ''' Saves shared memory first, so the load reads the current state. The last saved project file
     ''' is then loaded into a fresh project, and the selected bands are checked out for the user
-    ''' only if that load succeeded. The form always switches to the fresh project, even when the
-    ''' load failed.
+    ''' only if that load succeeded. A failed load (its message already shown) leaves the chart on
+    ''' its project.
     ''' </summary>
     Public Sub BandCheckOut()
         If mActiveBand Is Nothing Then
@@ -125,6 +125,7 @@ Partial Public Class frmChart
 
             ofVersion7Project.CheckOutProjectForUser(mProject, sDalreliaUser, mSelectedBands)
         End If
+        If Not result Then Exit Sub
         ofVersion7Project.SaveSharedMemoryToProjectMemory()
         ChangeProject(ofVersion7Project)
         pbxChartRefresh()
@@ -143,6 +144,7 @@ Partial Public Class frmChart
 
             ofVersion7Project.CheckInProjectForUser(sDalreliaUser, mProject)
         End If
+        If Not result Then Exit Sub
         ofVersion7Project.SaveSharedMemoryToProjectMemory()
         ChangeProject(ofVersion7Project)
     End Sub

@@ -363,11 +363,9 @@ Partial Class frmTableAccounting
         '
         Me.dgvBands.AllowUserToOrderColumns = True
         Me.dgvBands.AutoGenerateColumns = False
-        Me.dgvBands.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.AllCells
+        Me.dgvBands.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.None
         Me.dgvBands.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.dgvBands.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.BandID, Me.BandName, Me.BandStart, Me.BandStartDayOfProject, Me.BandFinish, Me.BandFinishDayOfProject, Me.BandSpanDays, Me.BandWorkDays, Me.BandPercentComplete, Me.BandPlannedValue, Me.BandEarnedValue, Me.BandActualCost, Me.BandAccrualDate, Me.BandAccrualDayOfProject, Me.BandAccrualMethod, Me.BandAccrualMethodName, Me.BandAccountingMethod, Me.BandAccountingMethodName, Me.BandWbsID, Me.BandWbsName, Me.BandLevel, Me.BandRowID, Me.BandTasks, Me.BandSubBands, Me.BandNotes, Me.BandParentID, Me.ProjectID, Me.BandGUID, Me.BandPropertyGUID, Me.BandWbsGUID})
-        Me.dgvBands.DataMember = "Bands"
-        Me.dgvBands.DataSource = Me.DsCostAccountingBindingSource
         Me.dgvBands.Dock = System.Windows.Forms.DockStyle.Fill
         Me.dgvBands.Location = New System.Drawing.Point(0, 0)
         Me.dgvBands.Name = "dgvBands"

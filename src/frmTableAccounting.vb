@@ -1166,6 +1166,9 @@ Public Class frmTableAccounting
     End Sub
 
     Private Sub dgvBands_CellFormatting(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellFormattingEventArgs) Handles dgvBands.CellFormatting
+        ' Mono formats cells while the designer adds the columns, before Load has added the
+        ' accounting-method column this handler reads.
+        If Not bFormLoaded Then Exit Sub
         Dim lColAccounting As Integer = dgvBands.Columns("cboBandAccountingMethod").Index
 
         If e.ColumnIndex = dgvBands.Columns("BandPlannedValue").Index Or _

@@ -28,6 +28,9 @@ Public Class frmTableBands
 
         mDalreliaDS.Tables.Add(mTableBands)
 
+        ' Under Mono a grid that sizes its columns by their cells fails while binding adds them
+        ' (here and again as its window is made), so the columns are sized once it is shown.
+        dgvBands.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.None
         dgvBands.DataSource = mDalreliaDS
         ' Must match the table name given in CreateTableBands, and the table must already be in
         ' the DataSet.
@@ -270,6 +273,10 @@ Public Class frmTableBands
     Private Sub frmTableBands_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         ' Settings are saved on every close, whether from the Close button or the window frame.
         SaveDialogSettingsToFile(Me)
+    End Sub
+
+    Private Sub frmTableBands_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
+        dgvBands.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.AllCells
     End Sub
 
     Private Sub frmTableBands_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load

@@ -31,6 +31,9 @@ Public Class frmTableLinks
         ' nothing to resolve.
         mDalreliaDS.Tables.Add(mTableLinks)
 
+        ' Under Mono a grid that sizes its columns by their cells fails while binding adds them
+        ' (here and again as its window is made), so the columns are sized once it is shown.
+        dgvLinks.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.None
         Me.dgvLinks.DataSource = mDalreliaDS
         dgvLinks.DataMember = "Links"
         dgvLinks.AllowUserToResizeColumns = True
@@ -60,6 +63,7 @@ Public Class frmTableLinks
 
         mDalreliaDS.Tables.Add(mTableLinks)
 
+        dgvLinks.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.None
         Me.dgvLinks.DataSource = mDalreliaDS
         dgvLinks.DataMember = "Links"
         dgvLinks.AllowUserToResizeColumns = True
@@ -247,6 +251,10 @@ Public Class frmTableLinks
         ' save dialog size/location/settings
         SaveDialogSettingsToFile(Me)
 
+    End Sub
+
+    Private Sub frmTableLinks_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
+        dgvLinks.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.AllCells
     End Sub
 
     Private Sub frmTableLinks_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

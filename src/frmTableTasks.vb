@@ -631,6 +631,9 @@ Public Class frmTableTasks
 
         ' All three grids share one DataSet and differ only in DataMember, so refilling the
         ' Predecessors or Successors table updates the lower grids directly.
+        ' Under Mono a grid that sizes its columns by their cells fails while binding adds them;
+        ' the sizing is switched off below in any case.
+        dgvTasks.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.None
         dgvTasks.DataSource = dsTasks.DalreliaTasksDS
         dgvTasks.DataMember = "Tasks"
         dgvTasks.MultiSelect = False

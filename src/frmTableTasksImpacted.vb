@@ -740,6 +740,9 @@ Public Class frmTableTasksImpacted
 
         dsTasks = New cDataSetTasks(mProject, mTasks, mTableType)
 
+        ' Under Mono a grid that sizes its columns by their cells fails while binding adds them;
+        ' the sizing is switched off below in any case.
+        dgvTasks.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.None
         Me.dgvTasks.DataSource = dsTasks.DalreliaTasksDS
         Me.dgvTasks.DataMember = "TasksImpacted"
         Me.dgvTasks.MultiSelect = False

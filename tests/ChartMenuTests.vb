@@ -439,6 +439,36 @@ Public Class ChartMenuTests
         Assert.Contains(lCopy, lCopy.ChartRow.Tasks.TaskList)
     End Sub
 
+    ''' <summary>
+    ''' An activity copied on one chart pastes on the chart of another open project.
+    ''' </summary>
+    <Fact>
+    Public Sub AnActivityCopiedInOneProjectPastesIntoAnother()
+        Click(PixelAt(#3/10/2026#, mTaskA.ChartRow))
+        RightClick(PixelAt(#3/10/2026#, mTaskA.ChartRow))
+        mChart.cmuTaskCopy.PerformClick()
+
+        MainModule.ofMain.CreateNewProject(#3/2/2026#, #6/30/2026#)
+        Application.DoEvents()
+        Dim lOther As frmChart = CType(MainModule.ofMain.ActiveMdiChild, frmChart)
+        Try
+            Dim lProject As cDalreliaProject = lOther.Project
+            Dim lRow As cChartRow = lProject.ChartRows.LastRow
+            Dim lDay As cCalendarDay = lProject.ProjSpan.Day(#4/6/2026#)
+            Dim lAt As New Point(CInt(((lDay.XStartPixels + lDay.XEndPixels) / 2.0F - lProject.mChartStartDay.XStartPixels) * lOther.ZoomScale), _
+                                 CInt(((lRow.DisplayRowTop + lRow.DisplayRowBottom) / 2.0F - lProject.mChartStartRow.DisplayRowTop) * lOther.ZoomScale))
+            lOther.pbxChart_MouseDown(Nothing, New MouseEventArgs(MouseButtons.Right, 1, lAt.X, lAt.Y, 0))
+            lOther.cmuChartPasteTask.PerformClick()
+
+            Dim lCopy As cTask = lProject.Tasks.TaskList.Single()
+            Assert.Equal("A", lCopy.Name)
+            Assert.Equal(#4/6/2026#, lCopy.Start.Date)
+            Assert.Equal(#3/9/2026#, mTaskA.Start.Date)
+        Finally
+            lOther.Dispose()
+        End Try
+    End Sub
+
     <Fact>
     Public Sub CopyOnTheBandMenuPastesTheBandWithItsActivities()
         RightClick(PixelAt(#3/10/2026#, mBand.ChartRow))
@@ -547,6 +577,33 @@ Public Class ChartMenuTests
         Assert.False(mChart.cmuTaskMovementMaintainSuccIntegrity.Checked)
         Drag(PixelAt(#3/24/2026#, lRow), PixelAt(#4/7/2026#, lRow))
         Assert.Equal(lPushedStart, mTaskB.Start.Date)
+    End Sub
+
+#End Region
+
+#Region " Band Check-Out "
+
+    ''' <summary>
+    ''' Check Out reloads the project last saved; when that file is gone the load says so and the
+    ''' chart keeps its project.
+    ''' </summary>
+    <Fact>
+    Public Sub CheckOutWithTheLastProjectFileGoneKeepsTheChartOnItsProject()
+        Dim lLastFileName As String = Dalrelia.My.MySettingsProperty.Settings.DalreLiaProjectLastFileName
+        Dalrelia.My.MySettingsProperty.Settings.DalreLiaProjectLastFileName = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".cdb")
+        Try
+            mProject.sProjectRequireCheckoutCheckin = True
+            RightClick(PixelAt(#3/10/2026#, mBand.ChartRow))
+            Assert.True(mChart.cmuBandCheckout.Available)
+
+            ClickAnswering(mChart.cmuBandCheckout, "OK")
+
+            Assert.Contains("Not Found", mMessages.Single())
+            Assert.Same(mProject, mChart.Project)
+            Assert.Same(mTaskA, mProject.Tasks.Item(mTaskA.ID))
+        Finally
+            Dalrelia.My.MySettingsProperty.Settings.DalreLiaProjectLastFileName = lLastFileName
+        End Try
     End Sub
 
 #End Region

@@ -391,6 +391,32 @@ Public Class FormsJobsTests
 
 #End Region
 
+#Region " Tables "
+
+    ''' <summary>
+    ''' View > Table > Bands binds the grid to a table of the bands; under Mono the grid's column
+    ''' sizing by cells must wait until the bound grid is shown.
+    ''' </summary>
+    <Fact>
+    Public Sub TheBandsTableShowsARowForEachBand()
+        Dim lProject As cDalreliaProject = NewProject()
+        AddBand(lProject, "Design", 1, #3/2/2026#)
+        AddBand(lProject, "Build", 4, #3/16/2026#)
+        Dim lMainBefore As frmMain = MainModule.ofMain
+        If lMainBefore Is Nothing Then mForms.Add(New frmMain)
+
+        Dim lTable As New frmTableBands(lProject, lProject.Bands)
+        mForms.Add(lTable)
+        lTable.Show()
+        Application.DoEvents()
+
+        Assert.Equal(2, lTable.dgvBands.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow))
+        Assert.Equal(DataGridViewAutoSizeColumnsMode.AllCells, lTable.dgvBands.AutoSizeColumnsMode)
+        MainModule.ofMain = lMainBefore
+    End Sub
+
+#End Region
+
 #Region " Calendars "
 
     ''' <summary>
