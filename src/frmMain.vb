@@ -412,6 +412,9 @@ Public Class frmMain
 #Region " Edit Menu "
 
     Private Sub mnuEdit_DropDownOpening(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuEdit.DropDownOpening
+        ' The chart's Edit items go in from the top (MergeIndex 0 on), so Undo and Redo are put back at the top.
+        mnuEdit.DropDownItems.Insert(0, mnuEditRedo)
+        mnuEdit.DropDownItems.Insert(0, mnuEditUndo)
         Dim lUndoList As cUndoList = ActiveUndoList()
         mnuEditUndo.Enabled = Not lUndoList Is Nothing AndAlso lUndoList.Count > 0
         mnuEditRedo.Enabled = Not lUndoList Is Nothing AndAlso lUndoList.RedoCount > 0

@@ -52,6 +52,13 @@ Public Class StartTests
                            lProject = MainModule.CasProj
                            Return True
                        End Function)
+        Dim lEditTop As String() = Nothing
+        mSteps.Enqueue(Function()
+                           MainModule.ofMain.mnuEdit.ShowDropDown()
+                           lEditTop = MainModule.ofMain.mnuEdit.DropDownItems.Cast(Of ToolStripItem)().Take(3).Select(Function(i) i.Name).ToArray()
+                           MainModule.ofMain.mnuEdit.HideDropDown()
+                           Return True
+                       End Function)
         mSteps.Enqueue(AddressOf EndProgram)
 
         Dim lMain As frmMain = RunProgram()
@@ -66,6 +73,8 @@ Public Class StartTests
         Assert.Same(lProject, lChart.Project)
         Assert.Same(lChart, lProject.ProjChart)
         Assert.True(lProject.Bands.Count >= 1)
+        ' Undo and Redo head the Edit menu that takes in the chart's Edit items.
+        Assert.Equal(New String() {"mnuEditUndo", "mnuEditRedo", "mnuEditProjectProperties"}, lEditTop)
     End Sub
 
     <Fact>
