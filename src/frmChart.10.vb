@@ -516,6 +516,7 @@ Partial Public Class frmChart
         mEditingBandWBSNote = False
         mEditingBandName = False
         mEditingTextBox = False
+        mEditedTextBox = Nothing
         tb.Visible = False
         Cursor.Show()
 

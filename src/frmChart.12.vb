@@ -396,6 +396,7 @@ Partial Public Class frmChart
             mEditedTextBox.Text = b.Rtf
 
          End If
+         mEditedTextBox = Nothing
       End If
       errProvider.SetError(rtbText, "")
       mEditingRichTextBox = False

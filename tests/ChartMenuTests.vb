@@ -94,6 +94,15 @@ Public Class ChartMenuTests
         Application.DoEvents()
     End Sub
 
+    ''' <summary>
+    ''' A key event on the chart window, as the keyboard raises it there.
+    ''' </summary>
+    Private Sub Key(ByVal pEvent As String, ByVal pArgs As EventArgs)
+        Dim lMethod As MethodInfo = GetType(Control).GetMethod(pEvent, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, New Type() {pArgs.GetType()}, Nothing)
+        lMethod.Invoke(mChart, New Object() {pArgs})
+        Application.DoEvents()
+    End Sub
+
     Private Sub Click(ByVal pAt As Point, Optional ByVal pButton As MouseButtons = MouseButtons.Left)
         Mouse("OnMouseDown", pButton, pAt)
         Mouse("OnMouseUp", pButton, pAt)
@@ -267,6 +276,32 @@ Public Class ChartMenuTests
         Dim lHalfDay As cTask = NewTasks().Single(Function(t) Not t Is lTwoWeeks)
         Assert.Equal(#4/27/2026#, lHalfDay.Start.Date)
         Assert.Equal(#4/27/2026#, lHalfDay.Finish.Date)
+    End Sub
+
+    ''' <summary>
+    ''' A key typed on a new chart note opens the editor on it and Enter writes the text into that
+    ''' note, also after another note's edit was closed by a click on the chart.
+    ''' </summary>
+    <Fact>
+    Public Sub TextTypedOnANewChartNoteGoesIntoThatNote()
+        Dim lRow As cChartRow = RowBelow(mTaskA.ChartRow, 3)
+        Dim lNewNote As Func(Of Date, cTextBox) = _
+            Function(d)
+                RightClick(PixelAt(d, lRow))
+                mChart.cmuChartCreateChartNote.PerformClick()
+                Return mProject.ChartTextBoxes.TextBoxList.Single(Function(n) n.IsSelected)
+            End Function
+
+        Dim lFirst As cTextBox = lNewNote(#3/16/2026#)
+        Key("OnKeyPress", New KeyPressEventArgs("a"c))
+        Click(PixelAt(#4/6/2026#, RowBelow(lRow, 4)))
+        Assert.Equal("a", lFirst.Text)
+
+        Dim lSecond As cTextBox = lNewNote(#3/30/2026#)
+        Key("OnKeyPress", New KeyPressEventArgs("b"c))
+        Key("OnKeyUp", New KeyEventArgs(Keys.Enter))
+        Assert.Equal("b", lSecond.Text)
+        Assert.Equal("a", lFirst.Text)
     End Sub
 
 #End Region
