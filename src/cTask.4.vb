@@ -635,7 +635,7 @@ Partial Public Class cTask
                 ' Worked example: a planned task value of 1000, a resource value of 500 and 10
                 ' work days give 100 plus 50, so 150 is added to each day. With no work days, or
                 ' no work day list, nothing is spread and the list is returned unchanged.
-                lPlannedPerDay = mPlannedTaskValue / lWorkDayCount
+                lPlannedPerDay = PlannedTaskValue / lWorkDayCount
                 lPlannedEarnedResourceValuePerDay = mPlannedTaskResourceValue / lWorkDayCount
                 ' Despite its name, this holds the planned task value plus the resource value per
                 ' day. It is added as planned value on every day, and as earned value only up to
@@ -710,7 +710,7 @@ Partial Public Class cTask
 
         Get
             ' While itemized planned values exist, their total is returned and the value stored by
-            ' the setter is not read. SetEarnedValue reads mPlannedTaskValue directly.
+            ' the setter is not read. SetEarnedValue reads this property too.
             If mPlannedValues.Count > 0 Then
                 Return mPlannedValues.TotalValue
             Else
@@ -751,7 +751,7 @@ Partial Public Class cTask
 
             Case eAccrualMethod.StartDate
                 If Started Then
-                    mEarnedTaskValue = mPlannedTaskValue
+                    mEarnedTaskValue = PlannedTaskValue
                     mEarnedTaskResourceValue = mPlannedTaskResourceValue
                 Else
                     mEarnedTaskResourceValue = 0
@@ -765,7 +765,7 @@ Partial Public Class cTask
                 ' A task earns its whole value as soon as it reaches 50 percent complete, and
                 ' nothing before that.
                 If PercentComplete >= 50 Then
-                    mEarnedTaskValue = mPlannedTaskValue
+                    mEarnedTaskValue = PlannedTaskValue
                     mEarnedTaskResourceValue = mPlannedTaskResourceValue
                 Else
                     mEarnedTaskResourceValue = 0
@@ -779,7 +779,7 @@ Partial Public Class cTask
 
             Case eAccrualMethod.CompleteDate
                 If Completed Then
-                    mEarnedTaskValue = mPlannedTaskValue
+                    mEarnedTaskValue = PlannedTaskValue
                     mEarnedTaskResourceValue = mPlannedTaskResourceValue
                 Else
                     mEarnedTaskResourceValue = 0
@@ -794,7 +794,7 @@ Partial Public Class cTask
                 If mProject.ProjectUpdateDay Is Nothing = False Then 'see if we are after the project update date
                     If mAccrualDay IsNot Nothing Then
                         If mProject.ProjectUpdateDay >= mAccrualDay Then
-                            mEarnedTaskValue = mPlannedTaskValue
+                            mEarnedTaskValue = PlannedTaskValue
                             mEarnedTaskResourceValue = mPlannedTaskResourceValue
                         Else
                             mEarnedTaskResourceValue = 0
@@ -818,14 +818,14 @@ Partial Public Class cTask
                 ' earns the full value. The divide-by-zero guard below is reached only when
                 ' mDurationComplete is negative.
                 If mDurationComplete >= mDuration Then
-                    mEarnedTaskValue = mPlannedTaskValue
+                    mEarnedTaskValue = PlannedTaskValue
                     mEarnedTaskResourceValue = mPlannedTaskResourceValue
                 Else
                     If mDuration > 0 Then
                         ' Worked example: 3 of 10 days complete and a planned value of 1000 gives
                         ' a fraction of 0.3, so 300 is earned. The product is narrowed to Single.
                         lSpanFraction = mDurationComplete / mDuration
-                        mEarnedTaskValue = CSng(mPlannedTaskValue * lSpanFraction)
+                        mEarnedTaskValue = CSng(PlannedTaskValue * lSpanFraction)
                         mEarnedTaskResourceValue = CSng(mPlannedTaskResourceValue * lSpanFraction)
                     Else
                         mEarnedTaskResourceValue = 0
@@ -838,7 +838,7 @@ Partial Public Class cTask
 
         ' Totals are formed after the Select so they cover every method. ActualTaskCost is read
         ' through the property, so itemized actual costs count when present.
-        mPlannedTotalValue = mPlannedTaskValue + mPlannedTaskResourceValue
+        mPlannedTotalValue = PlannedTaskValue + mPlannedTaskResourceValue
         mEarnedTotalValue = mEarnedTaskValue + mEarnedTaskResourceValue
         mActualTotalCost = ActualTaskCost + mActualTaskResourceCost
         'This is making the accrual day cost and value entrys for any value earned 
@@ -851,7 +851,7 @@ Partial Public Class cTask
             mAccrualDay.ActualCostAdd(mActualTotalCost)
             If pDsAccountingByDate Is Nothing = False Then
                 pDsAccountingByDate.AddTaskAssignment(Me, mAccrualDay, "", _
-                      mPlannedTaskValue, mEarnedTaskValue, Me.ActualTaskCost,
+                      PlannedTaskValue, mEarnedTaskValue, Me.ActualTaskCost,
                        mPlannedTaskResourceValue, mEarnedTaskResourceValue,
                        mActualTaskResourceCost)
             End If

@@ -689,6 +689,9 @@ ErrHandler:
         '* Task is of Critical Path Type (Work/Resource Level Critical Path) (Enforced Schedule)
         '*-----------------------------------------------------------------
         'Get the remaining duration for the task
+        ' Reading Duration first stores the duration of the task's span under its present
+        ' duration type (a type change or a new span leaves the stored one behind).
+        Dim lSpanDuration As Long = Duration
         lDuration = Me.DurationRemainingDays
 
         '** Calc the prelim latest start date

@@ -187,4 +187,78 @@ Public Class ModelRulesTests
 
 #End Region
 
+#Region " Activity scheduling and values "
+
+    ''' <summary>
+    ''' Activity menu > Enforce Succ Integrity / 0 FS after Chart > Activity > Duration Type made
+    ''' both activities calendar span: the successor starts the day after its predecessor's finish
+    ''' and keeps its five days.
+    ''' </summary>
+    <Fact>
+    Public Sub EnforceSuccessorIntegrity_AfterADurationTypeChange_KeepsTheSuccessorsDays()
+        WithNewProject(
+        Sub(lProject As cDalreliaProject)
+            Dim lTasks As New colTasks(lProject)
+            For Each lDates As Date() In {New Date() {#3/9/2026#, #3/13/2026#}, New Date() {#3/23/2026#, #3/27/2026#}}
+                Dim lTask As New cTask(lProject, 0, "Work", lProject.ProjSpan.Day(lDates(0)), lProject.ProjSpan.Day(lDates(1)), lProject.DefaultTaskProperties, False)
+                lProject.Tasks.Add(lTask, False)
+                lProject.Bands.FirstBand.AddTaskToBandAndRow(lTask, lProject.ChartRows, True, 0, False)
+                lTasks.Add(lTask, False)
+            Next
+            Dim lPred As cTask = lTasks.ItemIndexOf(1)
+            Dim lSucc As cTask = lTasks.ItemIndexOf(2)
+            lProject.Relationships.CreateRelationshipBetweenTasks(lPred, lSucc, eRelationType.FinishToStart, 0)
+            lTasks.ChangeDurationType(eDurationType.SpanTime)
+
+            lProject.Tasks.CalculateEarlyStartsBeginningWithTaskSuccessorsUseImmedPreds(lPred)
+
+            Assert.Equal(#3/14/2026#, lSucc.Start.Date)
+            Assert.Equal(#3/18/2026#, lSucc.Finish.Date)
+        End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' Planned values entered in the planned-value table (or imported into it) are the activity's
+    ''' planned value: its total and, once complete, its earned value.
+    ''' </summary>
+    <Fact>
+    Public Sub AccountingValues_OfAnActivityWithItemizedPlannedValues_CountTheirTotal()
+        WithNewProject(
+        Sub(lProject As cDalreliaProject)
+            Dim lTask As New cTask(lProject, lProject.DefaultTaskProperties, 0, "A", #3/9/2026#, #3/13/2026#, False)
+            lProject.Tasks.Add(lTask, False)
+            lProject.Bands.FirstBand.AddTaskToBandAndRow(lTask, lProject.ChartRows, True, 0, False)
+            lTask.AccrualMethod = eAccrualMethod.OnComplete
+            lTask.PlannedValues.Add(New cPlannedValue(1200.0F, #3/10/2026#, "INV-1", "7000", "Excavation", "Ann"))
+            lTask.PlannedValues.Add(New cPlannedValue(300.0F, #3/12/2026#, "INV-2", "7000", "Permit", "Ann"))
+            lTask.MarkProgressComplete()
+
+            lProject.SetAccountingValues()
+
+            Assert.Equal(1500.0F, lTask.PlannedTotalValue)
+            Assert.Equal(1500.0F, lTask.EarnedTaskValue)
+            Assert.Equal(1500.0F, lProject.PlannedTotalValue)
+        End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' Runs pTest on a project made by File > New, with its chart window.
+    ''' </summary>
+    Private Shared Sub WithNewProject(ByVal pTest As Action(Of cDalreliaProject))
+        MainModule.OpenFileName = Nothing
+        Dim lMain As New frmMain
+        lMain.Show()
+        Application.DoEvents()
+        Try
+            lMain.CreateNewProject(#3/2/2026#, #6/30/2026#)
+            pTest(CType(lMain.ActiveMdiChild, frmChart).Project)
+        Finally
+            lMain.Dispose()
+            MainModule.ofMain = Nothing
+            MainModule.CasProj = Nothing
+        End Try
+    End Sub
+
+#End Region
+
 End Class
