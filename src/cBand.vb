@@ -2369,7 +2369,7 @@ Imports System.Runtime.Serialization
         mActualSubBandsCost = mSubBands.ActualTotalCost
 
         'calculate above totals to full band with subbands
-        mPlannedBandTotalValue = mPlannedBandValue + mSubBands.PlannedBandsValue
+        mPlannedBandTotalValue = PlannedBandValue + mSubBands.PlannedBandsValue
         ' Band totals add only the band-level values of the sub bands. Task values are totalled
         ' separately below, so neither total counts the other.
         mEarnedBandTotalValue = mEarnedBandValue + mSubBands.EarnedBandsValue
@@ -2390,7 +2390,7 @@ Imports System.Runtime.Serialization
         ' Grand totals add the sub band totals once, on top of this band's own band, task and
         ' resource values. Example: band 100, tasks 300, band resources 50, task resources 0 and
         ' sub bands 400 give 850.
-        mPlannedTotalValue = mPlannedBandValue + mPlannedTasksValue + mPlannedBandResourceValue + mPlannedTasksResourceValue + mPlannedSubBandsValue
+        mPlannedTotalValue = PlannedBandValue + mPlannedTasksValue + mPlannedBandResourceValue + mPlannedTasksResourceValue + mPlannedSubBandsValue
         mEarnedTotalValue = mEarnedBandValue + mEarnedTasksValue + mEarnedBandResourceValue + mEarnedTasksResourceValue + mEarnedSubBandsValue
         ' ActualBandCost is the property, so itemized actual costs replace the single amount
         ' whenever any exist.
@@ -2411,7 +2411,7 @@ Imports System.Runtime.Serialization
         ' OnUpdateDate before a day is set, nothing is posted.
         If mAccrualDay Is Nothing = False Then
 
-            mAccrualDay.PlannedValueAdd(mPlannedBandValue + mPlannedBandResourceValue)
+            mAccrualDay.PlannedValueAdd(PlannedBandValue + mPlannedBandResourceValue)
 
             mAccrualDay.EarnedValueAdd(mEarnedBandValue + mEarnedBandResourceValue)
 
@@ -2440,7 +2440,7 @@ Imports System.Runtime.Serialization
 
             If Not pDsAccountingByDate Is Nothing Then
 
-                pDsAccountingByDate.AddBandAssignment(Me, mAccrualDay, "", mPlannedBandValue, mEarnedBandValue, sngActualBandCostAccountingEntry, mPlannedBandResourceValue, mEarnedBandResourceValue, mActualBandResourceCost)
+                pDsAccountingByDate.AddBandAssignment(Me, mAccrualDay, "", PlannedBandValue, mEarnedBandValue, sngActualBandCostAccountingEntry, mPlannedBandResourceValue, mEarnedBandResourceValue, mActualBandResourceCost)
 
             End If
 
@@ -2577,7 +2577,7 @@ Imports System.Runtime.Serialization
 
             ' Daily shares. Example: planned 1,000 over 10 days gives 100 a day, and a resource
             ' value of 200 adds 20 a day, so each work day receives 120 planned.
-            sngPlannedTaskValueSum = mPlannedBandValue / iDays
+            sngPlannedTaskValueSum = PlannedBandValue / iDays
             sngPlannedTaskResourceValue = mPlannedBandResourceValue / iDays
 
             sngCumulativePlanned = sngPlannedTaskValueSum + sngPlannedTaskResourceValue
@@ -2693,7 +2693,7 @@ Imports System.Runtime.Serialization
     Public Sub SetAccountingPlannedTotal()
 
         mEarnedBandValue = SetBandEarnedValue()
-        mPlannedTotalValue = mPlannedBandValue + mPlannedTasksValue + mPlannedBandResourceValue + mPlannedTasksResourceValue + mPlannedSubBandsValue
+        mPlannedTotalValue = PlannedBandValue + mPlannedTasksValue + mPlannedBandResourceValue + mPlannedTasksResourceValue + mPlannedSubBandsValue
         mEarnedTotalValue = mEarnedBandValue + mEarnedTasksValue + mEarnedBandResourceValue + mEarnedTasksResourceValue + mEarnedSubBandsValue
 
     End Sub
@@ -2803,8 +2803,8 @@ Imports System.Runtime.Serialization
 
 
     ''' <summary>
-    ''' Itemized planned values, when any exist, replace the single amount. SetAccountingValues
-    ''' reads mPlannedBandValue directly, not this property.
+    ''' Itemized planned values, when any exist, replace the single amount. The accounting
+    ''' routines read this property too.
     ''' </summary>
     Public Property PlannedBandValue() As Single
         Get
@@ -3285,7 +3285,7 @@ Imports System.Runtime.Serialization
             Case eAccrualMethod.OnStart
                 If Started = True Then
 
-                    mEarnedBandValue = mPlannedBandValue
+                    mEarnedBandValue = PlannedBandValue
                     mEarnedBandResourceValue = mPlannedBandResourceValue
 
                 Else
@@ -3303,7 +3303,7 @@ Imports System.Runtime.Serialization
 
                 If PercentComplete() >= 50 Then
 
-                    mEarnedBandValue = mPlannedBandValue
+                    mEarnedBandValue = PlannedBandValue
                     mEarnedBandResourceValue = mPlannedBandResourceValue
 
 
@@ -3322,7 +3322,7 @@ Imports System.Runtime.Serialization
                 ' OnComplete requires every task of this band and of all its sub bands to be
                 ' complete.
                 If IsCompleted() Then
-                    mEarnedBandValue = mPlannedBandValue
+                    mEarnedBandValue = PlannedBandValue
                     mEarnedBandResourceValue = mPlannedBandResourceValue
 
                 Else
@@ -3349,7 +3349,7 @@ Imports System.Runtime.Serialization
 
                         If mProject.ProjectUpdateDay >= mAccrualDay Then
 
-                            mEarnedBandValue = mPlannedBandValue
+                            mEarnedBandValue = PlannedBandValue
                             mEarnedBandResourceValue = mPlannedBandResourceValue
 
                         Else
@@ -3382,7 +3382,7 @@ Imports System.Runtime.Serialization
 
                 If eBandProgress.DurationDaysComplete >= eBandProgress.DurationDays Then
                     'if 100% complete add all value
-                    mEarnedBandValue = mPlannedBandValue
+                    mEarnedBandValue = PlannedBandValue
                     mEarnedBandResourceValue = mPlannedBandResourceValue
 
                 End If
@@ -3397,7 +3397,7 @@ Imports System.Runtime.Serialization
                     Dim dPlannedBandValue As Double
                     Dim dPlannedBandResourceValue As Double
 
-                    dPlannedBandValue = mPlannedBandValue * dPercentComplete
+                    dPlannedBandValue = PlannedBandValue * dPercentComplete
                     mEarnedBandValue = dPlannedBandValue
 
                     dPlannedBandResourceValue = mPlannedBandResourceValue * dPercentComplete

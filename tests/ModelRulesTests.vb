@@ -222,7 +222,7 @@ Public Class ModelRulesTests
     ''' planned value: its total and, once complete, its earned value.
     ''' </summary>
     <Fact>
-    Public Sub AccountingValues_OfAnActivityWithItemizedPlannedValues_CountTheirTotal()
+    Public Sub AccountingValues_OfAnActivityAndABandWithItemizedPlannedValues_CountTheirTotals()
         WithNewProject(
         Sub(lProject As cDalreliaProject)
             Dim lTask As New cTask(lProject, lProject.DefaultTaskProperties, 0, "A", #3/9/2026#, #3/13/2026#, False)
@@ -232,12 +232,13 @@ Public Class ModelRulesTests
             lTask.PlannedValues.Add(New cPlannedValue(1200.0F, #3/10/2026#, "INV-1", "7000", "Excavation", "Ann"))
             lTask.PlannedValues.Add(New cPlannedValue(300.0F, #3/12/2026#, "INV-2", "7000", "Permit", "Ann"))
             lTask.MarkProgressComplete()
+            lProject.Bands.FirstBand.PlannedValues.Add(New cPlannedValue(250.0F, #3/11/2026#, "INV-3", "7000", "Site", "Ann"))
 
             lProject.SetAccountingValues()
 
             Assert.Equal(1500.0F, lTask.PlannedTotalValue)
             Assert.Equal(1500.0F, lTask.EarnedTaskValue)
-            Assert.Equal(1500.0F, lProject.PlannedTotalValue)
+            Assert.Equal(1750.0F, lProject.PlannedTotalValue)
         End Sub)
     End Sub
 
