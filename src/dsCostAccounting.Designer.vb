@@ -21,8 +21,11 @@ Partial Public Class dsCostAccounting
             row("ProjectStart") = project.Bands.SpanStart
             row("ProjectFinish") = project.Bands.SpanEnd
             row("ProjectSpanDays") = project.Bands.SpanEnd.Subtract(project.Bands.SpanStart).Days + 1
-            row("ProjectStartDayOfProject") = project.Bands.SpanStartDay.DayOfProject
-            row("ProjectFinishDayOfProject") = project.Bands.SpanEndDay.DayOfProject
+            ' Bands without activities have no span days: the day numbers stay DBNull.
+            If Not project.Bands.SpanStartDay Is Nothing Then
+                row("ProjectStartDayOfProject") = project.Bands.SpanStartDay.DayOfProject
+                row("ProjectFinishDayOfProject") = project.Bands.SpanEndDay.DayOfProject
+            End If
         End If
 
         row("ProjectPlannedValue") = project.PlannedTotalValue
@@ -159,8 +162,10 @@ Partial Public Class dsCostAccounting
 
             row("ProjectID") = cBand.Project.ID
 
-            row("BandStartDayOfProject") = cBand.SpanStartDay.DayOfProject
-            row("BandFinishDayOfProject") = cBand.SpanEndDay.DayOfProject
+            If Not cBand.SpanStartDay Is Nothing Then
+                row("BandStartDayOfProject") = cBand.SpanStartDay.DayOfProject
+                row("BandFinishDayOfProject") = cBand.SpanEndDay.DayOfProject
+            End If
             row("BandAccrualDayOfProject") = cBand.Project(cBand.AccrualDate)
 
             pTable.Rows.Add(row)

@@ -1300,7 +1300,7 @@ Public Class frmTableAccounting
         Dim loRow As DataGridViewRow
         Dim loSelCol As DataGridViewSelectedRowCollection
 
-        If bSelectionChanged Then Exit Sub
+        If bSelectionChanged Or Not bFormLoaded Then Exit Sub
 
         ' Same guard as tvwBands_AfterSelect. Selecting the tree node here raises AfterSelect,
         ' which returns at once while the flag is set.

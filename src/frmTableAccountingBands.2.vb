@@ -18,7 +18,10 @@ Partial Public Class frmTableAccountingBands
 
         ' Add any initialization after the InitializeComponent() call.
         DsCostAccounting.InitializeData(pProject)
-
+        ' Bound here, once the binding source of the bands is set up.
+        dgvBands.DataSource = BandsBindingSource
+        dgvTasks.DataMember = "Bands_Tasks"
+        dgvTasks.DataSource = BandsBindingSource
 
         bFormLoaded = False
         mProject = pProject

@@ -184,7 +184,6 @@ Partial Class frmTableAccountingBands
         Me.dgvBands.AutoGenerateColumns = False
         Me.dgvBands.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.dgvBands.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.BandID, Me.BandName, Me.BandStart, Me.BandStartDayOfProject, Me.BandFinish, Me.BandFinishDayOfProject, Me.BandSpanDays, Me.BandWorkDays, Me.BandPercentComplete, Me.BandPlannedValue, Me.BandEarnedValue, Me.BandActualCost, Me.BandAccrualMethod, Me.BandAccrualMethodName, Me.BandAccrualDate, Me.BandAccrualDayOfProject, Me.BandAccountingMethod, Me.BandAccountingMethodName, Me.BandWbsID, Me.BandWbsName, Me.BandLevel, Me.BandRowID, Me.BandTasks, Me.BandSubBands, Me.BandNotes, Me.BandParentID, Me.DataGridViewTextBoxColumn1, Me.BandGUID})
-        Me.dgvBands.DataSource = Me.BandsBindingSource
         Me.dgvBands.Dock = System.Windows.Forms.DockStyle.Fill
         Me.dgvBands.Location = New System.Drawing.Point(0, 0)
         Me.dgvBands.Name = "dgvBands"
@@ -206,8 +205,6 @@ Partial Class frmTableAccountingBands
         Me.dgvTasks.AutoGenerateColumns = False
         Me.dgvTasks.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.dgvTasks.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.TaskID, Me.TaskName, Me.Start, Me.StartDayOfProject, Me.Finish, Me.FinishDayOfProject, Me.PlannedValue, Me.EarnedValue, Me.ActualCost, Me.AccrualMethod, Me.AccrualDate, Me.AccrualDayOfProject, Me.Duration, Me.DurationComplete, Me.DurationRemaining, Me.DurationType, Me.TotalSlack, Me.TotalFloat, Me.ActivityID, Me.Modified, Me.Milestone, Me.PredTasks, Me.SuccTasks, Me.UpdatedStart, Me.UpdatedStartDayOfProject, Me.UpdatedFinish, Me.UpdatedFinishDayOfProject, Me.EarlyStart, Me.EarlyStartDayOfProject, Me.EarlyFinish, Me.EarlyFinishDayOfProject, Me.LateStart, Me.LateStartDayOfProject, Me.LateFinish, Me.LateFinishDayOfProject, Me.ActualStart, Me.ActualStartDayOfProject, Me.ActualFinish, Me.ActualFinishDayOfProject, Me.ConstrainDate, Me.ConstrainDayOfProject, Me.Code1Name, Me.Code1Value, Me.Code2Name, Me.Code2Value, Me.Code3Name, Me.Code3Value, Me.Code4Name, Me.Code4Value, Me.Code5Name, Me.Code5Value, Me.Code6Name, Me.Code6Value, Me.Calendar, Me.RowID, Me.Notes, Me.ProjectID, Me.DataGridViewTextBoxColumn2, Me.DataGridViewTextBoxColumn3})
-        Me.dgvTasks.DataMember = "Bands_Tasks"
-        Me.dgvTasks.DataSource = Me.BandsBindingSource
         Me.dgvTasks.Dock = System.Windows.Forms.DockStyle.Fill
         Me.dgvTasks.Location = New System.Drawing.Point(0, 0)
         Me.dgvTasks.Name = "dgvTasks"

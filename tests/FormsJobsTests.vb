@@ -415,6 +415,102 @@ Public Class FormsJobsTests
         MainModule.ofMain = lMainBefore
     End Sub
 
+    ''' <summary>
+    ''' Shows pTable while a timer answers message boxes with OK; returns the texts of the boxes
+    ''' and of any error the form's events raised.
+    ''' </summary>
+    Private Function ShowTable(ByVal pTable As Form) As List(Of String)
+        Dim lMessages As New List(Of String)
+        mForms.Add(pTable)
+        Dim lOnError As Threading.ThreadExceptionEventHandler = Sub(s, e) lMessages.Add(e.Exception.Message)
+        AddHandler Application.ThreadException, lOnError
+        Using lTimer As New System.Windows.Forms.Timer()
+            lTimer.Interval = 50
+            AddHandler lTimer.Tick,
+                Sub()
+                    For Each lBox As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Visible AndAlso f.GetType().Name = "MessageBoxForm").ToList()
+                        lMessages.Add(String.Join(" ", lBox.GetType().GetFields(BindingFlags.Instance Or BindingFlags.NonPublic).Where(Function(f) f.FieldType Is GetType(String)).Select(Function(f) CStr(f.GetValue(lBox)))))
+                        lBox.Controls.OfType(Of Button)().First().PerformClick()
+                    Next
+                End Sub
+            lTimer.Start()
+            pTable.Show()
+            Dim lUntil As Date = Now.AddSeconds(1)
+            While Now < lUntil
+                Application.DoEvents()
+            End While
+            lTimer.Stop()
+        End Using
+        RemoveHandler Application.ThreadException, lOnError
+        Return lMessages
+    End Function
+
+    ''' <summary>
+    ''' View > Table > Cost Accounting: the bands grid is bound while the form loads; its selection
+    ''' handler waits for the load, so no "Error Loading Table" box shows.
+    ''' </summary>
+    <Fact>
+    Public Sub TheCostAccountingTableLoadsWithoutAnError()
+        Dim lProject As cDalreliaProject = NewProject()
+        Dim lBand As cBand = AddBand(lProject, "Design", 1, #3/2/2026#)
+        AddTask(lProject, lBand, "Survey", #3/2/2026#, #3/6/2026#, 2)
+        Dim lMainBefore As frmMain = MainModule.ofMain
+        If lMainBefore Is Nothing Then mForms.Add(New frmMain)
+
+        Dim lTable As New frmTableAccounting(lProject, lProject.Tasks)
+        Dim lMessages As List(Of String) = ShowTable(lTable)
+        MainModule.ofMain = lMainBefore
+
+        Assert.Empty(lMessages)
+        Assert.Equal("Survey", lTable.dgvTasks.Rows(0).Cells(1).Value)
+    End Sub
+
+    ''' <summary>
+    ''' The cost accounting tables fill their data set from a new project whose band has no
+    ''' activities yet.
+    ''' </summary>
+    <Fact>
+    Public Sub TheCostAccountingDataOfANewProjectHasItsProjectAndBandRows()
+        ' File > New: a project with its first band.
+        Dim lMainBefore As frmMain = MainModule.ofMain
+        Dim lProjectBefore As cDalreliaProject = MainModule.CasProj
+        MainModule.OpenFileName = Nothing
+        Dim lMain As New frmMain
+        mForms.Add(lMain)
+        lMain.Show()
+        lMain.CreateNewProject(#3/2/2026#, #6/30/2026#)
+        Dim lProject As cDalreliaProject = CType(lMain.ActiveMdiChild, frmChart).Project
+
+        Dim lData As New dsCostAccounting
+        lData.InitializeData(lProject)
+        MainModule.ofMain = lMainBefore
+        MainModule.CasProj = lProjectBefore
+
+        Assert.Equal(1, lData.Projects.Rows.Count)
+        Assert.Equal(lProject.Bands.Count, lData.Bands.Rows.Count)
+    End Sub
+
+    ''' <summary>
+    ''' View > Table > Band Earned Value: the grids are bound once the bands' binding source is set
+    ''' up, so the form is made and shows each band once, with the activities of the first.
+    ''' </summary>
+    <Fact>
+    Public Sub TheBandEarnedValueTableShowsTheBandsAndTheActivitiesOfTheSelectedBand()
+        Dim lProject As cDalreliaProject = NewProject()
+        Dim lBand As cBand = AddBand(lProject, "Design", 1, #3/2/2026#)
+        AddTask(lProject, lBand, "Survey", #3/2/2026#, #3/6/2026#, 2)
+        Dim lMainBefore As frmMain = MainModule.ofMain
+        If lMainBefore Is Nothing Then mForms.Add(New frmMain)
+
+        Dim lTable As New frmTableAccountingBands(lProject, lProject.Tasks)
+        Assert.Empty(ShowTable(lTable))
+        MainModule.ofMain = lMainBefore
+
+        Assert.Equal(1, lTable.dgvBands.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow))
+        Assert.Equal("Design", lTable.dgvBands.Rows(0).Cells("BandName").Value)
+        Assert.Equal("Survey", lTable.dgvTasks.Rows(0).Cells("TaskName").Value)
+    End Sub
+
 #End Region
 
 #Region " Calendars "
