@@ -151,9 +151,11 @@ Partial Public Class cDalreliaProject
     End Sub
 
     ''' <summary>
-    ''' Titles the chart window with the project name and its span of days.
+    ''' Titles the chart window with the project name and its span of days, and the main window
+    ''' with the name while this is the active project.
     ''' </summary>
     Public Sub SetChartName()
+        If Me Is CasProj AndAlso ofMain IsNot Nothing Then ofMain.Text = "DalreLia - " & mName
         If mChart Is Nothing Then Exit Sub
         If mProjSpan Is Nothing Then
             mChart.Text = mName

@@ -171,7 +171,6 @@ Public Class frmMain
         If Not CasProj Is Nothing AndAlso Not CasProj Is pProject Then CasProj.SaveSharedMemoryToProjectMemory()
         CasProj = pProject
         pProject.SetSharedMemoryForProjectChange()
-        Me.Text = "DalreLia - " & pProject.Name
         pProject.SetChartName()
         tsbSave.Enabled = True
     End Sub

@@ -149,6 +149,7 @@ Public Class StartTests
         Dim lSettings As New cMSP07ImportMap
         Dim lChartTitle As String = Nothing
         Dim lMainTitle As String = Nothing
+        Dim lRenamedTitles As String = Nothing
         mSteps.Enqueue(Function() ClickOnDialog("btnContinue"))
         mSteps.Enqueue(Function()
                            If MainModule.ofMain Is Nothing OrElse Not MainModule.ofMain.Visible Then Return False
@@ -174,6 +175,16 @@ Public Class StartTests
                            lChartTitle = MainModule.CasProj.ProjChart.Text
                            lMainTitle = MainModule.ofMain.Text
                            lStatus.btnOK.PerformClick()
+                           MainModule.ofMain.BeginInvoke(New MethodInvoker(AddressOf MainModule.CasProj.ProjChart.mnuEditProjectProperties.PerformClick))
+                           Return True
+                       End Function)
+        ' A rename in Edit > Project Properties retitles both windows at once.
+        mSteps.Enqueue(Function()
+                           Dim lProperties As frmProperties = Application.OpenForms.OfType(Of frmProperties)().FirstOrDefault(Function(f) f.Visible)
+                           If lProperties Is Nothing Then Return False
+                           lProperties.txtName.Text = "Harbour Quay"
+                           lProperties.btnOK.PerformClick()
+                           lRenamedTitles = MainModule.CasProj.ProjChart.Text & "|" & MainModule.ofMain.Text
                            Return True
                        End Function)
         mSteps.Enqueue(AddressOf EndProgram)
@@ -183,6 +194,8 @@ Public Class StartTests
 
         Assert.StartsWith("Harbour Wall  (", lChartTitle)
         Assert.Equal("DalreLia - Harbour Wall", lMainTitle)
+        Assert.StartsWith("Harbour Quay  (", lRenamedTitles)
+        Assert.EndsWith("|DalreLia - Harbour Quay", lRenamedTitles)
     End Sub
 
     <Fact>
