@@ -517,6 +517,7 @@ exit_initialize:
                 ' report dates compare day for day.
                 tTaskRow("Start") = tTask.Start.Date
                 tTaskRow("Finish") = tTask.Finish.Date
+                Dim lSpanDuration As Long = tTask.Duration
                 tTaskRow("Duration") = tTask.DurationDays
                 ' Only SpanTime is labelled calendar days; every other duration type is
                 ' reported as work days.
@@ -798,6 +799,7 @@ exit_initialize:
                 ' Dates are cut to the day, the same as in the full task tables.
                 tTaskRow("Start") = tShadowTask.Start.Date
                 tTaskRow("Finish") = tShadowTask.Finish.Date
+                Dim lSpanDuration As Long = tShadowTask.Duration
                 tTaskRow("Duration") = tShadowTask.DurationDays
                 If tShadowTask.DurationType = eDurationType.SpanTime Then
                     tTaskRow("DurationType") = "Cal Days"
@@ -1035,6 +1037,9 @@ exit_initialize:
             ' moved by hours on the same day is not reported.
             tTaskRow("Start") = tTask.Start.Date
             tTaskRow("Finish") = tTask.Finish.Date
+            ' Reading Duration first stores the duration of the task's span under its present
+            ' duration type (a type change leaves the stored one behind), which the days read.
+            Dim lSpanDuration As Long = tTask.Duration
             tTaskRow("Duration") = tTask.DurationDays
             ' Only SpanTime counts as calendar days; every other type, including any added
             ' later, is labelled work days.

@@ -511,6 +511,33 @@ Public Class FormsJobsTests
         Assert.Equal("Survey", lTable.dgvTasks.Rows(0).Cells("TaskName").Value)
     End Sub
 
+    ''' <summary>
+    ''' View > Table > Shadow Project after a five-day activity is changed to a calendar span
+    ''' (Change Duration Type) since its shadow was opened: the table shows 5 calendar days, not the
+    ''' work minutes last stored for it over the minutes of a calendar day.
+    ''' </summary>
+    <Fact>
+    Public Sub TheShadowTableShowsTheDurationOfAnActivityUnderItsNewDurationType()
+        Dim lProject As cDalreliaProject = NewProject()
+        Dim lBand As cBand = AddBand(lProject, "Design", 1, #3/2/2026#)
+        AddTask(lProject, lBand, "Survey", #3/9/2026#, #3/13/2026#, 2)
+        Dim lFile As String = IO.Path.Combine(IO.Path.GetTempPath(), "FormsJobsShadow-" & Guid.NewGuid().ToString("N") & ".cdb")
+        Assert.True(lProject.SaveProject(lFile, False))
+        Assert.True(lProject.LoadShadowProject(lFile))
+        IO.File.Delete(lFile)
+        lProject.Tasks.ChangeDurationType(eDurationType.SpanTime)
+        Dim lMainBefore As frmMain = MainModule.ofMain
+        If lMainBefore Is Nothing Then mForms.Add(New frmMain)
+
+        Dim lTable As New frmTableShadow(lProject)
+        Assert.Empty(ShowTable(lTable))
+        MainModule.ofMain = lMainBefore
+        lTable.cboTables.SelectedItem = "Tasks"
+
+        Assert.Equal("Cal Days", lTable.dgvShadow.Rows(0).Cells("DurationType").Value)
+        Assert.Equal(5.0F, CSng(lTable.dgvShadow.Rows(0).Cells("Duration").Value))
+    End Sub
+
 #End Region
 
 #Region " Calendars "
