@@ -21,15 +21,7 @@ Public Class ExcelP3Tests
     Public Sub New()
         mFolder = Path.Combine(Path.GetTempPath(), "ExcelP3Tests-" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(mFolder)
-        ' The main window sets the screen DPI when it loads; the classes size everything from it.
-        If MainModule.sPixelsXPerInch = 0 Then
-            MainModule.sPixelsXPerInch = 96
-            MainModule.sPixelsXPerPoint = 96 / 72.0F
-        End If
-        If MainModule.sPixelsYPerInch = 0 Then
-            MainModule.sPixelsYPerInch = 96
-            MainModule.sPixelsYPerPoint = 96 / 72.0F
-        End If
+        TestScreen.SetScreenDpiWhenUnset()
         MainModule.ofMain = New frmMain
     End Sub
 

@@ -12,15 +12,7 @@ Public Class FormsJobsTests
     Private ReadOnly mForms As New List(Of Form)
 
     Public Sub New()
-        ' The main window sets the screen DPI at start; the classes size everything from it.
-        If MainModule.sPixelsXPerInch = 0 Then
-            MainModule.sPixelsXPerInch = 96
-            MainModule.sPixelsXPerPoint = 96 / 72.0F
-        End If
-        If MainModule.sPixelsYPerInch = 0 Then
-            MainModule.sPixelsYPerInch = 96
-            MainModule.sPixelsYPerPoint = 96 / 72.0F
-        End If
+        TestScreen.SetScreenDpiWhenUnset()
         mUserBefore = MainModule.sDalreliaUser
     End Sub
 

@@ -6,15 +6,7 @@ Imports System.IO
 Public Class ModelRulesTests
 
     Public Sub New()
-        ' The main window sets the screen DPI at start; the classes size everything from it.
-        If MainModule.sPixelsXPerInch = 0 Then
-            MainModule.sPixelsXPerInch = 96
-            MainModule.sPixelsXPerPoint = 96 / 72.0F
-        End If
-        If MainModule.sPixelsYPerInch = 0 Then
-            MainModule.sPixelsYPerInch = 96
-            MainModule.sPixelsYPerPoint = 96 / 72.0F
-        End If
+        TestScreen.SetScreenDpiWhenUnset()
     End Sub
 
     Private Shared Function LoadedProject() As cDalreliaProject

@@ -11,15 +11,7 @@ Public Class ProjectFileTests
     Public Sub New()
         mFolder = Path.Combine(Path.GetTempPath(), "ProjectFileTests-" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(mFolder)
-        ' The main window sets the screen DPI at start; the classes size everything from it.
-        If MainModule.sPixelsXPerInch = 0 Then
-            MainModule.sPixelsXPerInch = 96
-            MainModule.sPixelsXPerPoint = 96 / 72.0F
-        End If
-        If MainModule.sPixelsYPerInch = 0 Then
-            MainModule.sPixelsYPerInch = 96
-            MainModule.sPixelsYPerPoint = 96 / 72.0F
-        End If
+        TestScreen.SetScreenDpiWhenUnset()
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose

@@ -18,14 +18,7 @@ Public Class XmlImportExportTests
     Public Sub New()
         mFolder = Path.Combine(Path.GetTempPath(), "XmlImportExportTests-" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(mFolder)
-        If MainModule.sPixelsXPerInch = 0 Then
-            MainModule.sPixelsXPerInch = 96
-            MainModule.sPixelsXPerPoint = 96 / 72.0F
-        End If
-        If MainModule.sPixelsYPerInch = 0 Then
-            MainModule.sPixelsYPerInch = 96
-            MainModule.sPixelsYPerPoint = 96 / 72.0F
-        End If
+        TestScreen.SetScreenDpiWhenUnset()
         ' The P3 import reads its lag units from the settings; P3 lags here are in days.
         mP3LinkLagDurationUnits = MySettingsProperty.Settings.P3LinkLagDurationUnits
         MySettingsProperty.Settings.P3LinkLagDurationUnits = 0
