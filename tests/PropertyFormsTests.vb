@@ -467,6 +467,7 @@ Public Class PropertyFormsTests
     ''' </summary>
     Private Sub WithDialog(Of T As Form)(ByVal pOpen As Action, ByVal pAct As Action(Of T))
         Dim lActed As Boolean = False
+        Dim lDialog As T = Nothing
         ' An error in the dialog's events is kept and thrown here instead of Mono's error window.
         Dim lError As Exception = Nothing
         Dim lOnError As Threading.ThreadExceptionEventHandler = Sub(s, e) lError = e.Exception
@@ -482,7 +483,7 @@ Public Class PropertyFormsTests
                             lForm.Controls.OfType(Of Button)().OrderBy(Function(b) b.Left).First().PerformClick()
                         ElseIf TypeOf lForm Is T AndAlso Not lActed Then
                             lActed = True
-                            Dim lDialog As T = CType(lForm, T)
+                            lDialog = CType(lForm, T)
                             lForm.BeginInvoke(New Action(Sub() pAct(lDialog)))
                         End If
                     Next
@@ -492,6 +493,8 @@ Public Class PropertyFormsTests
             lTimer.Stop()
         End Using
         Application.DoEvents()
+        ' A dialog shown modally is only hidden when it closes.
+        If lDialog IsNot Nothing Then lDialog.Dispose()
         RemoveHandler Application.ThreadException, lOnError
         If lError IsNot Nothing Then Throw New InvalidOperationException("The dialog failed.", lError)
     End Sub

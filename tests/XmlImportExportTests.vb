@@ -26,6 +26,8 @@ Public Class XmlImportExportTests
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
+        ' The main window was never shown, so it and the charts the imports opened in it are not in OpenForms.
+        MainModule.ofMain.Dispose()
         For Each lForm As Form In Application.OpenForms.Cast(Of Form)().ToList()
             lForm.Dispose()
         Next
@@ -272,7 +274,7 @@ Public Class XmlImportExportTests
 
     <Fact>
     Public Sub FileExportOfTheMainMenuHoldsTheItemsOfTheChartInFront()
-        Dim lMain As New frmMain
+        Dim lMain As frmMain = MainModule.ofMain
         lMain.Show()
         lMain.CreateNewProject(#3/2/2026#, #6/30/2026#)
         Application.DoEvents()
