@@ -2104,13 +2104,15 @@ Imports System.Drawing.Drawing2D
 
     ''' <summary>
     ''' The rows that fit are (page height − scaled calendar height) / scaled row height, truncated
-    ''' toward zero. For example: (7.5 − 0.8) / 0.25 = 26.8, giving 26 rows. When the end row cannot
-    ''' be found, the last row is used and the box is not snapped.
+    ''' toward zero. For example: (7.5 − 0.8) / 0.25 = 26.8, giving 26 rows. The quotient is rounded
+    ''' to 4 places first, since the Single scale that SetSpanRows works out for 7 rows brings back
+    ''' 6.9999995 here. When the end row cannot be found, the last row is used and the box is not
+    ''' snapped.
     ''' </summary>
     Public Sub SetSpanRowsForScale(ByVal pInchesPerRow As Single)
         Try
             Dim fRow As Single = (mPrintBoundsInches.Height - TotalCalendarHeightInches() * mPrintScaleRow) / (pInchesPerRow * mPrintScaleRow)
-            mSpanRows = CType(Int(fRow), Integer)
+            mSpanRows = CType(Int(Math.Round(fRow, 4)), Integer)
 
             If mSpanRows > 0 Then
                 Dim oRow As cChartRow = mChartRows.RowForPrintRowsFromRow(mStartRow, mSpanRows - 1)
@@ -2599,6 +2601,11 @@ Imports System.Drawing.Drawing2D
                                    ByRef pMouseAtDay As cCalendarDay, _
                                    ByRef pMouseAtRow As cChartRow)
 
+        ' The days and rows follow the mouse, so the zone keeps its place once the drag ends; the
+        ' box drawn meanwhile follows the mouse by pixels.
+        Dim oBox As Rectangle = mPrintBox
+        SetPrintZoneStartEnd(mProject.mDisplayedCalendarZID, pMouseStartDay, pMouseStartRow, pMouseAtDay, pMouseAtRow)
+        mPrintBox = oBox
         mPrintBox.X = mPrintBox.X + pMouseX - pMouseStartX
         mPrintBox.Y = mPrintBox.Y + pMouseY - pMouseStartY
 
@@ -3849,6 +3856,12 @@ Imports System.Drawing.Drawing2D
         mDayWidthPixelsSaved = mProject.mDayWidthPixels
 
         mPrintProject = CType(sender, PrintDocument)
+
+        ' Mono turns neither the page bounds nor the preview page of a landscape page, and asks
+        ' CUPS to turn its already turned print surface once more, so the paper is turned instead.
+        With mPrintProject.DefaultPageSettings
+            If .Landscape = True Then .PaperSize = New PaperSize(.PaperSize.PaperName, .PaperSize.Height, .PaperSize.Width) : .Landscape = False
+        End With
 
     End Sub
 

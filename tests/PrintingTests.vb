@@ -405,4 +405,80 @@ Public Class PrintingTests
 
 #End Region
 
+#Region " Moved, reloaded and landscape zones "
+
+    <Fact>
+    Public Sub AZoneDraggedByItsBodyKeepsItsNewDaysAndRows()
+        Dim lPicture As Control = mChart.Controls.Find("pbxChart", True)(0)
+        CType(mChart.Controls.Find("tsPrintZones", True)(0), ToolStrip).Items("tsbPrintZoneNew").PerformClick()
+        Mouse(lPicture, "OnMouseDown", New Point(100, 50))
+        Mouse(lPicture, "OnMouseMove", New Point(300, 150))
+        Mouse(lPicture, "OnMouseUp", New Point(300, 150))
+        Dim lZone As cPrintZone = mChart.SelectedPrintZone
+        Dim lStart As Date = lZone.StartDay.DayDate
+        Dim lSpan As Integer = lZone.SpanDays
+        Dim lRow As cChartRow = mProject.ChartRows.NextRow(lZone.StartRow)
+
+        ' From the middle of the zone's second day (its very middle is a handle), five days right and
+        ' one row down.
+        Dim lFrom As New Point(lZone.Box.Left + CInt(1.5 * mProject.mDayWidthPixels), lZone.Box.Top + lZone.Box.Height \ 3)
+        Dim lTo As New Point(lFrom.X + CInt(5 * mProject.mDayWidthPixels), lFrom.Y + lRow.DisplayRowBottom - lZone.StartRow.DisplayRowBottom)
+        Mouse(lPicture, "OnMouseMove", lFrom)
+        Mouse(lPicture, "OnMouseDown", lFrom)
+        Mouse(lPicture, "OnMouseMove", lTo)
+        Mouse(lPicture, "OnMouseUp", lTo)
+
+        Assert.Equal(lStart.AddDays(5), lZone.StartDay.DayDate)
+        Assert.Equal(lSpan, lZone.SpanDays)
+        Assert.Same(lRow, lZone.StartRow)
+        Assert.Equal(Format(lZone.StartDay.DayDate, "MM/dd/yy"), CType(mChart.ofPrintZone.Controls.Find("txtStartDay", True)(0), TextBox).Text)
+    End Sub
+
+    <Fact>
+    Public Sub AZoneFileLoadedBackGivesTheZoneItsSavedRowsAndRowScale()
+        ' Seven rows give a row scale at which the rows that fit come to a hair under seven.
+        Dim lZone As cPrintZone = NewZone(#3/2/2026#, #3/21/2026#, 1, 7)
+        Dim lEnd As cChartRow = lZone.EndRow
+        Dim lScale As Single = lZone.PrintScaleRow
+        Dim lStream As New MemoryStream
+        Assert.True(lZone.Save(New BinaryWriter(lStream)))
+        lZone.SetSpanRows(1, 12)
+
+        lStream.Position = 0
+        mProject.sLoadFileVersion = GetType(cDalreliaProject).Assembly.GetName().Version
+        Dim lRead As New cPrintZone
+        Assert.True(lRead.Load(mProject, New BinaryReader(lStream)))
+        lRead.ResetCollectionsAfterLoad(mProject, mProject.ChartRows, mProject.Bands, mProject.Tasks, mProject.PropertiesCollection)
+        lZone.InitTemplatePrinterSettings(lRead)
+
+        Assert.Same(lEnd, lZone.EndRow)
+        Assert.Equal(lScale, lZone.PrintScaleRow)
+    End Sub
+
+    <Fact>
+    Public Sub ALandscapeZoneIsPreviewedAndPrintedOnTheSameTurnedPages()
+        Dim lZone As cPrintZone = NewZone(#3/2/2026#, #3/21/2026#, 1, 8)
+        lZone.PageOrientation = 1
+        lZone.ResetPrintPageArea()
+        Dim lTurned As New Size(lZone.PageSize.Height, lZone.PageSize.Width)
+        Dim lDrawnOn As New List(Of Size)
+        AddHandler lZone.PrintProject.PrintPage, Sub(s As Object, e As PrintPageEventArgs) lDrawnOn.Add(e.PageBounds.Size)
+        Dim lFile As String = Path.Combine(Path.GetTempPath(), "PrintingTests_" & Guid.NewGuid().ToString("N") & ".prn")
+
+        Dim lPages As PreviewPageInfo() = PreviewPages(lZone)
+        lZone.PrintToFile = True
+        lZone.PrintToFileName = lFile
+        lZone.Print()
+
+        Dim lText As String = File.ReadAllText(lFile)
+        File.Delete(lFile)
+        Assert.All(lPages, Sub(p) Assert.Equal(lTurned, p.PhysicalSize))
+        Assert.Equal(2 * lPages.Length, lDrawnOn.Count)
+        Assert.All(lDrawnOn, Sub(d) Assert.Equal(lTurned, d))
+        Assert.Contains("%%Pages: " & lPages.Length, lText)
+        Assert.Contains(String.Format("%%PageBoundingBox: 0 0 {0} {1}", lTurned.Width * 72 \ 100, lTurned.Height * 72 \ 100), lText)
+    End Sub
+
+#End Region
+
 End Class
