@@ -270,7 +270,8 @@ Partial Public Class frmChart
             pbxCalendar.Refresh()
         End If
         SetActiveBand(pActivity.Band, False)
-        ChartVerticalScroll()
+        DisplaySelectedTask(pActivity)
+        pbxChartRefresh()
     End Sub
 
     Private Sub ZoomInAtMouseLocation()

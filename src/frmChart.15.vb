@@ -430,7 +430,7 @@ Partial Public Class frmChart
       tsbBandCheckIn.Visible = True
       tsbBandCheckOut.Visible = True
       If Not mActiveBand Is Nothing Then
-        If mActiveBand.UsersOfBand.HasBandCheckedOut Then
+        If mActiveBand.CheckedOut Then
           tsbBandCheckOut.Enabled = False
           tsbBandCheckIn.Enabled = True
           cmuBandCheckout.Visible = False

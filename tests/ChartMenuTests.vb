@@ -670,4 +670,81 @@ Public Class ChartMenuTests
 
 #End Region
 
+#Region " Band Check-Out and Go To "
+
+    ''' <summary>
+    ''' With check-out required, Checkout Band on the band menu checks the band out in the saved
+    ''' file; the band menu then offers Checkin Band, which writes the renamed band back.
+    ''' </summary>
+    <Fact>
+    Public Sub CheckOutOnTheBandMenuOffersCheckInThatSavesTheRenamedBand()
+        Dim lLastFileName As String = Dalrelia.My.MySettingsProperty.Settings.DalreLiaProjectLastFileName
+        Dim lFile As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".cdb")
+        sDalreliaUser = New cUserForProject(eUserRoles.EditAll)
+        Try
+            mProject.sProjectRequireCheckoutCheckin = True
+            mProject.mOpenedFileName = lFile
+            MainModule.ofMain.SaveProject(mProject)
+            RightClick(PixelAt(#3/10/2026#, mBand.ChartRow))
+            ClickAnswering(mChart.cmuBandCheckout, "OK")
+
+            Dim lBand As cBand = mChart.Project.Bands.FirstBand
+            Assert.True(lBand.CheckedOut)
+            Assert.True(mChart.cmuBandCheckin.Available)
+            lBand.Name = "Renamed"
+            ClickAnswering(mChart.cmuBandCheckin, "OK")
+
+            Dim lSaved As New cDalreliaProject
+            Assert.True(lSaved.LoadProject(lFile, lSaved))
+            Assert.Equal("Renamed", lSaved.Bands.FirstBand.Name)
+            Assert.False(lSaved.Bands.FirstBand.CheckedOut)
+            Assert.Empty(mMessages)
+        Finally
+            sDalreliaUser = Nothing
+            Dalrelia.My.MySettingsProperty.Settings.DalreLiaProjectLastFileName = lLastFileName
+            File.Delete(lFile)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' View > Go To Activity # shows the activity selected, in the status strip and repainted,
+    ''' whether it is on screen or scrolled away.
+    ''' </summary>
+    <Fact>
+    Public Sub GoToActivityShowsTheActivitySelectedOnScreenOrScrolledAway()
+        GoToActivityNumber(mTaskB.ID)
+        Assert.True(mTaskB.Selected)
+        Assert.Equal(mTaskB.ID.ToString, mChart.sslTaskID.Text)
+
+        mChart.SetChartStartDay(mProject.ProjSpan.Day(#5/4/2026#))
+        mChart.RedrawChart()
+        Application.DoEvents()
+        Assert.False(mTaskA.Drawn)
+        GoToActivityNumber(mTaskA.ID)
+        Assert.True(mTaskA.Drawn)
+        Assert.Equal(mTaskA.ID.ToString, mChart.sslTaskID.Text)
+    End Sub
+
+    ''' <summary>
+    ''' Clicks View > Go To Activity # while a timer types pID into the dialog and presses GO.
+    ''' </summary>
+    Private Sub GoToActivityNumber(ByVal pID As Long)
+        Using lTimer As New System.Windows.Forms.Timer()
+            lTimer.Interval = 100
+            AddHandler lTimer.Tick,
+                Sub()
+                    For Each lForm As frmGotoActivity In Application.OpenForms.OfType(Of frmGotoActivity)().Where(Function(f) f.Visible).ToList()
+                        lForm.txtTaskID.Text = pID.ToString
+                        lForm.btnGo.PerformClick()
+                    Next
+                End Sub
+            lTimer.Start()
+            mChart.mnuViewGoToActivity.PerformClick()
+            lTimer.Stop()
+        End Using
+        Application.DoEvents()
+    End Sub
+
+#End Region
+
 End Class
