@@ -381,17 +381,33 @@ End Class
 
         Dim lToolStrip As System.Windows.Forms.ToolStrip
         Dim lToolBar As cToolBar
+        Dim lToolBars As IEnumerable(Of cToolBar) = mToolBarList
+        Dim lMargin As System.Windows.Forms.Padding
+        Dim lRow As String = ""
 
+        ' Mono's ToolStripPanel.Join ignores the row: it adds the strip at the end of the panel's last
+        ' row when it fits there, where Windows puts it at the start of the given row. Under Mono the
+        ' strips of a row are joined first to last, and a row's first strip is given a margin as wide
+        ' as the container while it joins, so that it starts a row of its own.
+        Dim lMono As Boolean = Not Type.GetType("Mono.Runtime") Is Nothing
+        If lMono Then lToolBars = mToolBarList.OrderBy(Function(pToolBar) pToolBar.Key.Substring(0, 3)).ThenByDescending(Function(pToolBar) pToolBar.RowControlNumber)
 
-        pToolStripContainer.TopToolStripPanel.Controls.Clear()
-        pToolStripContainer.LeftToolStripPanel.Controls.Clear()
-        pToolStripContainer.RightToolStripPanel.Controls.Clear()
+        ' Strips the layout does not hold leave the panels hidden, as they were when it was saved.
+        For Each lPanel As System.Windows.Forms.ToolStripPanel In New System.Windows.Forms.ToolStripPanel() {pToolStripContainer.TopToolStripPanel, pToolStripContainer.LeftToolStripPanel, pToolStripContainer.RightToolStripPanel}
+            For Each lToolStrip In lPanel.Controls
+                lToolStrip.Visible = False
+            Next
+            lPanel.Controls.Clear()
+        Next
 
-        For Each lToolBar In mToolBarList
+        For Each lToolBar In lToolBars
 
             lToolStrip = pChart.GetToolStrip(lToolBar.Name)
             If Not lToolStrip Is Nothing Then
                 lToolStrip.Visible = lToolBar.IsVisible
+                lMargin = lToolStrip.Margin
+                If lMono And lToolBar.Key.Substring(0, 3) <> lRow Then lToolStrip.Margin = New System.Windows.Forms.Padding(0, 0, pToolStripContainer.Width, 0)
+                lRow = lToolBar.Key.Substring(0, 3)
                 Select Case lToolBar.Panel
                     Case DalreliaGeneral.eToolStripPanelLocation.Top
                         pToolStripContainer.TopToolStripPanel.Join(lToolStrip, lToolBar.PanelRow - 1)
@@ -400,8 +416,11 @@ End Class
                     Case DalreliaGeneral.eToolStripPanelLocation.Right
                         pToolStripContainer.RightToolStripPanel.Join(lToolStrip, lToolBar.PanelRow - 1)
                 End Select
+                lToolStrip.Margin = lMargin
             End If
         Next
+        ' The chart area takes the size the panels leave it: repainted whole.
+        pChart.Refresh()
 
     End Sub
 

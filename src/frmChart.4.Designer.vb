@@ -270,6 +270,10 @@ Partial Class frmChart
         Me.tscChart.TopToolStripPanel.Controls.Add(Me.tsLinkType)
         Me.tscChart.TopToolStripPanel.Controls.Add(Me.tsNoteView)
         Me.tscChart.TopToolStripPanel.Controls.Add(Me.tsCriticalPath)
+        ' Mono sizes an AutoSize ToolStripPanel to its visible strips flowed across its width, not to
+        ' the rows it lays them out in, so strips in the rows below sit behind the chart. Without
+        ' AutoSize, Mono's panel takes the height of its rows.
+        Me.tscChart.TopToolStripPanel.AutoSize = Type.GetType("Mono.Runtime") Is Nothing
         '
         'ssLinkSelected
         '
