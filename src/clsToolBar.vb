@@ -392,8 +392,13 @@ End Class
         Dim lMono As Boolean = Not Type.GetType("Mono.Runtime") Is Nothing
         If lMono Then lToolBars = mToolBarList.OrderBy(Function(pToolBar) pToolBar.Key.Substring(0, 3)).ThenByDescending(Function(pToolBar) pToolBar.RowControlNumber)
 
+        Dim lPanels() As System.Windows.Forms.ToolStripPanel = {pToolStripContainer.TopToolStripPanel, pToolStripContainer.LeftToolStripPanel, pToolStripContainer.RightToolStripPanel}
+
         ' Strips the layout does not hold leave the panels hidden, as they were when it was saved.
-        For Each lPanel As System.Windows.Forms.ToolStripPanel In New System.Windows.Forms.ToolStripPanel() {pToolStripContainer.TopToolStripPanel, pToolStripContainer.LeftToolStripPanel, pToolStripContainer.RightToolStripPanel}
+        ' The panels lay their rows out once all strips have joined: Mono lays a joining strip out
+        ' in its row again inside that layout, and puts it back where the row first was.
+        For Each lPanel As System.Windows.Forms.ToolStripPanel In lPanels
+            lPanel.SuspendLayout()
             For Each lToolStrip In lPanel.Controls
                 lToolStrip.Visible = False
             Next
@@ -418,6 +423,9 @@ End Class
                 End Select
                 lToolStrip.Margin = lMargin
             End If
+        Next
+        For Each lPanel As System.Windows.Forms.ToolStripPanel In lPanels
+            lPanel.ResumeLayout()
         Next
         ' The chart area takes the size the panels leave it: repainted whole.
         pChart.Refresh()
