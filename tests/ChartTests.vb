@@ -301,4 +301,71 @@ Public Class ChartTests
 
 #End Region
 
+#Region " Critical path and tool strip layout "
+
+    ''' <summary>
+    ''' Calculate &amp; Display Critical Activities marks a chain of linked activities critical and a
+    ''' loose activity, with float to the project end, not.
+    ''' </summary>
+    <Fact>
+    Public Sub TheCriticalPathButtonMarksTheLinkedChainAndNotTheLooseActivity()
+        Dim lBand As cBand = mProject.Bands.FirstBand
+        Dim lTaskC As cTask = AddActivity(lBand, "C", #4/6/2026#, #4/10/2026#)
+        Dim lLoose As cTask = AddActivity(lBand, "D", #3/9/2026#, #3/13/2026#)
+        mProject.Relationships.CreateRelationshipBetweenTasks(mTaskA, mTaskB, eRelationType.FinishToStart, 0)
+        mProject.Relationships.CreateRelationshipBetweenTasks(mTaskB, lTaskC, eRelationType.FinishToStart, 0)
+
+        mChart.tsbDisplayCriticalTasks.PerformClick()
+
+        Assert.True(mTaskA.Critical And mTaskB.Critical And lTaskC.Critical)
+        Assert.False(lLoose.Critical)
+    End Sub
+
+    ''' <summary>
+    ''' The Critical Path and Activity Filters strips of a new chart lie inside the top tool strip
+    ''' panel, not below it behind the chart.
+    ''' </summary>
+    <Fact>
+    Public Sub TheCriticalPathAndFilterStripsOfANewChartLieInsideTheTopPanel()
+        For Each lStrip As ToolStrip In New ToolStrip() {mChart.tsCriticalPath, mChart.tsTaskFilters}
+            Assert.True(lStrip.Visible)
+            Assert.True(lStrip.Bottom <= mChart.tscChart.TopToolStripPanel.Height, lStrip.Name & " bottom " & lStrip.Bottom)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' View &gt; Toolbars: two strips hidden, Save Settings, both shown again, Load Settings: the
+    ''' strips are back in their saved panels, rows and order, and the two stay hidden.
+    ''' </summary>
+    <Fact>
+    Public Sub LoadSettingsGivesBackTheSavedToolStripLayout()
+        mChart.tsTaskView.Visible = False
+        mChart.tsLinkView.Visible = False
+        Dim lSaved As String = ToolStripRows()
+        MainModule.ofMain.SaveUserToolbarSettings(mProject)
+        mChart.tsTaskView.Visible = True
+        mChart.tsLinkView.Visible = True
+
+        MainModule.ofMain.LoadToolBarSettings(mProject)
+
+        Assert.Equal(lSaved, ToolStripRows())
+        Assert.False(mChart.tsTaskView.Visible Or mChart.tsLinkView.Visible)
+    End Sub
+
+    ''' <summary>
+    ''' The visible strips of the chart's tool strip panels, row by row, left to right.
+    ''' </summary>
+    Private Function ToolStripRows() As String
+        Dim lRows As New List(Of String)
+        For Each lPanel As ToolStripPanel In New ToolStripPanel() {mChart.tscChart.TopToolStripPanel, mChart.tscChart.LeftToolStripPanel, mChart.tscChart.RightToolStripPanel}
+            For Each lRow As ToolStripPanelRow In lPanel.Rows
+                Dim lStrips = lRow.Controls.Where(Function(pStrip) pStrip.Visible).OrderBy(Function(pStrip) If(lPanel.Orientation = Orientation.Horizontal, pStrip.Left, pStrip.Top))
+                If lStrips.Any Then lRows.Add(lPanel.Dock.ToString & ":" & String.Join(",", lStrips.Select(Function(pStrip) pStrip.Name)))
+            Next
+        Next
+        Return String.Join(" | ", lRows)
+    End Function
+
+#End Region
+
 End Class
