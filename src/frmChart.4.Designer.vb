@@ -234,6 +234,8 @@ Partial Class frmChart
         Me.tscChart.BottomToolStripPanel.Controls.Add(Me.ssMouseAt)
         Me.tscChart.BottomToolStripPanel.Controls.Add(Me.ssCalendarSelected)
         Me.tscChart.BottomToolStripPanel.MinimumSize = New System.Drawing.Size(0, 22)
+        ' Mono: as for the top panel below, the status strips' rows set the panel's height.
+        Me.tscChart.BottomToolStripPanel.AutoSize = Type.GetType("Mono.Runtime") Is Nothing
         '
         'tscChart.ContentPanel
         '
