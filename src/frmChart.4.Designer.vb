@@ -234,6 +234,8 @@ Partial Class frmChart
         Me.tscChart.BottomToolStripPanel.Controls.Add(Me.ssMouseAt)
         Me.tscChart.BottomToolStripPanel.Controls.Add(Me.ssCalendarSelected)
         Me.tscChart.BottomToolStripPanel.MinimumSize = New System.Drawing.Size(0, 22)
+        ' Mono: as for the top panel below, the status strips' rows set the panel's height.
+        Me.tscChart.BottomToolStripPanel.AutoSize = Type.GetType("Mono.Runtime") Is Nothing
         '
         'tscChart.ContentPanel
         '
@@ -270,6 +272,10 @@ Partial Class frmChart
         Me.tscChart.TopToolStripPanel.Controls.Add(Me.tsLinkType)
         Me.tscChart.TopToolStripPanel.Controls.Add(Me.tsNoteView)
         Me.tscChart.TopToolStripPanel.Controls.Add(Me.tsCriticalPath)
+        ' Mono sizes an AutoSize ToolStripPanel to its visible strips flowed across its width, not to
+        ' the rows it lays them out in, so strips in the rows below sit behind the chart. Without
+        ' AutoSize, Mono's panel takes the height of its rows.
+        Me.tscChart.TopToolStripPanel.AutoSize = Type.GetType("Mono.Runtime") Is Nothing
         '
         'ssLinkSelected
         '
