@@ -204,6 +204,8 @@ Module MainModule
             sFeatureResoursesEnabled = .FeatureResourcesEnable
 
             sDebugShowActivitySelectionArea = .DebugShowActivitySelectionArea
+            ' The program's folder (autosave, logs) was made by the installer; a new user has none.
+            My.Computer.FileSystem.CreateDirectory(System.Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\" & .DalreliaProjectDefaultDirectory)
         End With
     End Sub
 

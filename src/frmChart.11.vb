@@ -742,19 +742,24 @@ Partial Public Class frmChart
         Else
             tbRtfUnderline.Checked = False
         End If
-        If rtbText.SelectionAlignment = HorizontalAlignment.Left Then
-            tbRtfLeft.Checked = True
-            tbRtfCenter.Checked = False
-            tbRtfRight.Checked = False
-        ElseIf rtbText.SelectionAlignment = HorizontalAlignment.Center Then
-            tbRtfLeft.Checked = False
-            tbRtfCenter.Checked = True
-            tbRtfRight.Checked = False
-        ElseIf rtbText.SelectionAlignment = HorizontalAlignment.Right Then
-            tbRtfLeft.Checked = False
-            tbRtfCenter.Checked = False
-            tbRtfRight.Checked = True
-        End If
+        Try
+            If rtbText.SelectionAlignment = HorizontalAlignment.Left Then
+                tbRtfLeft.Checked = True
+                tbRtfCenter.Checked = False
+                tbRtfRight.Checked = False
+            ElseIf rtbText.SelectionAlignment = HorizontalAlignment.Center Then
+                tbRtfLeft.Checked = False
+                tbRtfCenter.Checked = True
+                tbRtfRight.Checked = False
+            ElseIf rtbText.SelectionAlignment = HorizontalAlignment.Right Then
+                tbRtfLeft.Checked = False
+                tbRtfCenter.Checked = False
+                tbRtfRight.Checked = True
+            End If
+        Catch ex As NullReferenceException
+            ' Mono: SelectionAlignment throws while the caret is on a wrapped line of the first
+            ' paragraph (its Document.ParagraphStart reads before line 1); the buttons stay as they are.
+        End Try
         tbRtfColor.BackColor = CType(rtbText.SelectionColor, System.Drawing.Color)
 
     End Sub

@@ -53,6 +53,8 @@ Partial Public Class frmChart
         If mProject Is Nothing Then Exit Sub
         Dim ofProperties As New frmProperties(mProject, mProject.Properties)
         ofProperties.ShowDialog()
+        tmrAutoSave.Stop()
+        tmrAutoSave.Interval = My.Settings.DalreliaProjectAutoSaveIntervalMinutes * 60 * 1000
         If My.Settings.DalreliaProjectAutoSaveEnabled Then
             tmrAutoSave.Start()
         Else

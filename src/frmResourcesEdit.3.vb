@@ -439,10 +439,16 @@ Partial Public Class frmResourcesEdit
         Dim lCategory As cResourceCategory = SelectedCategory()
 
         lResource.Name = "New Resource " & (mProject.sMaxResourceID + 1).ToString
-        If lCategory IsNot Nothing Then
-            lResource.Category = lCategory
-            lCategory.Resources.Add(lResource, 1, "")
+        ' With no category selected the resource goes into the first category, or into a new one
+        ' named "Resources" when there is none, as the resource imports do.
+        If lCategory Is Nothing Then lCategory = mResourceCategories.FirstCategory
+        If lCategory Is Nothing Then
+            lCategory = New cResourceCategory(mProject)
+            lCategory.Name = "Resources"
+            mResourceCategories.Add(lCategory)
         End If
+        lResource.Category = lCategory
+        lCategory.Resources.Add(lResource, 1, "")
         mResources.Add(lResource, 1, "")
         mSelectedResource = lResource
 

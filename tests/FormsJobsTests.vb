@@ -568,4 +568,55 @@ Public Class FormsJobsTests
 
 #End Region
 
+#Region " Chart notes "
+
+    ''' <summary>
+    ''' Chart right-click > Create... > Rich Note, then typing: the keys go into the note's rich text
+    ''' editor, and leaving it writes the text into the note, which keeps it in the project file.
+    ''' </summary>
+    <Fact>
+    Public Sub TextTypedIntoANewRichNoteIsKeptInTheNoteAndItsFile()
+        Dim lMainBefore As frmMain = MainModule.ofMain
+        Dim lProjectBefore As cDalreliaProject = MainModule.CasProj
+        MainModule.OpenFileName = Nothing
+        Dim lMain As New frmMain
+        mForms.Add(lMain)
+        lMain.Show()
+        lMain.CreateNewProject(#3/2/2026#, #6/30/2026#)
+        Dim lChart As frmChart = CType(lMain.ActiveMdiChild, frmChart)
+        mForms.Add(lChart)
+        Dim lProject As cDalreliaProject = lChart.Project
+        Dim lErrors As New List(Of String)
+        Dim lOnError As Threading.ThreadExceptionEventHandler = Sub(s, e) lErrors.Add(e.Exception.ToString())
+        AddHandler Application.ThreadException, lOnError
+        Try
+            ' Where the right button was pressed.
+            GetType(frmChart).GetField("mouseAtDay", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(lChart, lProject.ProjSpan.Day(#3/16/2026#))
+            GetType(frmChart).GetField("mouseAtRow", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(lChart, lProject.ChartRows(4))
+            lChart.cmuChartCreateRichNote.PerformClick()
+            Dim lNote As cTextBox = lChart.mSelectedTextBox
+            GetType(Control).GetMethod("OnKeyPress", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(lChart, New Object() {New KeyPressEventArgs("B"c)})
+            Application.DoEvents()
+            lChart.rtbText.SelectedText = "eta rich"
+            Application.DoEvents()
+            GetType(Control).GetMethod("OnValidated", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(lChart.rtbText, New Object() {EventArgs.Empty})
+            Application.DoEvents()
+            Assert.Empty(lErrors)
+            Assert.Contains("Beta rich", lNote.Text)
+
+            Dim lFile As String = IO.Path.Combine(IO.Path.GetTempPath(), "FormsJobsRichNote-" & Guid.NewGuid().ToString("N") & ".cdb")
+            Assert.True(lProject.SaveProject(lFile, False))
+            Dim lLoaded As New cDalreliaProject
+            Assert.True(lProject.LoadProject(lFile, lLoaded))
+            IO.File.Delete(lFile)
+            Assert.Contains("Beta rich", lLoaded.ChartTextBoxes.TextBoxList.Single(Function(n) n.IsChartNoteRTF).Text)
+        Finally
+            RemoveHandler Application.ThreadException, lOnError
+            MainModule.ofMain = lMainBefore
+            MainModule.CasProj = lProjectBefore
+        End Try
+    End Sub
+
+#End Region
+
 End Class
