@@ -638,10 +638,15 @@ Public Class frmTableTasks
         dgvTasks.DataMember = "Tasks"
         dgvTasks.MultiSelect = False
 
+        ' Mono's grid binds its new-row line to a row it adds to the table's view at once; while that
+        ' row is pending, the rows dgvTasks_SelectionChanged adds to the table never show. The link
+        ' panes only list links, so they offer no new row.
+        dgvPredecessors.AllowUserToAddRows = False
         dgvPredecessors.DataSource = dsTasks.DalreliaTasksDS
         dgvPredecessors.DataMember = "Predecessors"
         dgvPredecessors.MultiSelect = False
 
+        dgvSuccessors.AllowUserToAddRows = False
         dgvSuccessors.DataSource = dsTasks.DalreliaTasksDS
         dgvSuccessors.DataMember = "Successors"
         dgvSuccessors.MultiSelect = False

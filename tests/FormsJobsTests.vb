@@ -530,6 +530,35 @@ Public Class FormsJobsTests
         Assert.Equal(5.0F, CSng(lTable.dgvShadow.Rows(0).Cells("Duration").Value))
     End Sub
 
+    ''' <summary>
+    ''' View > Table > Activities: selecting a row lists the activity's links in the Predecessors
+    ''' and Successors panes.
+    ''' </summary>
+    <Fact>
+    Public Sub TheActivitiesTableListsTheLinksOfTheSelectedActivity()
+        Dim lProject As cDalreliaProject = NewProject()
+        Dim lBand As cBand = AddBand(lProject, "Design", 1, #3/2/2026#)
+        Dim lSurvey As cTask = AddTask(lProject, lBand, "Survey", #3/2/2026#, #3/6/2026#, 2)
+        Dim lDraw As cTask = AddTask(lProject, lBand, "Draw", #3/9/2026#, #3/13/2026#, 3)
+        Dim lLinks As New cCopiedLinksList
+        lLinks.Add("0", lSurvey.ID, lDraw.ID, eRelationType.FinishToStart, 0)
+        lProject.Tasks.AddRelationshipsCheckLinkIntegrity(lLinks)
+        Dim lMainBefore As frmMain = MainModule.ofMain
+        If lMainBefore Is Nothing Then mForms.Add(New frmMain)
+
+        Dim lTable As New frmTableTasks(lProject, lProject.Tasks)
+        Assert.Empty(ShowTable(lTable))
+        MainModule.ofMain = lMainBefore
+        Dim lRow As Func(Of cTask, DataGridViewRow) = Function(t) lTable.dgvTasks.Rows.Cast(Of DataGridViewRow).Single(Function(r) Not r.IsNewRow AndAlso CInt(r.Cells(0).Value) = t.ID)
+
+        lTable.dgvTasks.CurrentCell = lRow(lDraw).Cells(1)
+        Assert.Equal("Survey", lTable.dgvPredecessors.Rows(0).Cells(1).Value)
+        Assert.Equal(0, lTable.dgvSuccessors.Rows.Count)
+        lTable.dgvTasks.CurrentCell = lRow(lSurvey).Cells(1)
+        Assert.Equal("Draw", lTable.dgvSuccessors.Rows(0).Cells(1).Value)
+        Assert.Equal(0, lTable.dgvPredecessors.Rows.Count)
+    End Sub
+
 #End Region
 
 #Region " Calendars "
