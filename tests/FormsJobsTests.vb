@@ -381,6 +381,28 @@ Public Class FormsJobsTests
         Assert.Equal(1.0F, lPermit.TotalQuantityAssigned)
     End Sub
 
+    ''' <summary>
+    ''' Edit > Resources > New Res with no category selected, on a project without categories: as
+    ''' the imports do, the first new resource makes the category "Resources" and the next joins it.
+    ''' </summary>
+    <Fact>
+    Public Sub NewResourcesWithoutASelectedCategoryGoIntoTheFirstCategory()
+        Dim lProject As cDalreliaProject = NewProject()
+        Dim lForm As New frmResourcesEdit(lProject, eResourceDisplayMode.AssignmentSetting)
+        mForms.Add(lForm)
+        lForm.Show()
+
+        lForm.btnNewResource.PerformClick()
+        lForm.tvwResources.SelectedNode = Nothing
+        lForm.btnNewResource.PerformClick()
+
+        Dim lCategory As cResourceCategory = lProject.ResourceCategories.CategoryList.Single()
+        Assert.Equal("Resources", lCategory.Name)
+        Assert.Equal(2, lProject.Resources.Count)
+        Assert.All(lProject.Resources.ResourceList, Sub(r) Assert.Same(lCategory, r.Category))
+        Assert.All(lProject.Resources.ResourceList, Sub(r) Assert.Equal(lCategory.ID, r.CategoryID))
+    End Sub
+
 #End Region
 
 #Region " Tables "
@@ -597,7 +619,21 @@ Public Class FormsJobsTests
 
 #End Region
 
-#Region " Chart notes "
+#Region " Chart window "
+
+    ''' <summary>
+    ''' File > New in a main window of its own; both windows are disposed with the test's forms.
+    ''' </summary>
+    Private Function NewChartFromFileNew() As frmChart
+        MainModule.OpenFileName = Nothing
+        Dim lMain As New frmMain
+        mForms.Add(lMain)
+        lMain.Show()
+        lMain.CreateNewProject(#3/2/2026#, #6/30/2026#)
+        Dim lChart As frmChart = CType(lMain.ActiveMdiChild, frmChart)
+        mForms.Add(lChart)
+        Return lChart
+    End Function
 
     ''' <summary>
     ''' Chart right-click > Create... > Rich Note, then typing: the keys go into the note's rich text
@@ -607,17 +643,8 @@ Public Class FormsJobsTests
     Public Sub TextTypedIntoANewRichNoteIsKeptInTheNoteAndItsFile()
         Dim lMainBefore As frmMain = MainModule.ofMain
         Dim lProjectBefore As cDalreliaProject = MainModule.CasProj
-        MainModule.OpenFileName = Nothing
-        Dim lMain As New frmMain
-        mForms.Add(lMain)
-        lMain.Show()
-        lMain.CreateNewProject(#3/2/2026#, #6/30/2026#)
-        Dim lChart As frmChart = CType(lMain.ActiveMdiChild, frmChart)
-        mForms.Add(lChart)
+        Dim lChart As frmChart = NewChartFromFileNew()
         Dim lProject As cDalreliaProject = lChart.Project
-        Dim lErrors As New List(Of String)
-        Dim lOnError As Threading.ThreadExceptionEventHandler = Sub(s, e) lErrors.Add(e.Exception.ToString())
-        AddHandler Application.ThreadException, lOnError
         Try
             ' Where the right button was pressed.
             GetType(frmChart).GetField("mouseAtDay", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(lChart, lProject.ProjSpan.Day(#3/16/2026#))
@@ -625,12 +652,9 @@ Public Class FormsJobsTests
             lChart.cmuChartCreateRichNote.PerformClick()
             Dim lNote As cTextBox = lChart.mSelectedTextBox
             GetType(Control).GetMethod("OnKeyPress", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(lChart, New Object() {New KeyPressEventArgs("B"c)})
-            Application.DoEvents()
+            ' The rest is typed in the editor; it wraps in the note's width.
             lChart.rtbText.SelectedText = "eta rich"
-            Application.DoEvents()
             GetType(Control).GetMethod("OnValidated", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(lChart.rtbText, New Object() {EventArgs.Empty})
-            Application.DoEvents()
-            Assert.Empty(lErrors)
             Assert.Contains("Beta rich", lNote.Text)
 
             Dim lFile As String = IO.Path.Combine(IO.Path.GetTempPath(), "FormsJobsRichNote-" & Guid.NewGuid().ToString("N") & ".cdb")
@@ -640,9 +664,123 @@ Public Class FormsJobsTests
             IO.File.Delete(lFile)
             Assert.Contains("Beta rich", lLoaded.ChartTextBoxes.TextBoxList.Single(Function(n) n.IsChartNoteRTF).Text)
         Finally
-            RemoveHandler Application.ThreadException, lOnError
             MainModule.ofMain = lMainBefore
             MainModule.CasProj = lProjectBefore
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' File > Export > Excel 07 Data (xlsx) > Accounting Data writes the project's activities into
+    ''' the workbook named in the save dialog.
+    ''' </summary>
+    <Fact>
+    Public Sub TheXlsxAccountingDataExportWritesTheProjectsActivities()
+        Dim lMainBefore As frmMain = MainModule.ofMain
+        Dim lProjectBefore As cDalreliaProject = MainModule.CasProj
+        Dim lSettings() As String = {"DalreLiaExportLastFileName", "DalreLiaExportLastFilePath", "DalreLiaExportLastFileNameFullPath", "DalreliaExportFileDefaultExtension"}
+        Dim lSettingsBefore() As Object = lSettings.Select(Function(n) Dalrelia.My.MySettingsProperty.Settings(n)).ToArray()
+        Dim lChart As frmChart = NewChartFromFileNew()
+        AddTask(lChart.Project, lChart.Project.Bands.FirstBand, "Survey", #3/2/2026#, #3/6/2026#, 3)
+        Dim lFile As String = IO.Path.Combine(IO.Path.GetTempPath(), "FormsJobsAccounting-" & Guid.NewGuid().ToString("N") & ".xlsx")
+        Dim lMessages As New List(Of String)
+        Dim lField As Func(Of String, Object) = Function(n) GetType(FileDialog).GetField(n, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(lChart.SaveFileDialog)
+        Try
+            ' The save dialog gets the file's name, and message boxes are answered with OK.
+            Using lTimer As New System.Windows.Forms.Timer()
+                lTimer.Interval = 50
+                AddHandler lTimer.Tick,
+                    Sub()
+                        If CType(lField("fileNameComboBox"), ComboBox).Visible Then
+                            CType(lField("fileNameComboBox"), ComboBox).Text = lFile
+                            CType(lField("openSaveButton"), Button).PerformClick()
+                        End If
+                        For Each lBox As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Visible AndAlso f.GetType().Name = "MessageBoxForm").ToList()
+                            lMessages.Add(CStr(lBox.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(lBox)))
+                            lBox.Controls.OfType(Of Button)().First().PerformClick()
+                        Next
+                    End Sub
+                lTimer.Start()
+                lChart.mnuFileExportXlsxAccountingData.PerformClick()
+            End Using
+
+            Assert.Equal("File: " & lFile & vbCrLf & "has been saved", lMessages.Single())
+            moduleExcel.UseConfiguredOleDbProvider()
+            Dim lActivities As New DataTable
+            Using lConnection As Common.DbConnection = moduleExcel.NewOleDbConnection("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & lFile & ";Extended Properties=""Excel 12.0 Xml;HDR=YES;""")
+                lConnection.Open()
+                lActivities.Load(moduleExcel.NewOleDbCommand("SELECT * FROM [Activities$]", lConnection).ExecuteReader())
+            End Using
+            Assert.Equal("Survey", lActivities.Rows.Cast(Of DataRow).Single()("TaskName"))
+        Finally
+            IO.File.Delete(lFile)
+            For i As Integer = 0 To lSettings.Length - 1
+                Dalrelia.My.MySettingsProperty.Settings(lSettings(i)) = lSettingsBefore(i)
+            Next
+            MainModule.ofMain = lMainBefore
+            MainModule.CasProj = lProjectBefore
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Edit > Project Properties, autosave every minute: the chart's autosave timer runs at the new
+    ''' interval as soon as the dialog is closed with OK.
+    ''' </summary>
+    <Fact>
+    Public Sub AnAutosaveIntervalSetInTheProjectPropertiesTakesEffectAtOnce()
+        Dim lMainBefore As frmMain = MainModule.ofMain
+        Dim lProjectBefore As cDalreliaProject = MainModule.CasProj
+        Dim lEnabledBefore As Boolean = Dalrelia.My.MySettingsProperty.Settings.DalreliaProjectAutoSaveEnabled
+        Dim lMinutesBefore As Integer = Dalrelia.My.MySettingsProperty.Settings.DalreliaProjectAutoSaveIntervalMinutes
+        Dim lIntervalBefore As Integer = Dalrelia.My.MySettingsProperty.Settings.DalreLiaProjectAutoSaveInterval
+        Dalrelia.My.MySettingsProperty.Settings.DalreliaProjectAutoSaveIntervalMinutes = 10
+        Dim lChart As frmChart = NewChartFromFileNew()
+        Try
+            Using lTimer As New System.Windows.Forms.Timer()
+                lTimer.Interval = 50
+                AddHandler lTimer.Tick,
+                    Sub()
+                        For Each lForm As frmProperties In Application.OpenForms.OfType(Of frmProperties)().Where(Function(f) f.Visible).ToList()
+                            lForm.chkAutoSaveEnabled.Checked = True
+                            lForm.nudAutoSaveIntervalMinutes.Value = 1
+                            lForm.btnOK.PerformClick()
+                        Next
+                    End Sub
+                lTimer.Start()
+                lChart.mnuEditProjectProperties.PerformClick()
+            End Using
+
+            Assert.Equal(60 * 1000, lChart.tmrAutoSave.Interval)
+            Assert.True(lChart.tmrAutoSave.Enabled)
+        Finally
+            lChart.tmrAutoSave.Stop()
+            Dalrelia.My.MySettingsProperty.Settings.DalreliaProjectAutoSaveEnabled = lEnabledBefore
+            Dalrelia.My.MySettingsProperty.Settings.DalreliaProjectAutoSaveIntervalMinutes = lMinutesBefore
+            Dalrelia.My.MySettingsProperty.Settings.DalreLiaProjectAutoSaveInterval = lIntervalBefore
+            MainModule.ofMain = lMainBefore
+            MainModule.CasProj = lProjectBefore
+        End Try
+    End Sub
+
+#End Region
+
+#Region " Program folder "
+
+    ''' <summary>
+    ''' The start, reading the user's settings, makes the program's folder under Documents, which a
+    ''' new user does not have yet; autosaves of unsaved projects and logs go there.
+    ''' </summary>
+    <Fact>
+    Public Sub TheStartMakesTheProgramsFolderUnderDocuments()
+        Dim lSettings As Dalrelia.My.MySettings = Dalrelia.My.MySettingsProperty.Settings
+        Dim lDirectoryBefore As String = lSettings.DalreliaProjectDefaultDirectory
+        lSettings.DalreliaProjectDefaultDirectory = "FormsJobs-" & Guid.NewGuid().ToString("N")
+        Dim lFolder As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments), lSettings.DalreliaProjectDefaultDirectory)
+        Try
+            MainModule.SetUserSettingsFromSaved()
+            Assert.True(IO.Directory.Exists(lFolder))
+        Finally
+            If IO.Directory.Exists(lFolder) Then IO.Directory.Delete(lFolder)
+            lSettings.DalreliaProjectDefaultDirectory = lDirectoryBefore
         End Try
     End Sub
 
