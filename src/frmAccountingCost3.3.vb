@@ -283,10 +283,6 @@ Partial Public Class frmAccountingCost3
             btnTopmost.Image = My.Resources.PushpinHS1
         End If
 
-        ' The program keeps no itemized actual-cost table for bands, so that table button has
-        ' nothing to open.
-        btnBandActualCostTable.Enabled = False
-
         If mEditTask And mTask IsNot Nothing Then
             DisplayTask(mTask, False)
             TabControl1.SelectTab("tabActivity")
@@ -425,6 +421,14 @@ Partial Public Class frmAccountingCost3
         If mBand Is Nothing Then Exit Sub
         Me.ValidateChildren()
         Dim lTable As New frmBandPlannedValues(mProject, mProject.Bands, mBand)
+        lTable.ShowDialog(Me)
+        ValuesChanged()
+    End Sub
+
+    Private Sub btnBandActualCostTable_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBandActualCostTable.Click
+        If mBand Is Nothing Then Exit Sub
+        Me.ValidateChildren()
+        Dim lTable As New frmTaskActualCosts(mProject, mBand)
         lTable.ShowDialog(Me)
         ValuesChanged()
     End Sub

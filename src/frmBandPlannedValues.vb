@@ -25,6 +25,7 @@ Public Class frmBandPlannedValues
     Private bNeedToBeSaved As Boolean = False
     Private bGridViewLoaded As Boolean = False
     Private bSelectionChanged As Boolean = False
+    Private mNewRow As DataRow
 
     ''' <summary>
     ''' pBand may be Nothing; the form then opens with no band displayed.
@@ -51,6 +52,7 @@ Public Class frmBandPlannedValues
         Dim dtPlannedValues As cDataTablePlannedValues = New cDataTablePlannedValues(mProject, pBand, "TablePlannedValues")
 
         dsPlannedValues.Tables.Add(dtPlannedValues.TablePlannedValues)
+        AddHandler dtPlannedValues.TablePlannedValues.TableNewRow, AddressOf TablePlannedValues_TableNewRow
 
         ' The DataMember must match the table name given to cDataTablePlannedValues above.
         dgvPlannedValues.DataSource = dsPlannedValues
@@ -254,6 +256,7 @@ Public Class frmBandPlannedValues
         'so that the user does not have to. if they do not save, then an
         'attempt to leave the record will ask to save first.
         bNeedToBeSaved = True
+        mNewRow = Nothing
     End Sub
     Private Sub dgvPlannedValues_CellEndEdit(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvPlannedValues.CellEndEdit
 
@@ -341,8 +344,15 @@ Public Class frmBandPlannedValues
     Private Sub dgvPlannedValues_DataError(ByVal sender As Object, ByVal anError As System.Windows.Forms.DataGridViewDataErrorEventArgs) Handles dgvPlannedValues.DataError
 
     End Sub
-    Private Sub dgvPlannedValues_DefaultValuesNeeded(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowEventArgs) Handles dgvPlannedValues.DefaultValuesNeeded
+    ''' <summary>
+    ''' Mono's grid never raises DefaultValuesNeeded, so the row the table makes for the grid's new
+    ''' row takes the defaults. Mono also starts the new row twice, the second start committing the
+    ''' first before any edit: that row is dropped.
+    ''' </summary>
+    Private Sub TablePlannedValues_TableNewRow(ByVal sender As Object, ByVal e As DataTableNewRowEventArgs)
 
+        If Not mNewRow Is Nothing AndAlso mNewRow.RowState = DataRowState.Added Then mNewRow.Table.Rows.Remove(mNewRow)
+        mNewRow = e.Row
         Dim lRecordID As Integer
         lRecordID = mRecordID
         mPlannedValue = New cPlannedValue
@@ -375,14 +385,15 @@ Public Class frmBandPlannedValues
 
         With e.Row
 
-            .Cells("PlannedValueID").Value = lRecordID
-            .Cells("PlannedValueDate").Value = mPlannedValue.ValueDate
-            .Cells("InvoiceNumber").Value = sInvoiceNumber
-            .Cells("AccountNumber").Value = sAccountNumber
-            .Cells("EditDate").Value = Now.Date
-            .Cells("EditedBy").Value = My.User.Name
-            .Cells("ProjectID").Value = mProject.ID
-            .Cells("BandID").Value = lBandID
+            .Item("PlannedValueID") = lRecordID
+            .Item("PlannedValue") = mPlannedValue.PlannedValue
+            .Item("PlannedValueDate") = mPlannedValue.ValueDate
+            .Item("InvoiceNumber") = sInvoiceNumber
+            .Item("AccountNumber") = sAccountNumber
+            .Item("EditDate") = Now.Date
+            .Item("EditedBy") = My.User.Name
+            .Item("ProjectID") = mProject.ID
+            .Item("BandID") = lBandID
 
         End With
 

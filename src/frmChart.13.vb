@@ -337,7 +337,13 @@ Partial Public Class frmChart
 
   End Sub
 
-  Private Sub frmChart_MouseWheel(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseWheel
+  Private Sub frmChart_MouseWheel(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles pbxChart.MouseWheel, Me.MouseWheel
+
+    ' Mono gives the wheel to the focused control only and passes it to the form first, so the form
+    ' takes it unless the chart has the focus and gets it too. .NET passes the chart's wheel on to
+    ' the form unless it is marked handled. Either way a notch is taken once.
+    If sender Is Me And pbxChart.Focused Then Exit Sub
+    If TypeOf e Is HandledMouseEventArgs Then CType(e, HandledMouseEventArgs).Handled = True
 
     ' With Shift held, the wheel zooms around the mouse instead of scrolling.
     If mChartShiftKeyDown Then

@@ -5,6 +5,7 @@ Public Class frmTaskActualCosts
     Private dsActualCosts As DataSet
     Private mTasks As colTasks
     Private mTask As cTask
+    Private mBand As cBand
     Private mActualCost As cActualCost
     Private XMLFileInfo As IO.FileInfo
     Private bEditing As Boolean = False
@@ -16,6 +17,7 @@ Public Class frmTaskActualCosts
     Private bNeedToBeSaved As Boolean = False
     Private bGridViewLoaded As Boolean = False
     Private bSelectionChanged As Boolean = False
+    Private mNewRow As DataRow
 
     ''' <summary>
     ''' pTask may be Nothing. Load then shows no costs, and new rows get project-only defaults.
@@ -34,6 +36,15 @@ Public Class frmTaskActualCosts
     End Sub
 
     ''' <summary>
+    ''' Opens the table on a band's actual costs.
+    ''' </summary>
+    Public Sub New(ByVal pProject As cDalreliaProject, ByVal pBand As cBand)
+        Me.New(pProject, pProject.Tasks, Nothing)
+        mBand = pBand
+        LabelNumber.Text = "Band #"
+    End Sub
+
+    ''' <summary>
     ''' Builds a fresh data set and rebinds the grid on each call, so unsaved grid edits are
     ''' replaced by the activity's stored costs.
     ''' </summary>
@@ -42,6 +53,7 @@ Public Class frmTaskActualCosts
 
         Dim myDataTableActualCosts As New cDataTableActualCosts(mProject, pTask, "TableActualCosts")
         myDataTaskActualCosts.Tables.Add(myDataTableActualCosts.TableActualCosts)
+        AddHandler myDataTableActualCosts.TableActualCosts.TableNewRow, AddressOf TableActualCosts_TableNewRow
         dgvActualCosts.DataSource = myDataTaskActualCosts
         dgvActualCosts.DataMember = "TableActualCosts"
         dgvActualCosts.MultiSelect = False
@@ -53,6 +65,26 @@ Public Class frmTaskActualCosts
         txtTaskTotalActualCosts.Text = pTask.ActualTaskCost.ToString("#,0.00")
         ' Seeds the IDs handed out to new rows. It is reset on every reload of the grid.
         mRecordID = pTask.ActualCosts.GetUniqueID
+    End Sub
+
+    ''' <summary>
+    ''' The band's actual costs, shown as an activity's are.
+    ''' </summary>
+    Private Sub DisplayBandActualCosts(ByVal pBand As cBand)
+        Dim myDataBandActualCosts As New DataSet("ActualCosts")
+
+        Dim myDataTableActualCosts As New cDataTableActualCosts(mProject, pBand, "TableActualCosts")
+        myDataBandActualCosts.Tables.Add(myDataTableActualCosts.TableActualCosts)
+        AddHandler myDataTableActualCosts.TableActualCosts.TableNewRow, AddressOf TableActualCosts_TableNewRow
+        dgvActualCosts.DataSource = myDataBandActualCosts
+        dgvActualCosts.DataMember = "TableActualCosts"
+        dgvActualCosts.MultiSelect = False
+        dgvActualCosts.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.None
+
+        txtTaskID.Text = pBand.ID.ToString
+        txtTaskName.Text = pBand.Name
+        txtTaskTotalActualCosts.Text = pBand.ActualBandCost.ToString("#,0.00")
+        mRecordID = pBand.ActualCosts.GetUniqueID
     End Sub
 
     ''' <summary>
@@ -81,6 +113,8 @@ Public Class frmTaskActualCosts
 
         If Not mTask Is Nothing Then
             DisplayTaskActualCosts(mTask)
+        ElseIf Not mBand Is Nothing Then
+            DisplayBandActualCosts(mBand)
         End If
 
         ' Called after the centring above, so whatever it applies overrides those values.
@@ -104,6 +138,7 @@ Public Class frmTaskActualCosts
     Private Sub dgvActualCosts_CellBeginEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellCancelEventArgs) Handles dgvActualCosts.CellBeginEdit
         'only save stuff if something is changed, and only prompt to do so if somehting has been changed
         bNeedToBeSaved = True
+        mNewRow = Nothing
     End Sub
 
     Private Sub dgvActualCosts_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvActualCosts.CellEndEdit
@@ -204,8 +239,13 @@ Public Class frmTaskActualCosts
     ''' Fills a new row from the current record ID, then advances it, so each new row in this
     ''' session gets the next ID. For project 7, activity 42 and record 3 the invoice number is
     ''' "0007-0042-003". The formats set minimum widths only, so record 1000 gives four digits.
+    ''' Mono's grid never raises DefaultValuesNeeded, so the row the table makes for the grid's new
+    ''' row takes the defaults. Mono also starts the new row twice, the second start committing the
+    ''' first before any edit: that row is dropped.
     ''' </summary>
-    Private Sub dgvActualCosts_DefaultValuesNeeded(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowEventArgs) Handles dgvActualCosts.DefaultValuesNeeded
+    Private Sub TableActualCosts_TableNewRow(ByVal sender As Object, ByVal e As DataTableNewRowEventArgs)
+        If Not mNewRow Is Nothing AndAlso mNewRow.RowState = DataRowState.Added Then mNewRow.Table.Rows.Remove(mNewRow)
+        mNewRow = e.Row
         Dim myRecordID As Integer = mRecordID
         mActualCost = New cActualCost
         Dim myInvoiceNumber As String
@@ -219,6 +259,12 @@ Public Class frmTaskActualCosts
             ' The account number joins the project, band and activity account numbers with
             ' hyphens.
             myAccountNumber = mTask.Project.AccountNumber & "-" & mTask.Band.AccountNumber & "-" & mTask.AccountNumber
+        ElseIf Not mBand Is Nothing Then
+            ' A band's cost is numbered and accounted as its planned values are.
+            myInvoiceNumber = mProject.ID.ToString("0000") & "-" & mBand.ID.ToString("0000") & "-" & myRecordID.ToString("000")
+            mActualCost.CostDate = mBand.SpanEnd.Date
+            myAccountNumber = mBand.Project.AccountNumber & "-" & mBand.AccountNumber
+            e.Row.Item("BandID") = mBand.ID
         Else
             ' Without an activity the invoice number is only the project prefix and TaskID is 0.
             myInvoiceNumber = mProject.ID.ToString("0000") & "-"
@@ -233,14 +279,15 @@ Public Class frmTaskActualCosts
         mActualCost.EditDate = Now.Date
         mActualCost.EditedBy = My.User.Name
         With e.Row
-            .Cells("ActualCostID").Value = myRecordID
-            .Cells("ActualCostDate").Value = mActualCost.CostDate
-            .Cells("InvoiceNumber").Value = myInvoiceNumber
-            .Cells("AccountNumber").Value = mActualCost.AccountNumber
-            .Cells("EditDate").Value = Now.Date
-            .Cells("EditedBy").Value = My.User.Name
-            .Cells("ProjectID").Value = mProject.ID
-            .Cells("TaskID").Value = myTaskID
+            .Item("ActualCostID") = myRecordID
+            .Item("ActualCost") = mActualCost.ActualCost
+            .Item("ActualCostDate") = mActualCost.CostDate
+            .Item("InvoiceNumber") = myInvoiceNumber
+            .Item("AccountNumber") = mActualCost.AccountNumber
+            .Item("EditDate") = Now.Date
+            .Item("EditedBy") = My.User.Name
+            .Item("ProjectID") = mProject.ID
+            .Item("TaskID") = myTaskID
         End With
         mRecordID += 1
     End Sub
@@ -289,7 +336,7 @@ Public Class frmTaskActualCosts
         'only save if something has been changed
 
         If bNeedToBeSaved Then
-            Dim DialogResult As DialogResult = MsgBox("Save Changes for Task:" & mTask.ID.ToString & "-" & mTask.Name, MsgBoxStyle.YesNo + MsgBoxStyle.Question)
+            Dim DialogResult As DialogResult = MsgBox("Save Changes for " & If(mBand Is Nothing, "Task:" & mTask.ID.ToString & "-" & mTask.Name, "Band:" & mBand.ID.ToString & "-" & mBand.Name), MsgBoxStyle.YesNo + MsgBoxStyle.Question)
             If DialogResult = Windows.Forms.DialogResult.Yes Then
                 SaveTaskActualCosts()
             End If
@@ -304,14 +351,15 @@ Public Class frmTaskActualCosts
     End Sub
 
     ''' <summary>
-    ''' The grid is the only source on save: the task's list is cleared first and rebuilt from every
-    ''' committed row, so rows missing from the grid are dropped from the task. Nothing happens when
-    ''' no activity was given.
+    ''' The grid is the only source on save: the activity's or band's list is cleared first and
+    ''' rebuilt from every committed row, so rows missing from the grid are dropped. Nothing happens
+    ''' when neither was given.
     ''' </summary>
     Private Sub SaveTaskActualCosts()
-        If mTask Is Nothing Then Exit Sub
+        If mTask Is Nothing And mBand Is Nothing Then Exit Sub
         bNeedToBeSaved = False
-        mTask.ActualCosts.Clear()
+        Dim myActualCosts As colActualCosts = If(mTask Is Nothing, mBand.ActualCosts, mTask.ActualCosts)
+        myActualCosts.Clear()
 
         'save the data on the data grid view to the task actual costs
         For Each myDataGridViewRow As DataGridViewRow In dgvActualCosts.Rows
@@ -334,7 +382,7 @@ Public Class frmTaskActualCosts
                     Else
                         mActualCost.Description = CStr(aDBCell.Value)
                     End If
-                    mTask.ActualCosts.Add(mActualCost)
+                    myActualCosts.Add(mActualCost)
                 End If
             End With
         Next
@@ -350,6 +398,12 @@ Public Class frmTaskActualCosts
     End Sub
 
     Private Sub btnDeleteAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDeleteAll.Click
+        If Not mBand Is Nothing Then
+            If MsgBox("Delete All Actual Cost Entries for Band:" & mBand.ID.ToString & "-" & mBand.Name & " ?", MsgBoxStyle.YesNo + MsgBoxStyle.Question) = MsgBoxResult.Yes Then
+                mBand.ClearActualCosts()
+                DisplayBandActualCosts(mBand)
+            End If
+        End If
         If mTask Is Nothing Then Exit Sub
         Dim DialogResult As DialogResult = MsgBox("Delete All Actual Cost Entries for Activity:" & mTask.ID.ToString & "-" & mTask.Name & " ?", MsgBoxStyle.YesNo + MsgBoxStyle.Question)
         If DialogResult = Windows.Forms.DialogResult.Yes Then
@@ -379,6 +433,8 @@ Public Class frmTaskActualCosts
                 ReadExcelActualCostsDataSet(mProject, myFileName, mProject.Bands, mProject.Tasks)
                 If Not mTask Is Nothing Then
                     DisplayTaskActualCosts(mTask)
+                ElseIf Not mBand Is Nothing Then
+                    DisplayBandActualCosts(mBand)
                 End If
             End If
         End If

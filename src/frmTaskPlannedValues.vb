@@ -17,6 +17,7 @@ Public Class frmTaskPlannedValues
     Private bNeedToBeSaved As Boolean = False
     Private bGridViewLoaded As Boolean = False
     Private bSelectionChanged As Boolean = False
+    Private mNewRow As DataRow
 
     Public Sub New(ByVal pProject As cDalreliaProject, ByVal pTasks As colTasks, ByVal pTask As cTask)
 
@@ -35,6 +36,7 @@ Public Class frmTaskPlannedValues
         Dim ds = New DataSet("PlannedValues")
         Dim pdt As New cDataTablePlannedValues(mProject, pTask, "TablePlannedValues")
         ds.Tables.Add(pdt.TablePlannedValues)
+        AddHandler pdt.TablePlannedValues.TableNewRow, AddressOf TablePlannedValues_TableNewRow
 
         dgvPlannedValues.DataSource = ds
         dgvPlannedValues.DataMember = "TablePlannedValues"
@@ -95,6 +97,7 @@ Public Class frmTaskPlannedValues
     ''' </summary>
     Private Sub dgvPlannedValues_CellBeginEdit(sender As Object, e As System.Windows.Forms.DataGridViewCellCancelEventArgs) Handles dgvPlannedValues.CellBeginEdit
         bNeedToBeSaved = True
+        mNewRow = Nothing
     End Sub
     ''' <summary>
     ''' Clears any error text left by CellValidating and stamps today's date in EditDate of the
@@ -182,8 +185,13 @@ Public Class frmTaskPlannedValues
     ''' Fills the new row with defaults and takes the next ID from mRecordID. With a task, the
     ''' invoice number is project-task-ID zero padded, e.g. project 12, task 7, ID 3 gives
     ''' "0012-0007-003". Without a task, only the "0012-" prefix is set and TaskID is 0.
+    ''' Mono's grid never raises DefaultValuesNeeded, so the row the table makes for the grid's new
+    ''' row takes the defaults. Mono also starts the new row twice, the second start committing the
+    ''' first before any edit: that row is dropped.
     ''' </summary>
-    Private Sub dgvPlannedValues_DefaultValuesNeeded(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowEventArgs) Handles dgvPlannedValues.DefaultValuesNeeded
+    Private Sub TablePlannedValues_TableNewRow(ByVal sender As Object, ByVal e As DataTableNewRowEventArgs)
+        If Not mNewRow Is Nothing AndAlso mNewRow.RowState = DataRowState.Added Then mNewRow.Table.Rows.Remove(mNewRow)
+        mNewRow = e.Row
         Dim pID As Integer
         Dim pTaskID As Long
         Dim pAccountNumber As String
@@ -210,14 +218,15 @@ Public Class frmTaskPlannedValues
         mPlannedValue.EditDate = Now.Date
         mPlannedValue.EditedBy = My.User.Name
         With e.Row
-            .Cells("PlannedValueID").Value = pID
-            .Cells("PlannedValueDate").Value = mPlannedValue.ValueDate
-            .Cells("InvoiceNumber").Value = pInvoiceNumber
-            .Cells("AccountNumber").Value = pAccountNumber
-            .Cells("EditDate").Value = Now.Date
-            .Cells("EditedBy").Value = My.User.Name
-            .Cells("ProjectID").Value = mProject.ID
-            .Cells("TaskID").Value = pTaskID
+            .Item("PlannedValueID") = pID
+            .Item("PlannedValue") = mPlannedValue.PlannedValue
+            .Item("PlannedValueDate") = mPlannedValue.ValueDate
+            .Item("InvoiceNumber") = pInvoiceNumber
+            .Item("AccountNumber") = pAccountNumber
+            .Item("EditDate") = Now.Date
+            .Item("EditedBy") = My.User.Name
+            .Item("ProjectID") = mProject.ID
+            .Item("TaskID") = pTaskID
         End With
         ' The counter advances every time defaults are requested, so an abandoned new row still
         ' uses up its ID.
