@@ -559,4 +559,42 @@ Public Class PropertyFormsTests
 
 #End Region
 
+#Region " Band actual-cost table (frmAccountingCost3, frmTaskActualCosts) "
+
+    <Fact>
+    Public Sub ACostEnteredInTheBandsActualCostTableIsKeptByTheBandAndShownInTheCostWindow()
+        Dim lForm As New frmAccountingCost3(mProject, mBand)
+        lForm.Show()
+        lForm.DisplayBand(mBand, True)
+        Application.DoEvents()
+        Dim lName As String = Nothing
+        Try
+            ' Under Mono an error in the table's grid stays inside BeginInvoke, so the table is closed
+            ' whatever happens and the results are checked once it is.
+            WithDialog(Of frmTaskActualCosts)(Sub() lForm.btnBandActualCostTable.PerformClick(),
+                                              Sub(d)
+                                                  Try
+                                                      lName = d.txtTaskName.Text
+                                                      ' A cost entered in the new row, which takes its defaults under Mono too.
+                                                      With d.dgvActualCosts
+                                                          .CurrentCell = .Rows(.NewRowIndex).Cells("ActualCost")
+                                                          .Rows(0).Cells("ActualCost").Value = 250
+                                                      End With
+                                                      d.btnSave.PerformClick()
+                                                  Finally
+                                                      d.btnClose.PerformClick()
+                                                  End Try
+                                              End Sub)
+            Assert.Equal(mBand.Name, lName)
+            Assert.Equal(1, mBand.ActualCosts.Count)
+            Assert.Equal(250.0F, mBand.ActualBandCost)
+            Assert.Equal("250", lForm.txtBandActualCost.Text)
+            Assert.True(lForm.lblBandActualCostTable.Visible)
+        Finally
+            lForm.Close()
+        End Try
+    End Sub
+
+#End Region
+
 End Class
