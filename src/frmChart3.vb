@@ -120,12 +120,19 @@ Partial Public Class frmChart
             Exit Sub
         End If
 
+        ' A band picked in the active band list is not among the selected bands: it is checked out alone.
+        Dim lBands As colBands = mSelectedBands
+        If Not lBands.ContainsValue(mActiveBand) Then
+            lBands = New colBands(mProject)
+            lBands.Add(mActiveBand)
+        End If
+
         Dim ofVersion7Project As New cDalreliaProject
         mProject.SaveSharedMemoryToProjectMemory()
         Dim result As Boolean = mProject.LoadProject(My.Settings.DalreLiaProjectLastFileName, ofVersion7Project, mActiveBand)
         If result Then
 
-            ofVersion7Project.CheckOutProjectForUser(mProject, sDalreliaUser, mSelectedBands)
+            ofVersion7Project.CheckOutProjectForUser(mProject, sDalreliaUser, lBands)
         End If
         If Not result Then Exit Sub
         ofVersion7Project.SaveSharedMemoryToProjectMemory()

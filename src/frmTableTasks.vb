@@ -634,6 +634,9 @@ Public Class frmTableTasks
         ' Under Mono a grid that sizes its columns by their cells fails while binding adds them;
         ' the sizing is switched off below in any case.
         dgvTasks.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.None
+        ' Under Mono a click on the grid's new-row line adds a row to the table twice over and
+        ' throws unhandled. The table adds no activities, so the list offers no new row.
+        dgvTasks.AllowUserToAddRows = False
         dgvTasks.DataSource = dsTasks.DalreliaTasksDS
         dgvTasks.DataMember = "Tasks"
         dgvTasks.MultiSelect = False

@@ -674,7 +674,8 @@ Public Class ChartMenuTests
 
     ''' <summary>
     ''' With check-out required, Checkout Band on the band menu checks the band out in the saved
-    ''' file; the band menu then offers Checkin Band, which writes the renamed band back.
+    ''' file; the band menu then offers Checkin Band, which writes the renamed band back. The
+    ''' toolbar's Out and In do the same for the band picked in the active band list.
     ''' </summary>
     <Fact>
     Public Sub CheckOutOnTheBandMenuOffersCheckInThatSavesTheRenamedBand()
@@ -693,6 +694,10 @@ Public Class ChartMenuTests
             Assert.True(mChart.cmuBandCheckin.Available)
             lBand.Name = "Renamed"
             ClickAnswering(mChart.cmuBandCheckin, "OK")
+            mChart.tsCboActiveBand.SelectedItem = mChart.Project.Bands.FirstBand
+            ClickAnswering(mChart.tsbBandCheckOut, "OK")
+            Assert.True(mChart.Project.Bands.FirstBand.CheckedOut)
+            ClickAnswering(mChart.tsbBandCheckIn, "OK")
 
             Dim lSaved As New cDalreliaProject
             Assert.True(lSaved.LoadProject(lFile, lSaved))

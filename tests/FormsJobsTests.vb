@@ -581,6 +581,26 @@ Public Class FormsJobsTests
         Assert.Equal(0, lTable.dgvPredecessors.Rows.Count)
     End Sub
 
+    ''' <summary>
+    ''' View > Table > Activities: the last line of the activity list is an activity, and clicking
+    ''' it shows that activity's links without an error.
+    ''' </summary>
+    <Fact>
+    Public Sub TheLastLineOfTheActivitiesTableIsAnActivityThatCanBeSelected()
+        Dim lProject As cDalreliaProject = NewProject()
+        Dim lSurvey As cTask = AddTask(lProject, AddBand(lProject, "Design", 1, #3/2/2026#), "Survey", #3/2/2026#, #3/6/2026#, 2)
+        Dim lMainBefore As frmMain = MainModule.ofMain
+        If lMainBefore Is Nothing Then mForms.Add(New frmMain)
+
+        Dim lTable As New frmTableTasks(lProject, lProject.Tasks)
+        Assert.Empty(ShowTable(lTable))
+        MainModule.ofMain = lMainBefore
+        Dim lLast As DataGridViewRow = lTable.dgvTasks.Rows(lTable.dgvTasks.Rows.Count - 1)
+        lTable.dgvTasks.CurrentCell = lLast.Cells(1)
+        Assert.Equal(lSurvey.ID, CInt(lLast.Cells(0).Value))
+        Assert.Same(lSurvey, lTable.btnGotoActivity.Tag)
+    End Sub
+
 #End Region
 
 #Region " Calendars "
