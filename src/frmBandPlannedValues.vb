@@ -268,6 +268,7 @@ Public Class frmBandPlannedValues
             ' Any finished cell edit stamps the current row with today's date.
             dgvPlannedValues.CurrentRow.Cells("EditDate").Value = Date.Now.Date
         End If
+        frmTaskActualCosts.EndNewRowUnderMono(dgvPlannedValues, e)
     End Sub
     ''' <summary>
     ''' These column names must match the columns of the bound planned-values table.

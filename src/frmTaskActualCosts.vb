@@ -157,6 +157,28 @@ Public Class frmTaskActualCosts
         If Not editdatecell Is Nothing Then
             editdatecell.Value = Date.Now.Date
         End If
+        EndNewRowUnderMono(dgvActualCosts, e)
+    End Sub
+
+    ''' <summary>
+    ''' Mono's data view reports a new row as added twice, on its start and on its commit, and Mono's
+    ''' grid adds a grid row for each report and never closes its new row, so a second new row typed
+    ''' in the same opening is lost. Under Mono, once a value typed into the new row is taken, the row
+    ''' is committed, the grid is told its new row is done and its rows are rebuilt from the same
+    ''' table, unsaved rows included. The three cost tables share this.
+    ''' </summary>
+    Friend Shared Sub EndNewRowUnderMono(ByVal pGrid As DataGridView, ByVal e As DataGridViewCellEventArgs)
+        If Type.GetType("Mono.Runtime") Is Nothing Then Exit Sub
+        pGrid.BeginInvoke(New Action(Sub()
+                                         Dim myManager As CurrencyManager = pGrid.BindingContext(pGrid.DataSource, pGrid.DataMember)
+                                         If myManager.Count = 0 OrElse Not CType(myManager.List(myManager.Count - 1), DataRowView).IsNew Then Exit Sub
+                                         CType(myManager.List(myManager.Count - 1), DataRowView).EndEdit()
+                                         GetType(DataGridView).GetField("new_row_editing", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(pGrid, False)
+                                         pGrid.AllowUserToAddRows = False
+                                         myManager.Refresh()
+                                         pGrid.AllowUserToAddRows = True
+                                         pGrid.CurrentCell = pGrid(e.ColumnIndex, e.RowIndex)
+                                     End Sub))
     End Sub
 
     Private Sub dgvActualCosts_CellFormatting(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellFormattingEventArgs) Handles dgvActualCosts.CellFormatting

@@ -110,6 +110,7 @@ Public Class frmTaskPlannedValues
         If Not pCell Is Nothing Then
             pCell.Value = Now.Date
         End If
+        frmTaskActualCosts.EndNewRowUnderMono(dgvPlannedValues, e)
     End Sub
     ''' <summary>
     ''' Columns with a light blue background are the user-edited ones, and the rest are greyed.

@@ -578,10 +578,16 @@ Public Class PropertyFormsTests
                                               Sub(d)
                                                   Try
                                                       lName = d.txtTaskName.Text
-                                                      ' A cost entered in the new row, which takes its defaults under Mono too.
+                                                      ' Two costs typed into new rows, which take their defaults under Mono too.
                                                       With d.dgvActualCosts
-                                                          .CurrentCell = .Rows(.NewRowIndex).Cells("ActualCost")
-                                                          .Rows(0).Cells("ActualCost").Value = 250
+                                                          For Each lCost As String In {"250", "100"}
+                                                              .CurrentCell = .Rows(.NewRowIndex).Cells("ActualCost")
+                                                              .CurrentCell = .CurrentRow.Cells("ActualCost")
+                                                              .BeginEdit(False)
+                                                              .EditingControl.Text = lCost
+                                                              .EndEdit()
+                                                              Application.DoEvents()
+                                                          Next
                                                       End With
                                                       d.btnSave.PerformClick()
                                                   Finally
@@ -589,9 +595,9 @@ Public Class PropertyFormsTests
                                                   End Try
                                               End Sub)
             Assert.Equal(mBand.Name, lName)
-            Assert.Equal(1, mBand.ActualCosts.Count)
-            Assert.Equal(250.0F, mBand.ActualBandCost)
-            Assert.Equal("250", lForm.txtBandActualCost.Text)
+            Assert.Equal(2, mBand.ActualCosts.Count)
+            Assert.Equal(350.0F, mBand.ActualBandCost)
+            Assert.Equal("350", lForm.txtBandActualCost.Text)
             Assert.True(lForm.lblBandActualCostTable.Visible)
         Finally
             lForm.Close()
