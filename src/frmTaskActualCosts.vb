@@ -172,9 +172,9 @@ Public Class frmTaskActualCosts
         pGrid.BeginInvoke(New Action(Sub()
                                          Dim myManager As CurrencyManager = pGrid.BindingContext(pGrid.DataSource, pGrid.DataMember)
                                          If myManager.Count = 0 OrElse Not CType(myManager.List(myManager.Count - 1), DataRowView).IsNew Then Exit Sub
-                                         CType(myManager.List(myManager.Count - 1), DataRowView).EndEdit()
                                          GetType(DataGridView).GetField("new_row_editing", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(pGrid, False)
                                          pGrid.AllowUserToAddRows = False
+                                         CType(myManager.List(myManager.Count - 1), DataRowView).EndEdit()
                                          myManager.Refresh()
                                          pGrid.AllowUserToAddRows = True
                                          pGrid.CurrentCell = pGrid(e.ColumnIndex, e.RowIndex)
