@@ -163,9 +163,10 @@ Public Class frmTaskActualCosts
     ''' <summary>
     ''' Mono's data view reports a new row as added twice, on its start and on its commit, and Mono's
     ''' grid adds a grid row for each report and never closes its new row, so a second new row typed
-    ''' in the same opening is lost. Under Mono, once a value typed into the new row is taken, the row
-    ''' is committed, the grid is told its new row is done and its rows are rebuilt from the same
-    ''' table, unsaved rows included. The three cost tables share this.
+    ''' in the same opening is lost. Under Mono, once a value typed into the new row is taken, the grid
+    ''' is told its new row is done (Mono's own flag, as no public call does it without starting
+    ''' another row), the row is committed with the new-row line off and the grid's rows are rebuilt
+    ''' from the same table, unsaved rows included. The three cost tables share this.
     ''' </summary>
     Friend Shared Sub EndNewRowUnderMono(ByVal pGrid As DataGridView, ByVal e As DataGridViewCellEventArgs)
         If Type.GetType("Mono.Runtime") Is Nothing Then Exit Sub
