@@ -842,19 +842,8 @@ Partial Public Class frmChart
 
    Private Sub mnuFileExportXlsxAccountingData_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFileExportXlsxAccountingData.Click
 
-      'Copy project information to data tables
-      Dim ofProjectData As cDataTableTasks
-      ofProjectData = New cDataTableTasks(mTasks, "Activities")
-      Dim ofDataSetProject As DataSet = New DataSet("ActivitiesData")
-      ofDataSetProject.Tables.Add(ofProjectData.TableTasks)
-
-      'get the file name and then write the Activity data
-      Dim ofName As String
-      ofName = SaveAsExcelFile(mProject, SaveFileDialog, "ActivitiesBandsLinks", "xlsx")
-
-      If ofName <> "" Then
-         WriteDataSetToExcel(mProject, ofName, ofDataSetProject)
-      End If
+      ' The xls item already writes the accounting data as xlsx.
+      mnuFileExportXlsAccountingData_Click(sender, e)
 
    End Sub
 

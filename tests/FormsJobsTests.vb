@@ -553,8 +553,8 @@ Public Class FormsJobsTests
     End Sub
 
     ''' <summary>
-    ''' View > Table > Activities: selecting a row lists the activity's links in the Predecessors
-    ''' and Successors panes.
+    ''' View > Table > Activities: selecting a row, the last one too, lists the activity's links in
+    ''' the Predecessors and Successors panes.
     ''' </summary>
     <Fact>
     Public Sub TheActivitiesTableListsTheLinksOfTheSelectedActivity()
@@ -571,34 +571,15 @@ Public Class FormsJobsTests
         Dim lTable As New frmTableTasks(lProject, lProject.Tasks)
         Assert.Empty(ShowTable(lTable))
         MainModule.ofMain = lMainBefore
-        Dim lRow As Func(Of cTask, DataGridViewRow) = Function(t) lTable.dgvTasks.Rows.Cast(Of DataGridViewRow).Single(Function(r) Not r.IsNewRow AndAlso CInt(r.Cells(0).Value) = t.ID)
 
-        lTable.dgvTasks.CurrentCell = lRow(lDraw).Cells(1)
+        ' The list's last line is its last activity, and a click on it selects that activity.
+        lTable.dgvTasks.CurrentCell = lTable.dgvTasks.Rows(lTable.dgvTasks.Rows.Count - 1).Cells(1)
+        Assert.Same(lDraw, lTable.btnGotoActivity.Tag)
         Assert.Equal("Survey", lTable.dgvPredecessors.Rows(0).Cells(1).Value)
         Assert.Equal(0, lTable.dgvSuccessors.Rows.Count)
-        lTable.dgvTasks.CurrentCell = lRow(lSurvey).Cells(1)
+        lTable.dgvTasks.CurrentCell = lTable.dgvTasks.Rows.Cast(Of DataGridViewRow).Single(Function(r) CInt(r.Cells(0).Value) = lSurvey.ID).Cells(1)
         Assert.Equal("Draw", lTable.dgvSuccessors.Rows(0).Cells(1).Value)
         Assert.Equal(0, lTable.dgvPredecessors.Rows.Count)
-    End Sub
-
-    ''' <summary>
-    ''' View > Table > Activities: the last line of the activity list is an activity, and clicking
-    ''' it shows that activity's links without an error.
-    ''' </summary>
-    <Fact>
-    Public Sub TheLastLineOfTheActivitiesTableIsAnActivityThatCanBeSelected()
-        Dim lProject As cDalreliaProject = NewProject()
-        Dim lSurvey As cTask = AddTask(lProject, AddBand(lProject, "Design", 1, #3/2/2026#), "Survey", #3/2/2026#, #3/6/2026#, 2)
-        Dim lMainBefore As frmMain = MainModule.ofMain
-        If lMainBefore Is Nothing Then mForms.Add(New frmMain)
-
-        Dim lTable As New frmTableTasks(lProject, lProject.Tasks)
-        Assert.Empty(ShowTable(lTable))
-        MainModule.ofMain = lMainBefore
-        Dim lLast As DataGridViewRow = lTable.dgvTasks.Rows(lTable.dgvTasks.Rows.Count - 1)
-        lTable.dgvTasks.CurrentCell = lLast.Cells(1)
-        Assert.Equal(lSurvey.ID, CInt(lLast.Cells(0).Value))
-        Assert.Same(lSurvey, lTable.btnGotoActivity.Tag)
     End Sub
 
 #End Region
