@@ -383,12 +383,15 @@ End Class
         Dim lToolBar As cToolBar
         Dim lToolBars As IEnumerable(Of cToolBar) = mToolBarList
         Dim lMargin As System.Windows.Forms.Padding
+        Dim lLayoutStyle As System.Windows.Forms.ToolStripLayoutStyle
         Dim lRow As String = ""
 
         ' Mono's ToolStripPanel.Join ignores the row: it adds the strip at the end of the panel's last
         ' row when it fits there, where Windows puts it at the start of the given row. Under Mono the
         ' strips of a row are joined first to last, and a row's first strip is given a margin as wide
-        ' as the container while it joins, so that it starts a row of its own.
+        ' as the container while it joins, so that it starts a row of its own. Mono also turns a strip
+        ' joining the left or right panel into a vertical stack, which its row is sized for: the strip
+        ' gets back the layout it had and is sized for it, so its row takes that size.
         Dim lMono As Boolean = Not Type.GetType("Mono.Runtime") Is Nothing
         If lMono Then lToolBars = mToolBarList.OrderBy(Function(pToolBar) pToolBar.Key.Substring(0, 3)).ThenByDescending(Function(pToolBar) pToolBar.RowControlNumber)
 
@@ -411,6 +414,7 @@ End Class
             If Not lToolStrip Is Nothing Then
                 lToolStrip.Visible = lToolBar.IsVisible
                 lMargin = lToolStrip.Margin
+                lLayoutStyle = lToolStrip.LayoutStyle
                 If lMono And lToolBar.Key.Substring(0, 3) <> lRow Then lToolStrip.Margin = New System.Windows.Forms.Padding(0, 0, pToolStripContainer.Width, 0)
                 lRow = lToolBar.Key.Substring(0, 3)
                 Select Case lToolBar.Panel
@@ -422,6 +426,10 @@ End Class
                         pToolStripContainer.RightToolStripPanel.Join(lToolStrip, lToolBar.PanelRow - 1)
                 End Select
                 lToolStrip.Margin = lMargin
+                If lMono Then
+                    lToolStrip.LayoutStyle = lLayoutStyle
+                    lToolStrip.Size = lToolStrip.GetPreferredSize(System.Drawing.Size.Empty)
+                End If
             End If
         Next
         For Each lPanel As System.Windows.Forms.ToolStripPanel In lPanels

@@ -353,17 +353,18 @@ Public Class ChartTests
     End Sub
 
     ''' <summary>
-    ''' The visible strips of the chart's tool strip panels, row by row, left to right.
+    ''' The visible strips of the chart's tool strip panels, row by row, left to right, with their
+    ''' sizes, and the width of the chart area the side panels leave.
     ''' </summary>
     Private Function ToolStripRows() As String
         Dim lRows As New List(Of String)
         For Each lPanel As ToolStripPanel In New ToolStripPanel() {mChart.tscChart.TopToolStripPanel, mChart.tscChart.LeftToolStripPanel, mChart.tscChart.RightToolStripPanel}
             For Each lRow As ToolStripPanelRow In lPanel.Rows
                 Dim lStrips = lRow.Controls.Where(Function(pStrip) pStrip.Visible).OrderBy(Function(pStrip) If(lPanel.Orientation = Orientation.Horizontal, pStrip.Left, pStrip.Top))
-                If lStrips.Any Then lRows.Add(lPanel.Dock.ToString & ":" & String.Join(",", lStrips.Select(Function(pStrip) pStrip.Name)))
+                If lStrips.Any Then lRows.Add(lPanel.Dock.ToString & ":" & String.Join(",", lStrips.Select(Function(pStrip) pStrip.Name & " " & pStrip.Size.ToString)))
             Next
         Next
-        Return String.Join(" | ", lRows)
+        Return String.Join(" | ", lRows) & " | " & mChart.tscChart.ContentPanel.Width
     End Function
 
 #End Region
