@@ -270,6 +270,9 @@ Public Class frmBandPlannedValues
         End If
         frmTaskActualCosts.EndNewRowUnderMono(dgvPlannedValues, e)
     End Sub
+    Private Sub dgvPlannedValues_RowLeave(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvPlannedValues.RowLeave
+        If Not mNewRow Is Nothing Then frmTaskActualCosts.EndNewRowUnderMono(dgvPlannedValues, e, mNewRow)
+    End Sub
     ''' <summary>
     ''' These column names must match the columns of the bound planned-values table.
     ''' </summary>
@@ -507,8 +510,9 @@ Public Class frmBandPlannedValues
 
             mRow = row
             With mRow
-                ' The placeholder new row holds no committed data and is skipped.
-                If Not .IsNewRow Then
+                ' The placeholder new row holds no committed data and is skipped, as is a new row
+                ' no value was typed into (under Mono a real row).
+                If Not .IsNewRow AndAlso (mNewRow Is Nothing OrElse Not CType(.DataBoundItem, DataRowView).Row Is mNewRow) Then
 
                     mPlannedValue = New cPlannedValue
                     mPlannedValue.ID = CInt(.Cells("PlannedValueID").Value)

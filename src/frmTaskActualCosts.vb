@@ -160,25 +160,39 @@ Public Class frmTaskActualCosts
         EndNewRowUnderMono(dgvActualCosts, e)
     End Sub
 
+    Private Sub dgvActualCosts_RowLeave(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvActualCosts.RowLeave
+        If Not mNewRow Is Nothing Then EndNewRowUnderMono(dgvActualCosts, e, mNewRow)
+    End Sub
+
     ''' <summary>
     ''' Mono's data view reports a new row as added twice, on its start and on its commit, and Mono's
     ''' grid adds a grid row for each report and never closes its new row, so a second new row typed
     ''' in the same opening is lost. Under Mono, once a value typed into the new row is taken, the grid
     ''' is told its new row is done (Mono's own flag, as no public call does it without starting
     ''' another row), the row is committed with the new-row line off and the grid's rows are rebuilt
-    ''' from the same table, unsaved rows included. The three cost tables share this.
+    ''' from the same table, unsaved rows included. A new row no value was typed into (pUneditedRow,
+    ''' from the grid's RowLeave) is dropped the same way once the current cell is off it, as .NET's
+    ''' grid cancels it; left open, the grid's next CancelEdit threw. While the current cell is still on
+    ''' it and Mono shows it as the new-row line itself, whose leaving Mono cancels and throws, the rows
+    ''' are rebuilt with a new-row line under it. The three cost tables share this.
     ''' </summary>
-    Friend Shared Sub EndNewRowUnderMono(ByVal pGrid As DataGridView, ByVal e As DataGridViewCellEventArgs)
+    Friend Shared Sub EndNewRowUnderMono(ByVal pGrid As DataGridView, ByVal e As DataGridViewCellEventArgs, Optional ByVal pUneditedRow As DataRow = Nothing)
         If Type.GetType("Mono.Runtime") Is Nothing Then Exit Sub
         pGrid.BeginInvoke(New Action(Sub()
                                          Dim myManager As CurrencyManager = pGrid.BindingContext(pGrid.DataSource, pGrid.DataMember)
-                                         If myManager.Count = 0 OrElse Not CType(myManager.List(myManager.Count - 1), DataRowView).IsNew Then Exit Sub
-                                         GetType(DataGridView).GetField("new_row_editing", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(pGrid, False)
+                                         If myManager.Count = 0 Then Exit Sub
+                                         Dim myRow As DataRowView = CType(myManager.List(myManager.Count - 1), DataRowView)
+                                         Dim myNewRowEditing As Reflection.FieldInfo = GetType(DataGridView).GetField("new_row_editing", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                                         Dim myCell As Point = pGrid.CurrentCellAddress
+                                         Dim bStayed As Boolean = Not pUneditedRow Is Nothing AndAlso myCell.Y = myManager.Count - 1
+                                         If If(pUneditedRow Is Nothing, Not myRow.IsNew, Not myRow.Row Is pUneditedRow OrElse bStayed AndAlso myCell.Y <> pGrid.NewRowIndex) Then Exit Sub
+                                         myNewRowEditing.SetValue(pGrid, False)
                                          pGrid.AllowUserToAddRows = False
-                                         CType(myManager.List(myManager.Count - 1), DataRowView).EndEdit()
+                                         If pUneditedRow Is Nothing Then myRow.EndEdit() Else If Not bStayed Then myRow.Delete()
                                          myManager.Refresh()
                                          pGrid.AllowUserToAddRows = True
-                                         pGrid.CurrentCell = pGrid(e.ColumnIndex, e.RowIndex)
+                                         myNewRowEditing.SetValue(pGrid, bStayed)
+                                         If pUneditedRow Is Nothing Then pGrid.CurrentCell = pGrid(e.ColumnIndex, e.RowIndex) Else If bStayed Then pGrid.CurrentCell = pGrid(myCell.X, myCell.Y)
                                      End Sub))
     End Sub
 
@@ -387,7 +401,8 @@ Public Class frmTaskActualCosts
         'save the data on the data grid view to the task actual costs
         For Each myDataGridViewRow As DataGridViewRow In dgvActualCosts.Rows
             With myDataGridViewRow
-                If Not .IsNewRow Then
+                ' A new row no value was typed into (under Mono a real row) is not saved either.
+                If Not .IsNewRow AndAlso (mNewRow Is Nothing OrElse Not CType(.DataBoundItem, DataRowView).Row Is mNewRow) Then
                     mActualCost = New cActualCost
                     mActualCost.ID = CInt(.Cells("ActualCostID").Value)
                     ' The cost is kept as a Single, which holds about seven significant digits:

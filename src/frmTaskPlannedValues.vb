@@ -112,6 +112,9 @@ Public Class frmTaskPlannedValues
         End If
         frmTaskActualCosts.EndNewRowUnderMono(dgvPlannedValues, e)
     End Sub
+    Private Sub dgvPlannedValues_RowLeave(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvPlannedValues.RowLeave
+        If Not mNewRow Is Nothing Then frmTaskActualCosts.EndNewRowUnderMono(dgvPlannedValues, e, mNewRow)
+    End Sub
     ''' <summary>
     ''' Columns with a light blue background are the user-edited ones, and the rest are greyed.
     ''' These column names must exist in the bound table.
@@ -309,8 +312,8 @@ Public Class frmTaskPlannedValues
         For Each pRow In dgvPlannedValues.Rows
             With pRow
                 ' The placeholder row at the bottom of the grid holds only defaults and is never
-                ' saved.
-                If Not .IsNewRow Then
+                ' saved, nor a new row no value was typed into (under Mono a real row).
+                If Not .IsNewRow AndAlso (mNewRow Is Nothing OrElse Not CType(.DataBoundItem, DataRowView).Row Is mNewRow) Then
                     mPlannedValue = New cPlannedValue
                     mPlannedValue.ID = .Cells("PlannedValueID").Value
                     mPlannedValue.PlannedValue = .Cells("PlannedValue").Value

@@ -764,6 +764,40 @@ Public Class FormsJobsTests
 
 #End Region
 
+#Region " Cost tables "
+
+    ''' <summary>
+    ''' Edit > Cost Accounting, Band tab, band actual-cost table: a click into the new-row line starts
+    ''' a row, Return moves on to the new-row line and a click into a cell leaves it. Under Mono the
+    ''' grid threw there; the row, never given a value, is not saved.
+    ''' </summary>
+    <Fact>
+    Public Sub ANewCostRowLeftWithoutAValueLeavesNoCostAndNoError()
+        Dim lProject As cDalreliaProject = NewProject()
+        Dim lBand As cBand = AddBand(lProject, "Design", 1, #3/2/2026#)
+        Dim lMainBefore As frmMain = MainModule.ofMain
+        If lMainBefore Is Nothing Then mForms.Add(New frmMain)
+        Dim lTable As New frmTaskActualCosts(lProject, lBand)
+        mForms.Add(lTable)
+        lTable.Show()
+        Try
+            With lTable.dgvActualCosts
+                .CurrentCell = .Rows(.NewRowIndex).Cells("ActualCost")
+                Application.DoEvents()
+                .CurrentCell = .Rows(.NewRowIndex).Cells("ActualCost")
+                Application.DoEvents()
+                .CurrentCell = .Rows(0).Cells("Description")
+                Application.DoEvents()
+            End With
+            lTable.btnSave.PerformClick()
+        Finally
+            MainModule.ofMain = lMainBefore
+        End Try
+        Assert.Equal(0, lBand.ActualCosts.Count)
+    End Sub
+
+#End Region
+
 #Region " Program folder "
 
     ''' <summary>
