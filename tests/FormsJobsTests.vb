@@ -767,9 +767,10 @@ Public Class FormsJobsTests
 #Region " Cost tables "
 
     ''' <summary>
-    ''' Edit > Cost Accounting, Band tab, band actual-cost table: a click into the new-row line starts
-    ''' a row, Return moves on to the new-row line and a click into a cell leaves it. Under Mono the
-    ''' grid threw there; the row, never given a value, is not saved.
+    ''' Edit > Cost Accounting, Band tab, band actual-cost table (frmTaskActualCosts, whose new-row
+    ''' handling the planned-value tables share): a click into the new-row line starts a row, Return
+    ''' moves on to the new-row line and a click into a cell leaves it. Under Mono the grid threw
+    ''' there; the row, never given a value, is not saved.
     ''' </summary>
     <Fact>
     Public Sub ANewCostRowLeftWithoutAValueLeavesNoCostAndNoError()
