@@ -267,7 +267,8 @@ Partial Public Class frmPrintZone
             Call LoadPrinterComboBox()
             ' The paper list comes from the zone's own printer settings, and the zone's current
             ' paper name picks the entry to select.
-            LoadPrintSizes(mPrintZone.PageDefaults.PrinterSettings.PaperSizes, mPrintZone.PageSize.PaperName)
+            Dim tPaperName As String = mPrintZone.PageSize.PaperName
+            LoadPrintSizes(mPrintZone.PageDefaults.PrinterSettings.PaperSizes, tPaperName)
 
             LoadPrinterInfo()
 

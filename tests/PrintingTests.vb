@@ -479,6 +479,42 @@ Public Class PrintingTests
         Assert.Contains(String.Format("%%PageBoundingBox: 0 0 {0} {1}", lTurned.Width * 72 \ 100, lTurned.Height * 72 \ 100), lText)
     End Sub
 
+    ''' <summary>
+    ''' A zone given a standard paper (a Kind other than Custom) in its dialog, then New Print Zone again:
+    ''' the dialog loads the new zone, which copies that paper, without an error box.
+    ''' </summary>
+    <Fact>
+    Public Sub NewPrintZoneAfterAStandardPaperWasPickedShowsNoError()
+        Dim lPicture As Control = mChart.Controls.Find("pbxChart", True)(0)
+        Dim lNew As ToolStripItem = CType(mChart.Controls.Find("tsPrintZones", True)(0), ToolStrip).Items("tsbPrintZoneNew")
+        lNew.PerformClick()
+        Mouse(lPicture, "OnMouseDown", New Point(100, 50))
+        Mouse(lPicture, "OnMouseMove", New Point(300, 150))
+        Mouse(lPicture, "OnMouseUp", New Point(300, 150))
+        Dim lPaper As String = mChart.SelectedPrintZone.PageDefaults.PrinterSettings.PaperSizes.Cast(Of PaperSize)().First(Function(p) p.Kind <> PaperKind.Custom).PaperName
+        CType(mChart.ofPrintZone.Controls.Find("cboPageSize", True)(0), ComboBox).SelectedItem = lPaper
+        Assert.Equal(lPaper, mChart.SelectedPrintZone.PageSize.PaperName)
+
+        Dim lMessages As New List(Of String)
+        Using lTimer As New System.Windows.Forms.Timer()
+            lTimer.Interval = 50
+            AddHandler lTimer.Tick,
+                Sub()
+                    For Each lBox As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Visible AndAlso f.GetType().Name = "MessageBoxForm").ToList()
+                        lMessages.Add(String.Join(" ", lBox.GetType().GetFields(BindingFlags.Instance Or BindingFlags.NonPublic).Where(Function(f) f.FieldType Is GetType(String)).Select(Function(f) CStr(f.GetValue(lBox)))))
+                        lBox.Controls.OfType(Of Button)().First().PerformClick()
+                    Next
+                End Sub
+            lTimer.Start()
+            lNew.PerformClick()
+            lTimer.Stop()
+        End Using
+
+        Assert.Empty(lMessages)
+        Assert.Equal(lPaper, mChart.SelectedPrintZone.PageSize.PaperName)
+        Assert.Equal(lPaper, ComboText(mChart.ofPrintZone, "cboPageSize"))
+    End Sub
+
 #End Region
 
 End Class
