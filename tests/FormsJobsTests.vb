@@ -438,23 +438,13 @@ Public Class FormsJobsTests
         mForms.Add(pTable)
         Dim lOnError As Threading.ThreadExceptionEventHandler = Sub(s, e) lMessages.Add(e.Exception.Message)
         AddHandler Application.ThreadException, lOnError
-        Using lTimer As New System.Windows.Forms.Timer()
-            lTimer.Interval = 50
-            AddHandler lTimer.Tick,
-                Sub()
-                    For Each lBox As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Visible AndAlso f.GetType().Name = "MessageBoxForm").ToList()
-                        lMessages.Add(String.Join(" ", lBox.GetType().GetFields(BindingFlags.Instance Or BindingFlags.NonPublic).Where(Function(f) f.FieldType Is GetType(String)).Select(Function(f) CStr(f.GetValue(lBox)))))
-                        lBox.Controls.OfType(Of Button)().First().PerformClick()
-                    Next
-                End Sub
-            lTimer.Start()
-            pTable.Show()
-            Dim lUntil As Date = Now.AddSeconds(1)
-            While Now < lUntil
-                Application.DoEvents()
-            End While
-            lTimer.Stop()
-        End Using
+        lMessages.AddRange(AnsweringMessageBoxes(Sub()
+                                                     pTable.Show()
+                                                     Dim lUntil As Date = Now.AddSeconds(1)
+                                                     While Now < lUntil
+                                                         Application.DoEvents()
+                                                     End While
+                                                 End Sub))
         RemoveHandler Application.ThreadException, lOnError
         Return lMessages
     End Function

@@ -495,20 +495,7 @@ Public Class PrintingTests
         CType(mChart.ofPrintZone.Controls.Find("cboPageSize", True)(0), ComboBox).SelectedItem = lPaper
         Assert.Equal(lPaper, mChart.SelectedPrintZone.PageSize.PaperName)
 
-        Dim lMessages As New List(Of String)
-        Using lTimer As New System.Windows.Forms.Timer()
-            lTimer.Interval = 50
-            AddHandler lTimer.Tick,
-                Sub()
-                    For Each lBox As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Visible AndAlso f.GetType().Name = "MessageBoxForm").ToList()
-                        lMessages.Add(String.Join(" ", lBox.GetType().GetFields(BindingFlags.Instance Or BindingFlags.NonPublic).Where(Function(f) f.FieldType Is GetType(String)).Select(Function(f) CStr(f.GetValue(lBox)))))
-                        lBox.Controls.OfType(Of Button)().First().PerformClick()
-                    Next
-                End Sub
-            lTimer.Start()
-            lNew.PerformClick()
-            lTimer.Stop()
-        End Using
+        Dim lMessages As List(Of String) = AnsweringMessageBoxes(Sub() lNew.PerformClick())
 
         Assert.Empty(lMessages)
         Assert.Equal(lPaper, mChart.SelectedPrintZone.PageSize.PaperName)
