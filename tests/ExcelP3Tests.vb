@@ -572,24 +572,7 @@ Public Class ExcelP3Tests
     ''' Yes), keeping the messages' texts in mMessages.
     ''' </summary>
     Private Sub Answering(ByVal pAction As Action)
-        Dim lAnswered As New HashSet(Of Form)
-        Using lTimer As New System.Windows.Forms.Timer()
-            lTimer.Interval = 50
-            AddHandler lTimer.Tick,
-                Sub()
-                    For Each lForm As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                        If lForm.GetType().Name <> "MessageBoxForm" OrElse Not lForm.Visible OrElse lAnswered.Contains(lForm) Then Continue For
-                        lAnswered.Add(lForm)
-                        Dim lText As FieldInfo = lForm.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
-                        mMessages.Add(If(lText Is Nothing, lForm.Text, CStr(lText.GetValue(lForm))))
-                        Dim lButton As Button = lForm.Controls.OfType(Of Button)().OrderBy(Function(b) b.Left).First()
-                        lButton.PerformClick()
-                    Next
-                End Sub
-            lTimer.Start()
-            pAction()
-            lTimer.Stop()
-        End Using
+        mMessages.AddRange(AnsweringMessageBoxes(pAction))
     End Sub
 
 #End Region

@@ -75,6 +75,19 @@ Public Class PrintingTests
     End Function
 
     ''' <summary>
+    ''' As the zone dialog's Load reads a .cpz file into the zone shown: the zone saved in pStream
+    ''' is read into a new zone, whose settings pZone takes.
+    ''' </summary>
+    Private Sub ReadZoneInto(ByVal pZone As cPrintZone, ByVal pStream As MemoryStream)
+        pStream.Position = 0
+        mProject.sLoadFileVersion = GetType(cDalreliaProject).Assembly.GetName().Version
+        Dim lRead As New cPrintZone
+        Assert.True(lRead.Load(mProject, New BinaryReader(pStream)))
+        lRead.ResetCollectionsAfterLoad(mProject, mProject.ChartRows, mProject.Bands, mProject.Tasks, mProject.PropertiesCollection)
+        pZone.InitTemplatePrinterSettings(lRead)
+    End Sub
+
+    ''' <summary>
     ''' 70 days by 25 rows at one printed inch per chart inch: wider and taller than a page.
     ''' </summary>
     Private Function LargeZoneAtScaleOne() As cPrintZone
@@ -338,13 +351,7 @@ Public Class PrintingTests
         Assert.True(lSaved.Save(New BinaryWriter(lStream)))
         Dim lTarget As cPrintZone = NewZone(#4/1/2026#, #4/20/2026#, 3, 10)
 
-        ' As the zone dialog's Load reads a .cpz file into the zone shown.
-        lStream.Position = 0
-        mProject.sLoadFileVersion = GetType(cDalreliaProject).Assembly.GetName().Version
-        Dim lRead As New cPrintZone
-        Assert.True(lRead.Load(mProject, New BinaryReader(lStream)))
-        lRead.ResetCollectionsAfterLoad(mProject, mProject.ChartRows, mProject.Bands, mProject.Tasks, mProject.PropertiesCollection)
-        lTarget.InitTemplatePrinterSettings(lRead)
+        ReadZoneInto(lTarget, lStream)
 
         Assert.Equal("Schedule", lTarget.Header.CenterText)
         Assert.Equal("&d", lTarget.Footer.LeftText)
@@ -444,12 +451,7 @@ Public Class PrintingTests
         Assert.True(lZone.Save(New BinaryWriter(lStream)))
         lZone.SetSpanRows(1, 12)
 
-        lStream.Position = 0
-        mProject.sLoadFileVersion = GetType(cDalreliaProject).Assembly.GetName().Version
-        Dim lRead As New cPrintZone
-        Assert.True(lRead.Load(mProject, New BinaryReader(lStream)))
-        lRead.ResetCollectionsAfterLoad(mProject, mProject.ChartRows, mProject.Bands, mProject.Tasks, mProject.PropertiesCollection)
-        lZone.InitTemplatePrinterSettings(lRead)
+        ReadZoneInto(lZone, lStream)
 
         Assert.Same(lEnd, lZone.EndRow)
         Assert.Equal(lScale, lZone.PrintScaleRow)

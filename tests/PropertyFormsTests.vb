@@ -398,23 +398,9 @@ Public Class PropertyFormsTests
     ''' number of boxes answered.
     ''' </summary>
     Private Function ClickAnswering(ByVal pButton As Button, ByVal pAnswer As String) As Integer
-        Dim lAnswered As New HashSet(Of Form)
-        Using lTimer As New System.Windows.Forms.Timer()
-            lTimer.Interval = 50
-            AddHandler lTimer.Tick,
-                Sub()
-                    For Each lForm As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                        If lForm.GetType().Name <> "MessageBoxForm" OrElse Not lForm.Visible OrElse lAnswered.Contains(lForm) Then Continue For
-                        lAnswered.Add(lForm)
-                        lForm.Controls.OfType(Of Button)().First(Function(b) b.Text.Replace("&", "") = pAnswer).PerformClick()
-                    Next
-                End Sub
-            lTimer.Start()
-            pButton.PerformClick()
-            lTimer.Stop()
-        End Using
+        Dim lAnswered As Integer = AnsweringMessageBoxes(Sub() pButton.PerformClick(), pAnswer).Count
         Application.DoEvents()
-        Return lAnswered.Count
+        Return lAnswered
     End Function
 
     <Fact>

@@ -16,18 +16,22 @@ Friend Module TestScreen
     End Sub
 
     ''' <summary>
-    ''' Runs pAction while a timer answers each message box with its first button; returns the
-    ''' texts of the boxes.
+    ''' Runs pAction while a timer answers each message box it shows with its button pAnswer, or
+    ''' without one its first button (OK, Yes); returns the texts of the boxes.
     ''' </summary>
-    Friend Function AnsweringMessageBoxes(ByVal pAction As Action) As List(Of String)
+    Friend Function AnsweringMessageBoxes(ByVal pAction As Action, Optional ByVal pAnswer As String = Nothing) As List(Of String)
         Dim lMessages As New List(Of String)
+        Dim lAnswered As New HashSet(Of Form)
         Using lTimer As New System.Windows.Forms.Timer()
             lTimer.Interval = 50
             AddHandler lTimer.Tick,
                 Sub()
-                    For Each lBox As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Visible AndAlso f.GetType().Name = "MessageBoxForm").ToList()
-                        lMessages.Add(String.Join(" ", lBox.GetType().GetFields(Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Where(Function(f) f.FieldType Is GetType(String)).Select(Function(f) CStr(f.GetValue(lBox)))))
-                        lBox.Controls.OfType(Of Button)().First().PerformClick()
+                    For Each lForm As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                        If lForm.GetType().Name <> "MessageBoxForm" OrElse Not lForm.Visible OrElse lAnswered.Contains(lForm) Then Continue For
+                        lAnswered.Add(lForm)
+                        Dim lText As Reflection.FieldInfo = lForm.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                        lMessages.Add(If(lText Is Nothing, lForm.Text, CStr(lText.GetValue(lForm))))
+                        lForm.Controls.OfType(Of Button)().OrderBy(Function(b) b.Left).First(Function(b) pAnswer Is Nothing OrElse b.Text.Replace("&", "") = pAnswer).PerformClick()
                     Next
                 End Sub
             lTimer.Start()
