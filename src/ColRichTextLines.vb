@@ -16,7 +16,7 @@
         Clone = New colRichTextLines
         With Clone
             .mID = 0
-            .mClonedFromID = .mID
+            .mClonedFromID = mID
 
 
             For Each lLine As cRichTextLine In mRichTextLineList
@@ -39,9 +39,9 @@
     Public Function Add(ByRef Value As cRichTextLine) As Long
         With Value
             Try
-                ' A new key is Count + 1. With keys 1 and 3 held, Count is 2, so the new line gets
-                ' key 3 and replaces the line already there.
-                If .ID = 0 Then .ID = mRichTextLines.Count + 1
+                ' A new key is one more than the highest key held, so it never matches a line
+                ' already there.
+                If .ID = 0 Then .ID = If(mRichTextLines.Count = 0, 1, mRichTextLines.Keys(mRichTextLines.Count - 1) + 1)
                 ' Removing first lets a line with an existing key replace the old one instead of
                 ' throwing on a duplicate key.
                 If mRichTextLines.ContainsKey(Value.ID) Then Remove(Value)
