@@ -278,12 +278,12 @@ exit_initialize:
                     Name = tTask.Field(Of String)("Name"), _
                     GUID = tTask.Field(Of String)("GUID"), _
                     ActivityID = tTask.Field(Of String)("ActivityID"), _
-                    BandID = tTask.Field(Of Long)("BandID"), _
-                    BandName = tTask.Field(Of String)("BandName"), _
-                    BandSpanStart = tTask.Field(Of DateTime)("BandSpanStart"), _
-                    BandSpanEnd = tTask.Field(Of DateTime)("BandSpanEnd"), _
-                    BandSpanDays = tTask.Field(Of Int32)("BandSpanDays"), _
-                    RowID = tTask.Field(Of Long)("RowID"), _
+                    BandID = tTask("BandID"), _
+                    BandName = tTask("BandName"), _
+                    BandSpanStart = tTask("BandSpanStart"), _
+                    BandSpanEnd = tTask("BandSpanEnd"), _
+                    BandSpanDays = tTask("BandSpanDays"), _
+                    RowID = tTask("RowID"), _
                     Start = tTask.Field(Of DateTime)("Start"), _
                     Finish = tTask.Field(Of DateTime)("Finish"), _
                     Duration = tTask.Field(Of Single)("Duration"), _
@@ -302,8 +302,8 @@ exit_initialize:
                     ShadowTotalFloat = tShadow.Field(Of Double)("TotalFloat")
 
         ' Iterating runs the query. Field(Of T) with a value type throws on DBNull, so every
-        ' row that passes the Where needs non-null BandID, RowID, band span, Modified and
-        ' float values in both tables.
+        ' row that passes the Where needs non-null Modified and float values in both tables.
+        ' The band fields are read untyped, as summary tasks leave them null.
         For Each myTask In tEarly
             tTaskRow = mTableActivitiesEarly.NewRow
             tTaskRow("TaskID") = myTask.TaskID
@@ -391,12 +391,12 @@ exit_initialize:
                     Name = tTask.Field(Of String)("Name"), _
                     GUID = tTask.Field(Of String)("GUID"), _
                     ActivityID = tTask.Field(Of String)("ActivityID"), _
-                    BandID = tTask.Field(Of Long)("BandID"), _
-                    BandName = tTask.Field(Of String)("BandName"), _
-                    BandSpanStart = tTask.Field(Of DateTime)("BandSpanStart"), _
-                    BandSpanEnd = tTask.Field(Of DateTime)("BandSpanEnd"), _
-                    BandSpanDays = tTask.Field(Of Int32)("BandSpanDays"), _
-                    RowID = tTask.Field(Of Long)("RowID"), _
+                    BandID = tTask("BandID"), _
+                    BandName = tTask("BandName"), _
+                    BandSpanStart = tTask("BandSpanStart"), _
+                    BandSpanEnd = tTask("BandSpanEnd"), _
+                    BandSpanDays = tTask("BandSpanDays"), _
+                    RowID = tTask("RowID"), _
                     Start = tTask.Field(Of DateTime)("Start"), _
                     Finish = tTask.Field(Of DateTime)("Finish"), _
                     Duration = tTask.Field(Of Single)("Duration"), _
@@ -505,14 +505,16 @@ exit_initialize:
                 tTaskRow("GUID") = tTask.globalID
                 tTaskRow("ActivityID") = tTask.ActivityID
                 ' This BandID must exist in the current Bands table because of the
-                ' ActivitiesAddedTaskBand relation. Band and ChartRow are read directly, so
-                ' every listed task needs both.
-                tTaskRow("BandID") = tTask.Band.ID
-                tTaskRow("BandName") = tTask.BandName
-                tTaskRow("BandSpanStart") = tTask.BandSpanStart
-                tTaskRow("BandSpanEnd") = tTask.BandSpanEnd
-                tTaskRow("BandSpanDays") = tTask.BandSpanDays
-                tTaskRow("RowID") = tTask.ChartRow.ID
+                ' ActivitiesAddedTaskBand relation. Summary tasks leave the band fields null;
+                ' every other listed task needs a Band and a ChartRow.
+                If tTask.Summary = False Then
+                    tTaskRow("BandID") = tTask.Band.ID
+                    tTaskRow("BandName") = tTask.BandName
+                    tTaskRow("BandSpanStart") = tTask.BandSpanStart
+                    tTaskRow("BandSpanEnd") = tTask.BandSpanEnd
+                    tTaskRow("BandSpanDays") = tTask.BandSpanDays
+                    tTaskRow("RowID") = tTask.ChartRow.ID
+                End If
                 ' Start and Finish are cut to the day, as in the full Tasks table, so all
                 ' report dates compare day for day.
                 tTaskRow("Start") = tTask.Start.Date
@@ -789,12 +791,14 @@ exit_initialize:
                 tTaskRow("Name") = tShadowTask.Name
                 tTaskRow("GUID") = tShadowTask.globalID
                 tTaskRow("ActivityID") = tShadowTask.ActivityID
-                tTaskRow("BandID") = tShadowTask.Band.ID
-                tTaskRow("BandName") = tShadowTask.BandName
-                tTaskRow("BandSpanStart") = tShadowTask.BandSpanStart
-                tTaskRow("BandSpanEnd") = tShadowTask.BandSpanEnd
-                tTaskRow("BandSpanDays") = tShadowTask.BandSpanDays
-                tTaskRow("RowID") = tShadowTask.ChartRow.ID
+                If tShadowTask.Summary = False Then
+                    tTaskRow("BandID") = tShadowTask.Band.ID
+                    tTaskRow("BandName") = tShadowTask.BandName
+                    tTaskRow("BandSpanStart") = tShadowTask.BandSpanStart
+                    tTaskRow("BandSpanEnd") = tShadowTask.BandSpanEnd
+                    tTaskRow("BandSpanDays") = tShadowTask.BandSpanDays
+                    tTaskRow("RowID") = tShadowTask.ChartRow.ID
+                End If
 
                 ' Dates are cut to the day, the same as in the full task tables.
                 tTaskRow("Start") = tShadowTask.Start.Date
