@@ -618,7 +618,7 @@ Namespace DalreliaGeneral
         EstimatedMonths
         EstimatedElapsedMonths
 
-        EstimatedPercent = 35
+        EstimatedPercent = 51
         EstimatedElapsedPercent
 
         NoneEstimated = 53
