@@ -218,6 +218,7 @@ ErrorHandler:
                             End If
                         Else
                             Debug.Print("InsertWorkDays Error in WorkDaysFrom: pDays{0}, CurrentWorkDays{1}", pDays, WorkDaysCount)
+                            Return Date.MinValue
                         End If
                     End If
                 End While
@@ -257,6 +258,7 @@ ErrorHandler:
                             End If
                         Else
                             Debug.Print("AddWorkDays Error in WorkDaysFrom: pDays{0}, CurrentWorkDays{1}", pDays, WorkDaysCount)
+                            Return Date.MinValue
                         End If
                     End If
                 End While
