@@ -155,6 +155,7 @@ Module MainModule
         SetUserSettingsFromSaved()
 
         Application.EnableVisualStyles()
+        ofMain = New frmMain()
         Application.Run(ofMain)
 
         SaveUserSettings()
@@ -163,7 +164,7 @@ Module MainModule
 
     Public Function RemoveFileNameExtension(pFileName As String) As String
         Dim tPos As Integer
-        tPos = InStr(pFileName, ".")
+        tPos = InStrRev(pFileName, ".")
         If tPos > 0 Then
             RemoveFileNameExtension = Mid(pFileName, 1, tPos - 1)
         Else
@@ -252,7 +253,7 @@ Module MainModule
 
     Public Sub UpdatePen(ByRef pPen As Pen, pColor As Color, pWidth As Single, pDashStyle As DashStyle, pDashPattern As Single())
         pPen.Color = pColor
-        pPen.Width = CInt(pWidth)
+        pPen.Width = pWidth
         If pDashStyle = DashStyle.Solid Then
             pPen.DashStyle = DashStyle.Solid
         Else
@@ -491,7 +492,7 @@ Module MainModule
             pMessage = "LogMessageWithTime Null Value"
         End If
         Try
-            LogFile = IO.File.AppendText(sLogFilepath)
+            LogFile = IO.File.AppendText(pLogName)
             LogFile.WriteLine("{0} - {1}", Date.Now.ToLongTimeString(), pMessage)
             LogFile.Flush()
             LogFile.Close()
@@ -1567,6 +1568,7 @@ Module MainModule
                 If DebugLevel1 > 2 Then
                     LogMessage(LogFileName, "Save GridViewSettings - Invalid Record")
                 End If
+                tFileStream.Close()
                 Return ""
             End If
             tFileStream.Close()
@@ -1735,16 +1737,13 @@ Module MainModule
                                     If (pWinDialogForm.Left + tWidth) < overallDisplayBounds.Right And (pWinDialogForm.Top + tHeight) < overallDisplayBounds.Bottom Then
                                         pWinDialogForm.Size = New Size(tWidth, tHeight)
                                     End If
-                                    pWinDialogForm.Size = New Size(tWidth, tHeight)
                                 End If
                             End If
                         End If
                         If pResetDataGridViewLayout Then
                             ' need to change the positions of the splitcontainers
-                            For Each tSplitContainer As SplitContainer In tSplitContainers
-                                For Each tSplitContainerDistance As Integer In tSplitterDistances
-                                    tSplitContainer.SplitterDistance = tSplitContainerDistance
-                                Next
+                            For i As Integer = 0 To tSplitContainers.Count - 1
+                                CType(tSplitContainers(i), SplitContainer).SplitterDistance = CInt(tSplitterDistances(i))
                             Next
                         End If
                     Else
@@ -2252,6 +2251,7 @@ Module MainModule
                     pBands.LoadSearchSelection(tBf)
                 Catch ex As Exception
                     MsgBox("Unable to Open Search Selection File:" & Chr(13) & .FileName & Chr(13) & ex.Message, MsgBoxStyle.Information)
+                    tFileStream.Close()
                     Exit Sub
                 End Try
                 If Not tFileStream Is Nothing Then
@@ -2291,6 +2291,7 @@ Module MainModule
                     pTasks.LoadSearchSelection(tBf)
                 Catch ex As Exception
                     MsgBox("Unable to Open Search Selection File:" & Chr(13) & .FileName & Chr(13) & ex.Message, MsgBoxStyle.Information)
+                    tFileStream.Close()
                     Exit Sub
                 End Try
                 If Not tFileStream Is Nothing Then
@@ -2331,6 +2332,7 @@ Module MainModule
                     pTasks.LoadSearchSelection(tBf)
                 Catch ex As Exception
                     MsgBox("Unable to Open Search Selection File:" & Chr(13) & .FileName & Chr(13) & ex.Message, MsgBoxStyle.Information)
+                    tFileStream.Close()
                     Exit Sub
                 End Try
                 If Not tFileStream Is Nothing Then
