@@ -814,7 +814,7 @@ Namespace My
 
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("ToName")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("ToTime")>  _
         Public Property MSP07CalendarExceptionWorkingTimeToName() As String
             Get
                 Return CType(Me("MSP07CalendarExceptionWorkingTimeToName"),String)
