@@ -105,7 +105,7 @@ Public Class MyCalendar
                     Dim sDate As String = oDay.DayDate.ToString("MM/dd/yy") & " - " & oDay.Name
                     Dim sInfo As String = "Holiday:" & oDay.Holiday(mCalID).ToString & "  Workday:" & oDay.Workday(mCalID).ToString
                     ' The tooltip opens 5 pixels right of the button and 5 above it, clamped to
-                    ' the top edge. If its right side passes Me.Right, it moves to the left of the
+                    ' the top edge. If its right side passes the client width, it moves to the left of the
                     ' button instead.
                     txtToolTip.Left = btnDay.Right + 5
                     txtToolTip.Top = btnDay.Top - 5
@@ -122,10 +122,11 @@ Public Class MyCalendar
                     Else
                         textSize = g.MeasureString(sInfo, mTextFont)
                     End If
+                    g.Dispose()
                     txtToolTip.Width = CType(textSize.Width + 5, Integer)
                     txtToolTip.Height = CType((textSize.Height * 2) + 5, Integer)
                     mToolTipText = sDate & Chr(13) & Chr(10) & sInfo
-                    If txtToolTip.Right > Me.Right Then
+                    If txtToolTip.Right > Me.ClientSize.Width Then
                         txtToolTip.Left = btnDay.Left - txtToolTip.Width - 5
                     End If
                     mMouseHovered = True
@@ -143,6 +144,7 @@ Public Class MyCalendar
         pG.FillRectangle(mTextFillBrush, mToolTipRect)
         pG.DrawRectangle(mTextPen, mToolTipRect)
         pG.DrawString("Test", mTextFont, mTextFillBrush, mToolTipRect, mToolTipTextFormat)
+        g.Dispose()
     End Sub
 
     Private Sub MyCalendar_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseMove, _
@@ -178,7 +180,7 @@ Public Class MyCalendar
         mMonthDays.Clear()
         Dim sDate As String = mDisplayDate.Month.ToString & "/1/" & mDisplayDate.Year.ToString
         'Create new date for 1st day of month
-        Dim dDate As Date = CType(sDate, Date)
+        Dim dDate As Date = New Date(mDisplayDate.Year, mDisplayDate.Month, 1)
         'Get number of first day in week based on 7 day week starting on Monday
         Dim iFirstDayofMonth As Integer = Weekday(dDate, FirstDayOfWeek.Monday)
         ' Weekday with Monday first returns 1 to 7, so diWeekDay is the count of earlier-month
