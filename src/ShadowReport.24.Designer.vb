@@ -51,7 +51,9 @@ Partial Public Class ShadowReport
             Me.columnLinkLag.ReadOnly = true
             Me.columnLinkLag.Caption = "Lag"
             Me.columnShadowLinkType.ReadOnly = true
-            Me.columnShadowLinkType.Caption = "Shadow Lag"
+            Me.columnShadowLinkType.Caption = "Shadow Type"
+            Me.columnShadowLinkLag.ReadOnly = true
+            Me.columnShadowLinkLag.Caption = "Shadow Lag"
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
