@@ -209,7 +209,7 @@
         '*      item is not found in the collection.
         '**********************************************************************************
         Get
-            Dim i As Integer
+            Dim i As Integer = -1
 
             If pActualCost Is Nothing Then
                 Debug.Print("colActualCosts:IndexOfItem: pActualCost is Nothing")
@@ -552,7 +552,7 @@ End Class
         '*        or -1 if item is not found in the collection.
         '**********************************************************************************
         Get
-            Dim i As Integer
+            Dim i As Integer = -1
 
             If pPlannedValue Is Nothing Then
                 Debug.Print("colPlannedValues:IndexOfItem: pPlannedValue is Nothing")
