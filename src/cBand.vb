@@ -328,6 +328,10 @@ Imports System.Runtime.Serialization
         End If
 
 
+        If mGUID.ToString = System.Guid.Empty.ToString Then
+            mGUID = System.Guid.NewGuid
+        End If
+
         If DebugLevel1 > 3 Then
 
             Dim iRowID As Integer = 0
@@ -340,10 +344,6 @@ Imports System.Runtime.Serialization
 
             If Not mSubBands Is Nothing Then iSubBandCount = mSubBands.Count
             If Not mTasks Is Nothing Then iTaskCount = mTasks.Count
-
-            If mGUID.ToString = System.Guid.Empty.ToString Then
-                mGUID = System.Guid.NewGuid
-            End If
 
             LogMessage(LogFileName, "....>OnDeserialized Band:" & mID.ToString & " Row:" & iRowID.ToString & " SubBands:" & iSubBandCount.ToString & " Tasks:" & iTaskCount.ToString)
 
@@ -1351,7 +1351,7 @@ Imports System.Runtime.Serialization
                     .SubBands.SetParentBandForCollection(pBand)
                     .SubBands.Name = "--Sub Bands for Band:" & mID.ToString & "-" & mName
                 Else
-                    .SubBands = New colBands(mProject, mProperties)
+                    .SubBands = New colBands(pProject, pProject.Properties)
                     .SubBands.Name = "--Sub Bands for Band:" & mID.ToString & "-" & mName
                 End If
             Else
@@ -2706,7 +2706,7 @@ Imports System.Runtime.Serialization
     Public Sub SetAccountingActualTotal()
 
         'called after all tasks and subitems have been added.
-        mActualTotalCost = mActualBandCost + mActualTasksCost + mActualBandResourceCost + mActualTasksResourceCost + mActualSubBandsCost
+        mActualTotalCost = ActualBandCost + mActualTasksCost + mActualBandResourceCost + mActualTasksResourceCost + mActualSubBandsCost
 
     End Sub
 
@@ -3301,7 +3301,7 @@ Imports System.Runtime.Serialization
 
             Case eAccrualMethod.OnMidComplete
 
-                If PercentComplete() >= 50 Then
+                If PercentComplete() >= 0.5 Then
 
                     mEarnedBandValue = PlannedBandValue
                     mEarnedBandResourceValue = mPlannedBandResourceValue
@@ -5845,7 +5845,7 @@ Imports System.Runtime.Serialization
 
             Else
 
-                Return mChartRow.DisplayRowBottom + mProject.mRowHeightPixels
+                Return mChartRow.DisplayRowTop + mProject.mRowHeightPixels
 
             End If
 
@@ -8071,7 +8071,7 @@ Imports System.Runtime.Serialization
                     ' Successors in other bands are left for their own band's dalrelia.
                     If .Band.ID = mID Then
 
-                        iMaxRow = AddTaskToBestRow(pChartRows, pSuccessor, iTaskRow, pDalreliaTasksDateMinGap, pDalreliaTasksNameResetToTaskLength)
+                        iMaxRow = Math.Max(iMaxRow, AddTaskToBestRow(pChartRows, pSuccessor, iTaskRow, pDalreliaTasksDateMinGap, pDalreliaTasksNameResetToTaskLength))
 
                         If .TaskRow > iMaxRow Then iMaxRow = .TaskRow
 
@@ -8922,7 +8922,7 @@ Imports System.Runtime.Serialization
 
             If DateTime.Compare(dNewSpadStartDate, pPasteToProject.ProjSpan.SpanStart) < 0 Then
                 'New Span Start is less than Project Span Start
-                iNewSpanStartDays = dNewSpadStartDate.Subtract(pPasteToProject.ProjSpan.SpanStart).Days + 30
+                iNewSpanStartDays = pPasteToProject.ProjSpan.SpanStart.Subtract(dNewSpadStartDate).Days + 30
 
                 If iNewSpanStartDays > 0 Then
 
@@ -8956,7 +8956,7 @@ Imports System.Runtime.Serialization
 
             If DateTime.Compare(dNewSpanEndDate, pPasteToProject.ProjSpan.SpanStart) < 0 Then
                 'New Span Start is less than Project Span Start
-                iNewSpanEndDays = dNewSpanEndDate.Subtract(pPasteToProject.ProjSpan.SpanStart).Days + 30
+                iNewSpanEndDays = pPasteToProject.ProjSpan.SpanStart.Subtract(dNewSpanEndDate).Days + 30
 
                 If iNewSpanEndDays > 0 Then
 
