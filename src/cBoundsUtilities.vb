@@ -7,15 +7,17 @@ Public Class cBoundsUtilities
     Public Shared Function AddBounds(ByVal sourceBounds As Rectangle, ByVal newBounds As Rectangle) As Rectangle
 
         If newBounds.Right > sourceBounds.Right Then
-            sourceBounds.Width += (newBounds.Right - sourceBounds.Width)
+            sourceBounds.Width += (newBounds.Right - sourceBounds.Right)
         End If
         If newBounds.Bottom > sourceBounds.Bottom Then
-            sourceBounds.Height += (newBounds.Bottom - sourceBounds.Height)
+            sourceBounds.Height += (newBounds.Bottom - sourceBounds.Bottom)
         End If
         If newBounds.Left < sourceBounds.Left Then
+            sourceBounds.Width += (sourceBounds.Left - newBounds.Left)
             sourceBounds.X = newBounds.X
         End If
         If newBounds.Top < sourceBounds.Top Then
+            sourceBounds.Height += (sourceBounds.Top - newBounds.Top)
             sourceBounds.Y = newBounds.Y
         End If
         Return sourceBounds
