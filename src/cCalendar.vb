@@ -29,6 +29,7 @@ Imports System.IO
             .mTimeWorking = Me.mTimeWorking
             .mTotalWorkHours = Me.mTotalWorkHours
             .mTotalWorkDays = Me.mTotalWorkDays
+            .mWorkDaysPerWeek = Me.mWorkDaysPerWeek
             ' A copy never becomes the default, so only one calendar keeps the flag until a caller
             ' sets it again.
             .mIsDefaultCalendar = False 'need to force a choice
