@@ -404,6 +404,7 @@ Imports System.Math
     ''' </summary>
     Public Sub ResetCollectionsAfterLoad(ByVal pProject As cDalreliaProject, ByVal pCalendars As colProjectCalendars)
         'Convert from 1.2.6 files to assign mProjectSpan
+        mProject = pProject
         If mCalID > 0 Then
             mProjectSpan = pProject.ProjSpan
         Else
@@ -420,6 +421,7 @@ Imports System.Math
         SetDateProperties()
     End Sub
     Public Sub ResetCollectionsAfterLoad(ByVal pProject As cDalreliaProject)
+        mProject = pProject
         mProjectSpan = pProject.ProjSpan
         If mWorkTimes Is Nothing Then
             mWorkTimes = mProjectSpan.DefaultWorkTimes
@@ -509,6 +511,7 @@ Imports System.Math
         mProject = pProject
         mID = pId
         mDayDate = pDate
+        mDayOfWeek = mDayDate.DayOfWeek
         ' Grows the per-calendar arrays to the span's calendar count. For each calendar it marks
         ' this day as a work day in, it also adds the day to the shared sTotalWorkDays.
         mWorkDay = DefaultWorkDaysForCalendars(pProjectSpan)
@@ -950,8 +953,8 @@ Imports System.Math
                 mWeek5dOfProject = pDayOffset \ 5 + 1
                 mWeek7dOfProject = pDayOffset \ 7 + 1
                 mMonthOfProject = pDayOffset \ 30 + 1
-                mQuarterOfProject = mMonthOfProject \ 3 + 1
-                mYearOfProject = mMonthOfProject \ 12 + 1
+                mQuarterOfProject = (mMonthOfProject - 1) \ 3 + 1
+                mYearOfProject = (mMonthOfProject - 1) \ 12 + 1
                 ' Uses the 1-based day and maps Mod 0 to 30, so days run 1..30. Day 30 gives 30,
                 ' and day 31 gives 1 and is marked first of month.
                 pDayOffset = mDayOfProject Mod 30
@@ -1040,6 +1043,9 @@ Imports System.Math
                     mIsFirstDayOfProjectYear = False
                 End If
             End If
+            mIsFirstMonthOfProjectYear = (mMonthOfProjectYear = 1)
+            mIsLastDayOfProject5dWeek = (mDayOfProject5dWeek = (mDisplaySeqFirstDayOfWeek + 3) Mod 5 + 1)
+            mIsLastDayOfProject7dWeek = (mDayOfProject7dWeek = (mDisplaySeqFirstDayOfWeek + 5) Mod 7 + 1)
         End With
     End Sub
     ''' <summary>
@@ -1065,25 +1071,14 @@ Imports System.Math
         mYearNo = mDayDate.Year
         ' Monday, Wednesday and Friday mark the first, middle and last day of a Monday-Friday
         ' week.
-        If mDayOfWeek = 1 Then
-            mIsFirstDayOfWeek = True
-        ElseIf mDayOfWeek = 3 Then
-            mIsMidDayOfWeek = True
-        ElseIf mDayOfWeek = 5 Then
-            mIsLastDayOfWeek = True
-        End If
-        If mDayOfYear = 1 Then
-            mIsFirstDayOfYear = True
-        End If
-        If mDayOfMonth = 1 Then
-            mIsFirstDayOfMonth = True
-        End If
-        If (mMonthOfYear = 1 Or mMonthOfYear = 4 Or mMonthOfYear = 7 Or mMonthOfYear = 10) And mDayOfMonth = 1 Then
-            mIsFirstDayOfQuarter = True
-        End If
-        If mMonthOfYear = 1 Then
-            mIsFirstMonthOfYear = True
-        End If
+        mIsFirstDayOfWeek = (mDayOfWeek = 1)
+        mIsMidDayOfWeek = (mDayOfWeek = 3)
+        mIsLastDayOfWeek = (mDayOfWeek = 5)
+        mIsWeekDay = (mDayOfWeek >= 1 And mDayOfWeek <= 5)
+        mIsFirstDayOfYear = (mDayOfYear = 1)
+        mIsFirstDayOfMonth = (mDayOfMonth = 1)
+        mIsFirstDayOfQuarter = ((mMonthOfYear = 1 Or mMonthOfYear = 4 Or mMonthOfYear = 7 Or mMonthOfYear = 10) And mDayOfMonth = 1)
+        mIsFirstMonthOfYear = (mMonthOfYear = 1)
         If mMonthOfYear >= 1 And mMonthOfYear < 4 Then
             mQuarterOfYear = 1
             mQuarterName = "Q1"
@@ -1126,9 +1121,9 @@ Imports System.Math
             Case eUnitsTime.Days, eUnitsTime.DaysElapsed
                 Return mDayDate.AddDays(pTime.Days - 1)
             Case eUnitsTime.Weeks5d
-                Return mDayDate.AddDays(pTime.Weeks5d - 1)
+                Return mDayDate.AddDays(pTime.Weeks5d * 5 - 1)
             Case eUnitsTime.Weeks7d
-                Return mDayDate.AddDays(pTime.Weeks7d - 1)
+                Return mDayDate.AddDays(pTime.Weeks7d * 7 - 1)
             Case eUnitsTime.Months
                 Return mDayDate.AddMonths(pTime.Months)
             Case eUnitsTime.Years
@@ -1393,7 +1388,7 @@ Imports System.Math
                 For k = 0 To 11
                     pMonthsDrawn(k) = False
                 Next k
-                If mMonthOfYear < 12 Or (mMonthOfYear = 12 And mDayOfYear < 20) Then
+                If mMonthOfYear < 12 Or (mMonthOfYear = 12 And mDayOfMonth < 20) Then
                     yearDrawn = True
                     pGcalendar.DrawString(mYearName, sYearFont, sYearBrush, dayXStart + sXHalfInch, sYearTextYStartPixels)
                     If mIsFirstDayOfYear Then
@@ -1953,15 +1948,15 @@ Imports System.Math
         End Get
     End Property
     ''' <summary>
-    ''' The year label is drawn while the month is before 12, or in month 12 while the day of year
+    ''' The year label is drawn while the month is before 12, or in month 12 while the day of month
     ''' is under 20. Sequential mode applies the same test to the project month and project day of
-    ''' year.
+    ''' month.
     ''' </summary>
     Public Function YearIsDrawn() As Boolean
         If mDisplaySequentialCalendar Then
-            If mMonthOfProjectYear < 12 Or (mMonthOfProjectYear = 12 And mDayOfProjectYear < 20) Then Return True
+            If mMonthOfProjectYear < 12 Or (mMonthOfProjectYear = 12 And mDayOfProjectMonth < 20) Then Return True
         Else
-            If mMonthOfYear < 12 Or (mMonthOfYear = 12 And mDayOfYear < 20) Then Return True
+            If mMonthOfYear < 12 Or (mMonthOfYear = 12 And mDayOfMonth < 20) Then Return True
         End If
         Return False
     End Function
