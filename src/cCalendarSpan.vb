@@ -248,10 +248,14 @@ Imports Dalrelia.DalreliaGeneral
                     ' If the finish day has the same status as the day before it, it extends the
                     ' open run. Otherwise the run ends at lLastDay and the finish day becomes a
                     ' one-day span.
-                    If lLastDay.Workday(mTaskCalID) = lFinishDayIsWorkDay Then
-                        Call AddSpan(lSpanFirstDay, lStartDayIsWorkDay, lSpanLastDay, lFinishDayIsWorkDay)
+                    If pTaskDurationType = eDurationType.SpanTime Then
+                        lLastDayIsWorkDay = True
                     Else
                         lLastDayIsWorkDay = lLastDay.Workday(mTaskCalID)
+                    End If
+                    If lLastDayIsWorkDay = lFinishDayIsWorkDay Then
+                        Call AddSpan(lSpanFirstDay, lStartDayIsWorkDay, lSpanLastDay, lFinishDayIsWorkDay)
+                    Else
                         lLastDay = mProjSpan.Day(lLastDay.DayDate)
                         Call AddSpan(lSpanFirstDay, lStartDayIsWorkDay, lLastDay, lLastDayIsWorkDay)
                         Call AddSpan(lSpanLastDay, lFinishDayIsWorkDay, lSpanLastDay, lFinishDayIsWorkDay)
