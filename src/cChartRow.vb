@@ -233,7 +233,7 @@ Imports System.Runtime.Serialization
                     mTaskNumbers = mTasks.TaskNumbers
                     SaveLongArray(pBF, mTaskNumbers)
                 Else
-                    SaveLongArray(pBF, mBandNumbers)
+                    .Write(0)
                 End If
                 SaveString(pBF, mName)
                 .Write(mCalendarOnRow)
@@ -355,6 +355,8 @@ Imports System.Runtime.Serialization
         mBands = New colBands(mProject, mProject.Properties)
         mBands.Name = "Band Collection for Row:" & mID.ToString
         mBands.Add(pBand)
+        mTasks = New colTasks(mProject)
+        mTasks.Name = "Task Collection for Row:" & mID.ToString
     End Sub
     ''' <summary>
     ''' Returns True for any visible row, whether or not bands, tasks or a calendar were painted. A
@@ -1122,7 +1124,11 @@ Imports System.Runtime.Serialization
     End Property
     Public ReadOnly Property TaskTop() As Integer
         Get
-            Return mDisplayTaskTop
+            If sPrinting Then
+                Return mPrintTaskTop
+            Else
+                Return mDisplayTaskTop
+            End If
         End Get
     End Property
     Public ReadOnly Property TaskBottom() As Integer
