@@ -193,17 +193,17 @@ Public Class cDataSetAccounting
     ''' </summary>
     Public Sub Fill()
 
+        mTableTasks.Clear()
+        mTableBands.Clear()
+        mTableProjects.Clear()
+        mTableAccrualMethodTasks.Clear()
+        mTableAccrualMethodBands.Clear()
         mTableAccountingMethod.Clear()
         AddAccountingMethods(mTableAccountingMethod)
-        mTableAccrualMethodBands.Clear()
         AddAccrualMethodBands(mTableAccrualMethodBands)
-        mTableAccrualMethodTasks.Clear()
         AddAccrualMethodTasks(mTableAccrualMethodTasks)
-        mTableProjects.Clear()
         AddProjects(mProject, mTableProjects)
-        mTableBands.Clear()
         AddBands(mBands, mTableBands)
-        mTableTasks.Clear()
         AddTasks(mTasks, mTableTasks)
 
     End Sub
@@ -218,12 +218,14 @@ Public Class cDataSetAccounting
     End Sub
 
     ''' <summary>
-    ''' Rebuilds bands only. Each band's accounting and accrual method IDs must already exist in the
-    ''' lookup tables.
+    ''' Rebuilds bands, and tasks with them because task rows refer to band rows. Each band's
+    ''' accounting and accrual method IDs must already exist in the lookup tables.
     ''' </summary>
     Public Sub FillBands()
+        mTableTasks.Clear()
         mTableBands.Clear()
         AddBands(mBands, mTableBands)
+        AddTasks(mTasks, mTableTasks)
     End Sub
 
     Public Sub UpdateBandRow()
