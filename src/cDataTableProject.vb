@@ -120,7 +120,7 @@ Public Class cDataTableProject
             .AllowDBNull = False
             .Unique = False
             .AutoIncrement = False
-            mColProjectStart.DateTimeMode = DataSetDateTime.Local
+            .DateTimeMode = DataSetDateTime.Local
         End With
         With mColProjectUpdate
             .ReadOnly = True
