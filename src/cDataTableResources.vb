@@ -104,7 +104,7 @@ Public Class cDataTableResources
             .AllowDBNull = True
             .Unique = False
         End With
-        With mColResourceName
+        With mColInitials
             .Caption = "Initials"
             .ReadOnly = False
             .AllowDBNull = True
@@ -122,7 +122,7 @@ Public Class cDataTableResources
             .AllowDBNull = True
             .Unique = False
         End With
-        With mColEmail
+        With mColMessaging
             .Caption = "Messaging"
             .ReadOnly = False
             .AllowDBNull = True
