@@ -110,7 +110,9 @@ Imports System.Drawing.Text
                 mImageFile = pFilename
                 ' A Bitmap built from a file keeps that file locked until the bitmap is disposed.
                 Dim lBmp As New Bitmap(mImageFile)
+                Dim lOldImage As Image = .Image
                 .Image = lBmp
+                If lOldImage IsNot Nothing Then lOldImage.Dispose()
                 .Location = mImageLocation
                 Return
             End If
@@ -540,13 +542,12 @@ Imports System.Drawing.Text
     End Property
 
     ''' <summary>
-    ''' Copies the GUID, border display flag, hidden color, and clones of the border style and
+    ''' Copies the border display flag, hidden color, and clones of the border style and
     ''' hidden font, then refreshes the pens.
     ''' </summary>
     Public Sub SetPropertiesToDefault(ByVal pImageDefault As cImage)
         'Set property values equal to those of pImageDefault. Do not change any fields used to identify the image
         With pImageDefault
-            mGUID = .mGUID
             mDisplayBorderLine = .mDisplayBorderLine
             mBorderLineStyle = .mBorderLineStyle.Clone
             mHiddenColor = .mHiddenColor
@@ -854,7 +855,10 @@ Imports System.Drawing.Text
         If mHide Then
             Return Cursors.Default
         End If
-        If Contains(pLoc) Then
+        Dim lWasSelected As Boolean = mSelected
+        Dim lContains As Boolean = Contains(pLoc)
+        mSelected = lWasSelected
+        If lContains Then
             If mMoveHandleSelected Then
                 Return Cursors.SizeAll
             ElseIf mExpandHandleSelected Then
