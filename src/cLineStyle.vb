@@ -317,6 +317,7 @@ Public Class cLineStyle
             .mDashPattern = mDashPattern
             .mLineDashStyle = mLineDashStyle
             .mLineColor = mLineColor
+            .mTransparency = mTransparency
             .mLineWidthInches = mLineWidthInches
             .mPixelsXPerInch = mPixelsXPerInch
             .mPixelsYPerInch = mPixelsYPerInch
