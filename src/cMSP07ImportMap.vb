@@ -1531,7 +1531,7 @@ Public Class cMSP07ImportMap
         mPredecessorRecordName = MySettings.MSP07PredecessorRecordName
         mPredecessorActivityIDName = MySettings.MSP07PredecessorActivityIDName
         mPredecessorRelationTypeName = MySettings.MSP07PredecessorRelationTypeName
-        mPredecessorRelationLagUnits = MySettings.MSP07RelationLagUnits
+        mRelationLagUnitsName = MySettings.MSP07RelationLagUnitsName
         mPredecessorRelationLagDaysName = MySettings.MSP07PredecessorRelationLagDaysName
         mPredecessorRelationLagUnits = MySettings.MSP07RelationLagUnits
         mRelationTypeFS = MySettings.MSP07RelationTypeFS
