@@ -741,7 +741,7 @@ Public Class cP3ImportMap
                 ' record.
                 mStart = P3XmlStartDate(mP3XmlRec)
                 mFinish = P3XmlFinishDate(mP3XmlRec)
-                xmlElement = mP3XmlRec.Element(mOriginalDurationName)
+                xmlElement = If(mOriginalDurationName <> "", mP3XmlRec.Element(mOriginalDurationName), Nothing)
                 Dim DurationString As String
                 Dim valueLength As Integer
                 If Not xmlElement Is Nothing Then
@@ -774,7 +774,7 @@ Public Class cP3ImportMap
                 Else
                     mOriginalDuration = 0
                 End If
-                xmlElement = mP3XmlRec.Element(mRemainingDurationName)
+                xmlElement = If(mRemainingDurationName <> "", mP3XmlRec.Element(mRemainingDurationName), Nothing)
                 If Not xmlElement Is Nothing Then
                     DurationString = xmlElement.Value
                     If DurationString <> "" Then
@@ -976,6 +976,8 @@ Public Class cP3ImportMap
                 mGroupDescriptionCharacters = 0
             End If
             mUseActivityIDSubFields = .P3ActivityIDUseSubFields
+            mGroupByActivityIDSubFields1 = .P3GroupByActivityIDSubFields1
+            mGroupByActivityIDSubFields2 = .P3GroupByActivityIDSubFields2
             mGroupByActivityIDSubFields3 = .P3GroupByActivityIDSubFields3
             mGroupByActivityIDSubFields4 = .P3GroupByActivityIDSubFields4
             mActivityIDFromField = .P3ActivityIDFromField
@@ -1180,12 +1182,11 @@ Public Class cP3ImportMap
         Catch ex As Exception
 
             ' This is reached when a conversion above throws, for example FromOADate out of range.
-            ' The first space-separated word is then converted implicitly to Date. If that
-            ' conversion fails too, the exception propagates to the caller; from the
-            ' P3XmlActivityRec setter, that means the message box.
+            ' The first space-separated word is then converted implicitly to Date when it is a
+            ' date; otherwise the sentinel is returned.
             If DateString = "" Then Return Date.MaxValue
             Dim DateStrings As String() = Split(DateString, " ", 2)
-            If DateStrings.Length > 0 Then
+            If DateStrings.Length > 0 AndAlso IsDate(DateStrings(0)) Then
                 DateValue = DateStrings(0)
                 Return DateValue
             Else
@@ -1333,11 +1334,10 @@ Public Class cP3ImportMap
             Return DateValue
         Catch ex As Exception
 
-            ' This is the same fallback as for the start date, but with an explicit CDate; a
-            ' failure here propagates to the caller.
+            ' This is the same fallback as for the start date, but with an explicit CDate.
             If DateString = "" Then Return Date.MinValue
             Dim DateStrings As String() = Split(DateString, " ", 2)
-            If DateStrings.Length > 0 Then
+            If DateStrings.Length > 0 AndAlso IsDate(DateStrings(0)) Then
                 If mFinish.Month = 7 And mFinish.Day = 18 And mFinish.Year = 29 Then
                     Debug.Print("Help date")
                 End If
