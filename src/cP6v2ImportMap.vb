@@ -1332,6 +1332,8 @@ Public Class cP6v2ImportMap
         My.Settings.P6CalendarHolidayWorkTimeRecordName = mP6CalendarHolidayWorkTimeName
         My.Settings.P6CalendarIsDefaultFlagName = mP6CalendarIsDefaultFlagName
         My.Settings.P6CalendarIdName = mP6CalendarIdName
+        My.Settings.P6CalendarDescriptionName = mP6CalendarDescriptionName
+        My.Settings.P6CalendarHolidayRecordName = mP6CalendarHolidayRecordName
         My.Settings.P6CalendarRecordName = mP6CalendarRecordName
         My.Settings.P6CalendarWorkHoursRecordName = mP6CalendarWorkHoursRecordName
         My.Settings.P6CalendarWorkWeekRecordName = mP6CalendarWorkWeekRecordName
@@ -1477,6 +1479,8 @@ Public Class cP6v2ImportMap
         mP6CalendarWorkTimeFinishName = My.Settings.P6CalendarWorkTimeFinishName
         mP6CalendarHolidayRecordName = My.Settings.P6CalendarHolidayRecordName
         mP6CalendarHolidayDateName = My.Settings.P6CalendarHolidayDateName
+        mP6CalendarHolidayName = My.Settings.P6CalendarHolidayDescriptionName
+        mP6CalendarHolidayWorkTimeName = My.Settings.P6CalendarHolidayWorkTimeRecordName
         mP6CalendarsLastXMLFileLocation = My.Settings.P6CalendarsLastXmlFileLocation
         mP6CalendarsLastXMLFileName = My.Settings.P6CalendarsLastXmlFileName
         mP6CalendarsInclude = My.Settings.P6CalendarsInclude
@@ -1702,7 +1706,8 @@ Public Class cP6v2ImportMap
             End If
         Catch ex As Exception
             ' Any exception in the Try ends here. If no text had been read yet, the result is the
-            ' sentinel. Otherwise the text before the first space is converted to Date.
+            ' sentinel. Otherwise the text before the first space is converted to Date when it is
+            ' a date, and the sentinel is returned when it is not.
             ' StartIsActualDate is only set True after a conversion succeeds, and nothing that can
             ' throw runs after that, so a date returned from this catch is never flagged as
             ' actual.
@@ -1710,7 +1715,7 @@ Public Class cP6v2ImportMap
                 P6XmlStartDate = Date.MaxValue
             Else
                 Dim parts() As String = Split(P6StartValue, " ", 2, CompareMethod.Binary)
-                If parts.Length > 0 Then
+                If parts.Length > 0 AndAlso IsDate(parts(0)) Then
                     P6XmlStartDate = parts(0)
                 Else
                     P6XmlStartDate = Date.MaxValue
@@ -1855,7 +1860,7 @@ Public Class cP6v2ImportMap
                 P6XmlFinishDate = DateTime.MinValue
             Else
                 Dim parts() As String = Split(P6FinishValue, " ", 2, CompareMethod.Binary)
-                If parts.Length > 0 Then
+                If parts.Length > 0 AndAlso IsDate(parts(0)) Then
                     P6XmlFinishDate = parts(0)
                 Else
                     P6XmlFinishDate = DateTime.MinValue
