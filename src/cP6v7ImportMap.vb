@@ -1347,12 +1347,14 @@ Public Class cP6v7ImportMap
 
             '   Calendar Holiday Data
             .P6CalendarHolidayDateName = mP6CalendarHolidayDateName
+            .P6CalendarHolidayRecordName = mP6CalendarHolidayRecordName
             .P6CalendarHolidayDescriptionName = mP6CalendarHolidayName
             .P6CalendarHolidayWorkTimeRecordName = mP6CalendarHolidayWorkTimeName
             .P6CalendarIsDefaultFlagName = mP6CalendarIsDefaultFlagName
 
             '   Calendar Data
             .P6CalendarIdName = mP6CalendarIdName
+            .P6CalendarDescriptionName = mP6CalendarDescriptionName
             .P6CalendarRecordName = mP6CalendarRecordName
             .P6CalendarWorkHoursRecordName = mP6CalendarWorkHoursRecordName
             .P6CalendarWorkWeekRecordName = mP6CalendarWorkWeekRecordName
@@ -1450,6 +1452,8 @@ Public Class cP6v7ImportMap
             End If
 
             mUseActivityIDSubFields = .P6ActivityIDUseSubFields
+            mGroupByActivityIDSubFields1 = .P6GroupByActivityIDSubFields1
+            mGroupByActivityIDSubFields2 = .P6GroupByActivityIDSubFields2
             mGroupByActivityIDSubFields3 = .P6GroupByActivityIDSubFields3
             mGroupByActivityIDSubFields4 = .P6GroupByActivityIDSubFields4
 
@@ -1524,6 +1528,8 @@ Public Class cP6v7ImportMap
 
             mP6CalendarHolidayRecordName = .P6CalendarHolidayRecordName
             mP6CalendarHolidayDateName = .P6CalendarHolidayDateName
+            mP6CalendarHolidayName = .P6CalendarHolidayDescriptionName
+            mP6CalendarHolidayWorkTimeName = .P6CalendarHolidayWorkTimeRecordName
 
             mP6CalendarsLastXMLFileLocation = .P6CalendarsLastXmlFileLocation
             mP6CalendarsLastXMLFileName = .P6CalendarsLastXmlFileName
