@@ -888,11 +888,11 @@ Imports System.Drawing.Drawing2D
             JoinPreviewPrintButton(PrintPreview)
             PrintPreview.ShowDialog()
 
-            PrintPreview = Nothing
+            PrintPreview.Dispose()
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Information)
-            PrintPreview.Close()
+            PrintPreview.Dispose()
             sPrinting = False
 
         End Try
@@ -1546,15 +1546,15 @@ Imports System.Drawing.Drawing2D
     End Property
 
     ''' <summary>
-    ''' The first time the project chart has no page settings, the same objects are stored, so later
+    ''' The first time the zone's properties chart has no page settings, the same objects are stored, so later
     ''' edits to mPageDefaults show through. After that, independent clones are stored.
     ''' </summary>
     Public Sub SavePrintSettings(Optional ByVal pCopies As Integer = 1)
         mPrintProject.PrinterSettings = CType(mPageDefaults.PrinterSettings.Clone, Printing.PrinterSettings)
         mPrintProject.DefaultPageSettings = CType(mPageDefaults.Clone, PageSettings)
 
-        If mProject.PropertiesChart.PrintPageSettings Is Nothing = True Then
-            mProject.PropertiesChart.PrintSettings = mPageDefaults.PrinterSettings
+        If mPropertiesChart.PrintPageSettings Is Nothing = True Then
+            mPropertiesChart.PrintSettings = mPageDefaults.PrinterSettings
             mPropertiesChart.PrintPageSettings = mPageDefaults
         Else
             mPropertiesChart.PrintSettings = CType(mPageDefaults.PrinterSettings.Clone, Printing.PrinterSettings)
@@ -1654,13 +1654,20 @@ Imports System.Drawing.Drawing2D
     ''' </summary>
     Public Sub SetBrushes()
 
+        If mPrintBoxPen Is Nothing = False Then mPrintBoxPen.Dispose()
+        If mPrintBoxSelectedPen Is Nothing = False Then mPrintBoxSelectedPen.Dispose()
+        If mZoneTextBrush Is Nothing = False Then mZoneTextBrush.Dispose()
+        If mZoneTextFont Is Nothing = False Then mZoneTextFont.Dispose()
+        If mZoneTextSelectedFont Is Nothing = False Then mZoneTextSelectedFont.Dispose()
+        If mMarginBrush Is Nothing = False Then mMarginBrush.Dispose()
+
         mPrintBoxPen = New Pen(Color.FromArgb(250, 255, 140, 0), 1)
         mPrintBoxPen.DashStyle = DashStyle.Dot
         mPrintBoxSelectedPen = New Pen(Color.FromArgb(250, 255, 140, 0), 3)
         mPrintBoxSelectedPen.DashStyle = DashStyle.Dot
         mZoneTextBrush = New SolidBrush(Color.FromArgb(250, 255, 140, 0))
-        mZoneTextFont = New Font(New FontFamily("Arial"), 24, FontStyle.Regular)
-        mZoneTextSelectedFont = New Font(New FontFamily("Arial"), 24, FontStyle.Bold)
+        mZoneTextFont = New Font("Arial", 24, FontStyle.Regular)
+        mZoneTextSelectedFont = New Font("Arial", 24, FontStyle.Bold)
 
         mMarginBrush = New SolidBrush(Color.FromArgb(50, 255, 140, 0))
 
@@ -1815,7 +1822,7 @@ Imports System.Drawing.Drawing2D
             End If
 
             If bAdjustHt = True Then
-                Return CInt(mPrintBoundsInches.Height - iCalHeight)
+                Return mPrintBoundsInches.Height - iCalHeight
             End If
 
             Return mPrintBoundsInches.Height
@@ -1844,7 +1851,7 @@ Imports System.Drawing.Drawing2D
                 Return CInt((mPrintBoundsInches.Height - iCalHeight) * sPixelsYPerInch)
             End If
 
-            Return mPrintBoundsInches.Height
+            Return CInt(mPrintBoundsInches.Height * sPixelsYPerInch)
 
         End Get
 
@@ -2014,7 +2021,7 @@ Imports System.Drawing.Drawing2D
         Set(ByVal Value As Boolean)
             mScaleLockRow = Value
 
-            If mEndRow Is Nothing = False Or mStartRow Is Nothing = False Then 'Recalculate the YRow size after row height change
+            If mEndRow Is Nothing = False And mStartRow Is Nothing = False Then 'Recalculate the YRow size after row height change
                 mPrintBox.Height = mEndRow.DisplayRowBottom - mStartRow.DisplayRowTop
             End If
 
@@ -2625,7 +2632,7 @@ Imports System.Drawing.Drawing2D
                               ByRef pMouseAtDay As cCalendarDay, _
                               ByRef pMouseAtRow As cChartRow)
 
-        If mMouseOverPrintZone = True Then 'Move the Center
+        If mMouseOverPrintZone = True Or (mMouseOverCenter = True And Not (mMouseOverLeft Or mMouseOverRight Or mMouseOverTop Or mMouseOverBottom)) Then 'Move the Center
             MovePrintZoneCenter(pMouseStartX, pMouseStartY, pMouseX, pMouseY, pMouseStartDay, pMouseStartRow, pMouseAtDay, pMouseAtRow)
             mMovingCenter = True
             Exit Sub
