@@ -235,15 +235,14 @@ Partial Public Class cProjectSpan
                                     If lPreviousDay IsNot Nothing Then
 
                                         lXStopPixels = CInt(lPreviousDay.XStartPixels - lMonthStartDay.XStartPixels)
-                                        lXStartPixels = CInt((lCurrentDay.XStartPixels - lChartStartX) * pXscale)
+                                        lXStartPixels = CInt((lMonthStartDay.XStartPixels - lChartStartX) * pXscale)
                                         lPreviousDay.DrawMonth(pProject, pGcalendar, lXStartPixels, cCalendarDay.sMonthTextYStartPixels, cCalendarDay.sMonthTextCharWidth, lChartZoomWidth, lCalendarDaysDrawnPerMonth, lXStopPixels)
 
                                     End If
-                                Else
-                                    lMonthStartDay = lCurrentDay
-                                    lPreviousDay = lCurrentDay
-                                    lPreviousMonth = lCurrentDay.MonthOfYear
                                 End If
+                                lMonthStartDay = lCurrentDay
+                                lPreviousDay = lCurrentDay
+                                lPreviousMonth = lCurrentDay.MonthOfYear
 
                             Else
                                 lPreviousDay = lCurrentDay
