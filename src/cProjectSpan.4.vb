@@ -457,7 +457,7 @@ Partial Public Class cProjectSpan
                                 ' drawn before the day line, so the line stays on top. It
                                 ' needs mDisplayNoWorkVerticalHatchBrush from
                                 ' UpdateDisplayDayLines.
-                                pGchart.FillRectangle(mDisplayNoWorkVerticalHatchBrush, New Rectangle(lIX, 1 + lY, pProject.mDayWidthPixels, lYAxisHeight - 2))
+                                pGchart.FillRectangle(mDisplayNoWorkVerticalHatchBrush, New Rectangle(lIX, 1 + lY, lDayWidthPixels, lYAxisHeight - 2))
                             End If
                         End If
 
@@ -761,15 +761,13 @@ Partial Public Class cProjectSpan
                 Me.Remove(lLastDay)
                 lLastDay = Item(mDays.Count - 1)
             End While
-            ' After appending up to mSpanEnd, the routine returns unless mSpanStart is before
-            ' the first day. Returning here also skips trimming the front and renumbering.
+            ' After appending up to mSpanEnd, the front is still adjusted and every day is
+            ' renumbered below.
             If mSpanEnd > lLastDay.DayDate Then
                 AddDays(pProject, mSpanEnd.Subtract(lLastDay.DayDate).Days)
                 lFirstDay = Item(0)
                 If mSpanStart < lFirstDay.DayDate Then
                     ' TimeSpan is smaller, so lets add those days from back then delete from front...
-                Else
-                    Exit Sub
                 End If
             End If
             lFirstDay = Item(0)
