@@ -644,6 +644,7 @@ L0:
         If Not (loHoliday Is Nothing) Then
             With poProjectDay
                 .Holiday(lCalZID) = True
+                StandardHoliday = True
                 .Name = loHoliday.Name
                 If Not loHoliday.WorkDay Then
                     lbMakeWorkDay = True
@@ -688,14 +689,14 @@ L0:
     Public Function WorkDayOverride(pCalendarDay As cCalendarDay, pCalZID As Integer) As Boolean
         Dim lStandardWorkDay As Boolean
 
-        lStandardWorkDay = StandardWorkDay(pCalendarDay.DayDate, pCalZID)
+        lStandardWorkDay = StandardWorkDay(pCalendarDay.DayDate, pCalZID + 1)
         Return WorkDayOverride(pCalendarDay.Workday(pCalZID), pCalendarDay.Holiday(pCalZID), lStandardWorkDay)
     End Function
 
     Public Function WorkDayOverride(pWorkday As Boolean, pHoliday As Boolean, pStandardWorkDay As Boolean) As Boolean
 
-        ' On a holiday the result follows pWorkday. Otherwise it is pWorkday Or pStandardWorkDay,
-        ' so the expression below is True unless both are False.
+        ' On a holiday the result follows pWorkday. Otherwise it is pWorkday Xor pStandardWorkDay,
+        ' so the expression below is True only when the two differ.
         If pHoliday Then
             If pWorkday Then
                 Return True
@@ -703,7 +704,7 @@ L0:
                 Return False
             End If
         Else
-            If (pWorkday Or (Not pWorkday And pStandardWorkDay)) Or (pWorkday And Not pStandardWorkDay) Then
+            If pWorkday Xor pStandardWorkDay Then
                 Return True
             Else
                 Return False
