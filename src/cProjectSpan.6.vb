@@ -172,7 +172,7 @@ ErrorHandler:
       If Not StartDay Is Nothing And Not EndDay Is Nothing Then
         ' In VB, / is floating-point division, so partial weeks are kept. For example, 12 / 5 =
         ' 2.4.
-        Return ((StartDay.WorkDays(pCalID) - EndDay.WorkDays(pCalID)) - 1) / 5
+        Return ((EndDay.WorkDays(pCalID) - StartDay.WorkDays(pCalID)) + 1) / 5
       End If
 
       Exit Property
@@ -199,7 +199,7 @@ ErrorEscape:
       EndDay = mDays.Item(pDay2.Date)
 
       If Not StartDay Is Nothing And Not EndDay Is Nothing Then
-        Return ((StartDay.WorkDays(pCalID) - EndDay.WorkDays(pCalID)) - 1) / 7
+        Return ((EndDay.WorkDays(pCalID) - StartDay.WorkDays(pCalID)) + 1) / 7
       End If
 
       Exit Property
@@ -225,7 +225,7 @@ ErrorEscape:
       EndDay = mDays.Item(pDay2.Date)
 
       If Not StartDay Is Nothing And Not EndDay Is Nothing Then
-        Return ((StartDay.WorkDays(pCalID) - EndDay.WorkDays(pCalID)) - 1) / 30
+        Return ((EndDay.WorkDays(pCalID) - StartDay.WorkDays(pCalID)) + 1) / 30
       End If
 
       Exit Property
@@ -250,7 +250,7 @@ ErrorEscape:
       EndDay = mDays.Item(pDay2.Date)
 
       If Not StartDay Is Nothing And Not EndDay Is Nothing Then
-        Return ((StartDay.WorkDays(pCalID) - EndDay.WorkDays(pCalID)) - 1) / 365
+        Return ((EndDay.WorkDays(pCalID) - StartDay.WorkDays(pCalID)) + 1) / 365
       End If
 
       Exit Property
@@ -367,6 +367,11 @@ ErrorEscape:
                 mSelectedDay = PrevWorkDayNumber
 
 
+              End If
+
+              If PrevWorkDayNumber Is Nothing Then
+                Debug.Print("colProjectDays:WorkDayNumber - Unable to create Work Day Number: " & pWorkDayNumber)
+                Exit Property
               End If
 
               PrevNumber = PrevWorkDayNumber.WorkDays(pCalID)
@@ -782,11 +787,11 @@ ErrorHandler:
       If pTime1.Date < pTime2.Date Then
         oStartTime = pTime1
         oEndTime = pTime2
-        intDirection = -1
+        intDirection = 1
       ElseIf pTime1.Date > pTime2.Date Then
         oStartTime = pTime2
         oEndTime = pTime1
-        intDirection = 1
+        intDirection = -1
       Else
         ' Times on the same date give 0 here. WorkDaysBetweenDates gives 1 for a work day.
         Return 0
@@ -836,7 +841,7 @@ ErrorHandler:
       Else
         dblTime = oDay.WorkSecondsFromStartTime(pCalID, pStartTime)
         '-- IF there is time remaining in the starting day, report it and exit:
-        If dblTime >= pWorkDuration.Seconds Then
+        If dblTime >= pWorkDuration.TotalSeconds Then
           Return oDay.WorkTimeOfDayAfterSecondsWorking(pWorkDuration)
         Else
 
@@ -845,7 +850,7 @@ ErrorHandler:
 
           ' This adds whole working days after the start day until the total reaches the
           ' duration. If the list runs out first, the result is Date.MinValue.
-          Do Until pWorkDuration.Seconds <= dblTime
+          Do Until pWorkDuration.TotalSeconds <= dblTime
             iCount += 1
             oDay = mDayList.Item(iCount)
             If oDay Is Nothing Then
@@ -860,9 +865,9 @@ ErrorHandler:
           If oDay Is Nothing Then
             Debug.Print("WorkSecondsFromStartTime, oProjDay is nothing: {0}-{1}", pStartTime, pWorkDuration)
             Return Nothing
-          ElseIf dblTime > pWorkDuration.Seconds Then
-            Return oDay.WorkTimeOfDayAfterSecondsWorking(New TimeSpan(0, CInt(dblTime - pWorkDuration.Seconds), 0))
-          ElseIf dblTime = pWorkDuration.Seconds Then
+          ElseIf dblTime > pWorkDuration.TotalSeconds Then
+            Return oDay.WorkTimeOfDayAfterSecondsWorking(TimeSpan.FromSeconds(oDay.SecondsWorking(pCalID) - (dblTime - pWorkDuration.TotalSeconds)))
+          ElseIf dblTime = pWorkDuration.TotalSeconds Then
             Return oDay.WorkTimeOfDayAfterSecondsWorking(oDay.TimeWorking(pCalID))
           Else
             Debug.Print("WorkSecondsFromStartTime: {0}-{1}", pStartTime, pWorkDuration)
@@ -897,14 +902,14 @@ ErrorHandler:
       Else
         dblTime = oDay.WorkMinutesFromStartTime(pCalID, pStartTime)
         '-- IF there is time remaining in the starting day, report it and exit:
-        If dblTime >= pWorkDuration.Minutes Then
+        If dblTime >= pWorkDuration.TotalMinutes Then
           Return oDay.WorkTimeOfDayAfterMinutesWorking(pWorkDuration)
         Else
 
           '-- Calculate what day it should end on:
           iCount = mDayList.IndexOf(oDay)
 
-          Do Until pWorkDuration.Minutes <= dblTime
+          Do Until pWorkDuration.TotalMinutes <= dblTime
             iCount += 1
             oDay = mDayList.Item(iCount)
             If oDay Is Nothing Then
@@ -918,9 +923,9 @@ ErrorHandler:
           If oDay Is Nothing Then
             Debug.Print("WorkMinutesFromStartTime, oProjDay is nothing: {0}-{1}", pStartTime, pWorkDuration)
             Return Nothing
-          ElseIf dblTime > pWorkDuration.Minutes Then
-            Return oDay.WorkTimeOfDayAfterMinutesWorking(New TimeSpan(0, CInt(dblTime - pWorkDuration.Minutes), 0))
-          ElseIf dblTime = pWorkDuration.Minutes Then
+          ElseIf dblTime > pWorkDuration.TotalMinutes Then
+            Return oDay.WorkTimeOfDayAfterMinutesWorking(TimeSpan.FromMinutes(oDay.MinutesWorking(pCalID) - (dblTime - pWorkDuration.TotalMinutes)))
+          ElseIf dblTime = pWorkDuration.TotalMinutes Then
             Return oDay.WorkTimeOfDayAfterMinutesWorking(oDay.TimeWorking(pCalID))
           Else
             Debug.Print("WorkMinutesFromStartTime: {0}-{1}", pStartTime, pWorkDuration)
@@ -954,14 +959,14 @@ ErrorHandler:
       Else
         dblTime = oDay.WorkHoursFromStartTime(pCalID, pStartTime)
         '-- IF there is time remaining in the starting day, report it and exit:
-        If dblTime >= pWorkDuration.Hours Then
+        If dblTime >= pWorkDuration.TotalHours Then
           Return oDay.WorkTimeOfDayAfterHoursWorking(pWorkDuration)
         Else
 
           '-- Calculate what day it should end on:
           iCount = mDayList.IndexOf(oDay)
 
-          Do Until pWorkDuration.Hours <= dblTime
+          Do Until pWorkDuration.TotalHours <= dblTime
             iCount += 1
             oDay = mDayList.Item(iCount)
             If oDay Is Nothing Then
@@ -975,9 +980,9 @@ ErrorHandler:
           If oDay Is Nothing Then
             Debug.Print("WorkHoursFromStartTime, oProjDay is nothing: {0}-{1}", pStartTime, pWorkDuration)
             Return Nothing
-          ElseIf dblTime > pWorkDuration.Hours Then
-            Return oDay.WorkTimeOfDayAfterHoursWorking(New TimeSpan(0, CInt(dblTime - pWorkDuration.Hours), 0))
-          ElseIf dblTime = pWorkDuration.Hours Then
+          ElseIf dblTime > pWorkDuration.TotalHours Then
+            Return oDay.WorkTimeOfDayAfterHoursWorking(TimeSpan.FromHours(oDay.HoursWorking(pCalID) - (dblTime - pWorkDuration.TotalHours)))
+          ElseIf dblTime = pWorkDuration.TotalHours Then
             Return oDay.WorkTimeOfDayAfterHoursWorking(oDay.TimeWorking(pCalID))
           Else
             Debug.Print("WorkHoursFromStartTime: {0}-{1}", pStartTime, pWorkDuration)
