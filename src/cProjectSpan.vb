@@ -708,6 +708,17 @@ Imports System.Runtime.Serialization.Formatters.Binary
     '--   Initialize Brushes (not saved, and wasted space to save in many places)
     '------------------------------------------------------------------------------------------------------
     Private Sub InitBrushesAndPens()
+        If cCalendarDay.sYearBrush IsNot Nothing Then cCalendarDay.sYearBrush.Dispose()
+        If cCalendarDay.sQuarterBrush IsNot Nothing Then cCalendarDay.sQuarterBrush.Dispose()
+        If cCalendarDay.sMonthBrush IsNot Nothing Then cCalendarDay.sMonthBrush.Dispose()
+        If cCalendarDay.sWeekBrush IsNot Nothing Then cCalendarDay.sWeekBrush.Dispose()
+        If cCalendarDay.sDayBrush IsNot Nothing Then cCalendarDay.sDayBrush.Dispose()
+        If cCalendarDay.sHourBrush IsNot Nothing Then cCalendarDay.sHourBrush.Dispose()
+        If cCalendarDay.sMinuteBrush IsNot Nothing Then cCalendarDay.sMinuteBrush.Dispose()
+        If cCalendarDay.sSecondBrush IsNot Nothing Then cCalendarDay.sSecondBrush.Dispose()
+        If cCalendarDay.sHiddenWorkDayBrush IsNot Nothing Then cCalendarDay.sHiddenWorkDayBrush.Dispose()
+        If cCalendarDay.sEndOfProjectPen IsNot Nothing Then cCalendarDay.sEndOfProjectPen.Dispose()
+        If cCalendarDay.sHolidayBrush IsNot Nothing Then cCalendarDay.sHolidayBrush.Dispose()
         With mPropertiesCalendar
             cCalendarDay.sYearBrush = New SolidBrush(.CalendarTextYearFontColor)
             cCalendarDay.sQuarterBrush = New SolidBrush(.CalendarTextQuarterFontColor)
