@@ -916,6 +916,7 @@ Partial Public Class cProperties 'Dalrelia-e Properties
             myBinaryWriter = New BinaryWriter(myFilestream)
             If Me.Save(myBinaryWriter) = False Then
                 If DebugLevel1 > 2 Then LogMessage(LogFileName, "Save Properties - Invalid Record")
+                myFilestream.Close()
                 Return ""
             End If
             myFilestream.Close()
