@@ -1682,6 +1682,7 @@ Public Class cPropertiesChart
 
             mSecondLineColor = .mSecondLineColor
             mMinuteLineColor = .mMinuteLineColor
+            mHourLineColor = .mHourLineColor
             mDayLineColor = .mDayLineColor
             mWeekLineColor = .mWeekLineColor
             mMonthLineColor = .mMonthLineColor
