@@ -327,9 +327,9 @@ Imports System.Runtime.Serialization
             .mMarkerFillBrush = mMarkerFillBrush.Clone
             .mDisplayBorderLine = mDisplayBorderLine
             .mBorderLineStyle = mBorderLineStyle.Clone
-            ' Replaces the cloned brush and recomputes the marker colour from the copied fill
+            ' Recolours the cloned brush and recomputes the marker colour from the copied fill
             ' colour and transparency.
-            .ResetPensAndBrushes()
+            .UpdatePensAndBrushes()
         End With 'ldest
         Return lDest
     End Function
