@@ -95,7 +95,8 @@ Imports Dalrelia.DalreliaGeneral
             If pProject.sLoadFileVersion.Build < 128 Then
               tLockPrintToDisplaySettings = .ReadBoolean
             End If
-            mChangesNotSaved = .ReadBoolean
+            Dim tChangesNotSaved As Boolean = .ReadBoolean
+            mChangesNotSaved = tChangesNotSaved
             mDayLocation = CType(.ReadInt32, eMileStoneDayLocation)
             ' Row location is in the record only from build 129 on. Older files keep the field's
             ' current value, which is RowCenter on a new object.
@@ -109,6 +110,7 @@ Imports Dalrelia.DalreliaGeneral
             mRotatedRadians = .ReadDouble
             mCurrentBrushType = .ReadInt32
             HeightInches = .ReadSingle
+            mChangesNotSaved = tChangesNotSaved
             mFillColor = LoadColor(pBF)
             mFillColorTransparency = .ReadInt32
             mCompleteColor = LoadColor(pBF)
@@ -353,6 +355,7 @@ Imports Dalrelia.DalreliaGeneral
       'Find the length (hypotenuse of right triange via Pythagorean Formula)
       tHypotenuse = Math.Sqrt((Math.Pow(tVectorToMouse.X, 2) _
           + Math.Pow(tVectorToMouse.Y, 2)))
+      If tHypotenuse = 0 Then Return mRotatedRadians
 
       'Find the cosine (use arc-cos to return angle)
       tCosine = tVectorToMouse.X / tHypotenuse
