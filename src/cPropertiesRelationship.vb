@@ -807,6 +807,7 @@ Public Class cPropertiesRelationship
     End If
     cRelationship.sPenLinkHandle = mPenLinkHandle
     ' Cloned so that the wider, dotted settings below leave the link line pen itself unchanged.
+    If cRelationship.sPenLinkLineOffset IsNot Nothing Then cRelationship.sPenLinkLineOffset.Dispose()
     cRelationship.sPenLinkLineOffset = CType(mLinkLineStyle.LinePen.Clone, Pen)
     cRelationship.sPenLinkLineOffset.Width = mLinkLineStyle.LinePen.Width * 2
     cRelationship.sPenLinkLineOffset.EndCap = LineCap.Round
@@ -867,7 +868,7 @@ Public Class cPropertiesRelationship
 
   Public Sub ResetPens()
     'Link Pens
-    mPenLinkSelected = New Pen(mLinkLineSelectedColor, 0.03F * sPixelsXPerInch)
+    mPenLinkSelected = New Pen(mLinkLineSelectedColor, 0.02F * sPixelsXPerInch)
     mPenLinkCritical = New Pen(mLinkLineCriticalColor, 0.06F * sPixelsXPerInch)
     mPenLinkHandleSelected = New Pen(Color.SkyBlue, 2)
     mPenLinkPredecessor = New Pen(mLinkPredecessorColor, mLinkLineStyle.LineWidthPixels)
