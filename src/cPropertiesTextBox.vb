@@ -46,9 +46,9 @@ Public Class cPropertiesTextBox
             ' settings.
             Case DalreliaGeneral.eNoteType.LegendNote, DalreliaGeneral.eNoteType.SummaryMarkerNote
                 SetLegendDefaults()
-            ' RTF chart notes start from the plain chart-note defaults.
+            ' RTF chart notes start from their own saved defaults.
             Case DalreliaGeneral.eNoteType.ChartRTFNote
-                SetChartNoteDefaults()
+                SetChartRTFNoteDefaults()
             Case Else
                 Debug.Print("Unknown note type?")
         End Select
@@ -808,6 +808,29 @@ Public Class cPropertiesTextBox
             mTextMinWidthInches = .ChartNoteDefaultTextMinWidthInches
             mNameOffsetXInches = .ChartNoteDefaultOffsetXInches
             mNameOffsetYInches = .ChartNoteDefaultOffsetYInches
+
+            UpdatePensAndBrushes()
+        End With
+    End Sub
+
+    Private Sub SetChartRTFNoteDefaults()
+        With My.Settings
+            mAutoScale = .ChartRTFNoteDefaultAutoScale
+            mAutoSize = .ChartRTFNoteDefaultAutoSize
+            mFixed = .ChartRTFNoteDefaultFixed
+            mAllCaps = .ChartRTFNoteDefaultAllCaps
+            mDisplayBorderLine = .ChartRTFNoteDefaultDisplayBorderLine
+            mBorderLineStyle.UpdatePen(.ChartRTFNoteDefaultBorderColor, .ChartRTFNoteDefaultBorderWidthInches, .ChartRTFNoteDefaultBorderLineStyle)
+            mBackColorTransparency = .ChartRTFNoteDefaultBackColorTransparency
+            mTextFont = CType(.ChartRTFNoteDefaultTextFont.Clone, Font) 'This should be a clone
+            mForeColor = .ChartRTFNoteDefaultForeColor
+            mBackColor = .ChartRTFNoteDefaultBackColor
+            mTextBoxColor = mBackColor
+            mHiddenFont = CType(.ChartRTFNoteDefaultHiddenFont.Clone, Font) 'This should be a clone
+            mHiddenColor = .ChartRTFNoteDefaultHiddenColor
+            mTextMinWidthInches = .ChartRTFNoteDefaultTextMinWidthInches
+            mNameOffsetXInches = .ChartRTFNoteDefaultOffsetXInches
+            mNameOffsetYInches = .ChartRTFNoteDefaultOffsetYInches
 
             UpdatePensAndBrushes()
         End With
