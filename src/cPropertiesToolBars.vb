@@ -35,7 +35,11 @@
         Dim lPath As String
 
         If pFileName = "" Then
-            lPath = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\" & My.Settings.DalreliaProjectDefaultDirectory
+            If My.Settings.DalreliaProjectDefaultPath = "" Then
+                lPath = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\" & My.Settings.DalreliaProjectDefaultDirectory
+            Else
+                lPath = My.Settings.DalreliaProjectDefaultPath
+            End If
             If Not My.Computer.FileSystem.DirectoryExists(lPath) Then
                 My.Computer.FileSystem.CreateDirectory(lPath)
                 If Not My.Computer.FileSystem.DirectoryExists(lPath) Then
@@ -91,6 +95,7 @@
             lToolBars = lFormatter.Deserialize(lReader)
         Catch lError
             MsgBox("Unable to Open Property File:" & vbCr & lFileName & vbCr & lError.Message, MsgBoxStyle.Information)
+            lReader.Close()
             Exit Sub
         End Try
         lReader.Close()
