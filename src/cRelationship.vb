@@ -1621,7 +1621,7 @@ Partial Public Class cRelationship
                     'Testing is this is an offpage reference or the start task is completed.  No need to draw the link
                     vSegmentExists = True
                     If sPrinting Then
-                        If vStartYOff <= mMinY And vStartYOff >= mMaxY Then vSegmentExists = False
+                        If pYstart <= mMinY Or pYstart >= mMaxY Then vSegmentExists = False
                     End If
                     If vSegmentExists Then
                         'draw a single line and arrow
@@ -3201,7 +3201,6 @@ Partial Public Class cRelationship
                             vMaintainIntegrity = True
                         End If
                     End If
-                    vMaintainIntegrity = True
                 End If
             Case DalreliaGeneral.eRelationType.StartToStart
                 'When SuccES = PredES + lag Days (Zero Free Slack)
