@@ -833,6 +833,8 @@ Imports System.Runtime.Serialization
                 Return "perBand6dWorkWeek"
             Case DalreliaGeneral.eResourceCostInterval.perBand7dWorkWeek
                 Return "perBand7dWorkWeek"
+            Case DalreliaGeneral.eResourceCostInterval.perBand30dMonth
+                Return "perBand30dMonth"
             Case Else
                 Return "Unknown"
         End Select
