@@ -30,6 +30,7 @@ Imports System.IO
                 Else
                     mResourceID = mResource.ID
                 End If
+                .Write(mResourceID)
                 .Write(mAssignedQuantity)
                 .Write(1055)
             End With
@@ -52,7 +53,7 @@ Imports System.IO
                     ' then.
                     mDate = LoadDate(pBF)
                     mResourceID = .ReadInt64
-                    mAssignedQuantity = .ReadInt32
+                    mAssignedQuantity = .ReadSingle
 
                     If DebugLevel1 > 2 Then LogMessage(LogFileName, "Loaded ResourceAssigned Day:" & mDate.ToString & " - " & mResourceID.ToString & "  Cnt:" & mAssignedQuantity.ToString)
 
