@@ -967,14 +967,14 @@ Public Class cResourceAssignment
 
     ''' <summary>
     ''' Relinks by ID for a project that has a shadow project. Each ID is looked up first in the
-    ''' given collections and then in the master's shadow project. The property setters are
-    ''' used, so if neither lookup finds an object the matching ID is reset to 0.
+    ''' given collections and then in the master's shadow project. The shadow lookup uses the
+    ''' property setters, so if neither lookup finds an object the matching ID is reset to 0.
     ''' </summary>
     Public Sub ResetShadowCollectionsAfterLoad(ByVal pMasterProject As cDalreliaProject, ByVal pBands As colBands, ByVal pTasks As colTasks, ByVal pResources As colResources)
 
         'resets Collections needed after Load
         If mTaskID > 0 Then
-            Me.Task = pTasks.Item(mTaskID)
+            mTask = pTasks.Item(mTaskID)
             If mTask IsNot Nothing Then
                 'nothing else to do
             Else
@@ -982,7 +982,7 @@ Public Class cResourceAssignment
             End If
         End If
         If mBandID > 0 Then
-            Me.Band = pBands.Item(mBandID)
+            mBand = pBands.Item(mBandID)
             If mBand IsNot Nothing Then
                 'nothing else to do
             Else
@@ -990,7 +990,7 @@ Public Class cResourceAssignment
             End If
         End If
         If mResourceID > 0 Then
-            Me.Resource = pResources.Item(mResourceID)
+            mResource = pResources.Item(mResourceID)
             If mResource Is Nothing Then
                 Me.Resource = pMasterProject.mShadowProject.Resources.Item(mResourceID)
             End If
