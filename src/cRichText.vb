@@ -27,7 +27,7 @@ Public Class cRichText
 			.mRtfFormats = Me.mRtfFormats.Clone
 			.mRtfLines = Me.mRtfLines.Clone
 			.mRtfColors = Me.mRtfColors.Clone
-			.mRtfPrevLine = Me.mRtfPrevLine.Clone
+			.mRtfPrevLine = If(Me.mRtfPrevLine Is Nothing, Nothing, Me.mRtfPrevLine.Clone)
 			.mRtfBlockWritingText = Me.mRtfBlockWritingText
 			.rtfGrp = Me.rtfGrp.Clone
 			' Stack.Clone copies only the stack itself, so lNew shares the saved group objects
@@ -171,7 +171,7 @@ Public Class cRichText
 					 RtfAddSymbol("pgnucrm", 1, True, DalreliaRTF.eRtfClass.kwdProperty, 24), _
 					 RtfAddSymbol("pgnlcrm", 2, True, DalreliaRTF.eRtfClass.kwdProperty, 24), _
 					 RtfAddSymbol("pgnucltr", 3, True, DalreliaRTF.eRtfClass.kwdProperty, 24), _
-					 RtfAddSymbol("pgnlcltr", 4, True, DalreliaRTF.eRtfClass.kwdSpecial, 24), _
+					 RtfAddSymbol("pgnlcltr", 4, True, DalreliaRTF.eRtfClass.kwdProperty, 24), _
 					 RtfAddSymbol("pard", 0, True, DalreliaRTF.eRtfClass.kwdProperty, 28), _
 					 RtfAddSymbol("qc", 2, True, DalreliaRTF.eRtfClass.kwdProperty, 27), _
 					 RtfAddSymbol("ql", 0, True, DalreliaRTF.eRtfClass.kwdProperty, 27), _
@@ -190,8 +190,8 @@ Public Class cRichText
 					 RtfAddSymbol(Hex(10), 0, False, DalreliaRTF.eRtfClass.kwdCharacter, 10), _
 					 RtfAddSymbol(Hex(13), 0, False, DalreliaRTF.eRtfClass.kwdCharacter, 10), _
 					 RtfAddSymbol("tab", 0, False, DalreliaRTF.eRtfClass.kwdCharacter, 9), _
-					 RtfAddSymbol("ldblquote", 0, False, DalreliaRTF.eRtfClass.kwdCharacter, Val(""""c)), _
-					 RtfAddSymbol("rdblquote", 0, False, DalreliaRTF.eRtfClass.kwdCharacter, Val(""""c)), _
+					 RtfAddSymbol("ldblquote", 0, False, DalreliaRTF.eRtfClass.kwdCharacter, AscW(""""c)), _
+					 RtfAddSymbol("rdblquote", 0, False, DalreliaRTF.eRtfClass.kwdCharacter, AscW(""""c)), _
 					 RtfAddSymbol("bin", 0, False, DalreliaRTF.eRtfClass.kwdSpecial, 0), _
 					 RtfAddSymbol("*", 0, False, DalreliaRTF.eRtfClass.kwdSpecial, 2), _
 					 RtfAddSymbol("'", 0, False, DalreliaRTF.eRtfClass.kwdSpecial, 1), _
@@ -228,9 +228,9 @@ Public Class cRichText
 					 RtfAddSymbol("title", 0, False, DalreliaRTF.eRtfClass.kwdDestination, 3), _
 					 RtfAddSymbol("txe", 0, False, DalreliaRTF.eRtfClass.kwdDestination, 3), _
 					 RtfAddSymbol("xe", 0, False, DalreliaRTF.eRtfClass.kwdDestination, 3), _
-					 RtfAddSymbol("{", 0, False, DalreliaRTF.eRtfClass.kwdCharacter, Val("{")), _
-					 RtfAddSymbol("}", 0, False, DalreliaRTF.eRtfClass.kwdCharacter, Val("}")), _
-					 RtfAddSymbol("\\", 0, False, DalreliaRTF.eRtfClass.kwdCharacter, Val("\\"))}
+					 RtfAddSymbol("{", 0, False, DalreliaRTF.eRtfClass.kwdCharacter, AscW("{"c)), _
+					 RtfAddSymbol("}", 0, False, DalreliaRTF.eRtfClass.kwdCharacter, AscW("}"c)), _
+					 RtfAddSymbol("\", 0, False, DalreliaRTF.eRtfClass.kwdCharacter, AscW("\"c))}
 		iMaxSymbols = rtfSymbols.Length
 		' The parse result is not passed to the caller. RtfLines holds whatever was built
 		' before any error.
@@ -327,7 +327,7 @@ Public Class cRichText
 					 RtfAddSymbol("pgnucrm", 1, True, DalreliaRTF.eRtfClass.kwdProperty, 24), _
 					 RtfAddSymbol("pgnlcrm", 2, True, DalreliaRTF.eRtfClass.kwdProperty, 24), _
 					 RtfAddSymbol("pgnucltr", 3, True, DalreliaRTF.eRtfClass.kwdProperty, 24), _
-					 RtfAddSymbol("pgnlcltr", 4, True, DalreliaRTF.eRtfClass.kwdSpecial, 24), _
+					 RtfAddSymbol("pgnlcltr", 4, True, DalreliaRTF.eRtfClass.kwdProperty, 24), _
 					 RtfAddSymbol("pard", 0, True, DalreliaRTF.eRtfClass.kwdProperty, 28), _
 					 RtfAddSymbol("qc", 2, True, DalreliaRTF.eRtfClass.kwdProperty, 27), _
 					 RtfAddSymbol("ql", 0, True, DalreliaRTF.eRtfClass.kwdProperty, 27), _
@@ -346,8 +346,8 @@ Public Class cRichText
 					 RtfAddSymbol(Hex(10), 0, False, DalreliaRTF.eRtfClass.kwdCharacter, 10), _
 					 RtfAddSymbol(Hex(13), 0, False, DalreliaRTF.eRtfClass.kwdCharacter, 10), _
 					 RtfAddSymbol("tab", 0, False, DalreliaRTF.eRtfClass.kwdCharacter, 9), _
-					 RtfAddSymbol("ldblquote", 0, False, DalreliaRTF.eRtfClass.kwdCharacter, Val(""""c)), _
-					 RtfAddSymbol("rdblquote", 0, False, DalreliaRTF.eRtfClass.kwdCharacter, Val(""""c)), _
+					 RtfAddSymbol("ldblquote", 0, False, DalreliaRTF.eRtfClass.kwdCharacter, AscW(""""c)), _
+					 RtfAddSymbol("rdblquote", 0, False, DalreliaRTF.eRtfClass.kwdCharacter, AscW(""""c)), _
 					 RtfAddSymbol("bin", 0, False, DalreliaRTF.eRtfClass.kwdSpecial, 0), _
 					 RtfAddSymbol("*", 0, False, DalreliaRTF.eRtfClass.kwdSpecial, 2), _
 					 RtfAddSymbol("'", 0, False, DalreliaRTF.eRtfClass.kwdSpecial, 1), _
@@ -384,9 +384,9 @@ Public Class cRichText
 					 RtfAddSymbol("title", 0, False, DalreliaRTF.eRtfClass.kwdDestination, 3), _
 					 RtfAddSymbol("txe", 0, False, DalreliaRTF.eRtfClass.kwdDestination, 3), _
 					 RtfAddSymbol("xe", 0, False, DalreliaRTF.eRtfClass.kwdDestination, 3), _
-					 RtfAddSymbol("{", 0, False, DalreliaRTF.eRtfClass.kwdCharacter, Val("{")), _
-					 RtfAddSymbol("}", 0, False, DalreliaRTF.eRtfClass.kwdCharacter, Val("}")), _
-					 RtfAddSymbol("\\", 0, False, DalreliaRTF.eRtfClass.kwdCharacter, Val("\\"))}
+					 RtfAddSymbol("{", 0, False, DalreliaRTF.eRtfClass.kwdCharacter, AscW("{"c)), _
+					 RtfAddSymbol("}", 0, False, DalreliaRTF.eRtfClass.kwdCharacter, AscW("}"c)), _
+					 RtfAddSymbol("\", 0, False, DalreliaRTF.eRtfClass.kwdCharacter, AscW("\"c))}
 		iMaxSymbols = rtfSymbols.Length
 	End Sub
 	Public ReadOnly Property RtfLines As colRichTextLines
@@ -463,6 +463,7 @@ Public Class cRichText
 						lError = RtfGroupSave()
 						If lError <> DalreliaRTF.eRtfError.OK Then Return lError
 					Case "}"
+						If mRtfBlockWritingText Then rtfBlockSave()
 						lError = RtfGroupRestore()
 						If lError <> DalreliaRTF.eRtfError.OK Then Return lError
 					Case "\"
