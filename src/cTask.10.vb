@@ -196,14 +196,14 @@ Partial Public Class cTask
     'early duration
     Public ReadOnly Property EarlyDuration() As Integer
         Get
-            EarlyDuration = VB.DateAndTime.DateDiff("d", mEarlyFinish, mEarlyStart)
+            EarlyDuration = VB.DateAndTime.DateDiff("d", mEarlyStart, mEarlyFinish)
         End Get
     End Property
 
     'late duration
     Public ReadOnly Property LateDuration() As Integer
         Get
-            LateDuration = VB.DateAndTime.DateDiff("d", mLateFinish, mLateStart)
+            LateDuration = VB.DateAndTime.DateDiff("d", mLateStart, mLateFinish)
         End Get
     End Property
 
@@ -273,7 +273,7 @@ Partial Public Class cTask
     End Sub
 
     Public Sub SetCriticalFloat()
-        If mLateFinish > Date.MinValue And mEarlyStart < Date.MaxValue Then
+        If mCriticalLateFinish > Date.MinValue And mCriticalEarlyStart < Date.MaxValue Then
             ' This writes into mCriticalSlack, shared with SetCriticalSlack. For example, 9 days
             ' from critical early start to critical late finish, less a 7-day duration, gives 2.
             Dim lDays As Integer = mCriticalLateFinish.Subtract(mCriticalEarlyStart).Days
@@ -307,10 +307,10 @@ Partial Public Class cTask
                     DateOverlap = True
                 Else
                     If mProperties.ForceNewRowOnConnectedTaskNoRelation Then
-                        ' The other finish already includes the gap, and the gap is added again
-                        ' here plus one day. A related task at that position keeps the default of
+                        ' The day after the other task's raw finish plus the gap counts as
+                        ' connected. A related task at that position keeps the default of
                         ' False.
-                        If lStart = lTaskFinish.Date.AddDays(1 + pDalreliaTasksDateMinGap) Then
+                        If lStart = .Finish.Date.AddDays(1 + pDalreliaTasksDateMinGap) Then
                             If Not RelatedTask(oTask) Then
                                 DateOverlap = True
                             End If
