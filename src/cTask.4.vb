@@ -174,7 +174,7 @@ Partial Public Class cTask
         mName = pName
         Properties = pProperties
 
-        mTaskNotes = New colTextBoxes(mProject)
+        mTaskNotes = New colTextBoxes(pProject)
 
         Me.TaskCalendar = pProperties.ClassCalendar
         mPropertiesMileStone = mProperties.MileStoneDefault
@@ -323,15 +323,15 @@ Partial Public Class cTask
     End Property
 
     ''' <summary>
-    ''' This requires a chart row and a band. RemoveTaskFromOwningChartRow with an argument does not
-    ''' check for Nothing, and mBand is used directly. Links are removed first, while both sides of
+    ''' This requires a band, and mBand is used directly. A task with no chart row is allowed.
+    ''' Links are removed first, while both sides of
     ''' each link are still reachable.
     ''' </summary>
     Public Sub Delete(ByVal pProject As cDalreliaProject)
 
         Me.DeleteLinks(pProject)
         Me.RemoveTaskNoteFromChart()
-        RemoveTaskFromOwningChartRow(mChartRow)
+        RemoveTaskFromOwningChartRow()
         mResourceAssignments.Remove(Me)
         mBand.TaskRemove(Me, True)
         pProject.Tasks.Remove(Me, False)
