@@ -718,6 +718,7 @@ Partial Public Class cTask
                     ' example 3 days for a value 3 days before SpanStart.
                     If mStartDay Is Nothing Then  ' Trap for occurances when there are span errors (invalid new start date etc)
                         If pValue < .SpanStart Then .InsertDays(mProject, (.SpanStart - pValue).Days)
+                        mStartDay = .Day(pValue)
                     End If
                 End With
             End If
