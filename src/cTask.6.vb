@@ -811,6 +811,8 @@ Partial Public Class cTask
                         pG.DrawLine(Pens.Orange, mHidSpcPosX, pYStart + HidSectioWidth2, mHidSpcPosX + HidSectioWidth, pYStart + HidSectioWidth2)
                         pG.DrawString(HidSpcText, mFont, mBrush, mHidSpcPosX + HidSectioWidth, pYStart + HidSectioWidth)
                     Next
+                    mFont.Dispose()
+                    mPen.Dispose()
                 End If
             End If
         End If
