@@ -208,6 +208,7 @@ Partial Public Class cTask
         ' that fall within the band setting dates, the points at which the band dates change will change!
         mBand = pNewBand
         pNewBand.TaskAdd(Me, True)
+        Return True
 
     End Function
     ''' <summary>
