@@ -46,7 +46,7 @@ Partial Public Class cTask
             ' The lookup below only finds days inside the span, so the span is grown first. The
             ' chart is redrawn only when AddWorkDays reports that it added days.
             If pStart > msProjSpan.SpanEnd Then
-                If msProjSpan.AddWorkDays(mProject, msCalendarZid, 30) Then
+                If msProjSpan.AddWorkDays(mProject, msCalendarZid, Math.Max(30, CInt(DateDiff(DateInterval.Day, msProjSpan.SpanEnd, pStart)))) Then
                     mProject.ProjChart.pbxCalendarRefresh()
                     mProject.ProjChart.pbxChartRefresh()
                 End If
@@ -69,6 +69,7 @@ Partial Public Class cTask
             'remaining between start and first day working complete.
             'If msProjSpan.Day(pStart) does not return a project day, the following code does not work
             msDay = msProjSpan.Day(pStart)
+            If msDay IsNot Nothing Then msEndDate = msDay.DayDate
             ' msTimeRemaining starts at zero and counts working minutes accumulated, the start day
             ' included in full. Non-working days add nothing, so the loop can only stop on a
             ' working day.
@@ -219,11 +220,12 @@ Partial Public Class cTask
                 End If
 
                 If msTimeRemaining >= msTimeRequired Then Exit Do
+                msEndDate = msDay.DayDate
                 msDay = msProjSpan.NextDayFromDay(msDay)
                 If msDay Is Nothing Then
                     'SS Library 3.3.53.57 Add more days to the array if required.
                     msProjSpan.AddWorkDays(pProject, msCalendarZid, 30)
-                    msDay = msProjSpan.NextDayFromDay(msDay)
+                    msDay = msProjSpan.NextDayFromDate(msEndDate)
                     pProject.ProjChart.pbxCalendarRefresh()
                     pProject.ProjChart.pbxChartRefresh()
                 End If
@@ -266,6 +268,7 @@ Partial Public Class cTask
             Dim msCalendarZid As Integer
             Dim msDurationRequired As Long
             Dim msDurationWorked As Long
+            Dim msLastDate As Date
 
             On Error GoTo ErrorHandler
 
@@ -306,11 +309,12 @@ Partial Public Class cTask
                 End If
 
                 If msDurationWorked >= msDurationRequired Then Exit Do
+                msLastDate = msDay.DayDate
                 msDay = msProjSpan.PrevDayFromDay(msDay)
                 If msDay Is Nothing Then
                     'SS Library 3.3.53.57 Add more days to the array if required.
                     msProjSpan.InsertWorkDays(mProject, msCalendarZid, 30)
-                    msDay = msProjSpan.PrevDayFromDay(msProjSpan.Day(pFinish))
+                    msDay = msProjSpan.PrevDayFromDay(msProjSpan.Day(msLastDate))
                 End If
             Loop
             msProjSpan = Nothing
