@@ -648,7 +648,11 @@ ErrHandler:
         '* Must be a start-to-start relationship so calculate based on Starting time.
 
         '* Calc the prelim earliest finish
-        lCriticalLateStart = lPrelimLF.AddDays(lDuration - 1)
+        If lPrelimLF < Date.MaxValue Then
+            lCriticalLateStart = lPrelimLF.AddDays(lDuration - 1)
+        Else
+            lCriticalLateStart = Date.MaxValue
+        End If
         ' The finish is padded to 23:59:59, so a finish on the same day as pLFp compares equal to
         ' an end-of-day bound and does not win over it.
         If lCriticalLateStart.TimeOfDay < #11:59:59 PM#.TimeOfDay Then lCriticalLateStart = lCriticalLateStart.Date.Add(#11:59:59 PM#.TimeOfDay)
