@@ -574,9 +574,9 @@ Imports Dalrelia.DalreliaGeneral
         mDisplayFinishDay = mFinishDay
 
         mDisplayProperties = mProperties
-        mPropertiesID = mProperties.ID
-        mBandID = mBand.ID
-        mChartRowID = mChartRow.ID
+        If Not mProperties Is Nothing Then mPropertiesID = mProperties.ID
+        If Not mBand Is Nothing Then mBandID = mBand.ID
+        If Not mChartRow Is Nothing Then mChartRowID = mChartRow.ID
 
         ' A task saved without a GUID gets a new one. Until it is saved again, each load of the
         ' same file gives it a different GUID.
