@@ -1621,7 +1621,7 @@ Imports System.Runtime.Serialization
                 mTextDeltaXLoc = CInt(CSng(mTextRect.X - mStartDay.XCenterDisplayPixels(CInt(mProject.mChartStartXOffset))))
             End If
             If mStartRow IsNot Nothing Then
-                mTextDeltaYLoc = CInt(CSng(mTextRect.Y - mStartRow.DisplayRowCenter + mPropertiesTextBox.NameOffsetYPixels - mProject.mChartStartYOffset))
+                mTextDeltaYLoc = CInt(CSng(mTextRect.Y - mStartRow.DisplayRowCenter - mProject.mChartStartYOffset))
             End If
         End If
     End Sub
@@ -3158,7 +3158,7 @@ Imports System.Runtime.Serialization
                 CopyDefaultNoteProperties(mProject.Properties.NotesDefaultChart)        ' First copy the default task properties to the task properties not contained in text note
                 InitializeResourceLegend()
             Case DalreliaGeneral.eNoteType.ResourceName
-                CopyDefaultNoteProperties(mMarkerLine.Properties.NotesDefaultResource)        ' First copy the default task properties to the task properties not contained in text note
+                CopyDefaultNoteProperties(mTask.Properties.NotesDefaultResource)        ' First copy the default task properties to the task properties not contained in text note
         End Select
         ' Rebuilt after the copy so the pens and brushes match the new colors.
         ResetPensAndBrushes()
