@@ -16,7 +16,7 @@ Imports System.IO
         Dim iProjUser As cUserForProject = pProjectUsers.UserWithName(pUsername)
         If iProjUser IsNot Nothing Then
             Dim lBandUser As New cUserOfBand(iProjUser, eUserRoles.EditAll)
-            mUsers.Add(iProjUser.globalID, lBandUser)
+            If Not mUsers.ContainsKey(iProjUser.globalID) Then mUsers.Add(iProjUser.globalID, lBandUser)
             Return True
         Else
             Return False
@@ -28,8 +28,12 @@ Imports System.IO
         Try
 
             pBF.Write(CByte(63))
-            If mUsers.Count > 0 Then
-                pBF.Write(mUsers.Count)
+            Dim lSaveCount As Integer = 0
+            For Each iUser As cUserOfBand In mUserList
+                If iUser.ProjectUser IsNot Nothing Then lSaveCount += 1
+            Next
+            If lSaveCount > 0 Then
+                pBF.Write(lSaveCount)
                 For Each iUser As cUserOfBand In mUserList
                     If Not iUser.Save(pBF) Then
                         Return False
@@ -154,7 +158,7 @@ Imports System.IO
             End Select
             If lIndex < lLastIndex Then lText &= ", "
             lNameSize = pG.MeasureString(lText, pFont)
-            lBrush.Color = Color.Black
+            lBrush.Color = pBrush.Color
             pG.DrawString(lText, pFont, lBrush, lX, pY)
             If lIndex < lLastIndex Then
                 lIndex += 1
@@ -626,6 +630,8 @@ End Class
         With lUser
             .ProjectUser = ProjectUser
             .BandEditRole = BandEditRole
+            .ProjectUserGUID = ProjectUserGUID
+            .HasBandCheckedOut = HasBandCheckedOut
         End With
         Return lUser
     End Function
