@@ -286,8 +286,8 @@ End Class
             If Not lToolBar Is Nothing Then
                 If lToolBar.IsVisible Then
                     pToolStrip.Location = lToolBar.Location
-                    pToolStrip.Visible = lToolBar.IsVisible
                 End If
+                pToolStrip.Visible = lToolBar.IsVisible
             End If
 
 
