@@ -53,12 +53,13 @@ Public Class colWorkTimeBlocks
             If DayReadCode = 36 Then
                 mID = .ReadInt64()
                 ' The stored counter is read only to keep the stream position and is then dropped.
-                ' From here mMaxID rises only when Add numbers a block loaded with ID 0.
+                ' From here Add raises mMaxID to the highest block ID it is given.
                 mMaxID = .ReadInt64() : mMaxID = 0
                 mClonedFromID = .ReadInt64()
                 mName = MainModule.LoadString(pBF)
                 Dim pCount As Integer = pBF.ReadInt32
-                ' With a count of zero, Load returns without reading a trailing check value.
+                ' Save writes a count of zero as an 8-byte long, so its other four bytes come before
+                ' the trailing check value.
                 If pCount > 0 Then
                     For Indx As Integer = 1 To pCount
                         Dim newWorkTimeBlock As New cWorkTimeBlock
@@ -85,6 +86,13 @@ Public Class colWorkTimeBlocks
                     End If
                 Else
                     If DebugLevel1 > 2 Then LogMessage(LogFileName, "Loaded colWorkDayTimes: No Time Blocks")
+                    .ReadInt32()
+                    If pProject.sLoadFileVersion.Build >= 126 Then
+                        If .ReadInt32 <> 1035 Then
+                            MsgBox("Error Reading WorkTimeBlock Collection Record")
+                            Return False
+                        End If
+                    End If
                     Return True
                 End If
             Else
@@ -158,6 +166,7 @@ Public Class colWorkTimeBlocks
             mMaxID += 1
             Value.ID = mMaxID
         End If
+        If Value.ID > mMaxID Then mMaxID = Value.ID
         Try
             mWorkTimeBlocks.Add(Value.ID, Value)
         Catch ex As Exception
@@ -313,7 +322,7 @@ Public Class colWorkTimeBlocks
                     End If
                 Else
                     If EndTime < de.EndTimeSpan Then
-                        Accum += EndTime.Subtract(de.StartTimeSpan)
+                        If EndTime > de.StartTimeSpan Then Accum += EndTime.Subtract(de.StartTimeSpan)
                         Exit For
                     Else
                         Accum += de.TimeWorking
@@ -411,10 +420,10 @@ Public Class colWorkTimeBlocks
             Dim BlockDuration As TimeSpan = pWorkDuration
             Dim lastWTB As cWorkTimeBlock = Nothing
             For Each de In mWorkTimeList
-                If de.SecondsWorking >= BlockDuration.Seconds Then
-                    Return de.StartTimeSpan + pWorkDuration
+                If de.SecondsWorking >= BlockDuration.TotalSeconds Then
+                    Return de.StartTimeSpan + BlockDuration
                 Else
-                    BlockDuration.Subtract(de.TimeWorking)
+                    BlockDuration = BlockDuration.Subtract(de.TimeWorking)
                     lastWTB = de
                 End If
             Next de
@@ -433,10 +442,10 @@ Public Class colWorkTimeBlocks
             Dim BlockDuration As TimeSpan = pWorkDuration
             Dim lastWTB As cWorkTimeBlock = Nothing
             For Each de In mWorkTimeList
-                If de.MinutesWorking >= BlockDuration.Minutes Then
-                    Return de.StartTimeSpan + pWorkDuration
+                If de.MinutesWorking >= BlockDuration.TotalMinutes Then
+                    Return de.StartTimeSpan + BlockDuration
                 Else
-                    BlockDuration.Subtract(de.TimeWorking)
+                    BlockDuration = BlockDuration.Subtract(de.TimeWorking)
                     lastWTB = de
                 End If
             Next de
@@ -453,10 +462,10 @@ Public Class colWorkTimeBlocks
             Dim BlockDuration As TimeSpan = pWorkDuration
             Dim lastWTB As cWorkTimeBlock = Nothing
             For Each de In mWorkTimeList
-                If de.HoursWorking >= BlockDuration.Hours Then
-                    Return de.StartTimeSpan + pWorkDuration
+                If de.HoursWorking >= BlockDuration.TotalHours Then
+                    Return de.StartTimeSpan + BlockDuration
                 Else
-                    BlockDuration.Subtract(de.TimeWorking)
+                    BlockDuration = BlockDuration.Subtract(de.TimeWorking)
                     lastWTB = de
                 End If
             Next de
@@ -547,6 +556,7 @@ Public Class cProcessSpan
             mStartDate = Nothing
             mStopDate = Nothing
         End If
+        ofSPS.Dispose()
         ofSPS = Nothing
     End Sub
 End Class
