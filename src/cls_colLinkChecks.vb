@@ -92,6 +92,7 @@ Public Class colLinkChecks
         End Get
         Set(ByVal value As SortedList(Of Long, cLinkCheck))
             mLinkChecks = value
+            mLinkCheckList = mLinkChecks.Values
         End Set
     End Property
 
