@@ -139,6 +139,7 @@
             Dim pBF As New IO.BinaryWriter(lFile)
             If Not Save(pBF) Then
                 If DebugLevel1 > 2 Then LogMessage(LogFileName, "Save SearchCodes - Invalid Record")
+                lFile.Close()
                 Return ""
             End If
             lFile.Close()
