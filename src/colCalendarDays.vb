@@ -60,6 +60,7 @@ Imports System.Diagnostics
         End Get
         Set(ByVal Value As SortedList(Of Date, cCalendarDay))
             mDays = Value
+            mDayList = mDays.Values
         End Set
     End Property
 
