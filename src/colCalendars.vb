@@ -149,6 +149,7 @@ Imports System.IO
         If Value.ID = 0 Then
             Value.ID = GetUniqueID()
         End If
+        If Value.ID > mMaxID Then mMaxID = Value.ID
 
         If mCalendars.Count = 0 Then Value.IsDefaultCalendar = True : mDefaultCalendarIndex = 0
 
@@ -175,6 +176,7 @@ Imports System.IO
         With Value
             'If already present Remove first
             If ContainsGUID(.gID) Then
+                .ID = ItemGUIDof(.gID).ID
                 Remove(Value)
             Else
                 .ID = 0
@@ -410,7 +412,7 @@ Imports System.IO
             lCalendar.IsDefaultCalendar = False
             If lCalendar.globalID = pCalendar.globalID Then
                 lCalendar.IsDefaultCalendar = True
-                mDefaultCalendarIndex = pCalendar.ID
+                mDefaultCalendarIndex = mCalendarList.IndexOf(lCalendar)
             End If
         Next
 
@@ -420,7 +422,7 @@ Imports System.IO
         Get
             ' Zero falls back to the first calendar in ID order.
             If mDefaultCalendarIndex > 0 Then
-                Return Me.ItemIndexOf(mDefaultCalendarIndex)
+                Return Me.ItemIndexOf(mDefaultCalendarIndex + 1)
             Else
                 Return FirstCalendar
             End If
