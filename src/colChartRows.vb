@@ -497,7 +497,7 @@ Imports System.Runtime.Serialization
             ' screen path passes pBottomOfChart as given.
             Dim vEndOfChart As Single = mProject.mChartStartRow.DisplayRowTop + pBottomOfChart
             For Each vRow In mChartRowList
-                Dim vRowDisplayed As Boolean
+                Dim vRowDisplayed As Boolean = False
 
                 If MainModule.sPrinting Then
                     If vRow.ChartRowNumber >= pStartRowNumber And vRow.ChartRowNumber <= pEndRowNumber Then
@@ -813,7 +813,7 @@ Imports System.Runtime.Serialization
                     If vRow.ID >= vPrevID Then Return vLastDisplayRow
                     vLastDisplayRow = vRow
                 Next vRow
-                Return Nothing
+                Return vLastDisplayRow
             End If
         Else
             Return Nothing
@@ -1057,6 +1057,11 @@ Imports System.Runtime.Serialization
             End If
         Next vRowNumberAfter
 
+        If vNextEmptyRow Is Nothing = False AndAlso (vNextEmptyRow.Bands.Count > 0 Or vNextEmptyRow.Tasks.Count > 0) Then
+            AddRows(10)
+            vNextEmptyRow = FirstEmptyRow(vFirstRow)
+        End If
+
         Return vNextEmptyRow
     End Function
 
@@ -1102,7 +1107,7 @@ Imports System.Runtime.Serialization
         End If
 
 
-        vFrom = pRowStart
+        vFrom = If(vDirection, pRowEnd, pRowStart)
         Do Until vFrom = vTo
             If vFrom.Drawn Then
                 vPrintedRows += 1
@@ -1703,6 +1708,7 @@ Imports System.Runtime.Serialization
             pPrintedRowsFrom += 1
 
             Do While pPrintedRowsFrom < 0
+                If vCRow Is Nothing Then Exit Do
                 vCRow = PrevRow(vCRow)
                 If vCRow Is Nothing Then Exit Do
                 If vCRow.Drawn Then
