@@ -76,13 +76,11 @@ Imports System.Runtime.Serialization
 
                     mClonedFromID = .ReadInt64
                     mMaxID = .ReadInt64
-                    ' The stored value is read to keep the stream aligned, then discarded.
-                    mMaxID = 0
                     Dim lHolidayCount As Integer = .ReadInt32
-                    ' The list is cleared only when the record holds holidays, so a count of zero
-                    ' keeps whatever was already here.
+                    ' The list is cleared before the holidays are read, so a count of zero
+                    ' leaves it empty.
+                    mHolidays.Clear()
                     If lHolidayCount > 0 Then
-                        mHolidays.Clear()
                         For i As Integer = 1 To lHolidayCount
                             Dim lHoliday As New cHoliday
                             If lHoliday.Load(pProject, pBF) = True Then
@@ -90,6 +88,7 @@ Imports System.Runtime.Serialization
                                 ' stored IDs are kept as loaded. A repeated date throws and makes
                                 ' Load return False.
                                 mHolidays.Add(lHoliday.HolidayDate, lHoliday)
+                                If lHoliday.ID > mMaxID Then mMaxID = lHoliday.ID
                             Else
                                 Return False
                             End If
@@ -141,6 +140,7 @@ Imports System.Runtime.Serialization
             Dim lBF As New IO.BinaryWriter(lFile)
             If Save(lBF) = False Then
                 If DebugLevel1 > 2 Then LogMessage(LogFileName, "Save Holidays - Invalid Record")
+                lFile.Close()
                 Return ""
             End If
             lFile.Close()
