@@ -178,6 +178,7 @@ Public Class colImages
         If Value.ID = 0 Then
             Value.ID = GetUniqueID()
         End If
+        If Value.ID > mMaxID Then mMaxID = Value.ID
         Try
             Me.mImages.Add(Value.ID, Value)
 
@@ -195,7 +196,9 @@ Public Class colImages
     Public Overloads Function AddByGUID(ByRef Value As cImage) As Integer
         With Value
             If Me.ContainsGUID(.gID) Then
-                Me.Remove(Value)
+                Dim lOld As cImage = Me.ItemGUIDof(.gID)
+                Me.Remove(lOld)
+                .ID = lOld.ID
             Else
                 .ID = 0
             End If
