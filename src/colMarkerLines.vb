@@ -112,7 +112,7 @@ Imports System.Runtime.Serialization
             Dim lV As Byte = pBF.ReadByte
             If lV = 17 Then
 
-                mID = pBF.ReadInt64
+                mPropertiesID = pBF.ReadInt64
 
                 Dim lNum As Integer = pBF.ReadInt32
                 If lNum > 0 Then
