@@ -119,7 +119,7 @@ Imports System.Runtime.Serialization
         Set(value As SortedList(Of String, cNoWorkDay))
             ' Replacing the collection rebinds the list view and recounts the working days.
             mNoWorkDays = value
-            mNoWorkDayList = mNoWorkDays.Values
+            mNoWorkDayList = If(value Is Nothing, Nothing, mNoWorkDays.Values)
             mWorkDaysPerWeek = 0
             If Not value Is Nothing Then
                 For Each lNWD As cNoWorkDay In mNoWorkDayList
