@@ -247,9 +247,9 @@ End Class
         For Each pz As cPrintZone In mPrintZoneList
             pz.ResetCollectionsAfterLoad(pProject, pRows, pBands, pTasks, pcolProperties)
         Next
-        ' The shared counter is set from this collection's zone count, so the next constructed
+        ' The shared counter is raised to at least this collection's ID, so the next constructed
         ' collection continues from there.
-        sTotalPrintZoneCollections = mPrintZones.Count
+        If mID > sTotalPrintZoneCollections Then sTotalPrintZoneCollections = mID
 
         SetBrushes()
 
