@@ -116,7 +116,7 @@ Public Class colProperties
 
     Public Sub SetDalreliaVersionNumber(ByVal pVersion As Version)
         For Each lProperties In mPropertiesList
-            lProperties.DalreliaVersionNumber = My.Application.Info.Version
+            lProperties.DalreliaVersionNumber = pVersion
         Next
     End Sub
 
@@ -132,9 +132,10 @@ Public Class colProperties
                 pBF.Write(CByte(24)) ' ID Code for the beginning of a PropertiesCollection
                 pBF.Write(mcolProperties.Count)
                 For Each lClass In mPropertiesList
-                    ' A set that fails to save is only logged, and the loop goes on with the rest.
+                    ' A set that fails to save is logged, and the collection save stops and returns False.
                     If Not lClass.Save(pBF) Then
                         If DebugLevel1 > 2 Then LogMessage(LogFileName, "Save PropertyCollection - Error Saving Property:" & lClass.ID.ToString)
+                        Return False
                     End If
                 Next
                 If DebugLevel1 > 5 Then LogMessage(LogFileName, "Saved PropertyCollection")
@@ -244,7 +245,8 @@ Public Class colProperties
         ' A set whose gID is not already here gets a fresh ID, so it cannot collide with an
         ' existing key.
         If ContainsGUID(lValue.gID) Then
-            Remove(Value)
+            lValue.ID = ItemGUIDof(lValue.gID).ID
+            Remove(lValue)
         Else
             lValue.ID = 0
         End If
@@ -321,6 +323,7 @@ Public Class colProperties
         End Get
         Set(ByVal value As SortedList(Of Long, cProperties))
             mcolProperties = value
+            mPropertiesList = mcolProperties.Values
         End Set
     End Property
 
