@@ -109,9 +109,9 @@ Public Class colRelationships
             mProject = pProject
             lRecordType = .ReadByte
             If lRecordType = 14 Then 'valid rec
-                ' mMaxID is read only to keep the reader aligned with Save, then reset. Keys
-                ' assigned after a load count from 1 again.
-                mID = .ReadInt64 : mMaxID = .ReadInt64 : mMaxID = 0 : mClonedFromID = .ReadInt64
+                ' mMaxID is restored, so keys assigned after a load continue from the saved
+                ' value.
+                mID = .ReadInt64 : mMaxID = .ReadInt64 : mClonedFromID = .ReadInt64
                 mName = LoadString(pBF)
                 mHighlightSelectedTaskLinks = .ReadBoolean
                 lCount = .ReadInt32
@@ -443,21 +443,23 @@ Public Class colRelationships
         Dim lRel As cRelationship = Value
         ' Example: pred "12", succ "34" and mMaxID going from 4 to 5 gives "12:34:5".
         If lRel.ID = "" Then 'if the ID has not been previously assiged 
-            mMaxID += 1
-            lRel.ID = lRel.Predecessor.IDstr & ":" & lRel.Successor.IDstr & ":" & CStr(mMaxID)
+            Do
+                mMaxID += 1
+                lRel.ID = lRel.Predecessor.IDstr & ":" & lRel.Successor.IDstr & ":" & CStr(mMaxID)
+            Loop While mRelationships.ContainsKey(lRel.ID)
         End If
 
         ' An entry with the same key is removed first so the key index keeps one link per key.
         If mRelationships.ContainsKey(lRel.ID) Then
-            Remove(Value)
+            Remove(mRelationships(lRel.ID))
         End If
         If lRel.gID.ToString = Guid.Empty.ToString Then
             lRel.gID = Guid.NewGuid
         End If
         ' Returns "" when either SortedList.Add throws, e.g. on a globalID already indexed.
         Try
-            mRelationships.Add(lRel.ID, Value)
             mRelationshipsGUID.Add(lRel.globalID, Value)
+            mRelationships.Add(lRel.ID, Value)
         Catch ex As Exception
             Debug.Print("colRelationships:Add {0}: {1}", lRel.ID, ex.Message)
             Return "" 'ID Not found.
@@ -724,10 +726,12 @@ Public Class colRelationships
                                                 , lProjDisplayHideTaskSearchUnSelected, lProjDisplayLinksFSLimit)
                     Catch ex As Exception
                         ' Once the user answers Ignore, later failures in this pass are skipped
-                        ' without a message. In every case the loop goes on to the next link.
+                        ' without a message. An Abort answer ends the pass; otherwise the loop
+                        ' goes on to the next link.
                         If Not (lAbort) Then
                             Dim lUserResponse = MsgBox("Error in Relationship Draw - Pred:" & lRel.PredecessorID & " Succ:" & lRel.SuccessorID & vbCrLf & ex.Message, MsgBoxStyle.Critical Or MsgBoxStyle.AbortRetryIgnore Or MsgBoxStyle.Question)
                             If lUserResponse = MsgBoxResult.Ignore Then lAbort = True
+                            If lUserResponse = MsgBoxResult.Abort Then Exit For
                         End If
                     End Try
 
@@ -796,10 +800,15 @@ Public Class colRelationships
                         cRelationship.sBrushLinkLine.Color = .LinkLineStyle.LineColor
                     End If
 
-                    cRelationship.sPenLinkHandle.Color = .LinkLineStyle.LineColor
-                    cRelationship.sPenLinkHandle.Width = CInt(.LinkLineStyle.LineWidthPixels)
+                    If cRelationship.sPenLinkHandle Is Nothing Then
+                        cRelationship.sPenLinkHandle = New Pen(.LinkLineStyle.LineColor, CInt(.LinkLineStyle.LineWidthPixels))
+                    Else
+                        cRelationship.sPenLinkHandle.Color = .LinkLineStyle.LineColor
+                        cRelationship.sPenLinkHandle.Width = CInt(.LinkLineStyle.LineWidthPixels)
+                    End If
                     ' Clone gives the offset line its own pen, so the width, cap and dash set
                     ' below do not change sPenLinkLine.
+                    If cRelationship.sPenLinkLineOffset IsNot Nothing Then cRelationship.sPenLinkLineOffset.Dispose()
                     cRelationship.sPenLinkLineOffset = CType(.LinkLineStyle.LinePen.Clone, Pen)
                     cRelationship.sPenLinkLineOffset.Width = .LinkLineStyle.LinePen.Width * 2
                     cRelationship.sPenLinkLineOffset.EndCap = LineCap.Round
@@ -830,6 +839,7 @@ Public Class colRelationships
                     End If
                     ' Cloned for the same reason as in the print branch: the offset pen's changes
                     ' must not reach sPenLinkLine.
+                    If cRelationship.sPenLinkLineOffset IsNot Nothing Then cRelationship.sPenLinkLineOffset.Dispose()
                     cRelationship.sPenLinkLineOffset = CType(.LinkLineStyle.LinePen.Clone, Pen)
                     cRelationship.sPenLinkLineOffset.Width = .LinkLineStyle.LinePen.Width * 2
                     cRelationship.sPenLinkLineOffset.EndCap = LineCap.Round
