@@ -313,7 +313,7 @@ Imports System.IO
         Get
             If pDay Is Nothing Then
                 Debug.Print("colResourceAssignedDays:IndexOfItem: pDay is Nothing")
-                Return Nothing
+                Return -1
             Else
                 Try
                     Return mDayList.IndexOf(pDay)
