@@ -438,12 +438,11 @@ Public Class colResourceAssignments
         Dim clsNewResourceAssignments As New colResourceAssignments(Me.mProject)
         With clsNewResourceAssignments
             .mActualCost = Me.mActualCost
-            .mBand = Me.mBand
-            .mBandID = Me.mBandID
+            .Resource = pResourceInNewProject
             .mEarnedValue = Me.mEarnedValue
             .mPlannedValue = Me.mPlannedValue
             .mProject = pNewProject
-            .mResourceAssignmentCollectionType = DalreliaGeneral.eResourceAssignmentCollectionType.ResourceAssignmentsForBand
+            .mResourceAssignmentCollectionType = DalreliaGeneral.eResourceAssignmentCollectionType.ResourceAssignmentsForResource
         End With
 
         Dim clsNewRA As cResourceAssignment
@@ -774,7 +773,10 @@ Public Class colResourceAssignments
     Public Sub DrawNames(pG As Graphics, pX As Single, pY As Single, pFont As Font, pBrush As SolidBrush)
         Dim RQ As Single
         Dim RC As Integer = 1
-        Dim Count As Integer = mResourceAssignments.Count
+        Dim Count As Integer = 0
+        For Each V As cResourceAssignment In mResourceAssignmentList
+            If (V.Resource IsNot Nothing AndAlso V.Resource.ViewResource = True) Then Count += 1
+        Next
         Dim clsResource As cResource
         Dim clsRA As cResourceAssignment
         Dim sizeString As SizeF
@@ -795,8 +797,8 @@ Public Class colResourceAssignments
                     If (RQ <> 1) Then
                         RName += RQ.ToString("(#.##)")
                     End If
-                    ' Count covers every assignment, shown or hidden, while RC advances only for
-                    ' drawn names.
+                    ' Count covers only shown assignments, and RC advances only for drawn
+                    ' names.
                     If (RC < Count) Then
                         RName += ","
                     End If
