@@ -365,6 +365,7 @@ Imports System.Runtime.Serialization
             mBW = New BinaryWriter(mFS)
             If Not Save(mBW) Then
                 If DebugLevel1 > 2 Then LogMessage(LogFileName, "Save Resources - Invalid Record")
+                mFS.Close()
                 Return ""
             End If
 
@@ -613,8 +614,8 @@ Imports System.Runtime.Serialization
                 End If
             End If
 
-            mCategories.Add(mAddCategory.ID, Value)
             mCategoriesGUID.Add(mAddCategory.globalID, Value)
+            mCategories.Add(mAddCategory.ID, Value)
             mProjectBase = mProject
             mProjectBase.sTotalCategories += 1
 
@@ -811,6 +812,7 @@ Imports System.Runtime.Serialization
     Public Sub DeleteCategories()
         Me.mCategories = New SortedList(Of Long, cResourceCategory)
         Me.mCategoryList = mCategories.Values
+        Me.mCategoriesGUID = New SortedList(Of String, cResourceCategory)
     End Sub
 
     ''' <summary>
