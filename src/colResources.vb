@@ -119,7 +119,7 @@ Imports System.Xml.Serialization
                 mTaskID = pBF.ReadInt64
                 ' Files from builds before 169 carry no band ID, and 0 means no band.
                 If pProject.sLoadFileVersion Is Nothing Then
-                    mBandID = 0
+                    mBandID = pBF.ReadInt64
                 ElseIf pProject.sLoadFileVersion.Build >= 169 Then
                     mBandID = pBF.ReadInt64
                 Else
@@ -280,12 +280,14 @@ Imports System.Xml.Serialization
                 If DebugLevel1 > 2 Then
                     LogMessage(LogFileName, "Save Resources - Invalid Record")
                 End If
+                pFS.Close()
                 Return ""
             End If
             If Not pCategories.Save(pBF) Then
                 If DebugLevel1 > 2 Then
                     LogMessage(LogFileName, "Save Resource Categories - Invalid Record")
                 End If
+                pFS.Close()
                 Return ""
             End If
             pFS.Close()
@@ -676,7 +678,8 @@ Imports System.Xml.Serialization
         Dim iCurrentCategoryID As Long = 0
         Dim iCategoryCount As Integer = 0
 
-        Dim pFont As New Font(New FontFamily("Arial"), 8, FontStyle.Regular)
+        Dim pFontFamily As New FontFamily("Arial")
+        Dim pFont As New Font(pFontFamily, 8, FontStyle.Regular)
         Dim iActualSummaryPixelsOffset As Integer = 0    ' distance to offset worked summary from top of display
         Dim iFoundResources As Integer = 0  ' resources found in array
         Dim iExtraRows As Integer = 0
@@ -722,6 +725,8 @@ Imports System.Xml.Serialization
             Else
                 iMaxRows = 0
                 Debug.Print("Error colResources.DrawSummary - mRowsToDraw=0")
+                pFont.Dispose()
+                pFontFamily.Dispose()
                 Exit Sub
             End If
 
@@ -897,6 +902,8 @@ Imports System.Xml.Serialization
             End If
         End With
         pBrushColor.Dispose()
+        pFont.Dispose()
+        pFontFamily.Dispose()
 
     End Sub
 
@@ -1144,7 +1151,8 @@ Imports System.Xml.Serialization
             h = pPboxHeight / iChartMaxCount
 
             ' define range markers
-            Dim pRangeMarkFont As New Font(New FontFamily("Arial"), 8, FontStyle.Regular)
+            Dim pRangeMarkFontFamily As New FontFamily("Arial")
+            Dim pRangeMarkFont As New Font(pRangeMarkFontFamily, 8, FontStyle.Regular)
             Dim pMarkDay As cCalendarDay
             Dim iBoxWidth As Integer = pPboxHeight   ' height of box
 
@@ -1177,6 +1185,8 @@ Imports System.Xml.Serialization
                 pG.DrawString(pStr, pRangeMarkFont, Brushes.Black, iLastDayMark, iRowLineTop - h)
             Next
             pMarkDay = Nothing
+            pRangeMarkFont.Dispose()
+            pRangeMarkFontFamily.Dispose()
 
 
             ' draw resource bar
@@ -1336,14 +1346,14 @@ Imports System.Xml.Serialization
         Next
     End Sub
     ''' <summary>
-    ''' IDs are cleared on the resource objects themselves, so any other collection still keyed by
+    ''' IDs are renumbered on the resource objects themselves, so any other collection still keyed by
     ''' an old ID no longer matches them.
     ''' </summary>
     Public Sub AddCollectionByGuidZeroID(ByVal pResources As colResources)
         If pResources Is Nothing Then Exit Sub
 
         For Each oItem As cResource In pResources.ResourceList
-            oItem.ID = 0
+            oItem.ID = GetUniqueID()
             AddGUID(oItem)
         Next
     End Sub
@@ -1389,6 +1399,10 @@ Imports System.Xml.Serialization
             If mResourcesGUID.ContainsKey(oItem.globalID) Then   ' check Guid first
                 Return 0
             End If
+            If oItem.ID > mProject.sMaxResourceID Then
+                mProject.sMaxResourceID = oItem.ID
+                mMaxID = oItem.ID
+            End If
             If mResources.ContainsKey(oItem.ID) Then
                 oExistingItem = mResources.Item(oItem.ID)
                 If oExistingItem IsNot Nothing Then
@@ -1417,7 +1431,8 @@ Imports System.Xml.Serialization
 
     End Function
     ''' <summary>
-    ''' Adds Value and returns the ID it ends up with, or 0 when an exception is caught. The
+    ''' Adds Value and returns the ID it ends up with, or 0 when an exception is caught or its
+    ''' globalID is already held by another entry. The
     ''' resource object itself may be renumbered, so a caller holding its old ID must read it again.
     ''' mProject must be set, because its counter is read before any check.
     ''' </summary>
@@ -1446,6 +1461,9 @@ Imports System.Xml.Serialization
                     ' from both indexes so Value takes its place.
                     If oExistingItem.globalID = oItem.globalID Then
                         Remove(Value)
+                        If mProjectResources Then
+                            mProject.sTotalResources -= 1
+                        End If
                     Else
                         ' An ID already used by a different resource is replaced, so loaded or
                         ' copied resources never overwrite an existing one.
@@ -1456,6 +1474,9 @@ Imports System.Xml.Serialization
                         End If
                     End If
                 End If
+            End If
+            If mResourcesGUID.ContainsKey(oItem.globalID) Then
+                Return 0
             End If
             mResources.Add(oItem.ID, Value)
             mResourcesGUID.Add(oItem.globalID, Value)
