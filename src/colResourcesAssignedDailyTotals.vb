@@ -119,6 +119,7 @@
         Get
             If pDay Is Nothing Then
                 Debug.Print("colResourceAssignedDays:IndexOfItem: pDay is Nothing")
+                Return -1
             Else
                 Try
                     Return mDayList.IndexOf(pDay)
