@@ -25,7 +25,11 @@ Partial Public Class colTasks
         lTaskNote = pClass.TaskNameDefault 'used as a template to build a new text box
         For Each lTask In mTaskList
             If lTask.Properties.Equals(pClass) Then 'this task points to the class in the root category collection passed in
-                lTask.TaskName.PropertiesNote = lTaskNote
+                If lTask.Milestone Then
+                    lTask.TaskName.PropertiesNote = pClass.MileStoneNameDefault
+                Else
+                    lTask.TaskName.PropertiesNote = lTaskNote
+                End If
                 lTask.TaskSpanChange = True
             End If
         Next
@@ -555,7 +559,6 @@ Partial Public Class colTasks
             If lTask.CopiedLinks.Count > 0 Then
                 lList.Add(lTask.CopiedLinks)
             End If
-            lList.Add(lTask.CopiedLinks)
         Next
         Return lList
     End Function
