@@ -286,8 +286,8 @@ Partial Public Class colTasks
                         End If
                     End If
                 End If
-                mTasks.Add(.ID, Value)
                 mTasksGUID.Add(.globalID, Value) 'Add to the GUID sortedList as well
+                mTasks.Add(.ID, Value)
                 ' The band's span is checked only after the task is in both lists.
                 If pResetBandSpan Then
                     If Not Value.Band Is Nothing Then
@@ -304,6 +304,7 @@ Partial Public Class colTasks
         End With
     End Function
     Public Function TaskRows() As Integer
+        If mTasks.Count = 0 Then Return 0
         Dim lMinRow As Integer = System.Int32.MaxValue
         Dim lMaxRow As Integer = System.Int32.MinValue
         For Each tsk As cTask In mTaskList
@@ -315,8 +316,8 @@ Partial Public Class colTasks
                 lMaxRow = taskRow
             End If
         Next
-        ' This gives the number of rows spanned; rows 3 to 7 give 5. With no tasks the sentinel
-        ' values remain and the subtraction overflows.
+        ' This gives the number of rows spanned; rows 3 to 7 give 5. With no tasks 0 is
+        ' returned above.
         Return lMaxRow - lMinRow + 1
     End Function
     Public Function GetFirstYTask() As cTask
