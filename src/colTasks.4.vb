@@ -304,6 +304,7 @@ Partial Public Class colTasks : Implements IComparer(Of String)
                     ' task's finish without asking.
                     If lCorrectAll And lFinish <> DateTime.MinValue Then
                         lStart = lFinish
+                        .ScheduledStart = lStart
                     Else
                         Dim lStartForm As New frmTaskInvalidGetData(mProject, lTask)
                         Dim lStartResult As DialogResult = lStartForm.ShowDialog()
@@ -323,6 +324,7 @@ Partial Public Class colTasks : Implements IComparer(Of String)
                     ' that start is itself valid.
                     If lCorrectAll And (lStart <> DateTime.MinValue And lStart <> DateTime.MaxValue) Then
                         lFinish = lStart
+                        .ScheduledFinish = lFinish
                     Else
                         Dim lFinishForm As New frmTaskInvalidGetData(mProject, lTask)
                         Dim lFinishResult As DialogResult = lFinishForm.ShowDialog()
