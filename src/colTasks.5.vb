@@ -559,7 +559,7 @@ Partial Public Class colTasks : Implements IComparer(Of String)
                             lUndoList.Add(.ID, .Start, .Finish, .ChartRow.ID)
                             .ImpactedTask = True
 
-                            Dim lDateStartEval As Date = Nothing
+                            Dim lDateStartEval As Date = lEarlyStart
                             If .ActualStart <> lEarlyStart Then 'Not Assigned
                                 If .LateFinish <> lZeroDate Then
                                     lDateStartEval = .WorkStartDateFromEndDateAndDuration(.LateFinish, .Duration)
