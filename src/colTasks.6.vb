@@ -26,6 +26,7 @@ Partial Public Class colTasks
         Next
     End Sub
     Public Sub CalculateEarlyStartsBeginningWithTaskSuccessorsUseImmedPreds(pStartTask As cTask)
+        Me.bCircularLoopError = False
         Me.EnforceIntegrityZeroFreeSlackIncludeImmedPreds(pStartTask, mProject.CriticalStartDay.DayDate)
     End Sub
 
@@ -115,13 +116,18 @@ Partial Public Class colTasks
 
     ''' <summary>
     ''' Frozen and user-restricted tasks are not flagged, but the walk still recurses into their
-    ''' successors. A successor shared by several chains is visited once per chain.
+    ''' successors. A successor shared by several chains is visited once per walk.
     ''' </summary>
     Public Sub EnforceIntegrityFlagForSuccessors()
+        Me.EnforceIntegrityFlagForSuccessors(New HashSet(Of Long))
+    End Sub
+
+    Private Sub EnforceIntegrityFlagForSuccessors(pVisited As HashSet(Of Long))
         For Each wTask As cTask In mTaskList
+            If Not pVisited.Add(wTask.ID) Then Continue For
             With wTask
                 If Not .Frozen And Not .UserRestricted Then .EnforcedIntegrityFlag = True
-                If .Successors.Count > 0 Then .Successors.EnforceIntegrityFlagForSuccessors()
+                If .Successors.Count > 0 Then .Successors.EnforceIntegrityFlagForSuccessors(pVisited)
             End With
         Next
     End Sub
