@@ -577,9 +577,9 @@ Partial Public Class colTasks
                         pFS_SS_Date = pStartDate.AddDays(pFlRelationship.LagDays)
 
                     ElseIf pFlRelationship.RelationShipType = eRelationType.StartToStart Then
-                        ' The SS date here is built from EarlyStart plus the lag, with no
+                        ' The SS date here is built from CriticalEarlyStart plus the lag, with no
                         ' adjustment for started or completed work.
-                        pFS_SS_Date = pTask.EarlyStart.AddDays(pFlRelationship.LagDays)
+                        pFS_SS_Date = pTask.CriticalEarlyStart.AddDays(pFlRelationship.LagDays)
                     Else
                         pFS_SS_Date = DateTime.MinValue
                     End If
