@@ -516,7 +516,7 @@ Partial Public Class colTasks
                                 ' The link is recorded before recursing, so the deeper call
                                 ' will not follow it again.
                                 pPathLinks.Add(lRelation.ID, lRelation)
-                                If lTask.Successors.HasCircularPathToSuccessor(pStartPredecessorID, lTask.ID, pPathLinks) Then
+                                If lTask.Successors.HasCircularPathToPredecessor(pStartPredecessorID, lTask.ID, pPathLinks) Then
                                     Return True
                                 End If
                             End If
@@ -589,11 +589,12 @@ Partial Public Class colTasks
         End If
         For Each lTask As cTask In mTaskList
             For Each lRelation As cRelationship In lTask.TaskRelationships.RelationsList
-                If lTask.Successors.IsPredecessorsCircular(pPathLinks, lRelation) Then
+                If lRelation.PredecessorID = lTask.ID AndAlso lTask.Successors.IsSuccessorCircular(pPathLinks, lRelation) Then
                     Return True
                 End If
             Next lRelation
         Next lTask
+        pPathLinks.Remove(pLink.ID)
         Return False
     End Function
 
