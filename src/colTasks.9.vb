@@ -35,10 +35,12 @@ Partial Public Class colTasks
                             Else
                                 ' An unfinished predecessor must finish on the working day before
                                 ' the successor's late start, taken from the predecessor's own
-                                ' calendar; possDate is only updated when such a day is found.
+                                ' calendar; a successor with no such day is skipped.
                                 ACalendarDay = pPredecessor.PrevDayFromDate(ATask.LateStart)
                                 If Not ACalendarDay Is Nothing Then
                                     possDate = ACalendarDay.DayDate
+                                Else
+                                    Continue For
                                 End If
                             End If
                             ' The lag is passed negated, so a positive lag moves the allowed
