@@ -204,7 +204,7 @@ Partial Public Class colTasks
         End If
 
         mProject.mShadowProject.sTotalTaskCollections += 1
-        mID = pMasterProject.sTotalTaskCollections
+        mID = mProject.mShadowProject.sTotalTaskCollections
 
 
         For Each lTask As cTask In mTaskList
@@ -277,6 +277,7 @@ Partial Public Class colTasks
                 Return True
             Else
                 lBW.Write(0) 'Empty list
+                Return True
             End If
 
 
@@ -850,7 +851,7 @@ Partial Public Class colTasks
         Dim lNewClassCalendar As String = pNewClass.ClassCalendar.globalID
         For Each lTask As cTask In mTaskList
             With lTask
-                If .Properties.globalID = lOldClassCalendar Then
+                If .Properties.globalID = pOldClass.globalID Then
                     If .Properties.ClassCalendar.globalID <> lNewClassCalendar Then
                         ' The dialog is shown at most once per call, before the first task is
                         ' moved.
@@ -859,6 +860,7 @@ Partial Public Class colTasks
                             lDlg.Text = "Activity Calendar Change"
                             lDlg.Label1.Text = "An Activity calendar was changed:"
                             lDlg.ShowDialog()
+                            lDlg.Dispose()
                             lDialogShown = True
                         End If
                         lTask.Properties = pNewClass
