@@ -40,6 +40,8 @@ Public Class colTextBoxes
         If DebugLevel1 > 3 Then
             LogMessage(LogFileName, "....>OnDeserialized colTextBoxes:" & mID.ToString & "-" & mID)
         End If
+        mTextBoxIDList = mTextBoxIDs.Values
+        mTextBoxList = mTextBoxes.Values
 
     End Sub
 
@@ -272,7 +274,7 @@ Public Class colTextBoxes
                     lTextBoxes.Add(lMasterTextBox)
                 End If
             Else
-                Debug.Print("colTextBoxs:TextBoxsModifiedByUser Error - Master Project TextBox Not Found:{%0}", lCheckInTextBox.ID)
+                Debug.Print("colTextBoxs:TextBoxsModifiedByUser Error - Master Project TextBox Not Found:{0}", lCheckInTextBox.ID)
             End If
 
         Next
@@ -310,9 +312,7 @@ Public Class colTextBoxes
         For Each lCheckInTextBox In pCheckInTextBoxes.TextBoxList
             lMasterTextBox = Me.Item(lCheckInTextBox.gID.ToString)
             If lMasterTextBox Is Nothing Then
-                If lCheckInTextBox.Owner.Name = lMasterTextBox.Owner.Name Then
-                    lTextBoxes.Add(lCheckInTextBox)
-                End If
+                lTextBoxes.Add(lCheckInTextBox)
             End If
 
         Next
@@ -350,9 +350,7 @@ Public Class colTextBoxes
         For Each lMasterTextBox In mTextBoxList
             lCheckInTextBox = pCheckInTextBoxes.Item(lMasterTextBox.globalID)
             If lCheckInTextBox Is Nothing Then
-                If lCheckInTextBox.Owner.Name = lMasterTextBox.Owner.Name Then
-                    lTextBoxes.Add(lMasterTextBox)
-                End If
+                lTextBoxes.Add(lMasterTextBox)
             End If
 
         Next
@@ -549,6 +547,7 @@ Public Class colTextBoxes
     End Sub
     Public Sub Clear()
         mTextBoxes.Clear()
+        mTextBoxIDs.Clear()
     End Sub
 
     ''' <summary>
@@ -649,7 +648,7 @@ Public Class colTextBoxes
             End If
             ' Keeps the project maximum at or above every ID seen, so later GetUniqueID calls
             ' never hand out an ID that is already loaded.
-            If .ID > mProject.sMaxTextBoxID Then
+            If mProject IsNot Nothing AndAlso .ID > mProject.sMaxTextBoxID Then
                 mProject.sMaxTextBoxID = .ID
                 mMaxID = .ID
             End If
@@ -682,7 +681,7 @@ Public Class colTextBoxes
                         ' Another note already holds this ID, so this note is given a fresh one
                         ' before it is indexed.
                         .ID = GetUniqueID()
-                        If .ID > mProject.sMaxTextBoxID Then
+                        If mProject IsNot Nothing AndAlso .ID > mProject.sMaxTextBoxID Then
                             mProject.sMaxTextBoxID = .ID
                             mMaxID = .ID
                         End If
@@ -696,7 +695,7 @@ Public Class colTextBoxes
                         ' Value is ByRef, so the caller's variable is replaced with the instance
                         ' already stored under this GUID.
                         Value = lTextBox
-                        mTextBoxIDs.Add(Value.ID, Value)
+                        If Not mTextBoxIDs.ContainsKey(Value.ID) Then mTextBoxIDs.Add(Value.ID, Value)
                     Else
                         ''textBox not added yet
                         mTextBoxes.Add(.globalID, Value)
@@ -986,6 +985,7 @@ Public Class colTextBoxes
 
     Public Sub DeleteTextBoxes()
         mTextBoxes.Clear()
+        mTextBoxIDs.Clear()
 
     End Sub
 End Class
