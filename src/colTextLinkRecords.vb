@@ -238,7 +238,9 @@ Public Class colTextLinkRecords
         ' ID 0 means unassigned; only these IDs advance mMaxID, so explicit IDs are not tracked by
         ' it.
         If Value.ID = 0 Then
-            mMaxID += 1
+            Do
+                mMaxID += 1
+            Loop While mTextRecords.ContainsKey(mMaxID)
             Value.ID = mMaxID
         End If
         Try
