@@ -809,19 +809,22 @@ Imports VB = Microsoft.VisualBasic
         lcRecordLength = UBound(pTextPredecessors)
         Try
 
-            lcLinkRecord = New cTextLinkRecord
+            lcAddTextLinkRecord = False
+            For i = 0 To lcRecordLength
+                If lcAddTextLinkRecord Then
+                    mTextLinkRecords.Add(lcLinkRecord)
+                End If
+                lcLinkRecord = New cTextLinkRecord
 
-            With lcLinkRecord
-                lcAddTextLinkRecord = False
-                For i = 0 To lcRecordLength
+                With lcLinkRecord
                     lcPredecessor = pTextPredecessors(i)
                     .PredID = LinkPredIDFromText(lcPredecessor)
                     .LinkType = LinkTypeFromText(lcPredecessor)
                     .LinkLag = LinkLagFromText(lcPredecessor)
                     .SuccID = pSuccID
                     lcAddTextLinkRecord = True
-                Next i
-            End With
+                End With
+            Next i
             If lcAddTextLinkRecord Then
                 mTextLinkRecords.Add(lcLinkRecord)
             End If
@@ -1014,9 +1017,8 @@ Imports VB = Microsoft.VisualBasic
     End Property
     ''' <summary>
     ''' Stores a record under its ID, replacing any stored record with the same ID. A record with ID
-    ''' 0 gets the next auto ID, which is written back into it. mMaxID only advances for auto IDs,
-    ''' so an auto ID can equal an explicit ID already stored. In that case the Add fails and 0 is
-    ''' returned.
+    ''' 0 gets the next auto ID, which is written back into it. An auto ID skips any ID already
+    ''' stored. If the Add fails, 0 is returned.
     ''' </summary>
     Public Function Add(ByRef Value As cTextTaskRecord) As Long
         If mTextRecords.ContainsKey(Value.ID) Then
@@ -1024,6 +1026,9 @@ Imports VB = Microsoft.VisualBasic
         End If
         If Value.ID = 0 Then
             mMaxID += 1
+            Do While mTextRecords.ContainsKey(mMaxID)
+                mMaxID += 1
+            Loop
             Value.ID = mMaxID
         End If
         Try
