@@ -152,6 +152,7 @@ Public Class colUsersForProject
 
             If Not Save(BF) Then
                 If DebugLevel1 > 2 Then LogMessage(LogFileName, "Save Users - Invalid User Record")
+                fs.Close()
                 Return ""
             End If
             fs.Close()
@@ -313,15 +314,15 @@ Public Class colUsersForProject
                 End If
                 ' A user with an empty id gets a fresh Guid before being keyed.
                 If .globalID = Guid.Empty.ToString Then .gID = Guid.NewGuid
-                mUsers.Add(.globalID, Value)
 
                 If mUserNames.ContainsKey(.Name) Then
-                    If Not Remove(Value) Then
+                    If Not Remove(mUserNames(.Name)) Then
                         Debug.Print("Tried to Delete Assigned User Name")
                         Return Guid.Empty
                     End If
                 End If
                 If .Name = "" Then .Name = "New User"
+                mUsers.Add(.globalID, Value)
                 mUserNames.Add(.Name, Value)
             End With
         Catch ex As Exception
@@ -357,8 +358,8 @@ Public Class colUsersForProject
                 Return False
             End If
             If mUsers.TryGetValue(Value.globalID, lUser) Then
-                mUsers.Remove(Value.globalID)
-                mUserNames.Remove(Value.Name)
+                mUsers.Remove(lUser.globalID)
+                mUserNames.Remove(lUser.Name)
                 Return True
             End If
         Catch ex As Exception
