@@ -239,7 +239,7 @@ Imports System.Runtime.Serialization
     Public ReadOnly Property SelectedCalendar() As cProjectSpan
         Get
             If mSelectedCalendarID > 0 Then
-                SelectedCalendar = ItemIndexOf(mSelectedCalendarID)
+                SelectedCalendar = Item(mSelectedCalendarID)
             Else
                 SelectedCalendar = DefaultCalendar
             End If
@@ -305,7 +305,7 @@ Imports System.Runtime.Serialization
     Public ReadOnly Property DefaultCalendar() As cProjectSpan
         Get
             If mDefaultCalendarID > 0 Then
-                Return ItemIndexOf(mDefaultCalendarID)
+                Return Item(mDefaultCalendarID)
             Else
                 Return Nothing
             End If
@@ -315,7 +315,7 @@ Imports System.Runtime.Serialization
         Get
             If pCalendarID > 0 Then
                 If mCalendars.Count > 0 Then
-                    Return ItemIndexOf(pCalendarID)
+                    Return Item(pCalendarID)
                 Else
                     Return Nothing
                 End If
@@ -340,7 +340,7 @@ End Class
     End Sub
     Public Sub Add(ByRef Value As cSpan)
         'See if item already exists - if so, remove it.
-        If mSpans.ContainsValue(Value) Then Remove(Value)
+        If mSpans.ContainsKey(Value.Key) Then Remove(Value)
         Try
             mSpans.Add(Value.Key, Value)
 
@@ -451,9 +451,10 @@ End Class
             If lRecordType = RecordType.colWorkTimeBlocks Then
                 mID = .ReadInt64
                 mMaxID = .ReadInt64
-                ' The stored max ID is discarded; Add below raises mMaxID again to the highest
-                ' loaded block ID, or to 1 from the constructor's default set when that one stays.
-                mMaxID = 0
+                ' The stored max ID is discarded; mMaxID restarts at the highest ID already held
+                ' (1 from the constructor's default set), and Add below raises it to the highest
+                ' loaded block ID.
+                mMaxID = If(mWorkDayTimes.Count > 0, mWorkDayTimes.Keys(mWorkDayTimes.Count - 1), 0L)
                 mClonedFromID = .ReadInt64
                 mName = LoadString(pBF)
                 lNoOfRecords = pBF.ReadInt32
