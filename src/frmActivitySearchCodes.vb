@@ -213,7 +213,7 @@ Public Class frmActivitySearchCodes
         If pCH.ascending Then
             mProject.ActivityCodes.CodeSortOrder = SortOrder.Ascending
         Else
-            mProject.ActivityCodes.CodeSortOrder = SortOrder.Ascending
+            mProject.ActivityCodes.CodeSortOrder = SortOrder.Descending
         End If
         Dim pLVI As ListViewItem
         Dim shownItems As Integer = lvwActivityCodes.Items.Count
