@@ -95,9 +95,10 @@ Imports System.Drawing.Imaging
 
     Private Sub frmBrushHatchSelect_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
-        ' Dispose of the brushes and the font.
+        ' Dispose of the brushes, the outline pen and the font.
         For Each shape As cShape In shapes
-            ' The brushes belong to the samples and are freed here with the dialog.
+            ' The brushes and the shared pen belong to the samples and are freed here with the dialog.
+            If shape.OutlinePen IsNot Nothing Then shape.OutlinePen.Dispose()
             Dim surfaceBrush As SolidBrush = shape.SurfaceBrush
             If surfaceBrush IsNot Nothing Then surfaceBrush.Dispose()
             Dim HatchBrush As HatchBrush = shape.HatchPatternBrush
@@ -134,6 +135,7 @@ Imports System.Drawing.Imaging
             shape.Name = CType(hType, HatchStyle).ToString()
             shape.OutlinePen = myPen
             If hType = mHatchStyle Then
+                If currentShape IsNot Nothing Then currentShape.Selected = False
                 shape.Selected = True
                 currentShape = shape
             End If
@@ -259,6 +261,7 @@ Imports System.Drawing.Imaging
             End If
             Me.Refresh()
         End If
+        cd.Dispose()
 
     End Sub
 
