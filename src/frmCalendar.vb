@@ -41,7 +41,7 @@ Public Class frmCalendar
             btnTimeBlocks.Visible = False
             cmdNew.Visible = False
         End If
-        cmdNew.Visible = True
+        cmdNew.Visible = sFeatureMultipleCalendars
     End Sub
 
 
@@ -73,7 +73,7 @@ Public Class frmCalendar
         ' height of 616, the form's top is 100 + 300 - 308 = 92.
         Me.Top = ofMain.Top + (ofMain.Height / 2) - (Me.Height / 2)
         Me.Left = ofMain.Left + (ofMain.Width / 2) - (Me.Width / 2)
-        Me.Text = "P:" & mProject.ID.ToString & "-Edit Calendar"
+        Me.Text = If(mProject Is Nothing, "", "P:" & mProject.ID.ToString & "-") & "Edit Calendar"
         LoadDialogSettingsFromFile(Me, True, True, True)
         mycalMonth.FormLoaded = True
         LoadCalInfo()
@@ -117,10 +117,12 @@ Public Class frmCalendar
         Else
             txtCalendarName.Enabled = True
         End If
-        If mProject.mCalendarUpdateMaintainDuration Then
-            rbnCalendarEditMaintainTaskDuration.Checked = True
-        Else
-            rbnCalendarEditMaintainTaskSpan.Checked = True
+        If Not (mProject Is Nothing) Then
+            If mProject.mCalendarUpdateMaintainDuration Then
+                rbnCalendarEditMaintainTaskDuration.Checked = True
+            Else
+                rbnCalendarEditMaintainTaskSpan.Checked = True
+            End If
         End If
 
         ' Baseline work time for this calendar. A later difference sets mCalTimeWorkingUpdated.
@@ -394,6 +396,7 @@ Public Class frmCalendar
             End If
         End If
 
+        frmZ.Dispose()
         frmZ = Nothing
     End Sub
 
@@ -441,6 +444,7 @@ Public Class frmCalendar
 
         Dim s As Size = Me.Size
 
+        If Me.memoryImage IsNot Nothing Then Me.memoryImage.Dispose()
         Me.memoryImage = New Bitmap(s.Width, s.Height, myGraphics)
 
 
@@ -450,6 +454,8 @@ Public Class frmCalendar
         ' Location is in screen coordinates for this top-level form, so whatever is on screen over
         ' the form's area is captured.
         memoryGraphics.CopyFromScreen(Me.Location.X, Me.Location.Y, 0, 0, s)
+        memoryGraphics.Dispose()
+        myGraphics.Dispose()
 
 
     End Sub
@@ -633,6 +639,7 @@ Public Class frmCalendar
         '****************************************************************
         Dim frmZ As New frmWorkTimeBlock2(mCalSpan.WorkDayTimes)
         frmZ.ShowDialog()
+        frmZ.Dispose()
     End Sub
 
     Private Sub chkDefaultWorkdayMonday_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkDefaultWorkdayMonday.CheckedChanged, chkDefaultWorkdayTuesday.CheckedChanged, chkDefaultWorkdayWednesday.CheckedChanged, chkDefaultWorkdayThursday.CheckedChanged, chkDefaultWorkdayFriday.CheckedChanged, chkDefaultWorkdaySaturday.CheckedChanged, chkDefaultWorkdaySunday.CheckedChanged, chkDefaultWorkdayHolidays.CheckedChanged
