@@ -203,7 +203,7 @@ Partial Public Class frmChart
 
                                 ElseIf mEditingActivityID = False And mProject.mDisplayTaskNames = False And _
                                        mProject.mDisplayTaskActivityIDs = True Then
-                                    txtTaskName.Text = mSelectedTask.ActivityID
+                                    txtTaskName.Text = mSelectedTextBox.Text
                                     If txtTaskName.Text = "" Then
                                         txtTaskName.Text = e.KeyChar
                                         txtTaskName.Select(1, 0)
@@ -221,7 +221,7 @@ Partial Public Class frmChart
                                     txtTaskName.Visible = True
                                     txtTaskName.Focus()
 
-                                    mEditingActivityID = True
+                                    mEditingTextBox = True
                                 End If
                             End If
                         End If
