@@ -171,7 +171,7 @@ Partial Public Class frmChart
 
 #Region "ChartSelectionKeyListeners"
     Private Sub GotoToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuViewGoToActivity.Click
-        Dim ofGotoActivity As New frmGotoActivity
+        Using ofGotoActivity As New frmGotoActivity
         ofGotoActivity.Text = "Goto Activity #"
         ofGotoActivity.lblGoto.Text = "Activity #:"
         Dim answer As DialogResult = ofGotoActivity.ShowDialog()
@@ -187,6 +187,7 @@ Partial Public Class frmChart
             End If
         End If
 
+        End Using
     End Sub
 
     Public Sub GotoBand(ByVal pBand As cBand)
