@@ -66,7 +66,7 @@ Partial Public Class frmChart
           If Not oRow Is Nothing Then
 
             .mChartStartRow = oRow
-            b.Value = oRow.ID
+            b.Value = oRow.DisplayRowNumber
 
           End If
 
@@ -280,6 +280,8 @@ Partial Public Class frmChart
           Exit Sub
         End If
 
+        e.NewValue = HsBar.Value
+
       End If
 
       ' The calendar header and the chart both repaint, so day columns stay lined up with the
@@ -301,7 +303,7 @@ Partial Public Class frmChart
 
     bChartSplitterMoving = True
 
-    spcCalendar.SplitterDistance = spcChart.SplitterDistance
+    spcCalendar.SplitterDistance = If(spcChart.Orientation = Orientation.Vertical, e.SplitX, e.SplitY)
 
     bChartSplitterMoving = False
 
@@ -333,6 +335,7 @@ Partial Public Class frmChart
 
     End If
 
+    fBandNew.Dispose()
     fBandNew = Nothing
 
   End Sub
@@ -418,10 +421,10 @@ Partial Public Class frmChart
     Dim oSLValues As IList(Of cBand) = oSLHead.Values
 
     For Each oBand In pBands.BandList
-      ' The key is Name followed by ID, so bands sort by name and same-named bands still get
+      ' The key is Name, a space, then ID, so bands sort by name and same-named bands still get
       ' distinct keys; SortedList.Add throws on a duplicate key. The ID is compared as text:
-      ' "Design" with IDs 3 and 12 gives "Design12" before "Design3".
-      oSLHead.Add(oBand.Name & oBand.ID.ToString, oBand)
+      ' "Design" with IDs 3 and 12 gives "Design 12" before "Design 3".
+      oSLHead.Add(oBand.Name & " " & oBand.ID.ToString, oBand)
     Next
 
     For Each oBand In oSLValues
@@ -766,7 +769,7 @@ Partial Public Class frmChart
           If lValue > 2 Then ChangeRowHeight(lValue)
       End Select
 
-      Dim oXY As Point = pbxChart.PointToScreen(mTrackBarXY)
+      Dim oXY As Point = tbrChartRowHeight.PointToScreen(mTrackBarXY)
       ' The hover window shows the row height after the change, placed 50 pixels right of the last
       ' mouse point.
       TaskHoverWindow.ShowHoverWindow(CInt(mProject.mRowHeightPixels), mProject.mRowHeightInches, oXY.X + 50, oXY.Y)
@@ -785,6 +788,7 @@ Partial Public Class frmChart
     fAcceptEarlyStartLateStart.Text = "Change Scheduled Starts to Early Starts?"
 
     If Not mSelectedBand Is Nothing Then fAcceptEarlyStartLateStart.txtSelectedBand.Text = mSelectedBand.ToString Else fAcceptEarlyStartLateStart.txtSelectedBand.Text = "Band Not Selected"
+    If mSelectedBand Is Nothing Then fAcceptEarlyStartLateStart.rbnSelectedBandOnly.Enabled = False
 
     Dim drYN = fAcceptEarlyStartLateStart.ShowDialog()
 
@@ -821,6 +825,8 @@ Partial Public Class frmChart
 
     End If
 
+    fAcceptEarlyStartLateStart.Dispose()
+
     ' Whether the dialog is accepted or cancelled, the early/late display and the critical path
     ' display are switched off, so the chart shows scheduled starts.
     tsbEarlyStartFwdPass.Checked = False
@@ -841,6 +847,7 @@ Partial Public Class frmChart
     fAcceptEarlyStartLateStart.Text = "Change Scheduled Starts to Late Starts?"
 
     If Not mSelectedBand Is Nothing Then fAcceptEarlyStartLateStart.txtSelectedBand.Text = mSelectedBand.ToString Else fAcceptEarlyStartLateStart.txtSelectedBand.Text = "Band Not Selected"
+    If mSelectedBand Is Nothing Then fAcceptEarlyStartLateStart.rbnSelectedBandOnly.Enabled = False
 
     Dim drYN = fAcceptEarlyStartLateStart.ShowDialog()
 
@@ -895,6 +902,7 @@ Partial Public Class frmChart
   Private Sub cmuCalendarProperties_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmuCalendarProperties.Click
     Dim fCalendarProperties As New frmPropertiesCalendar(mProject)
     fCalendarProperties.ShowDialog()
+    fCalendarProperties.Dispose()
     fCalendarProperties = Nothing
 
   End Sub
