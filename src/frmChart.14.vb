@@ -231,7 +231,7 @@ Partial Public Class frmChart
             Me.mProject.PropertiesChart.DisplayBandNamesOnRows = True
             mnuItem.Checked = True
         End If
-        If Me.tsBands.Visible Then Me.tsbDisplayBandNamesOnRows.Checked = mnuItem.Checked
+        If Me.tsChartRows.Visible Then Me.tsbDisplayBandNamesOnRows.Checked = mnuItem.Checked
 
 
         pbxChartRefresh()
@@ -280,7 +280,7 @@ Partial Public Class frmChart
             Me.mProject.mDisplayTaskNames = True
             mnuItem.Checked = True
         End If
-        If Me.tsChartRows.Visible Then Me.tsbTaskDisplayNames.Checked = mnuItem.Checked
+        If Me.tsTaskView.Visible Then Me.tsbTaskDisplayNames.Checked = mnuItem.Checked
 
         Me.pbxChartRefresh()
     End Sub
@@ -557,7 +557,7 @@ Partial Public Class frmChart
             Debug.Print("Invalid sender, Display Near Critical Validating")
             Exit Sub
         End If
-        If IsNumeric(tb.Text) Then
+        If IsNumeric(tb.Text) AndAlso CDbl(tb.Text) >= Integer.MinValue AndAlso CDbl(tb.Text) <= Integer.MaxValue Then
             nSlack = CInt(tb.Text)
             mEditingDisplayNearCritical = True
         Else
