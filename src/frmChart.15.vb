@@ -19,6 +19,7 @@ Partial Public Class frmChart
       Else
         .mHideEmptyRows = True
         tsb.Checked = True
+        mChartRows.SetEmptyVisibleRows(.mHideEmptyRows, .mHideActivities, .mDisplayTaskCompleted)
         ' When rows are hidden, the chart start row moves to the first visible row. If no row is
         ' visible, it falls back to the first row.
         .mChartStartRow = mChartRows.FirstVisibleRow()
