@@ -110,6 +110,7 @@ Partial Public Class frmChart
                 ElseIf NewTaskDuration <= OldComplete Then
                     pTask.ActualStart = pTask.Start
                     pTask.ActualFinish = pTask.Finish
+                    pTask.DurationComplete = NewTaskDuration
                 End If
                 ' The carried-over progress either partly completes the second part or, once it
                 ' reaches that part's full duration, marks it finished with matching actual dates.
@@ -157,7 +158,7 @@ Partial Public Class frmChart
                 ' The relation between the two parts themselves is neither recreated nor deleted.
                 If aRelation.PredecessorID = pPredTask.ID And aRelation.SuccessorID = pSuccTask.ID Then
                 Else
-                    If aRelation.PredecessorID = pPredTask.ID Then
+                    If aRelation.PredecessorID = pPredTask.ID And aRelation.SuccessorID = aSuccTask.ID Then
                         Me.mLinks.CreateRelationshipBetweenTasks(pSuccTask, aSuccTask, aRelation.RelationShipType, aRelation.RelationshipLag)
                         ' Replaced relations are gathered and deleted only after both loops,
                         ' because removing them inside the loop would change the list being
@@ -531,7 +532,7 @@ Partial Public Class frmChart
             ' This does not move the task yet. It switches the chart into band-picking mode, and
             ' the move happens when the user selects the new band.
             mChangingTaskBand = True
-            MainModule.ofMain.sslCommand.Text = "Select New Band for Task (in drop down band list or left click band on chart): " & .ID & "-" & .TaskName.Text & "  (Current Band: " & .ID & "-" & .Band.BandName.Text & ")"
+            MainModule.ofMain.sslCommand.Text = "Select New Band for Task (in drop down band list or left click band on chart): " & .ID & "-" & .TaskName.Text & "  (Current Band: " & .Band.ID & "-" & .Band.BandName.Text & ")"
 
         End With
 
@@ -594,11 +595,11 @@ Partial Public Class frmChart
         Dim itm As ToolStripMenuItem = DirectCast(sender, ToolStripMenuItem)
         If itm.Checked Then
             mProject.mDisplayTaskActivityIDs = False
-            tsbTaskDisplayActivityID.Checked = itm.Checked
+            tsbTaskDisplayActivityID.Checked = False
             itm.Checked = False
         Else
             mProject.mDisplayTaskActivityIDs = True
-            tsbTaskDisplayActivityID.Checked = itm.Checked
+            tsbTaskDisplayActivityID.Checked = True
             itm.Checked = True
         End If
         pbxChartRefresh()
