@@ -390,11 +390,11 @@ Partial Public Class frmChart
 
       If ofMenu.Checked Then
          mProject.mDisplayBandWbsID = False
-         tsbBandDisplayWbsId.Checked = ofMenu.Checked
+         tsbBandDisplayWbsId.Checked = False
          ofMenu.Checked = False
       Else
          mProject.mDisplayBandWbsID = True
-         tsbBandDisplayWbsId.Checked = ofMenu.Checked
+         tsbBandDisplayWbsId.Checked = True
          ofMenu.Checked = True
       End If
       pbxChart.Refresh()
