@@ -529,7 +529,7 @@ Partial Public Class frmChart
             bDidntDoSelectedTasks = True
         End If
 
-            If bDidntDoSelectedTasks Then
+            If bDidntDoSelectedTasks AndAlso mSelectedTask IsNot Nothing Then
                 mSelectedTask.TrendData = bAddTrendData
             End If
 
@@ -627,7 +627,7 @@ Partial Public Class frmChart
             bDidntDoSelectedBands = True
         End If
 
-        If bDidntDoSelectedBands Then
+        If bDidntDoSelectedBands AndAlso mSelectedBand IsNot Nothing Then
             mSelectedBand.TrendData = bAddTrendData
         End If
     End Sub
