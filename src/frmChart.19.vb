@@ -77,8 +77,9 @@ Partial Public Class frmChart
 
     Private Sub mnuEditPropertiesDalrelia_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuEditPropertiesDalrelia.Click
         'show the dalrelia properties
-        Dim ofProps As New frmPropertiesDalrelia
-        ofProps.ShowDialog()
+        Using ofProps As New frmPropertiesDalrelia
+            ofProps.ShowDialog()
+        End Using
     End Sub
 
     ''' <summary>
