@@ -296,7 +296,7 @@ Partial Public Class frmChart
         ' ScaleTransform(mZoomScale, 1). This maps the click back to unzoomed day positions.
         ' mZoomScale must be nonzero here.
         mouseX = e.X / mZoomScale
-        mouseY = e.Y / mZoomScale
+        mouseY = e.Y
         mouseStartX = e.X / mZoomScale
         mouseStartY = e.Y
         ' The calendar context menu handlers act on this day, so a right-click records the day the
@@ -680,12 +680,12 @@ Partial Public Class frmChart
     Private Sub cmuCalendar_Opening(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles cmuCalendar.Opening
         MainModule.ofMain.SetActiveProject(mProject)
         If Not mouseStartDay Is Nothing Then
-            If mouseStartDay.Workday(0) Then
+            If mouseStartDay.Workday(mProject.mDisplayedCalendarZID) Then
                 cmuCalendarWorkDay.Checked = True
             Else
                 cmuCalendarWorkDay.Checked = False
             End If
-            If mouseStartDay.Holiday(0) Then
+            If mouseStartDay.Holiday(mProject.mDisplayedCalendarZID) Then
                 cmuCalendarHoliday.Checked = True
             Else
                 cmuCalendarHoliday.Checked = False
@@ -803,11 +803,14 @@ Partial Public Class frmChart
     Private Sub CaptureScreen()
         Dim myGraphics As Graphics = Me.CreateGraphics()
         Dim s As Size = Me.Size
+        If Not memoryImage Is Nothing Then memoryImage.Dispose()
         memoryImage = New Bitmap(s.Width, s.Height, myGraphics)
         Dim memoryGraphics As Graphics = Graphics.FromImage(memoryImage)
         ' CopyFromScreen copies whatever is on screen at that rectangle, including any window
         ' overlapping the form, at the form's outer size.
         memoryGraphics.CopyFromScreen(Me.Location.X, Me.Location.Y, 0, 0, s)
+        memoryGraphics.Dispose()
+        myGraphics.Dispose()
     End Sub
 
     Private Sub printScreen(ByVal sender As Object, ByVal e As PrintPageEventArgs) Handles prtScreen.PrintPage
