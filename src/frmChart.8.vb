@@ -189,8 +189,8 @@ Partial Public Class frmChart
                         ' Day pixels are shifted by the chart's start offset before use.
                         .Box = New Rectangle(.StartDay.XStartPixels - mProject.mChartStartXOffset _
                             , .StartRow.DisplayRowTop _
-                            , .StartDay.XEndPixels - mProject.mChartStartXOffset _
-                            , .StartRow.DisplayRowBottom)
+                            , .StartDay.XEndPixels - .StartDay.XStartPixels _
+                            , .StartRow.DisplayRowBottom - .StartRow.DisplayRowTop)
                     End If
                 End With
                 Me.Cursor = curCursor
@@ -333,6 +333,11 @@ Partial Public Class frmChart
                 pParentBand.ResetSpanFromRootBand()
                 Call UpdateActiveBand(pSubBand, True)
             Else
+                If pSubBand.Equals(pParentBand) Then
+                    'cannot make a band a subband of itself
+                    MsgBox("Cannot Make a Band a Sub-Band to Itself", MsgBoxStyle.Critical)
+                    Exit Sub
+                End If
                 If pSubBand.HasSubBand(pParentBand) Then
                     'already have this subband
                     sMsg(0) = pParentBand.ID
@@ -393,6 +398,11 @@ Partial Public Class frmChart
                 End If
                 Call UpdateActiveBand(mSelectedSubBand, True)
             Else
+                If mSelectedSubBand.Equals(mSelectedBand) Then
+                    'cannot make a band a subband of itself
+                    MsgBox("Cannot Make a Band a Sub-Band to Itself", MsgBoxStyle.Critical)
+                    GoTo resetNoCopy
+                End If
                 If mSelectedSubBand.HasSubBand(mSelectedBand) Then
                     'already have this subband
                     sMsg(0) = mSelectedBand.ID
@@ -669,7 +679,10 @@ resetNoCopy:
                 End If
                 mouseOverTaskBar = True
             ElseIf mSelectedTask.OverMilestoneRotateHandle(MouseLocation) Then
-                If Not mSelectedTask.Started Or mProject.PropertiesChart.ChartAllowStartedTasksToBeMoved Then
+                If mSelectedTask.UserRestricted Or (pProjectRequiresCheckout And Not mActiveBand.CheckedOut) Or mSelectedTask.Frozen Then
+                    Me.Cursor = Cursors.No
+                    currentTaskMoveCursor = Cursors.No
+                ElseIf Not mSelectedTask.Started Or mProject.PropertiesChart.ChartAllowStartedTasksToBeMoved Then
                     currentTaskMoveCursor = Cursors.Hand
                     Me.Cursor = currentTaskMoveCursor
                 Else
