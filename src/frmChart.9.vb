@@ -506,9 +506,10 @@ Partial Public Class frmChart
 		' A zero height in inches is replaced with the 0.4 default.
 		If tHeightInches = 0 Then
 			mProject.RowHeightInches = 0.4 ' default
+			tHeightInches = 0.4
 		End If
 
-		setTrackBarRowHeight(CType(tHeightInches, Integer))
+		setTrackBarRowHeight(CType(tHeightInches * sPixelsYPerInch, Integer))
 	End Sub
 
 #End Region
@@ -520,7 +521,7 @@ Partial Public Class frmChart
 		If pRowHeight > 0 Then
 			' Inverse scale, so taller rows move the thumb lower. For example, with Maximum 100
 			' and a 20 pixel row the value is 100 / 20 * 10 = 50.
-			tbrChartRowHeight.Value = CType((tbrChartRowHeight.Maximum / pRowHeight * 10), Integer)
+			tbrChartRowHeight.Value = Max(tbrChartRowHeight.Minimum, Min(tbrChartRowHeight.Maximum, CType((tbrChartRowHeight.Maximum / pRowHeight * 10), Integer)))
 		End If
 	End Sub
 
@@ -542,6 +543,7 @@ Partial Public Class frmChart
 		Dim tDialogResult As DialogResult
 
 		tDialogResult = tDialog.ShowDialog()
+		tDialog.Dispose()
 
 		If tDialogResult = Windows.Forms.DialogResult.OK Then
 			pbxChart.Refresh()
