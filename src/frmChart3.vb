@@ -388,6 +388,8 @@ Partial Public Class frmChart
             ofAccept.txtSelectedBand.Text = mSelectedBand.ToString
         Else
             ofAccept.txtSelectedBand.Text = "Band Not Selected"
+            ofAccept.rbnSelectedBandOnly.Enabled = False
+            ofAccept.mScopeSelectedBand = False
         End If
         Me.Cursor = System.Windows.Forms.Cursors.Default
         Dim result As DialogResult = ofAccept.ShowDialog
@@ -455,7 +457,7 @@ Partial Public Class frmChart
             mProject.mDisplayBandNumbers = True
             oMnu.Checked = True
         End If
-        If tsChartRows.Visible Then tsbBandDisplayNumbers.Checked = oMnu.Checked
+        If tsBands.Visible Then tsbBandDisplayNumbers.Checked = oMnu.Checked
         pbxChartRefresh()
     End Sub
 
