@@ -41,10 +41,11 @@ Public Class frmDalreliaProcesses
             'Clear the ListView
             lvwProcesses.Items.Clear()
             ' Each row's subitems must follow the column order set in the designer: ID, session,
-            ' name, machine, private memory, paged memory, priority, start time, responding. If
-            ' any property throws, for example on a remote machine or a process without access
-            ' rights, the catch ends the loop, so the rows added so far stay and the rest are
-            ' skipped.
+            ' name, machine, private memory, paged memory, priority, start time, responding.
+            ' Priority, start time and responding are left blank when they cannot be read, for
+            ' example on a remote machine or a process without access rights. If any other
+            ' property throws, the catch ends the loop, so the rows added so far stay and the
+            ' rest are skipped.
             For Each objProcess In arProcesses
                 ' Add the Process ID
                 oListItem = lvwProcesses.Items.Add(objProcess.Id.ToString)
@@ -59,9 +60,9 @@ Public Class frmDalreliaProcesses
                 ' The Memory Used
                 oListItem.SubItems.Add(objProcess.PrivateMemorySize64.ToString)
                 oListItem.SubItems.Add(objProcess.PagedSystemMemorySize64.ToString)
-                oListItem.SubItems.Add(objProcess.PriorityClass.ToString)
-                oListItem.SubItems.Add(objProcess.StartTime.ToString)
-                oListItem.SubItems.Add(objProcess.Responding.ToString)
+                oListItem.SubItems.Add(ReadOrBlank(Function() objProcess.PriorityClass.ToString))
+                oListItem.SubItems.Add(ReadOrBlank(Function() objProcess.StartTime.ToString))
+                oListItem.SubItems.Add(ReadOrBlank(Function() objProcess.Responding.ToString))
 
             Next
             lvwProcesses.Refresh()
@@ -73,6 +74,13 @@ Public Class frmDalreliaProcesses
         ' fails.
         Cursor = Cursors.Default
     End Sub
+    Private Function ReadOrBlank(ByVal reader As Func(Of String)) As String
+        Try
+            Return reader()
+        Catch ex As Exception
+            Return ""
+        End Try
+    End Function
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGetProcesses.Click
 
         ' Retrieve the text entered into txtProcessName and txtMachineName
