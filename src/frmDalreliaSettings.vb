@@ -107,6 +107,7 @@ Public Class frmDalreliaSettings
         cboProjectOwner.Items.Clear()
         mProject.UsersForProject = useList
 
+        If Not useList Is Nothing Then
         For Each u As cUserForProject In useList.UserList
 
             ' - If we find a match, set the SelectedIndex to suit
@@ -115,6 +116,7 @@ Public Class frmDalreliaSettings
             If u.Name = nameOwner Then nameSel = idx
             idx += 1
         Next
+        End If
 
         ' This stays -1 when no user matches, which leaves the combo with no selection.
         cboProjectOwner.SelectedIndex = nameSel
@@ -207,6 +209,7 @@ Public Class frmDalreliaSettings
         Dim d As DialogResult
         d = fm.ShowDialog
 
+        fm.Dispose()
         fm = Nothing
 
         ' we've been through and made some changes to the users; refresh the combobox in case the Project (s)owner is changed
