@@ -56,7 +56,7 @@ Public Class frmDayWidth
         If IsNumeric(txtDayWidth.Text) Then fValue = txtDayWidth.Text
         ' Non-numeric text leaves fValue at 0, so it fails the lower bound too; both limits are
         ' inclusive.
-        If fValue < 0.01 Or fValue > 10.0 Then
+        If fValue < 0.01F Or fValue > 10.0F Then
             ' Cancelling keeps focus in the box and skips Validated, so NewDayWidth keeps its
             ' previous value.
             e.Cancel = True
