@@ -129,7 +129,7 @@ Public Class frmEditHoliday
                 ' year.
                 sMonth = dtpMonth.Value.Month.ToString + "/" + dtpDay.Value.Day.ToString + "/" + dtpStartYear.Value.Year.ToString
 
-                mHoliday.HolidayDate = CDate(sMonth)
+                mHoliday.HolidayDate = New Date(dtpStartYear.Value.Year, dtpMonth.Value.Month, Math.Min(dtpDay.Value.Day, Date.DaysInMonth(dtpStartYear.Value.Year, dtpMonth.Value.Month)))
                 mHoliday.Name = txtName.Text
 
             End If
@@ -179,13 +179,16 @@ Public Class frmEditHoliday
         Dim s As Size = Me.Size
 
         'create memory image
+        If memoryImage IsNot Nothing Then memoryImage.Dispose()
         memoryImage = New Bitmap(s.Width, s.Height, myGraphics)
+        myGraphics.Dispose()
 
         'create new graphics class and get a graphic image from the memory image
         Dim memoryGraphics As Graphics = Graphics.FromImage(memoryImage)
 
         'get a screen capture 
         memoryGraphics.CopyFromScreen(Me.Location.X, Me.Location.Y, 0, 0, s)
+        memoryGraphics.Dispose()
 
 
         'printDocument has been designed to display the screen
