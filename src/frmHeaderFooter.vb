@@ -14,7 +14,6 @@ Public Class frmHeaderFooter
         ' Add any initialization after the InitializeComponent() call.
         If pHeaderFooter Is Nothing Then
             ' With no header/footer, mHeaderFooter stays Nothing and OK writes nothing back.
-            Me.Close()
             Exit Sub
         End If
 
@@ -68,7 +67,7 @@ Public Class frmHeaderFooter
         Me.Left = ofMain.Left + ofMain.Width / 2 - Me.Width / 2
 
         'Position "Centered" label in the center of the form
-        pt = New Point(Me.Width \ 2 + lblCentered.Width \ 2, lblCentered.Location.Y)
+        pt = New Point(Me.Width \ 2 - lblCentered.Width \ 2, lblCentered.Location.Y)
 
         lblCentered.Location = pt
 
