@@ -74,9 +74,8 @@ Public Class frmImportMSP07MapCalendars
             My.Settings.MSP07CalendarsLastXmlFileLocation = oInfo.DirectoryName
             mMSP07ImportMap.CalendarsLastXMLFileLocation = oInfo.DirectoryName
             My.Settings.Save()
-            ' The test is an exact string match, so an extension such as ".XML" counts as invalid
-            ' under binary comparison.
-            If oInfo.Extension = ".xml" Then
+            ' The test ignores case, so an extension such as ".XML" counts as valid.
+            If String.Equals(oInfo.Extension, ".xml", StringComparison.OrdinalIgnoreCase) Then
                 If Not System.IO.File.Exists(ImportFileOpenDialog.FileName) Then
                     MsgBox("File Not Found: " & ImportFileOpenDialog.FileName, MsgBoxStyle.Information)
                 Else
@@ -201,11 +200,11 @@ Public Class frmImportMSP07MapCalendars
             .CalendarExceptionWorkingTimeName = txtCalendarExceptionWorkTimeName.Text
             .CalendarExceptionWorkingTimeFromName = txtCalendarExceptionWorkTimeFromName.Text
             .CalendarExceptionWorkingTimeToName = txtCalendarExceptionWorkTimeToName.Text
-            ' Any state other than Embedded is saved as SeparateXMLFile. This includes neither
-            ' button checked, in which case the file check above was skipped.
+            ' Only a checked button changes the location. If neither button is checked, the
+            ' location stays as it was.
             If rbnCalendarsEmbedded.Checked = True Then
                 .CalendarsXMLDataLocation = eMSP07XMLDataLocation.EmbeddedInActivitiesXMLFile
-            Else
+            ElseIf rbnCalendarsSeparate.Checked = True Then
                 .CalendarsXMLDataLocation = eMSP07XMLDataLocation.SeparateXMLFile
             End If
         End With
