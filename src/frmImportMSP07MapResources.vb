@@ -77,9 +77,8 @@ Public Class frmImportMSP07MapResources
             mMSP07ImportMap.ResourcesLastXMLFileLocation = fiCurrent.DirectoryName
             My.Settings.Save()
 
-            ' The comparison is case-sensitive, so a file ending in ".XML" takes the invalid-name
-            ' branch.
-            If fiCurrent.Extension = ".xml" Then
+            ' The comparison ignores case, so a file ending in ".XML" is accepted as well.
+            If String.Equals(fiCurrent.Extension, ".xml", StringComparison.OrdinalIgnoreCase) Then
                 If IO.File.Exists(ImportFileOpenDialog.FileName) = False Then
                     MsgBox("File Not Found: " & ImportFileOpenDialog.FileName, MsgBoxStyle.Information)
                 Else
@@ -108,6 +107,7 @@ Public Class frmImportMSP07MapResources
             txtEmailName.Text = .ResourceEmailName
             txtGroupName.Text = .ResourceGroupName
             txtMessagingTypeName.Text = .ResourceMessagingTypeName
+            txtCalendarUIDName.Text = .ResourceCalendarIDName
             txtStandardRateName.Text = .ResourceStandardRateName
             txtStandardRateFormatName.Text = .ResourceStandardRateFormatName
             txtOvertimeRateName.Text = .ResourceOvertimeRateName
@@ -194,11 +194,11 @@ Public Class frmImportMSP07MapResources
             .ResourcePlannedValueName = txtPlannedValueName.Text
             .ResourceEarnedValueName = txtEarnedValueName.Text
             .ResourceActualCostName = txtActualCostName.Text
-            ' Anything other than Embedded, including neither radio checked, is saved as
-            ' SeparateXMLFile.
+            ' Only a checked button changes the location. If neither button is checked, the
+            ' location stays as it was.
             If rbnResourcesEmbedded.Checked Then
                 .ResourcesXMLDataLocation = eMSP07XMLDataLocation.EmbeddedInActivitiesXMLFile
-            Else
+            ElseIf rbnResourcesSeparate.Checked Then
                 .ResourcesXMLDataLocation = eMSP07XMLDataLocation.SeparateXMLFile
             End If
         End With
