@@ -67,7 +67,7 @@ Public Class frmImportP3MapActivityCodes
             My.Settings.P3CodesLastXmlFileLocation = oFileInfo.DirectoryName
             mP3ImportMap.P3CodesLastXMLFileLocation = oFileInfo.DirectoryName
             My.Settings.Save()
-            If oFileInfo.Extension = ".xml" Then
+            If String.Equals(oFileInfo.Extension, ".xml", StringComparison.OrdinalIgnoreCase) Then
                 If IO.File.Exists(OpenFileDialog.FileName) = False Then
                     MsgBox("File Not Found: " & OpenFileDialog.FileName, MsgBoxStyle.Information)
                 Else
@@ -103,7 +103,7 @@ Public Class frmImportP3MapActivityCodes
             'Set Activity Codes Data Location radio button 
             Select Case .P3CodesXMLDataLocation
                 ' NotDefined leaves both buttons unchecked. Saving then stores SeparateXMLFile,
-                ' because any state other than embedded is saved that way.
+                ' after the same file check as the separate button.
                 Case eP6XMLDataLocation.NotDefined
                     'For Primavera P3 make this option Not Supported 2013-11-12
                 Case eP6XMLDataLocation.EmbeddedInActivitiesXMLFile
@@ -144,7 +144,7 @@ Public Class frmImportP3MapActivityCodes
 
         With mP3ImportMap
             'Set the Activity Codes file fields
-            If rbnCodesSeparate.Checked Then
+            If Not rbnCodesEmbedded.Checked Then
                 If txtCodeXMLFileLocation.Text = "" Then
                     MsgBox("Invalid XML File for Successors Location" & vbCrLf & "Please select a valid file using the Browse button", MsgBoxStyle.Critical)
                     Exit Sub
