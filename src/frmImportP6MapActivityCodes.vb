@@ -111,7 +111,7 @@ Public Class frmImportP6MapActivityCodes
             My.Settings.Save()
             ' Only a ".xml" extension fills the text box. Any other pick leaves the text box
             ' unchanged and shows an error.
-            If mFileinfo.Extension = ".xml" Then
+            If String.Equals(mFileinfo.Extension, ".xml", StringComparison.OrdinalIgnoreCase) Then
                 If File.Exists(OpenFileDialog.FileName) = False Then
                     MsgBox("File Not Found: " & OpenFileDialog.FileName, MsgBoxStyle.Information)
                 Else
@@ -172,7 +172,7 @@ Public Class frmImportP6MapActivityCodes
             My.Settings.P6CodesLastXmlFileLocation = mFileinfo.DirectoryName
             mP6v7ImportMap.P6CodesLastXMLFileLocation = mFileinfo.DirectoryName
             My.Settings.Save()
-            If mFileinfo.Extension = ".xml" Then
+            If String.Equals(mFileinfo.Extension, ".xml", StringComparison.OrdinalIgnoreCase) Then
                 If File.Exists(OpenFileDialog.FileName) = False Then
                     MsgBox("File Not Found: " & OpenFileDialog.FileName, MsgBoxStyle.Information)
                 Else
@@ -311,12 +311,11 @@ Public Class frmImportP6MapActivityCodes
                 .P6CodeActivityCodeIDName = txtActivityCodeIdName.Text
                 .P6CodeActivityCodeValueName = txtActivityCodeValueName.Text
                 .P6CodeActivityCodeDescriptionName = txtActivityCodeDescriptionName.Text
-                ' Any state other than Embedded is saved as SeparateXMLFile. This includes the
-                ' case where neither button is checked, in which the file path check above was
-                ' skipped.
+                ' Only a checked button changes the location. If neither button is checked, the
+                ' location stays as it was.
                 If rbnCodesEmbedded.Checked Then
                     .P6CodesXMLDataLocation = eP6XMLDataLocation.EmbeddedInActivitiesXMLFile
-                Else
+                ElseIf rbnCodesSeparate.Checked Then
                     .P6CodesXMLDataLocation = eP6XMLDataLocation.SeparateXMLFile
                 End If
 
@@ -346,7 +345,7 @@ Public Class frmImportP6MapActivityCodes
                 .P6CodeActivityCodeDescriptionName = txtActivityCodeDescriptionName.Text
                 If rbnCodesEmbedded.Checked Then
                     .P6CodesXMLDataLocation = eP6XMLDataLocation.EmbeddedInActivitiesXMLFile
-                Else
+                ElseIf rbnCodesSeparate.Checked Then
                     .P6CodesXMLDataLocation = eP6XMLDataLocation.SeparateXMLFile
                 End If
 
