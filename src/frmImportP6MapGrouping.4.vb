@@ -26,7 +26,7 @@ Partial Public Class frmImportP6MapGrouping
         If chkUseActivitySubFields.Checked Then
 
             'SubField Number Selection
-            chkBreakActivityIDInto3SubFields.Enabled = True
+            chkBreakActivityIDInto3SubFields.Enabled = Not chkBreakActivityIDInto4SubFields.Checked
             ' The four-field choice is switched off first and enabled again only when three fields
             ' are already chosen, since a fourth field builds on the third.
             chkBreakActivityIDInto4SubFields.Enabled = False
@@ -134,6 +134,7 @@ Partial Public Class frmImportP6MapGrouping
                 nudActivityField2Start.Enabled = True
                 nudActivityField2End.Enabled = True
                 ' With only two fields, field 2 runs to the last character of the identifier.
+                nudActivityField2End.Maximum = tMaxActivityIDChars
                 nudActivityField2End.Value = tMaxActivityIDChars
 
                 nudActivityField3Start.Enabled = False
@@ -487,6 +488,7 @@ Partial Public Class frmImportP6MapGrouping
             nudActivityField3End.Enabled = True
             nudActivityField4Start.Enabled = True
             nudActivityField4End.Enabled = True
+            nudActivityField4End.Value = tMaxActivityIDChars
 
             rbnSub4ActivityIDLevel1.Enabled = True
             rbnSub4ActivityIDLevel2.Enabled = True
