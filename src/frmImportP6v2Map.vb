@@ -267,6 +267,7 @@ Public Class frmImportP6v2Map
         Dim iReturn As Windows.Forms.DialogResult
         Dim frmMapSuccessors As New frmImportP6MapSuccessors(mP6ImportMap)
         iReturn = frmMapSuccessors.ShowDialog()
+        frmMapSuccessors.Dispose()
         If iReturn = Windows.Forms.DialogResult.OK Then
             'IF BUTTON OK ON MAP DIALOG CLICKED
         End If
@@ -280,6 +281,7 @@ Public Class frmImportP6v2Map
         Dim iReturn As Windows.Forms.DialogResult
         Dim frmMapCodes As New frmImportP6MapActivityCodes(mP6ImportMap)
         iReturn = frmMapCodes.ShowDialog()
+        frmMapCodes.Dispose()
         If iReturn = Windows.Forms.DialogResult.OK Then
             'IF BUTTON OK ON MAP DIALOG CLICKED
         End If
@@ -291,6 +293,7 @@ Public Class frmImportP6v2Map
         Dim iReturn As Windows.Forms.DialogResult
         Dim frmMapCalendars As New frmImportP6MapCalendars(mP6ImportMap)
         iReturn = frmMapCalendars.ShowDialog()
+        frmMapCalendars.Dispose()
         If iReturn = Windows.Forms.DialogResult.OK Then
             'IF BUTTON OK ON MAP DIALOG CLICKED
         End If
@@ -348,8 +351,8 @@ Public Class frmImportP6v2Map
             mP6ImportMap.P6ActivitiesLastXMLFileLocation = uiP6XmlFile.DirectoryName
             My.Settings.Save()
 
-            ' Compared with =, so under Option Compare Binary a name ending in .XML is rejected.
-            If uiP6XmlFile.Extension = ".xml" Then
+            ' Compared ignoring case, so a name ending in .XML is accepted.
+            If String.Equals(uiP6XmlFile.Extension, ".xml", StringComparison.OrdinalIgnoreCase) Then
                 If Not File.Exists(OpenFileDialog.FileName) Then
                     MsgBox("File Not Found: " & OpenFileDialog.FileName, MsgBoxStyle.Information)
                 Else
@@ -423,6 +426,7 @@ Public Class frmImportP6v2Map
         Dim iReturn As Windows.Forms.DialogResult
         Dim frmMapGroupings As New frmImportP6MapGrouping(mP6ImportMap)
         iReturn = frmMapGroupings.ShowDialog()
+        frmMapGroupings.Dispose()
         If iReturn = Windows.Forms.DialogResult.OK Then
             'IF BUTTON OK ON MAP DIALOG CLICKED
         End If
