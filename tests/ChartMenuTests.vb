@@ -520,6 +520,39 @@ Public Class ChartMenuTests
         Assert.Equal(4, mProject.Tasks.Count)
     End Sub
 
+    ''' <summary>
+    ''' A new rich note, whose text holds no whole line yet, is copied on its menu and pasted at the
+    ''' row and day of the chart menu as a second rich note.
+    ''' </summary>
+    <Fact>
+    Public Sub ANewRichNoteCopiedOnItsMenuPastesAsASecondRichNote()
+        Dim lRow As cChartRow = RowBelow(mTaskA.ChartRow, 3)
+        RightClick(PixelAt(#3/16/2026#, lRow))
+        mChart.cmuChartCreateRichNote.PerformClick()
+        Dim lNote As cTextBox = mProject.ChartTextBoxes.TextBoxList.Single(Function(n) n.IsSelected)
+
+        mChart.cmuTextBoxCopy.PerformClick()
+        RightClick(PixelAt(#4/6/2026#, RowBelow(lRow, 4)))
+        mChart.cmuChartPasteNote.PerformClick()
+
+        Dim lPasted As cTextBox = mProject.ChartTextBoxes.TextBoxList.Single(Function(n) Not n Is lNote)
+        Assert.True(lPasted.IsChartNoteRTF)
+    End Sub
+
+    ''' <summary>
+    ''' The text of a rich note is read as written: a lowercase-letter page number format, escaped
+    ''' braces and backslash, the double quote keywords, and a bold word closed by its group before plain text.
+    ''' </summary>
+    <Fact>
+    Public Sub ARichNoteKeepsEscapedCharactersQuotesAndABoldWordBeforePlainText()
+        Dim lText As New cRichText("{\rtf1\pgnlcltr {\b bold} plain \{x\} a\\b \ldblquote q\rdblquote\par}")
+
+        Assert.Equal(1, lText.RtfLines.Count)
+        Dim lBlocks = lText.RtfLines.FirstLine.RtfBlocks.Cast(Of DalreliaRTF.rtfBlock)().ToList()
+        Assert.Equal("bold plain {x} a\b ""q""", String.Concat(lBlocks.Select(Function(b) b.Text)))
+        Assert.Equal("bold", lBlocks.Where(Function(b) b.CharProp.Bold).Single().Text)
+    End Sub
+
 #End Region
 
 #Region " Lock and Movement "
