@@ -353,6 +353,34 @@ Public Class ChartTests
     End Sub
 
     ''' <summary>
+    ''' With a default project folder set, as an import leaves it, Load Settings reads the layout
+    ''' Save Settings wrote there, with no message.
+    ''' </summary>
+    <Fact>
+    Public Sub LoadSettingsReadsTheLayoutSavedWhileADefaultProjectFolderIsSet()
+        Dim lFolder As String = IO.Path.Combine(IO.Path.GetTempPath(), "DalreliaProjects" & Guid.NewGuid.ToString("N"))
+        IO.Directory.CreateDirectory(lFolder)
+        Dim lDefaultPath As String = Dalrelia.My.MySettingsProperty.Settings.DalreliaProjectDefaultPath
+        Dalrelia.My.MySettingsProperty.Settings.DalreliaProjectDefaultPath = lFolder
+        Try
+            mChart.tsTaskView.Visible = False
+            Dim lSaved As String = ToolStripRows()
+            Dim lMessages As List(Of String) = AnsweringMessageBoxes(
+                Sub()
+                    MainModule.ofMain.SaveUserToolbarSettings(mProject)
+                    mChart.tsTaskView.Visible = True
+                    MainModule.ofMain.LoadToolBarSettings(mProject)
+                End Sub)
+
+            Assert.Empty(lMessages)
+            Assert.Equal(lSaved, ToolStripRows())
+        Finally
+            Dalrelia.My.MySettingsProperty.Settings.DalreliaProjectDefaultPath = lDefaultPath
+            IO.Directory.Delete(lFolder, True)
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' The visible strips of the chart's tool strip panels, row by row, left to right, with their
     ''' sizes, and the width of the chart area the side panels leave.
     ''' </summary>
