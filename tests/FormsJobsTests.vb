@@ -516,6 +516,36 @@ Public Class FormsJobsTests
     End Sub
 
     ''' <summary>
+    ''' The Band Earned Value table closed with its two splitters moved opens again with each
+    ''' splitter where it was left.
+    ''' </summary>
+    <Fact>
+    Public Sub TheBandEarnedValueTableOpensWithEachSplitterWhereItWasLeft()
+        Dim lProject As cDalreliaProject = NewProject()
+        Dim lBand As cBand = AddBand(lProject, "Design", 1, #3/2/2026#)
+        AddTask(lProject, lBand, "Survey", #3/2/2026#, #3/6/2026#, 2)
+        Dim lMainBefore As frmMain = MainModule.ofMain
+        If lMainBefore Is Nothing Then mForms.Add(New frmMain)
+        Dim lFile As String = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\" &
+            Dalrelia.My.MySettingsProperty.Settings.DalreliaProjectDefaultDirectory & "\DialogSettings\frmTableAccountingBands.csf"
+        Try
+            Dim lFirst As New frmTableAccountingBands(lProject, lProject.Tasks)
+            Assert.Empty(ShowTable(lFirst))
+            lFirst.SplitContainer1.SplitterDistance = 200
+            lFirst.SplitContainer2.SplitterDistance = 300
+            lFirst.Close()
+
+            Dim lAgain As New frmTableAccountingBands(lProject, lProject.Tasks)
+            Assert.Empty(ShowTable(lAgain))
+            Assert.Equal(200, lAgain.SplitContainer1.SplitterDistance)
+            Assert.Equal(300, lAgain.SplitContainer2.SplitterDistance)
+        Finally
+            MainModule.ofMain = lMainBefore
+            IO.File.Delete(lFile)
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' View > Table > Shadow Project after a five-day activity is changed to a calendar span
     ''' (Change Duration Type) since its shadow was opened: the table shows 5 calendar days, not the
     ''' work minutes last stored for it over the minutes of a calendar day.
