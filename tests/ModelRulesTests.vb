@@ -210,6 +210,23 @@ Public Class ModelRulesTests
     End Sub
 
     ''' <summary>
+    ''' The end date an activity's work reaches from a start: no work done yet ends on the start
+    ''' day itself, and a start months past the chart's last day still finds its day.
+    ''' </summary>
+    <Fact>
+    Public Sub EndDateFromStartAndDuration_WithNoWorkOrAStartFarPastTheSpan_EndsOnTheStartDay()
+        WithNewProject(
+        Sub(lProject As cDalreliaProject)
+            Dim lTask As New cTask(lProject, lProject.DefaultTaskProperties, 0, "A", #3/9/2026#, #3/13/2026#, False)
+            lProject.Tasks.Add(lTask, False)
+            lProject.Bands.FirstBand.AddTaskToBandAndRow(lTask, lProject.ChartRows, True, 0, False)
+
+            Assert.Equal(#3/9/2026#, lTask.EndDateFromStartAndDuration(#3/9/2026#, 0).Date)
+            Assert.Equal(#12/7/2026#, lTask.EndDateFromStartAndDuration(#12/7/2026#, 240).Date)
+        End Sub)
+    End Sub
+
+    ''' <summary>
     ''' Planned values entered in the planned-value table (or imported into it) are the activity's
     ''' planned value: its total and, once complete, its earned value.
     ''' </summary>
@@ -232,6 +249,30 @@ Public Class ModelRulesTests
             Assert.Equal(1500.0F, lTask.EarnedTaskValue)
             Assert.Equal(1750.0F, lProject.PlannedTotalValue)
         End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' A band accrued at half complete (Band properties > Accounting > accrual method) earns its
+    ''' planned value once its activities are half done, and nothing before.
+    ''' </summary>
+    <Fact>
+    Public Sub AccountingValues_OfABandAccruedAtHalfComplete_EarnItsValueFromHalfDone()
+        Dim lProject As New cDalreliaProject(#3/2/2026#, #6/30/2026#)
+        Dim lBand As cBand = GetOrCreateBandWithName(lProject, 0, "Band 1", lProject.Bands, lProject.Properties, lProject.ChartRows)
+        Dim lTask As New cTask(lProject, lProject.DefaultTaskProperties, 0, "A", #3/9/2026#, #3/20/2026#, False)
+        lProject.Tasks.Add(lTask, False)
+        lBand.AddTaskToBandAndRow(lTask, lProject.ChartRows, True, 0, False)
+        lBand.AccrualMethod = eAccrualMethod.OnMidComplete
+        lBand.PlannedBandValue = 400
+
+        lTask.DurationComplete = lTask.Duration \ 5
+        lProject.SetAccountingValues(Nothing)
+        Assert.Equal(0.0F, lBand.EarnedBandValue)
+
+        lTask.DurationComplete = lTask.Duration \ 2
+        lProject.SetAccountingValues(Nothing)
+        Assert.Equal(400.0F, lBand.EarnedBandValue)
+        Assert.Equal(400.0F, lProject.EarnedTotalValue)
     End Sub
 
     ''' <summary>
