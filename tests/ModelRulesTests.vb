@@ -227,6 +227,27 @@ Public Class ModelRulesTests
     End Sub
 
     ''' <summary>
+    ''' An activity given a start before the chart's first day (Activity properties > Start): the
+    ''' days are added in front and the bar starts on the new day.
+    ''' </summary>
+    <Fact>
+    Public Sub Start_SetBeforeTheSpanStart_AddsTheDaysAndStartsOnThem()
+        WithNewProject(
+        Sub(lProject As cDalreliaProject)
+            Dim lTask As New cTask(lProject, lProject.DefaultTaskProperties, 0, "A", #3/9/2026#, #3/13/2026#, False)
+            lProject.Tasks.Add(lTask, False)
+            lProject.Bands.FirstBand.AddTaskToBandAndRow(lTask, lProject.ChartRows, True, 0, False)
+            Dim lEarlier As Date = lProject.ProjSpan.SpanStart.AddDays(-10)
+
+            lTask.Start = lEarlier
+
+            Assert.Equal(lEarlier, lProject.ProjSpan.SpanStart)
+            Assert.Same(lProject.ProjSpan.Day(lEarlier), lTask.StartDay)
+            Assert.Equal(lEarlier, lTask.StartDisplayed)
+        End Sub)
+    End Sub
+
+    ''' <summary>
     ''' Planned values entered in the planned-value table (or imported into it) are the activity's
     ''' planned value: its total and, once complete, its earned value.
     ''' </summary>
