@@ -173,6 +173,27 @@ Public Class ProjectFileTests
         Assert.Equal(New List(Of String) From {"Crane", "Site Crew"}, lLoaded.Resources.ResourceList.Select(Function(r) r.Name).OrderBy(Function(n) n).ToList())
     End Sub
 
+    ''' <summary>
+    ''' A second link between two activities that already have a link from the file keeps both.
+    ''' </summary>
+    <Fact>
+    Public Sub ALinkAddedAfterLoadingKeepsTheLoadedLinkBetweenTheSameActivities()
+        Dim lFile As String = Path.Combine(mFolder, "Clinic.cdb")
+        Assert.True(MakeProject().SaveProject(lFile, False))
+        Dim lLoaded As New cDalreliaProject
+        Assert.True(lLoaded.LoadProject(lFile, lLoaded))
+        Dim lSurvey As cTask = lLoaded.Tasks.ItemWithName("Survey")
+        Dim lDrawings As cTask = lLoaded.Tasks.ItemWithName("Drawings")
+        Dim lLoadedLink As cRelationship = lLoaded.Relationships.RelationsList.Single(Function(l) l.Successor Is lDrawings)
+
+        Dim lNewLink As cRelationship = lLoaded.Relationships.CreateRelationshipBetweenTasks(lSurvey, lDrawings, eRelationType.FinishToFinish, 0)
+
+        Assert.Equal(3, lLoaded.Relationships.Count)
+        Assert.Contains(lLoadedLink, lLoaded.Relationships.RelationsList)
+        Assert.Contains(lNewLink, lLoaded.Relationships.RelationsList)
+        Assert.Equal(2, lDrawings.TaskRelationships.RelationsList.Where(Function(l) l.Predecessor Is lSurvey).Count())
+    End Sub
+
     <Fact>
     Public Sub ABandCheckedOutFromTheSharedFileIsCheckedOutInThatFile()
         Dim lFile As String = Path.Combine(mFolder, "Shared.cdb")
