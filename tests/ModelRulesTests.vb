@@ -227,6 +227,31 @@ Public Class ModelRulesTests
     End Sub
 
     ''' <summary>
+    ''' Maintaining successor integrity over a work-time finish-to-start link with a 2-day lag
+    ''' starts the successor after two whole work days following its predecessor's finish.
+    ''' </summary>
+    <Fact>
+    Public Sub MaintainSuccessorIntegrity_OverAWorkTimeLinkWithALag_LeavesTheLagDaysFree()
+        WithNewProject(
+        Sub(lProject As cDalreliaProject)
+            Dim lPred As New cTask(lProject, 0, "Pour", lProject.ProjSpan.Day(#3/9/2026#), lProject.ProjSpan.Day(#3/13/2026#), lProject.DefaultTaskProperties, False)
+            Dim lSucc As New cTask(lProject, 0, "Strip", lProject.ProjSpan.Day(#3/9/2026#), lProject.ProjSpan.Day(#3/13/2026#), lProject.DefaultTaskProperties, False)
+            For Each lTask As cTask In {lPred, lSucc}
+                lProject.Tasks.Add(lTask, False)
+                lProject.Bands.FirstBand.AddTaskToBandAndRow(lTask, lProject.ChartRows, True, 0, False)
+            Next
+            Dim lLink As cRelationship = lProject.Relationships.CreateRelationshipBetweenTasks(lPred, lSucc, eRelationType.FinishToStart, 2 * MainModule.conWorkMinutesPerDay)
+
+            lPred.ChartMaintainSuccessorIntegrity(lProject, False, 0, False)
+
+            Assert.Equal(eDurationType.WorkTime, lSucc.DurationType)
+            Assert.Equal(#3/18/2026#, lSucc.Start.Date)
+            Assert.Equal(#3/24/2026#, lSucc.Finish.Date)
+            Assert.Equal(0, lLink.FreeSlackDays)
+        End Sub)
+    End Sub
+
+    ''' <summary>
     ''' An activity given a start before the chart's first day (Activity properties > Start): the
     ''' days are added in front and the bar starts on the new day.
     ''' </summary>
@@ -244,6 +269,25 @@ Public Class ModelRulesTests
             Assert.Equal(lEarlier, lProject.ProjSpan.SpanStart)
             Assert.Same(lProject.ProjSpan.Day(lEarlier), lTask.StartDay)
             Assert.Equal(lEarlier, lTask.StartDisplayed)
+        End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' Chart > Accept Late Start before any late dates were computed leaves the activities where
+    ''' they are.
+    ''' </summary>
+    <Fact>
+    Public Sub AcceptLateStart_WithoutComputedLateDates_KeepsTheActivityDates()
+        WithNewProject(
+        Sub(lProject As cDalreliaProject)
+            Dim lTask As New cTask(lProject, 0, "Survey", lProject.ProjSpan.Day(#3/9/2026#), lProject.ProjSpan.Day(#3/13/2026#), lProject.DefaultTaskProperties, False)
+            lProject.Tasks.Add(lTask, False)
+            lProject.Bands.FirstBand.AddTaskToBandAndRow(lTask, lProject.ChartRows, True, 0, False)
+
+            lProject.Tasks.AcceptLateStartAsScheduledStart(False, False)
+
+            Assert.Equal(#3/9/2026#, lTask.Start.Date)
+            Assert.Equal(#3/13/2026#, lTask.Finish.Date)
         End Sub)
     End Sub
 
