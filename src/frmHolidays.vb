@@ -416,14 +416,9 @@ ErrHandler:
             With pListView
                 'For partial year holiday add holidays for all years created
                 If .dtpEndYear.Value.Year > .dtpStartYear.Value.Year Then 'Add Holidys for Multiple years
-                    Dim iDate As String = .dtpMonth.Value.Month.ToString & _
-                        "/" & .dtpDay.Value.Day.ToString & "/"
                     For iYear As Integer = .dtpStartYear.Value.Year To .dtpEndYear.Value.Year
                         newHoliday = New cHoliday
-                        ' CDate parses "M/d/yyyy" text by the current culture, so the result
-                        ' depends on that culture's date order. A day that does not exist in a
-                        ' given year, such as 29 February in a non-leap year, makes CDate throw.
-                        newHoliday.HolidayDate = CDate(iDate & iYear)
+                        newHoliday.HolidayDate = New Date(iYear, .dtpMonth.Value.Month, Math.Min(.dtpDay.Value.Day, Date.DaysInMonth(iYear, .dtpMonth.Value.Month)))
                         newHoliday.Name = .txtName.Text
                         Dim wd As String = .cbxWorkday.SelectedItem
                         ' Only the exact text "Yes" marks a workday. Any other text, or no
@@ -438,13 +433,8 @@ ErrHandler:
                     ' The list is rebuilt without a key, so nothing is selected afterwards.
                     LoadListViewFromCol()
                 Else        'Add Holiday for single year
-                    Dim newHolidayDate As String = .dtpMonth.Value.Month.ToString & _
-                    "/" & .dtpDay.Value.Day.ToString & _
-                    "/" & .dtpStartYear.Value.Year.ToString
                     newHoliday = New cHoliday
-                    ' The string converts implicitly to HolidayDate, under the same culture rule
-                    ' as the multi-year branch.
-                    newHoliday.HolidayDate = newHolidayDate
+                    newHoliday.HolidayDate = New Date(.dtpStartYear.Value.Year, .dtpMonth.Value.Month, Math.Min(.dtpDay.Value.Day, Date.DaysInMonth(.dtpStartYear.Value.Year, .dtpMonth.Value.Month)))
                     newHoliday.Name = .txtName.Text
 
                     Dim wd As String = .cbxWorkday.SelectedItem
