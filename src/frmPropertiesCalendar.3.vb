@@ -142,8 +142,8 @@ Partial Public Class frmPropertiesCalendar
             bFormLoaded = False
             txtCalendarName.Text = .Name
             Call LoadCalIDs()
-            txtProjSpanStart.Text = Format(mProjectSpan.SpanStart, "MM/dd/yy")
-            txtProjSpanEnd.Text = Format(mProjectSpan.SpanEnd, "MM/dd/yy")
+            txtProjSpanStart.Text = Format(mProjectSpan.SpanStart, "d")
+            txtProjSpanEnd.Text = Format(mProjectSpan.SpanEnd, "d")
             txtCalGUID.Text = .globalID
             Call LoadNoWorkDays()
             If mCalZID = mProject.mDisplayedCalendarZID Then
