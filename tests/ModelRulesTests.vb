@@ -292,6 +292,23 @@ Public Class ModelRulesTests
     End Sub
 
     ''' <summary>
+    ''' The bar of a calendar-span activity from Wednesday to the next Monday is one span, weekend
+    ''' and all, though the Sunday before its finish is a no-work day.
+    ''' </summary>
+    <Fact>
+    Public Sub CalendarSpan_OfASpanTimeActivityEndingAfterAWeekend_IsOneSpan()
+        Dim lProject As New cDalreliaProject(#3/2/2026#, #6/30/2026#)
+        Dim lSpan As cProjectSpan = lProject.ProjSpan
+        Assert.False(lSpan.Day(#3/15/2026#).Workday(0))
+
+        Dim lCalSpan As New cCalendarSpan(0, lSpan, lSpan.Day(#3/11/2026#), lSpan.Day(#3/16/2026#), New ArrayList, 0, eDurationType.SpanTime)
+
+        Assert.Equal(1, lCalSpan.AllSpans.Count)
+        Assert.Equal(#3/11/2026#, lCalSpan.AllSpans.FirstSpan.SpanStartDay.DayDate)
+        Assert.Equal(#3/16/2026#, lCalSpan.AllSpans.FirstSpan.SpanEndDay.DayDate)
+    End Sub
+
+    ''' <summary>
     ''' Planned values entered in the planned-value table (or imported into it) are the activity's
     ''' planned value: its total and, once complete, its earned value.
     ''' </summary>

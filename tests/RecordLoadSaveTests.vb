@@ -403,6 +403,34 @@ Public Class RecordLoadSaveTests
         Assert.Equal(lTrades.gID, FieldOf(lLoadedConcrete, "ParentGUID"))
     End Sub
 
+    ''' <summary>
+    ''' A day's work-time set with no blocks is read to its end, and a holiday added after a load
+    ''' takes an ID that no loaded holiday has, also where the record's max ID is 0 as in files
+    ''' saved after a load by earlier builds.
+    ''' </summary>
+    <Fact>
+    Public Sub EmptyWorkTimeAndHolidayRecordsLoadWhatTheirSaveWrote()
+        Dim lProject As cDalreliaProject = NewProject()
+
+        '--- work-time set with no blocks
+        Dim lTimes As New colWorkTimeBlocks
+        LoadAllOf(SaveToBytes(AddressOf lTimes.Save), Function(r) New colWorkTimeBlocks().Load(lProject, r))
+
+        '--- holidays, then one added after the load
+        Dim lHolidays As New colHolidays
+        lHolidays.Add(New cHoliday(#1/1/2026#))
+        lHolidays.Add(New cHoliday(#5/25/2026#))
+        lHolidays.Add(New cHoliday(#12/25/2026#))
+        For Each lStoredMaxID As Long In {3L, 0L}
+            FieldInfoOf(lHolidays, "mMaxID").SetValue(lHolidays, lStoredMaxID)
+            Dim lLoadedHolidays As New colHolidays
+            LoadAllOf(SaveToBytes(AddressOf lHolidays.Save), Function(r) lLoadedHolidays.Load(lProject, r))
+            Dim lAdded As New cHoliday(#7/3/2026#)
+            lLoadedHolidays.Add(lAdded)
+            Assert.Equal(4L, lAdded.ID)
+        Next
+    End Sub
+
     <Fact>
     Public Sub ImageRecordLoadsWhatItsSaveWrote()
         Dim lProject As cDalreliaProject = NewProject()
