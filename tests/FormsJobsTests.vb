@@ -638,6 +638,54 @@ Public Class FormsJobsTests
         Assert.Equal(#3/9/2026#, lA.Finish.Date)
     End Sub
 
+    ''' <summary>
+    ''' A calendar span set later at both ends, as the calendar properties set it, starts on its new
+    ''' first day and numbers its days from there.
+    ''' </summary>
+    <Fact>
+    Public Sub ASpanMovedLaterAtBothEndsStartsOnItsNewFirstDay()
+        Dim lProject As cDalreliaProject = NewProject()
+        Dim lSpan As cProjectSpan = lProject.ProjSpan
+
+        lSpan.SpanStart = #3/16/2026#
+        lSpan.SpanEnd = #7/31/2026#
+        lSpan.InitializeCalendarDays(lProject)
+
+        Assert.Equal(#3/16/2026#, lSpan.FirstDay.DayDate)
+        Assert.Equal(#7/31/2026#, lSpan.Lastday.DayDate)
+        Assert.Equal(1, lSpan.FirstDay.SpanDays)
+        Assert.Equal(138, lSpan.Lastday.SpanDays)
+    End Sub
+
+    ''' <summary>
+    ''' Under a culture that writes the day first, the calendar window shows the month it displays:
+    ''' April 2026 starts on a Wednesday, the third button of its Monday-first week.
+    ''' </summary>
+    <Fact>
+    Public Sub TheCalendarWindowShowsItsMonthUnderADayFirstCulture()
+        Dim lCulture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Try
+            Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-GB")
+            Dim lProject As cDalreliaProject = NewProject()
+            Dim lForm As New frmCalendar(lProject, lProject.ProjSpan)
+            mForms.Add(lForm)
+            Dim lMonth As MyCalendar = lForm.mycalMonth
+            lMonth.FormLoaded = True
+            lMonth.DisplayDate = #4/15/2026#
+
+            Dim lPaint As MethodInfo = GetType(Control).GetMethod("OnPaint", BindingFlags.NonPublic Or BindingFlags.Instance)
+            Using lBitmap As New Bitmap(10, 10), lGraphics As Graphics = Graphics.FromImage(lBitmap)
+                lPaint.Invoke(lMonth, New Object() {New PaintEventArgs(lGraphics, New Rectangle(0, 0, 10, 10))})
+            End Using
+
+            Dim lFirst As Object = lMonth.Controls.Find("btnDay3", False)(0).Tag
+            Assert.IsType(Of cCalendarDay)(lFirst)
+            Assert.Equal(#4/1/2026#, CType(lFirst, cCalendarDay).DayDate)
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = lCulture
+        End Try
+    End Sub
+
 #End Region
 
 #Region " Chart window "

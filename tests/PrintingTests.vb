@@ -442,6 +442,31 @@ Public Class PrintingTests
     End Sub
 
     <Fact>
+    Public Sub AZoneDraggedByItsCenterHandleMovesAsByItsBody()
+        Dim lPicture As Control = mChart.Controls.Find("pbxChart", True)(0)
+        CType(mChart.Controls.Find("tsPrintZones", True)(0), ToolStrip).Items("tsbPrintZoneNew").PerformClick()
+        Mouse(lPicture, "OnMouseDown", New Point(100, 250))
+        Mouse(lPicture, "OnMouseMove", New Point(300, 350))
+        Mouse(lPicture, "OnMouseUp", New Point(300, 350))
+        Dim lZone As cPrintZone = mChart.SelectedPrintZone
+        Dim lStart As Date = lZone.StartDay.DayDate
+        Dim lSpan As Integer = lZone.SpanDays
+
+        ' The move cursor shows over the handle in the middle (off a day line); five days right
+        ' from there.
+        Dim lFrom As New Point(lZone.Box.Left + lZone.Box.Width \ 2 + 2, lZone.Box.Top + lZone.Box.Height \ 2)
+        Dim lTo As New Point(lFrom.X + CInt(5 * mProject.mDayWidthPixels), lFrom.Y)
+        Assert.Equal(Cursors.SizeAll, lZone.Over(lFrom.X, lFrom.Y))
+        Mouse(lPicture, "OnMouseMove", lFrom)
+        Mouse(lPicture, "OnMouseDown", lFrom)
+        Mouse(lPicture, "OnMouseMove", lTo)
+        Mouse(lPicture, "OnMouseUp", lTo)
+
+        Assert.Equal(lStart.AddDays(5), lZone.StartDay.DayDate)
+        Assert.Equal(lSpan, lZone.SpanDays)
+    End Sub
+
+    <Fact>
     Public Sub AZoneFileLoadedBackGivesTheZoneItsSavedRowsAndRowScale()
         ' Seven rows give a row scale at which the rows that fit come to a hair under seven.
         Dim lZone As cPrintZone = NewZone(#3/2/2026#, #3/21/2026#, 1, 7)
