@@ -105,7 +105,7 @@ Public Class frmImportP6MapCalendars
             ' Settings and map are saved before the extension check, so a rejected non-.xml pick
             ' still becomes the remembered last file.
             My.Settings.Save()
-            If sWorkingFile.Extension = ".xml" Then
+            If String.Equals(sWorkingFile.Extension, ".xml", StringComparison.OrdinalIgnoreCase) Then
                 If System.IO.File.Exists(OpenFileDialog.FileName) = False Then
                     MsgBox("File Not Found: " & OpenFileDialog.FileName, vbInformation)
                 Else
@@ -174,7 +174,7 @@ Public Class frmImportP6MapCalendars
             mP6v7ImportMap.P6CalendarsLastXMLFileLocation = sWorkingFile.DirectoryName
 
             My.Settings.Save()
-            If sWorkingFile.Extension = ".xml" Then
+            If String.Equals(sWorkingFile.Extension, ".xml", StringComparison.OrdinalIgnoreCase) Then
                 If System.IO.File.Exists(OpenFileDialog.FileName) = False Then
                     MsgBox("File Not Found: " & OpenFileDialog.FileName, vbInformation)
                 Else
@@ -317,11 +317,11 @@ Public Class frmImportP6MapCalendars
                 .P6CalendarHolidayRecordName = txtCalendarHolidayRecordName.Text
                 .P6CalendarHolidayDateName = txtCalendarHolidayDateName.Text
 
-                ' With neither radio checked this falls through to SeparateXMLFile, even though
-                ' the empty-path check above did not run.
+                ' Only a checked button changes the location. If neither button is checked, the
+                ' location stays as it was.
                 If Me.rbnCalendarsEmbedded.Checked = True Then
                     .P6CalendarsXMLDataLocation = DalreliaGeneral.eP6XMLDataLocation.EmbeddedInActivitiesXMLFile
-                Else
+                ElseIf Me.rbnCalendarsSeparate.Checked = True Then
                     .P6CalendarsXMLDataLocation = DalreliaGeneral.eP6XMLDataLocation.SeparateXMLFile
                 End If
             End With
@@ -352,7 +352,7 @@ Public Class frmImportP6MapCalendars
 
                 If Me.rbnCalendarsEmbedded.Checked = True Then
                     .P6CalendarsXMLDataLocation = DalreliaGeneral.eP6XMLDataLocation.EmbeddedInActivitiesXMLFile
-                Else
+                ElseIf Me.rbnCalendarsSeparate.Checked = True Then
                     .P6CalendarsXMLDataLocation = DalreliaGeneral.eP6XMLDataLocation.SeparateXMLFile
                 End If
             End With
