@@ -79,7 +79,7 @@ Public Class frmImportP6MapSuccessors
             My.Settings.P6SuccessorsLastXMLFileLocation = sWorkingFile.DirectoryName
             pP6ImportMap.P6SuccessorsLastXMLFileLocation = sWorkingFile.DirectoryName
             My.Settings.Save()
-            If sWorkingFile.Extension = ".xml" Then
+            If String.Equals(sWorkingFile.Extension, ".xml", StringComparison.OrdinalIgnoreCase) Then
                 If System.IO.File.Exists(OpenFileDialog.FileName) = False Then
                     MsgBox("File Not Found: " & OpenFileDialog.FileName, vbInformation)
                 Else
@@ -130,7 +130,7 @@ Public Class frmImportP6MapSuccessors
             My.Settings.P6SuccessorsLastXMLFileLocation = sWorkingFile.DirectoryName
             pP6ImportMap.P6SuccessorsLastXMLFileLocation = sWorkingFile.DirectoryName
             My.Settings.Save()
-            If sWorkingFile.Extension = ".xml" Then
+            If String.Equals(sWorkingFile.Extension, ".xml", StringComparison.OrdinalIgnoreCase) Then
                 If System.IO.File.Exists(OpenFileDialog.FileName) = False Then
                     MsgBox("File Not Found: " & OpenFileDialog.FileName, vbInformation)
                 Else
