@@ -343,6 +343,7 @@ Public Class frmImportP6v7Map
         Dim frmMapSuccessors As New frmImportP6MapSuccessors(mP6ImportMap)
 
         iResult = frmMapSuccessors.ShowDialog()
+        frmMapSuccessors.Dispose()
 
         If iResult = Windows.Forms.DialogResult.OK Then
             ' do nothing?
@@ -362,6 +363,7 @@ Public Class frmImportP6v7Map
         Dim frmMapCodes As New frmImportP6MapActivityCodes(mP6ImportMap)
 
         iResult = frmMapCodes.ShowDialog()
+        frmMapCodes.Dispose()
 
         If iResult = Windows.Forms.DialogResult.OK Then
             ' do nothing?
@@ -380,6 +382,7 @@ Public Class frmImportP6v7Map
         Dim frmMapCalendars As New frmImportP6MapCalendars(mP6ImportMap)
 
         iResult = frmMapCalendars.ShowDialog()
+        frmMapCalendars.Dispose()
 
         If iResult = Windows.Forms.DialogResult.OK Then
             ' do nothing?
@@ -446,9 +449,8 @@ Public Class frmImportP6v7Map
             mP6ImportMap.P6ActivitiesLastXMLFileLocation = uInfo.DirectoryName
             My.Settings.Save()
 
-            ' This comparison is case-sensitive, so a file ending in ".XML" goes to the
-            ' invalid-name message.
-            If uInfo.Extension = ".xml" Then
+            ' This comparison ignores case, so a file ending in ".XML" is accepted as well.
+            If String.Equals(uInfo.Extension, ".xml", StringComparison.OrdinalIgnoreCase) Then
                 If Not System.IO.File.Exists(OpenFileDialog.FileName) Then
                     MsgBox("File Not Found: " & OpenFileDialog.FileName, MsgBoxStyle.Information)
                 Else
@@ -547,6 +549,7 @@ Public Class frmImportP6v7Map
         Dim frmP6MapGrouping As New frmImportP6MapGrouping(mP6ImportMap)
 
         iResult = frmP6MapGrouping.ShowDialog()
+        frmP6MapGrouping.Dispose()
 
         If iResult = Windows.Forms.DialogResult.OK Then
             ' do nothing?
