@@ -1095,7 +1095,7 @@ Partial Public Class frmImportP3Map
             My.Settings.P3ActivitiesLastXMLFileLocation = uiP3XmlFile.DirectoryName
             pP3ImportMap.P3ActivitiesLastXMLFileLocation = uiP3XmlFile.DirectoryName
             My.Settings.Save()
-            If uiP3XmlFile.Extension = ".xml" Then
+            If String.Equals(uiP3XmlFile.Extension, ".xml", StringComparison.OrdinalIgnoreCase) Then
                 If Not System.IO.File.Exists(OpenFileDialog.FileName) Then
                     MsgBox("File Not Found: " & OpenFileDialog.FileName, MsgBoxStyle.Information)
                 Else
@@ -1115,6 +1115,7 @@ Partial Public Class frmImportP3Map
     Private Sub btnMapCodes_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMapCodes.Click
         Dim frmMapCodes As New frmImportP3MapActivityCodes(mP3ImportMap)
         frmMapCodes.ShowDialog()
+        frmMapCodes.Dispose()
 
         bFormLoaded = False
         With mP3ImportMap
@@ -1169,7 +1170,7 @@ Partial Public Class frmImportP3Map
                 My.Settings.P3SuccessorsLastXMLFileLocation = uiP3XmlFile.DirectoryName
                 .P3SuccessorsLastXMLFileLocation = uiP3XmlFile.DirectoryName
                 My.Settings.Save()
-                If uiP3XmlFile.Extension = ".xml" Then
+                If String.Equals(uiP3XmlFile.Extension, ".xml", StringComparison.OrdinalIgnoreCase) Then
                     If Not System.IO.File.Exists(OpenFileDialog.FileName) Then
                         MsgBox("File Not Found: " & OpenFileDialog.FileName, MsgBoxStyle.Information)
                     Else
