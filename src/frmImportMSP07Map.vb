@@ -90,11 +90,13 @@ Public Class frmImportMSP07Map
     Private Sub btnMapCalendars_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMapCalendars.Click
         Dim frmMapCalendars As New frmImportMSP07MapCalendars(mMSP07ImportMap)
         frmMapCalendars.ShowDialog()
+        frmMapCalendars.Dispose()
     End Sub
 
     Private Sub btnMapResources_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMapResources.Click
         Dim frmMapResources As New frmImportMSP07MapResources(mMSP07ImportMap)
         frmMapResources.ShowDialog()
+        frmMapResources.Dispose()
     End Sub
 
     Private Sub btnBrowseActivities_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBrowseActivities.Click
