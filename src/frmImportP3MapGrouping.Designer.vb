@@ -492,7 +492,7 @@ Partial Class frmImportP3MapGrouping
         Me.rbnCode4Level6.Location = New System.Drawing.Point(9, 87)
         Me.rbnCode4Level6.Name = "rbnCode4Level6"
         Me.rbnCode4Level6.Size = New System.Drawing.Size(14, 13)
-        Me.rbnCode4Level6.TabIndex = 147
+        Me.rbnCode4Level6.TabIndex = 148
         Me.rbnCode4Level6.TabStop = True
         Me.rbnCode4Level6.UseVisualStyleBackColor = True
         '
