@@ -191,7 +191,7 @@ Partial Public Class ShadowReport
             Me.columnCode2Name.Caption = "Code2 Name"
             Me.columnCode2Value.Caption = "Code2 Value"
             Me.columnCode3Name.Caption = "Code3 Name"
-            Me.columnCode3Value.Caption = "Code1 Value"
+            Me.columnCode3Value.Caption = "Code3 Value"
             Me.columnCode4Name.Caption = "Code4 Name"
             Me.columnCode4Value.Caption = "Code4 Value"
             Me.columnCode5Name.Caption = "Code5 Name"
