@@ -344,6 +344,28 @@ Public Class DataSetTests
     End Sub
 
     ''' <summary>
+    ''' A summary activity (its band fields left empty in the task tables) that finishes a week
+    ''' later than in the shadow is listed as delayed, with no band, instead of stopping the build
+    ''' of the shadow DataSet.
+    ''' </summary>
+    <Fact>
+    Public Sub ShadowData_ListsADelayedSummaryActivityWithoutItsBand()
+        mTaskC.Summary = True
+        Dim lFile As String = Path.Combine(mFolder, "shadow.cdb")
+        Assert.True(mProject.SaveProject(lFile, False))
+        Assert.True(mProject.LoadShadowProject(lFile))
+        mTaskC.MoveStart(mProject.ProjSpan, 5, True)
+
+        Dim lDs As DataSet = New cDataSetShadow(mProject).ShadowDataSet
+
+        Dim lDelayed As DataRow = lDs.Tables("ActivitiesDelay").Rows.Cast(Of DataRow)().Single()
+        Assert.Equal("C", lDelayed("Name"))
+        Assert.True(lDelayed.IsNull("BandID"))
+        Assert.True(lDelayed.IsNull("RowID"))
+        Assert.True(CInt(lDelayed("DaysDelay")) > 0)
+    End Sub
+
+    ''' <summary>
     ''' The shadow project table (cDataSetShadow, as frmTableShadow shows it): the project and its
     ''' shadow as rows 1 and 2, both schedules in full, and the bands and links added, deleted and
     ''' changed since the shadow was saved.
