@@ -355,6 +355,27 @@ Public Class XmlImportExportTests
         Assert.Equal({"Excavate>Pour FinishToStart 480", "Pour>Roof StartToStart 0"}, LinkList(lImported))
     End Sub
 
+    ''' <summary>
+    ''' A start or finish given as a number beyond the dates the OLE Automation form can hold reads
+    ''' as no date (the start and finish sentinels) in a P6 6.2 and a P3 record, instead of
+    ''' throwing out of the reader.
+    ''' </summary>
+    <Fact>
+    Public Sub ADateNumberBeyondTheDateRangeReadsAsNoDate()
+        Dim lNs As XNamespace = "http://schemas.primavera.com/2008/API/6.2/prmbo"
+        Dim lP6Map As New cP6v2ImportMap
+        lP6Map.ActualStartName = "ActualStartDate"
+        lP6Map.ActualFinishName = "ActualFinishDate"
+        Dim lP6Rec As New XElement(lNs + "Activity", New XElement(lNs + "ActualStartDate", "99999999"), New XElement(lNs + "ActualFinishDate", "99999999"))
+        Assert.Equal(Date.MaxValue, lP6Map.P6XmlStartDate(lP6Rec))
+        Assert.Equal(Date.MinValue, lP6Map.P6XmlFinishDate(lP6Rec))
+
+        Dim lP3Map As cP3ImportMap = NewP3Map()
+        Dim lP3Rec As XElement = XElement.Parse("<Row><ACT>A100</ACT><AS>99999999</AS><AF>99999999</AF></Row>")
+        Assert.Equal(Date.MaxValue, lP3Map.P3XmlStartDate(lP3Rec))
+        Assert.Equal(Date.MinValue, lP3Map.P3XmlFinishDate(lP3Rec))
+    End Sub
+
     <Fact>
     Public Sub AnMSProjectLinkWithoutLagFormatIsLoggedAndDropsOnlyItsTasksLinks()
         Dim lSaved As cDalreliaProject = MakeProject()
