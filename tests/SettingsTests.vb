@@ -6,6 +6,64 @@ Imports Dalrelia.My
 ''' </summary>
 Public Class SettingsTests
 
+    ''' <summary>
+    ''' An import map keeps its element names and grouping choices in My.Settings: what one map
+    ''' saves, as its dialog's Save & Close does, the next map of that kind reads back, and a name
+    ''' the map was not given is saved as it was stored.
+    ''' </summary>
+    <Fact>
+    Public Sub AnImportMapsSavedNamesAndGroupingAreReadBackByTheNextMap()
+        Dim lSettings As MySettings = MySettingsProperty.Settings
+        Dim lKept As New Dictionary(Of String, Object)
+        For Each lProperty As System.Configuration.SettingsProperty In lSettings.Properties
+            lKept(lProperty.Name) = lSettings(lProperty.Name)
+        Next
+        Try
+            lSettings.P6CalendarHolidayDescriptionName = "HolidayName"
+            lSettings.P6CalendarHolidayWorkTimeRecordName = "HolidayTime"
+
+            Dim lP6v2 As New cP6v2ImportMap
+            Assert.Equal("HolidayName", lP6v2.P6CalendarHolidayName)
+            Assert.Equal("HolidayTime", lP6v2.P6CalendarHolidayWorkTimeName)
+            lP6v2.P6CalendarDescriptionName = "CalendarName"
+            lP6v2.P6CalendarHolidayRecordName = "Exception"
+            lP6v2.SaveSettings()
+            Assert.Equal("CalendarName", New cP6v2ImportMap().P6CalendarDescriptionName)
+            Assert.Equal("Exception", New cP6v2ImportMap().P6CalendarHolidayRecordName)
+
+            Dim lP6v7 As New cP6v7ImportMap
+            lP6v7.P6CalendarDescriptionName = "Title"
+            lP6v7.P6CalendarHolidayRecordName = "Holiday"
+            lP6v7.GroupByActivityIDSubFields1 = True
+            lP6v7.GroupByActivityIDSubFields2 = True
+            lP6v7.SaveSettings()
+            Dim lNextP6v7 As New cP6v7ImportMap
+            Assert.Equal("Title", lNextP6v7.P6CalendarDescriptionName)
+            Assert.Equal("Holiday", lNextP6v7.P6CalendarHolidayRecordName)
+            Assert.Equal("HolidayName", lNextP6v7.P6CalendarHolidayName)
+            Assert.Equal("HolidayTime", lNextP6v7.P6CalendarHolidayWorkTimeName)
+            Assert.True(lNextP6v7.GroupByActivityIDSubFields1)
+            Assert.True(lNextP6v7.GroupByActivityIDSubFields2)
+
+            Dim lP3 As New cP3ImportMap
+            lP3.GroupByActivityIDSubFields1 = True
+            lP3.GroupByActivityIDSubFields2 = True
+            lP3.SaveSettings()
+            Dim lNextP3 As New cP3ImportMap
+            Assert.True(lNextP3.GroupByActivityIDSubFields1)
+            Assert.True(lNextP3.GroupByActivityIDSubFields2)
+
+            Dim lMSP07 As New cMSP07ImportMap
+            lMSP07.RelationLagUnitsName = "LagUnits"
+            lMSP07.SaveSettings()
+            Assert.Equal("LagUnits", New cMSP07ImportMap().RelationLagUnitsName)
+        Finally
+            For Each lName As String In lKept.Keys
+                lSettings(lName) = lKept(lName)
+            Next
+        End Try
+    End Sub
+
     <Fact>
     Public Sub ASavedSettingAndTheSettingsLeftAtTheirDefaultsAreReadBackByTheNextRun()
         ' An instance of its own, so that settings other tests changed in memory are not saved with it.
