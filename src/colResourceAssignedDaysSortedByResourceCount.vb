@@ -123,6 +123,7 @@
         Get
             If pDay Is Nothing Then
                 Debug.Print("colResourceAssignedDays:IndexOfItem: pDay is Nothing")
+                Return -1
             Else
                 Try
                     IndexOfItem = mDayList.IndexOf(pDay)
