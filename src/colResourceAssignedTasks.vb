@@ -213,6 +213,7 @@
         Get
             If pTask Is Nothing Then
                 Debug.Print("colResourceAssignedDays:IndexOfItem: pTask is Nothing")
+                Return -1
             Else
                 Try
                     ' The index is the position in ascending ID order, or -1 when the task is not
