@@ -302,6 +302,34 @@ Public Class RecordLoadSaveTests
         Assert.True(lLoadedUser.HasBandCheckedOut)
     End Sub
 
+    ''' <summary>
+    ''' A band user whose project user is no longer among the project's users writes no record, and
+    ''' the count written before the records leaves it out too.
+    ''' </summary>
+    <Fact>
+    Public Sub BandUsersRecordLeavesOutAUserNoLongerInTheProject()
+        Dim lProject As cDalreliaProject = NewProject()
+        Dim lAna As New cUserForProject(eUserRoles.EditAll)
+        lAna.Name = "Ana"
+        Dim lBen As New cUserForProject(eUserRoles.ViewOnly)
+        lBen.Name = "Ben"
+        Dim lBandUsers As New colUsersOfBand
+        lBandUsers.Add(New cUserOfBand(lAna, eUserRoles.EditAll))
+        lBandUsers.Add(New cUserOfBand(lBen, eUserRoles.ViewOnly))
+        Dim lLoadedUsers As New colUsersOfBand
+        LoadAllOf(SaveToBytes(AddressOf lBandUsers.Save), Function(r) lLoadedUsers.Load(lProject, r))
+
+        ' Ben has left the project's users.
+        Dim lProjectUsers As New colUsersForProject
+        lProjectUsers.Add(lAna)
+        lLoadedUsers.ResetCollectionsAfterLoad(lProjectUsers)
+
+        Dim lReloadedUsers As New colUsersOfBand
+        LoadAllOf(SaveToBytes(AddressOf lLoadedUsers.Save), Function(r) lReloadedUsers.Load(lProject, r))
+        Assert.Equal(1, lReloadedUsers.Count)
+        Assert.Equal(lAna.gID, lReloadedUsers.UserList(0).ProjectUserGUID)
+    End Sub
+
     <Fact>
     Public Sub ClassPropertiesRecordLoadsWhatItsSaveWrote()
         Dim lProject As cDalreliaProject = NewProject()
