@@ -264,6 +264,21 @@ Public Class FormsJobsTests
         Assert.Null(lUsers.UserWithName("Ann"))
     End Sub
 
+    <Fact>
+    Public Sub AUserAddedUnderTheNameOfAnotherTakesItsPlace()
+        Dim lUsers As New colUsersForProject
+        Dim lAnn As New cUserForProject(eUserRoles.ViewOnly)
+        lAnn.Name = "Ann"
+        lUsers.Add(lAnn)
+        Dim lNewAnn As New cUserForProject(eUserRoles.EditAll)
+        lNewAnn.Name = "Ann"
+        lUsers.Add(lNewAnn)
+
+        Assert.Equal(New List(Of cUserForProject) From {lNewAnn}, lUsers.UserList.ToList())
+        Assert.Same(lNewAnn, lUsers.UserWithName("Ann"))
+        Assert.Null(lUsers.Item(lAnn.globalID))
+    End Sub
+
 #End Region
 
 #Region " Undo "
@@ -401,6 +416,31 @@ Public Class FormsJobsTests
         Assert.Equal(2, lProject.Resources.Count)
         Assert.All(lProject.Resources.ResourceList, Sub(r) Assert.Same(lCategory, r.Category))
         Assert.All(lProject.Resources.ResourceList, Sub(r) Assert.Equal(lCategory.ID, r.CategoryID))
+    End Sub
+
+    ''' <summary>
+    ''' Edit > Resources > File > Open of a resource file, twice, into a project that has a resource
+    ''' of its own: the file's resources come in once, under IDs of their own.
+    ''' </summary>
+    <Fact>
+    Public Sub AResourceFileOpenedTwiceAddsEachOfItsResourcesOnce()
+        Dim lFile As String = IO.Path.Combine(IO.Path.GetTempPath(), "FormsJobsTests-" & Guid.NewGuid().ToString("N") & ".crf")
+        Try
+            Dim lLibrary As cDalreliaProject = NewProject()
+            AddResource(lLibrary, "Crew")
+            AddResource(lLibrary, "Crane")
+            Assert.Equal(lFile, lLibrary.Resources.SaveResourcesToFile(lLibrary.ResourceCategories, lFile))
+
+            Dim lProject As cDalreliaProject = NewProject()
+            AddResource(lProject, "Surveyor")
+            lProject.Resources.LoadResourcesFromFile(lProject, lProject.ResourceCategories, lFile)
+            lProject.Resources.LoadResourcesFromFile(lProject, lProject.ResourceCategories, lFile)
+
+            Assert.Equal(New List(Of String) From {"Crane", "Crew", "Surveyor"}, lProject.Resources.ResourceList.Select(Function(r) r.Name).OrderBy(Function(n) n).ToList())
+            Assert.Equal(3, lProject.Resources.ResourceList.Select(Function(r) r.ID).Distinct().Count())
+        Finally
+            IO.File.Delete(lFile)
+        End Try
     End Sub
 
 #End Region
