@@ -304,6 +304,26 @@ Public Class ChartMenuTests
         Assert.Equal("a", lFirst.Text)
     End Sub
 
+    ''' <summary>
+    ''' With activity IDs shown in place of names, a key typed on a selected chart note (no
+    ''' activity selected) still opens the editor on that note, and Enter writes the text into it.
+    ''' </summary>
+    <Fact>
+    Public Sub TextTypedOnAChartNoteGoesIntoItWhenActivityIDsAreShownInsteadOfNames()
+        mProject.mTaskNameQuickEdit = True
+        mProject.mDisplayTaskNames = False
+        mProject.mDisplayTaskActivityIDs = True
+        RightClick(PixelAt(#3/16/2026#, RowBelow(mTaskA.ChartRow, 3)))
+        mChart.cmuChartCreateChartNote.PerformClick()
+        Dim lNote As cTextBox = mProject.ChartTextBoxes.TextBoxList.Single(Function(n) n.IsSelected)
+        Assert.Null(mChart.SelectedTask)
+
+        Key("OnKeyPress", New KeyPressEventArgs("c"c))
+        Key("OnKeyUp", New KeyEventArgs(Keys.Enter))
+
+        Assert.Equal("c", lNote.Text)
+    End Sub
+
 #End Region
 
 #Region " Delete "
@@ -414,6 +434,33 @@ Public Class ChartMenuTests
         mChart.tsiFenceSelectAllOutside.PerformClick()
         Assert.False(mTaskA.Selected)
         Assert.True(mTaskB.Selected)
+    End Sub
+
+#End Region
+
+#Region " Split "
+
+    ''' <summary>
+    ''' A started activity split at its progress, as scheduling does it, hands each of its
+    ''' successor links to the remaining part with the link's own type and lag, once.
+    ''' </summary>
+    <Fact>
+    Public Sub ASplitAtProgressHandsEachSuccessorLinkToTheRemainingPartWithItsType()
+        Dim lTaskC As cTask = AddActivity("C", #3/23/2026#, #3/27/2026#)
+        mProject.Relationships.CreateRelationshipBetweenTasks(mTaskA, mTaskB, eRelationType.FinishToStart, 0)
+        Dim lLag As Long = mProject.Relationships.CreateRelationshipBetweenTasks(mTaskA, lTaskC, eRelationType.StartToStart, 1440).RelationshipLag
+        mTaskA.MarkProgressToDate(mProject.ProjSpan.Day(#3/10/2026#))
+        mTaskA.SetProgressEndDay(mProject)
+
+        Dim lSecond As cTask = mChart.SplitPartialCompletedTask(mTaskA)
+
+        Dim lLinks As List(Of cRelationship) = mProject.Relationships.RelationsList.Where(Function(r) r.Predecessor Is lSecond).ToList()
+        Assert.Equal(2, lLinks.Count)
+        Assert.Equal(eRelationType.FinishToStart, lLinks.Single(Function(r) r.Successor Is mTaskB).RelationShipType)
+        Dim lToC As cRelationship = lLinks.Single(Function(r) r.Successor Is lTaskC)
+        Assert.Equal(eRelationType.StartToStart, lToC.RelationShipType)
+        Assert.Equal(lLag, lToC.RelationshipLag)
+        Assert.Single(mProject.Relationships.RelationsList.Where(Function(r) r.Predecessor Is mTaskA))
     End Sub
 
 #End Region
@@ -679,6 +726,33 @@ Public Class ChartMenuTests
 #Region " Display "
 
     ''' <summary>
+    ''' A display item of the View menu flips its setting and its button on the shown tool strip
+    ''' takes the same check, whichever other strip is hidden.
+    ''' </summary>
+    <Fact>
+    Public Sub ViewMenuDisplayItemsGiveTheirToolbarButtonsTheSameCheck()
+        mChart.tsChartRows.Visible = False
+        mChart.tsBands.Visible = True
+        mChart.tsTaskView.Visible = True
+        Application.DoEvents()
+
+        mChart.mnuViewChartBandNumber.PerformClick()
+        Assert.Equal(mProject.mDisplayBandNumbers, mChart.tsbBandDisplayNumbers.Checked)
+        mChart.mnuViewChartBandWbsID.PerformClick()
+        Assert.Equal(mProject.mDisplayBandWbsID, mChart.tsbBandDisplayWbsId.Checked)
+        mChart.mnuViewChartActivityName.PerformClick()
+        Assert.Equal(mProject.mDisplayTaskNames, mChart.tsbTaskDisplayNames.Checked)
+        mChart.mnuViewChartActivityID.PerformClick()
+        Assert.Equal(mProject.mDisplayTaskActivityIDs, mChart.tsbTaskDisplayActivityID.Checked)
+
+        mChart.tsChartRows.Visible = True
+        mChart.tsBands.Visible = False
+        Application.DoEvents()
+        mChart.mnuViewChartRowBandNames.PerformClick()
+        Assert.Equal(mProject.PropertiesChart.DisplayBandNamesOnRows, mChart.tsbDisplayBandNamesOnRows.Checked)
+    End Sub
+
+    ''' <summary>
     ''' A toolbar toggle and its Chart and View menu twins flip one setting and show one check.
     ''' The max band sub-level combo of the chart menu sets the level as the toolbar's items do.
     ''' </summary>
@@ -742,6 +816,29 @@ Public Class ChartMenuTests
             Dalrelia.My.MySettingsProperty.Settings.DalreLiaProjectLastFileName = lLastFileName
             File.Delete(lFile)
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' The active band list takes every band, also two whose name and number run together into
+    ''' the same text ("D1" numbered 1 and "D" numbered 11).
+    ''' </summary>
+    <Fact>
+    Public Sub TheActiveBandListTakesBandsWhoseNameAndNumberRunTogetherAlike()
+        Dim lLast As cBand = mBand
+        Dim lRow As Integer = CInt(mTaskA.ChartRow.ID)
+        Do Until lLast.ID.ToString = "1" & mBand.ID.ToString
+            lRow += 1
+            mChart.CreateBandOnRow(lRow)
+            lLast = mProject.Bands.BandList.OrderBy(Function(b) b.ID).Last()
+        Loop
+        mBand.Name = "D1"
+        lLast.Name = "D"
+
+        mChart.UpdateActiveBand(lLast, True)
+
+        Assert.Equal(mProject.Bands.Count, mChart.tsCboActiveBand.Items.Count)
+        Assert.Contains(mBand, mChart.tsCboActiveBand.Items.Cast(Of cBand)())
+        Assert.Same(lLast, mChart.tsCboActiveBand.SelectedItem)
     End Sub
 
     ''' <summary>
