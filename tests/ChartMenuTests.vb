@@ -304,6 +304,26 @@ Public Class ChartMenuTests
         Assert.Equal("a", lFirst.Text)
     End Sub
 
+    ''' <summary>
+    ''' With activity IDs shown in place of names, a key typed on a selected chart note (no
+    ''' activity selected) still opens the editor on that note, and Enter writes the text into it.
+    ''' </summary>
+    <Fact>
+    Public Sub TextTypedOnAChartNoteGoesIntoItWhenActivityIDsAreShownInsteadOfNames()
+        mProject.mTaskNameQuickEdit = True
+        mProject.mDisplayTaskNames = False
+        mProject.mDisplayTaskActivityIDs = True
+        RightClick(PixelAt(#3/16/2026#, RowBelow(mTaskA.ChartRow, 3)))
+        mChart.cmuChartCreateChartNote.PerformClick()
+        Dim lNote As cTextBox = mProject.ChartTextBoxes.TextBoxList.Single(Function(n) n.IsSelected)
+        Assert.Null(mChart.SelectedTask)
+
+        Key("OnKeyPress", New KeyPressEventArgs("c"c))
+        Key("OnKeyUp", New KeyEventArgs(Keys.Enter))
+
+        Assert.Equal("c", lNote.Text)
+    End Sub
+
 #End Region
 
 #Region " Delete "
@@ -418,6 +438,33 @@ Public Class ChartMenuTests
 
 #End Region
 
+#Region " Split "
+
+    ''' <summary>
+    ''' A started activity split at its progress, as scheduling does it, hands each of its
+    ''' successor links to the remaining part with the link's own type and lag, once.
+    ''' </summary>
+    <Fact>
+    Public Sub ASplitAtProgressHandsEachSuccessorLinkToTheRemainingPartWithItsType()
+        Dim lTaskC As cTask = AddActivity("C", #3/23/2026#, #3/27/2026#)
+        mProject.Relationships.CreateRelationshipBetweenTasks(mTaskA, mTaskB, eRelationType.FinishToStart, 0)
+        Dim lLag As Long = mProject.Relationships.CreateRelationshipBetweenTasks(mTaskA, lTaskC, eRelationType.StartToStart, 1440).RelationshipLag
+        mTaskA.MarkProgressToDate(mProject.ProjSpan.Day(#3/10/2026#))
+        mTaskA.SetProgressEndDay(mProject)
+
+        Dim lSecond As cTask = mChart.SplitPartialCompletedTask(mTaskA)
+
+        Dim lLinks As List(Of cRelationship) = mProject.Relationships.RelationsList.Where(Function(r) r.Predecessor Is lSecond).ToList()
+        Assert.Equal(2, lLinks.Count)
+        Assert.Equal(eRelationType.FinishToStart, lLinks.Single(Function(r) r.Successor Is mTaskB).RelationShipType)
+        Dim lToC As cRelationship = lLinks.Single(Function(r) r.Successor Is lTaskC)
+        Assert.Equal(eRelationType.StartToStart, lToC.RelationShipType)
+        Assert.Equal(lLag, lToC.RelationshipLag)
+        Assert.Single(mProject.Relationships.RelationsList.Where(Function(r) r.Predecessor Is mTaskA))
+    End Sub
+
+#End Region
+
 #Region " Copy and Paste "
 
     <Fact>
@@ -518,6 +565,39 @@ Public Class ChartMenuTests
         Assert.Equal(New String() {"A", "B"}, lPasted.Tasks.TaskList.Select(Function(t) t.Name).OrderBy(Function(n) n).ToArray())
         Assert.Equal(#4/6/2026#, lPasted.SpanStart.Date)
         Assert.Equal(4, mProject.Tasks.Count)
+    End Sub
+
+    ''' <summary>
+    ''' A new rich note, whose text holds no whole line yet, is copied on its menu and pasted at the
+    ''' row and day of the chart menu as a second rich note.
+    ''' </summary>
+    <Fact>
+    Public Sub ANewRichNoteCopiedOnItsMenuPastesAsASecondRichNote()
+        Dim lRow As cChartRow = RowBelow(mTaskA.ChartRow, 3)
+        RightClick(PixelAt(#3/16/2026#, lRow))
+        mChart.cmuChartCreateRichNote.PerformClick()
+        Dim lNote As cTextBox = mProject.ChartTextBoxes.TextBoxList.Single(Function(n) n.IsSelected)
+
+        mChart.cmuTextBoxCopy.PerformClick()
+        RightClick(PixelAt(#4/6/2026#, RowBelow(lRow, 4)))
+        mChart.cmuChartPasteNote.PerformClick()
+
+        Dim lPasted As cTextBox = mProject.ChartTextBoxes.TextBoxList.Single(Function(n) Not n Is lNote)
+        Assert.True(lPasted.IsChartNoteRTF)
+    End Sub
+
+    ''' <summary>
+    ''' The text of a rich note is read as written: a lowercase-letter page number format, escaped
+    ''' braces and backslash, the double quote keywords, and a bold word closed by its group before plain text.
+    ''' </summary>
+    <Fact>
+    Public Sub ARichNoteKeepsEscapedCharactersQuotesAndABoldWordBeforePlainText()
+        Dim lText As New cRichText("{\rtf1\pgnlcltr {\b bold} plain \{x\} a\\b \ldblquote q\rdblquote\par}")
+
+        Assert.Equal(1, lText.RtfLines.Count)
+        Dim lBlocks = lText.RtfLines.FirstLine.RtfBlocks.Cast(Of DalreliaRTF.rtfBlock)().ToList()
+        Assert.Equal("bold plain {x} a\b ""q""", String.Concat(lBlocks.Select(Function(b) b.Text)))
+        Assert.Equal("bold", lBlocks.Where(Function(b) b.CharProp.Bold).Single().Text)
     End Sub
 
 #End Region
@@ -646,6 +726,33 @@ Public Class ChartMenuTests
 #Region " Display "
 
     ''' <summary>
+    ''' A display item of the View menu flips its setting and its button on the shown tool strip
+    ''' takes the same check, whichever other strip is hidden.
+    ''' </summary>
+    <Fact>
+    Public Sub ViewMenuDisplayItemsGiveTheirToolbarButtonsTheSameCheck()
+        mChart.tsChartRows.Visible = False
+        mChart.tsBands.Visible = True
+        mChart.tsTaskView.Visible = True
+        Application.DoEvents()
+
+        mChart.mnuViewChartBandNumber.PerformClick()
+        Assert.Equal(mProject.mDisplayBandNumbers, mChart.tsbBandDisplayNumbers.Checked)
+        mChart.mnuViewChartBandWbsID.PerformClick()
+        Assert.Equal(mProject.mDisplayBandWbsID, mChart.tsbBandDisplayWbsId.Checked)
+        mChart.mnuViewChartActivityName.PerformClick()
+        Assert.Equal(mProject.mDisplayTaskNames, mChart.tsbTaskDisplayNames.Checked)
+        mChart.mnuViewChartActivityID.PerformClick()
+        Assert.Equal(mProject.mDisplayTaskActivityIDs, mChart.tsbTaskDisplayActivityID.Checked)
+
+        mChart.tsChartRows.Visible = True
+        mChart.tsBands.Visible = False
+        Application.DoEvents()
+        mChart.mnuViewChartRowBandNames.PerformClick()
+        Assert.Equal(mProject.PropertiesChart.DisplayBandNamesOnRows, mChart.tsbDisplayBandNamesOnRows.Checked)
+    End Sub
+
+    ''' <summary>
     ''' A toolbar toggle and its Chart and View menu twins flip one setting and show one check.
     ''' The max band sub-level combo of the chart menu sets the level as the toolbar's items do.
     ''' </summary>
@@ -709,6 +816,29 @@ Public Class ChartMenuTests
             Dalrelia.My.MySettingsProperty.Settings.DalreLiaProjectLastFileName = lLastFileName
             File.Delete(lFile)
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' The active band list takes every band, also two whose name and number run together into
+    ''' the same text ("D1" numbered 1 and "D" numbered 11).
+    ''' </summary>
+    <Fact>
+    Public Sub TheActiveBandListTakesBandsWhoseNameAndNumberRunTogetherAlike()
+        Dim lLast As cBand = mBand
+        Dim lRow As Integer = CInt(mTaskA.ChartRow.ID)
+        Do Until lLast.ID.ToString = "1" & mBand.ID.ToString
+            lRow += 1
+            mChart.CreateBandOnRow(lRow)
+            lLast = mProject.Bands.BandList.OrderBy(Function(b) b.ID).Last()
+        Loop
+        mBand.Name = "D1"
+        lLast.Name = "D"
+
+        mChart.UpdateActiveBand(lLast, True)
+
+        Assert.Equal(mProject.Bands.Count, mChart.tsCboActiveBand.Items.Count)
+        Assert.Contains(mBand, mChart.tsCboActiveBand.Items.Cast(Of cBand)())
+        Assert.Same(lLast, mChart.tsCboActiveBand.SelectedItem)
     End Sub
 
     ''' <summary>

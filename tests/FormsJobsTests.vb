@@ -264,6 +264,21 @@ Public Class FormsJobsTests
         Assert.Null(lUsers.UserWithName("Ann"))
     End Sub
 
+    <Fact>
+    Public Sub AUserAddedUnderTheNameOfAnotherTakesItsPlace()
+        Dim lUsers As New colUsersForProject
+        Dim lAnn As New cUserForProject(eUserRoles.ViewOnly)
+        lAnn.Name = "Ann"
+        lUsers.Add(lAnn)
+        Dim lNewAnn As New cUserForProject(eUserRoles.EditAll)
+        lNewAnn.Name = "Ann"
+        lUsers.Add(lNewAnn)
+
+        Assert.Equal(New List(Of cUserForProject) From {lNewAnn}, lUsers.UserList.ToList())
+        Assert.Same(lNewAnn, lUsers.UserWithName("Ann"))
+        Assert.Null(lUsers.Item(lAnn.globalID))
+    End Sub
+
 #End Region
 
 #Region " Undo "
@@ -403,6 +418,31 @@ Public Class FormsJobsTests
         Assert.All(lProject.Resources.ResourceList, Sub(r) Assert.Equal(lCategory.ID, r.CategoryID))
     End Sub
 
+    ''' <summary>
+    ''' Edit > Resources > File > Open of a resource file, twice, into a project that has a resource
+    ''' of its own: the file's resources come in once, under IDs of their own.
+    ''' </summary>
+    <Fact>
+    Public Sub AResourceFileOpenedTwiceAddsEachOfItsResourcesOnce()
+        Dim lFile As String = IO.Path.Combine(IO.Path.GetTempPath(), "FormsJobsTests-" & Guid.NewGuid().ToString("N") & ".crf")
+        Try
+            Dim lLibrary As cDalreliaProject = NewProject()
+            AddResource(lLibrary, "Crew")
+            AddResource(lLibrary, "Crane")
+            Assert.Equal(lFile, lLibrary.Resources.SaveResourcesToFile(lLibrary.ResourceCategories, lFile))
+
+            Dim lProject As cDalreliaProject = NewProject()
+            AddResource(lProject, "Surveyor")
+            lProject.Resources.LoadResourcesFromFile(lProject, lProject.ResourceCategories, lFile)
+            lProject.Resources.LoadResourcesFromFile(lProject, lProject.ResourceCategories, lFile)
+
+            Assert.Equal(New List(Of String) From {"Crane", "Crew", "Surveyor"}, lProject.Resources.ResourceList.Select(Function(r) r.Name).OrderBy(Function(n) n).ToList())
+            Assert.Equal(3, lProject.Resources.ResourceList.Select(Function(r) r.ID).Distinct().Count())
+        Finally
+            IO.File.Delete(lFile)
+        End Try
+    End Sub
+
 #End Region
 
 #Region " Tables "
@@ -516,6 +556,36 @@ Public Class FormsJobsTests
     End Sub
 
     ''' <summary>
+    ''' The Band Earned Value table closed with its two splitters moved opens again with each
+    ''' splitter where it was left.
+    ''' </summary>
+    <Fact>
+    Public Sub TheBandEarnedValueTableOpensWithEachSplitterWhereItWasLeft()
+        Dim lProject As cDalreliaProject = NewProject()
+        Dim lBand As cBand = AddBand(lProject, "Design", 1, #3/2/2026#)
+        AddTask(lProject, lBand, "Survey", #3/2/2026#, #3/6/2026#, 2)
+        Dim lMainBefore As frmMain = MainModule.ofMain
+        If lMainBefore Is Nothing Then mForms.Add(New frmMain)
+        Dim lFile As String = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\" &
+            Dalrelia.My.MySettingsProperty.Settings.DalreliaProjectDefaultDirectory & "\DialogSettings\frmTableAccountingBands.csf"
+        Try
+            Dim lFirst As New frmTableAccountingBands(lProject, lProject.Tasks)
+            Assert.Empty(ShowTable(lFirst))
+            lFirst.SplitContainer1.SplitterDistance = 200
+            lFirst.SplitContainer2.SplitterDistance = 300
+            lFirst.Close()
+
+            Dim lAgain As New frmTableAccountingBands(lProject, lProject.Tasks)
+            Assert.Empty(ShowTable(lAgain))
+            Assert.Equal(200, lAgain.SplitContainer1.SplitterDistance)
+            Assert.Equal(300, lAgain.SplitContainer2.SplitterDistance)
+        Finally
+            MainModule.ofMain = lMainBefore
+            IO.File.Delete(lFile)
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' View > Table > Shadow Project after a five-day activity is changed to a calendar span
     ''' (Change Duration Type) since its shadow was opened: the table shows 5 calendar days, not the
     ''' work minutes last stored for it over the minutes of a calendar day.
@@ -606,6 +676,54 @@ Public Class FormsJobsTests
         Assert.True(lForm.mCalTimeWorkingUpdated)
         lProject.Tasks.ResetEndDayFromDuration()
         Assert.Equal(#3/9/2026#, lA.Finish.Date)
+    End Sub
+
+    ''' <summary>
+    ''' A calendar span set later at both ends, as the calendar properties set it, starts on its new
+    ''' first day and numbers its days from there.
+    ''' </summary>
+    <Fact>
+    Public Sub ASpanMovedLaterAtBothEndsStartsOnItsNewFirstDay()
+        Dim lProject As cDalreliaProject = NewProject()
+        Dim lSpan As cProjectSpan = lProject.ProjSpan
+
+        lSpan.SpanStart = #3/16/2026#
+        lSpan.SpanEnd = #7/31/2026#
+        lSpan.InitializeCalendarDays(lProject)
+
+        Assert.Equal(#3/16/2026#, lSpan.FirstDay.DayDate)
+        Assert.Equal(#7/31/2026#, lSpan.Lastday.DayDate)
+        Assert.Equal(1, lSpan.FirstDay.SpanDays)
+        Assert.Equal(138, lSpan.Lastday.SpanDays)
+    End Sub
+
+    ''' <summary>
+    ''' Under a culture that writes the day first, the calendar window shows the month it displays:
+    ''' April 2026 starts on a Wednesday, the third button of its Monday-first week.
+    ''' </summary>
+    <Fact>
+    Public Sub TheCalendarWindowShowsItsMonthUnderADayFirstCulture()
+        Dim lCulture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Try
+            Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-GB")
+            Dim lProject As cDalreliaProject = NewProject()
+            Dim lForm As New frmCalendar(lProject, lProject.ProjSpan)
+            mForms.Add(lForm)
+            Dim lMonth As MyCalendar = lForm.mycalMonth
+            lMonth.FormLoaded = True
+            lMonth.DisplayDate = #4/15/2026#
+
+            Dim lPaint As MethodInfo = GetType(Control).GetMethod("OnPaint", BindingFlags.NonPublic Or BindingFlags.Instance)
+            Using lBitmap As New Bitmap(10, 10), lGraphics As Graphics = Graphics.FromImage(lBitmap)
+                lPaint.Invoke(lMonth, New Object() {New PaintEventArgs(lGraphics, New Rectangle(0, 0, 10, 10))})
+            End Using
+
+            Dim lFirst As Object = lMonth.Controls.Find("btnDay3", False)(0).Tag
+            Assert.IsType(Of cCalendarDay)(lFirst)
+            Assert.Equal(#4/1/2026#, CType(lFirst, cCalendarDay).DayDate)
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = lCulture
+        End Try
     End Sub
 
 #End Region

@@ -210,6 +210,105 @@ Public Class ModelRulesTests
     End Sub
 
     ''' <summary>
+    ''' The end date an activity's work reaches from a start: no work done yet ends on the start
+    ''' day itself, and a start months past the chart's last day still finds its day.
+    ''' </summary>
+    <Fact>
+    Public Sub EndDateFromStartAndDuration_WithNoWorkOrAStartFarPastTheSpan_EndsOnTheStartDay()
+        WithNewProject(
+        Sub(lProject As cDalreliaProject)
+            Dim lTask As New cTask(lProject, lProject.DefaultTaskProperties, 0, "A", #3/9/2026#, #3/13/2026#, False)
+            lProject.Tasks.Add(lTask, False)
+            lProject.Bands.FirstBand.AddTaskToBandAndRow(lTask, lProject.ChartRows, True, 0, False)
+
+            Assert.Equal(#3/9/2026#, lTask.EndDateFromStartAndDuration(#3/9/2026#, 0).Date)
+            Assert.Equal(#12/7/2026#, lTask.EndDateFromStartAndDuration(#12/7/2026#, 240).Date)
+        End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' Maintaining successor integrity over a work-time finish-to-start link with a 2-day lag
+    ''' starts the successor after two whole work days following its predecessor's finish.
+    ''' </summary>
+    <Fact>
+    Public Sub MaintainSuccessorIntegrity_OverAWorkTimeLinkWithALag_LeavesTheLagDaysFree()
+        WithNewProject(
+        Sub(lProject As cDalreliaProject)
+            Dim lPred As New cTask(lProject, 0, "Pour", lProject.ProjSpan.Day(#3/9/2026#), lProject.ProjSpan.Day(#3/13/2026#), lProject.DefaultTaskProperties, False)
+            Dim lSucc As New cTask(lProject, 0, "Strip", lProject.ProjSpan.Day(#3/9/2026#), lProject.ProjSpan.Day(#3/13/2026#), lProject.DefaultTaskProperties, False)
+            For Each lTask As cTask In {lPred, lSucc}
+                lProject.Tasks.Add(lTask, False)
+                lProject.Bands.FirstBand.AddTaskToBandAndRow(lTask, lProject.ChartRows, True, 0, False)
+            Next
+            Dim lLink As cRelationship = lProject.Relationships.CreateRelationshipBetweenTasks(lPred, lSucc, eRelationType.FinishToStart, 2 * MainModule.conWorkMinutesPerDay)
+
+            lPred.ChartMaintainSuccessorIntegrity(lProject, False, 0, False)
+
+            Assert.Equal(eDurationType.WorkTime, lSucc.DurationType)
+            Assert.Equal(#3/18/2026#, lSucc.Start.Date)
+            Assert.Equal(#3/24/2026#, lSucc.Finish.Date)
+            Assert.Equal(0, lLink.FreeSlackDays)
+        End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' An activity given a start before the chart's first day (Activity properties > Start): the
+    ''' days are added in front and the bar starts on the new day.
+    ''' </summary>
+    <Fact>
+    Public Sub Start_SetBeforeTheSpanStart_AddsTheDaysAndStartsOnThem()
+        WithNewProject(
+        Sub(lProject As cDalreliaProject)
+            Dim lTask As New cTask(lProject, lProject.DefaultTaskProperties, 0, "A", #3/9/2026#, #3/13/2026#, False)
+            lProject.Tasks.Add(lTask, False)
+            lProject.Bands.FirstBand.AddTaskToBandAndRow(lTask, lProject.ChartRows, True, 0, False)
+            Dim lEarlier As Date = lProject.ProjSpan.SpanStart.AddDays(-10)
+
+            lTask.Start = lEarlier
+
+            Assert.Equal(lEarlier, lProject.ProjSpan.SpanStart)
+            Assert.Same(lProject.ProjSpan.Day(lEarlier), lTask.StartDay)
+            Assert.Equal(lEarlier, lTask.StartDisplayed)
+        End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' Chart > Accept Late Start before any late dates were computed leaves the activities where
+    ''' they are.
+    ''' </summary>
+    <Fact>
+    Public Sub AcceptLateStart_WithoutComputedLateDates_KeepsTheActivityDates()
+        WithNewProject(
+        Sub(lProject As cDalreliaProject)
+            Dim lTask As New cTask(lProject, 0, "Survey", lProject.ProjSpan.Day(#3/9/2026#), lProject.ProjSpan.Day(#3/13/2026#), lProject.DefaultTaskProperties, False)
+            lProject.Tasks.Add(lTask, False)
+            lProject.Bands.FirstBand.AddTaskToBandAndRow(lTask, lProject.ChartRows, True, 0, False)
+
+            lProject.Tasks.AcceptLateStartAsScheduledStart(False, False)
+
+            Assert.Equal(#3/9/2026#, lTask.Start.Date)
+            Assert.Equal(#3/13/2026#, lTask.Finish.Date)
+        End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' The bar of a calendar-span activity from Wednesday to the next Monday is one span, weekend
+    ''' and all, though the Sunday before its finish is a no-work day.
+    ''' </summary>
+    <Fact>
+    Public Sub CalendarSpan_OfASpanTimeActivityEndingAfterAWeekend_IsOneSpan()
+        Dim lProject As New cDalreliaProject(#3/2/2026#, #6/30/2026#)
+        Dim lSpan As cProjectSpan = lProject.ProjSpan
+        Assert.False(lSpan.Day(#3/15/2026#).Workday(0))
+
+        Dim lCalSpan As New cCalendarSpan(0, lSpan, lSpan.Day(#3/11/2026#), lSpan.Day(#3/16/2026#), New ArrayList, 0, eDurationType.SpanTime)
+
+        Assert.Equal(1, lCalSpan.AllSpans.Count)
+        Assert.Equal(#3/11/2026#, lCalSpan.AllSpans.FirstSpan.SpanStartDay.DayDate)
+        Assert.Equal(#3/16/2026#, lCalSpan.AllSpans.FirstSpan.SpanEndDay.DayDate)
+    End Sub
+
+    ''' <summary>
     ''' Planned values entered in the planned-value table (or imported into it) are the activity's
     ''' planned value: its total and, once complete, its earned value.
     ''' </summary>
@@ -232,6 +331,30 @@ Public Class ModelRulesTests
             Assert.Equal(1500.0F, lTask.EarnedTaskValue)
             Assert.Equal(1750.0F, lProject.PlannedTotalValue)
         End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' A band accrued at half complete (Band properties > Accounting > accrual method) earns its
+    ''' planned value once its activities are half done, and nothing before.
+    ''' </summary>
+    <Fact>
+    Public Sub AccountingValues_OfABandAccruedAtHalfComplete_EarnItsValueFromHalfDone()
+        Dim lProject As New cDalreliaProject(#3/2/2026#, #6/30/2026#)
+        Dim lBand As cBand = GetOrCreateBandWithName(lProject, 0, "Band 1", lProject.Bands, lProject.Properties, lProject.ChartRows)
+        Dim lTask As New cTask(lProject, lProject.DefaultTaskProperties, 0, "A", #3/9/2026#, #3/20/2026#, False)
+        lProject.Tasks.Add(lTask, False)
+        lBand.AddTaskToBandAndRow(lTask, lProject.ChartRows, True, 0, False)
+        lBand.AccrualMethod = eAccrualMethod.OnMidComplete
+        lBand.PlannedBandValue = 400
+
+        lTask.DurationComplete = lTask.Duration \ 5
+        lProject.SetAccountingValues(Nothing)
+        Assert.Equal(0.0F, lBand.EarnedBandValue)
+
+        lTask.DurationComplete = lTask.Duration \ 2
+        lProject.SetAccountingValues(Nothing)
+        Assert.Equal(400.0F, lBand.EarnedBandValue)
+        Assert.Equal(400.0F, lProject.EarnedTotalValue)
     End Sub
 
     ''' <summary>

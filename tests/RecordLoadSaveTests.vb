@@ -302,6 +302,34 @@ Public Class RecordLoadSaveTests
         Assert.True(lLoadedUser.HasBandCheckedOut)
     End Sub
 
+    ''' <summary>
+    ''' A band user whose project user is no longer among the project's users writes no record, and
+    ''' the count written before the records leaves it out too.
+    ''' </summary>
+    <Fact>
+    Public Sub BandUsersRecordLeavesOutAUserNoLongerInTheProject()
+        Dim lProject As cDalreliaProject = NewProject()
+        Dim lAna As New cUserForProject(eUserRoles.EditAll)
+        lAna.Name = "Ana"
+        Dim lBen As New cUserForProject(eUserRoles.ViewOnly)
+        lBen.Name = "Ben"
+        Dim lBandUsers As New colUsersOfBand
+        lBandUsers.Add(New cUserOfBand(lAna, eUserRoles.EditAll))
+        lBandUsers.Add(New cUserOfBand(lBen, eUserRoles.ViewOnly))
+        Dim lLoadedUsers As New colUsersOfBand
+        LoadAllOf(SaveToBytes(AddressOf lBandUsers.Save), Function(r) lLoadedUsers.Load(lProject, r))
+
+        ' Ben has left the project's users.
+        Dim lProjectUsers As New colUsersForProject
+        lProjectUsers.Add(lAna)
+        lLoadedUsers.ResetCollectionsAfterLoad(lProjectUsers)
+
+        Dim lReloadedUsers As New colUsersOfBand
+        LoadAllOf(SaveToBytes(AddressOf lLoadedUsers.Save), Function(r) lReloadedUsers.Load(lProject, r))
+        Assert.Equal(1, lReloadedUsers.Count)
+        Assert.Equal(lAna.gID, lReloadedUsers.UserList(0).ProjectUserGUID)
+    End Sub
+
     <Fact>
     Public Sub ClassPropertiesRecordLoadsWhatItsSaveWrote()
         Dim lProject As cDalreliaProject = NewProject()
@@ -401,6 +429,34 @@ Public Class RecordLoadSaveTests
         Assert.Equal(lConcrete.gID, lLoadedConcrete.gID)
         Assert.Same(lLoadedTrades, lLoadedConcrete.Parent)
         Assert.Equal(lTrades.gID, FieldOf(lLoadedConcrete, "ParentGUID"))
+    End Sub
+
+    ''' <summary>
+    ''' A day's work-time set with no blocks is read to its end, and a holiday added after a load
+    ''' takes an ID that no loaded holiday has, also where the record's max ID is 0 as in files
+    ''' saved after a load by earlier builds.
+    ''' </summary>
+    <Fact>
+    Public Sub EmptyWorkTimeAndHolidayRecordsLoadWhatTheirSaveWrote()
+        Dim lProject As cDalreliaProject = NewProject()
+
+        '--- work-time set with no blocks
+        Dim lTimes As New colWorkTimeBlocks
+        LoadAllOf(SaveToBytes(AddressOf lTimes.Save), Function(r) New colWorkTimeBlocks().Load(lProject, r))
+
+        '--- holidays, then one added after the load
+        Dim lHolidays As New colHolidays
+        lHolidays.Add(New cHoliday(#1/1/2026#))
+        lHolidays.Add(New cHoliday(#5/25/2026#))
+        lHolidays.Add(New cHoliday(#12/25/2026#))
+        For Each lStoredMaxID As Long In {3L, 0L}
+            FieldInfoOf(lHolidays, "mMaxID").SetValue(lHolidays, lStoredMaxID)
+            Dim lLoadedHolidays As New colHolidays
+            LoadAllOf(SaveToBytes(AddressOf lHolidays.Save), Function(r) lLoadedHolidays.Load(lProject, r))
+            Dim lAdded As New cHoliday(#7/3/2026#)
+            lLoadedHolidays.Add(lAdded)
+            Assert.Equal(4L, lAdded.ID)
+        Next
     End Sub
 
     <Fact>
