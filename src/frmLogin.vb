@@ -82,6 +82,8 @@ Public Class frmLogin
 
                         If sDalreliaUserRememberMe Then
                             SaveUserLogin(lUserLogin)
+                        Else
+                            DeleteUserLogin()
                         End If
 
                         Me.DialogResult = System.Windows.Forms.DialogResult.OK
