@@ -31,6 +31,7 @@ Public Class frmMSProjectTasks
         bFormLoaded = False
         Dim pProperties As cProperties = mProperties
         mDalreliaBands = New colBands(mProject, pProperties)
+        mTasks = New colTasks(mProject)
         ' The project's bands are replaced before any are built, so only the checked tasks end up
         ' as bands.
         mProject.Bands = mDalreliaBands
