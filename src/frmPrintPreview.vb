@@ -78,7 +78,7 @@ REM PUBLIC INTERFACE
         ' Matrix.Translate prepends by default, so the margin offset is applied before the scale
         ' and is scaled with the page. The /100 treats margins as hundredths of an inch: 100 at 96
         ' DPI shifts 96 pixels.
-        m.Translate(mMarginLeft * g.DpiX / 100, mMarginTop * g.DpiX / 100)
+        m.Translate(mMarginLeft * g.DpiX / 100, mMarginTop * g.DpiY / 100)
 
 
         'Make the graphics use the new transformation matrix.
@@ -101,6 +101,9 @@ REM PUBLIC INTERFACE
 
 
         sPrinting = False
+
+        m.Dispose()
+        lPrintDoc1.Dispose()
     End Sub
 
     ReadOnly Property PreviewGraphics() As System.Drawing.Graphics
