@@ -43,7 +43,10 @@ Partial Public Class frmPrintZone
 
         ' Once the user has asked not to see this again, printer errors are silently ignored for
         ' the life of this form.
-        If mDontShowPrinterErrorDialog Then Return
+        If mDontShowPrinterErrorDialog Then
+            frmError.Dispose()
+            Return
+        End If
 
         dlgResult = frmError.ShowDialog
         If dlgResult = Windows.Forms.DialogResult.OK Then
@@ -109,6 +112,8 @@ Partial Public Class frmPrintZone
 
         End If
 
+        frmError.Dispose()
+
     End Sub
     Public Sub New(ByVal pPrintZone As cPrintZone)
 
@@ -120,6 +125,7 @@ Partial Public Class frmPrintZone
         Try
 
             mPrintZone = pPrintZone
+            mProject = mPrintZone.Project
             mChart = mPrintZone.Chart
             mPrintZones = mChart.PrintZones
 
