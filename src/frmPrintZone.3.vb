@@ -164,8 +164,8 @@ Partial Public Class frmPrintZone
                 .SelectedIndex = tSelectedIndex
                 mPrintZone.PageSource = mPaperSourceList(.SelectedIndex) 'Set PrintZone paper source based on selected index
 
-                ' Page width and height can be typed only for a custom paper source.
-                If mPrintZone.PageSource.Kind = PaperSourceKind.Custom Then
+                ' Page width and height can be typed only for a custom paper size.
+                If mPrintZone.PageSize.Kind = PaperKind.Custom Then
                     txtPageWidth.Enabled = True
                     txtPageHeight.Enabled = True
                 Else
