@@ -646,7 +646,11 @@ Partial Public Class frmPrintZone
     End Sub
 
     Private Sub txtStartDay_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtStartDay.Validated
-        mPrintZone.StartDay = mProject.ProjSpan.Day(CDate(txtStartDay.Text))
+        If mChart.mSelectedCalendar.CalendarSequential = True Then
+            mPrintZone.StartDay = mProject.ProjSpan.Day(mProject.ProjSpan.ProjectDay(CInt(txtStartDay.Text)).DayDate)
+        Else
+            mPrintZone.StartDay = mProject.ProjSpan.Day(CDate(txtStartDay.Text))
+        End If
         mPrintZone.SetSpanDays()
         Display()
         mChart.pbxChartRefresh()
@@ -667,7 +671,11 @@ Partial Public Class frmPrintZone
     End Sub
 
     Private Sub txtEndDay_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtEndDay.Validated
-        mPrintZone.EndDay = mProject.ProjSpan.Day(CDate(txtEndDay.Text))
+        If mChart.mSelectedCalendar.CalendarSequential = True Then
+            mPrintZone.EndDay = mProject.ProjSpan.Day(mProject.ProjSpan.ProjectDay(CInt(txtEndDay.Text)).DayDate)
+        Else
+            mPrintZone.EndDay = mProject.ProjSpan.Day(CDate(txtEndDay.Text))
+        End If
         mPrintZone.SetSpanDays()
         Display()
         mChart.pbxChartRefresh()
