@@ -140,7 +140,7 @@ Partial Public Class frmPrintZone
     End Sub
 
     Private Sub CustomPageSizeCancel()
-        Me.btnCreateNewSize.Text = "Create New"
+        Me.btnCreateNewSize.Text = "Create Custom"
         Me.txtPageWidth.Enabled = False
         Me.txtPageHeight.Enabled = False
         Display()
@@ -193,6 +193,7 @@ Partial Public Class frmPrintZone
             LoadMargins()
             pGraphics.Dispose()
         End If
+        ofHeaderFooter.Dispose()
         ofHeaderFooter = Nothing
     End Sub
 
@@ -207,6 +208,7 @@ Partial Public Class frmPrintZone
             LoadMargins()
             pGraphics.Dispose()
         End If
+        ofHeaderFooter.Dispose()
         ofHeaderFooter = Nothing
     End Sub
 
@@ -297,6 +299,7 @@ Partial Public Class frmPrintZone
                 End If
             Catch ex As Exception
                 MsgBox("Unable to Open PrintZone Settings File:" & vbCr & pFileName & vbCr & ex.Message, MsgBoxStyle.Information)
+                pFileStream.Close()
                 Exit Sub
             End Try
             If Not (pFileStream Is Nothing) Then pFileStream.Close()
@@ -335,7 +338,7 @@ Partial Public Class frmPrintZone
             ' File.Create overwrites an existing file of the same name.
             Dim pFileStream As System.IO.FileStream = System.IO.File.Create(pFileName)
             Dim pBinWriter As New BinaryWriter(pFileStream)
-            If mPrintZone.Save(pBinWriter) = False Then MsgBox("Error Saving PrintZone", MsgBoxStyle.Critical)
+            If pPrintZone.Save(pBinWriter) = False Then MsgBox("Error Saving PrintZone", MsgBoxStyle.Critical)
             If Not (pFileStream Is Nothing) Then pFileStream.Close()
         End If
     End Sub
