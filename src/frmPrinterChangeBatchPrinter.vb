@@ -73,23 +73,28 @@ Public Class frmPrinterChangeBatchPrinter
     Private Sub LoadPrinterListView()
         Dim lvwItem As ListViewItem
         Try
+            mCustomPageSizes.Clear()
             For Each objPrintZone As cPrintZone In mPrintZones.PrintZoneList
-                ' The list is cleared for each zone, so after the loop it holds the custom sizes
-                ' of the last zone only. A zone with two custom sizes of the same PaperName makes
-                ' Add throw, and the Catch stops loading the remaining rows.
-                mCustomPageSizes.Clear()
-                For Each objPageSize As PaperSize In objPrintZone.CustomPageSizeList
-                    mCustomPageSizes.Add(objPageSize.PaperName, objPageSize)
-                Next
-                lvwItem = Me.lvwPrintzones.Items.Add(objPrintZone.ID.ToString)
-                If objPrintZone.PrintBatch Then
-                    lvwItem.SubItems.Add("Yes")
-                Else
-                    lvwItem.SubItems.Add("No")
-                End If
-                lvwItem.SubItems.Add(objPrintZone.Name)
-                lvwItem.SubItems.Add(objPrintZone.PrinterName)
-                lvwItem.SubItems.Add(objPrintZone.PageSize.ToString)
+                ' The list holds the custom sizes of every zone. When two custom sizes share a
+                ' PaperName, only the first is kept.
+                Try
+                    For Each objPageSize As PaperSize In objPrintZone.CustomPageSizeList
+                        If Not mCustomPageSizes.ContainsKey(objPageSize.PaperName) Then
+                            mCustomPageSizes.Add(objPageSize.PaperName, objPageSize)
+                        End If
+                    Next
+                    lvwItem = Me.lvwPrintzones.Items.Add(objPrintZone.ID.ToString)
+                    If objPrintZone.PrintBatch Then
+                        lvwItem.SubItems.Add("Yes")
+                    Else
+                        lvwItem.SubItems.Add("No")
+                    End If
+                    lvwItem.SubItems.Add(objPrintZone.Name)
+                    lvwItem.SubItems.Add(objPrintZone.PrinterName)
+                    lvwItem.SubItems.Add(objPrintZone.PageSize.PaperName)
+                Catch exZone As Exception
+                    MsgBox("PrintZoneBatch Load Error: - " & exZone.Message, MsgBoxStyle.Exclamation)
+                End Try
             Next
             lvwPrintZones.Refresh()
         Catch ex As Exception
@@ -235,9 +240,10 @@ Public Class frmPrinterChangeBatchPrinter
             NewPrinterName = cboPrinter.SelectedItem.ToString
             'Set the printer name to the selected printer here
             mPageDefaults.PrinterSettings.PrinterName = NewPrinterName
-            ' The current paper name is passed on so the same-named size is selected again for the
+            ' The selected paper name is passed on so the same-named size is selected again for the
             ' new printer.
             Dim lngPaperName As String = mPageDefaults.PaperSize.PaperName
+            If cboPageSize.SelectedItem IsNot Nothing Then lngPaperName = CStr(cboPageSize.SelectedItem)
 
             Me.LoadPrintSizes(CType(mPageDefaults.PrinterSettings.PaperSizes, System.Drawing.Printing.PrinterSettings.PaperSizeCollection), lngPaperName)
         Catch ex As Exception
@@ -271,6 +277,7 @@ Public Class frmPrinterChangeBatchPrinter
             'The Following is to catch PostScript Printers with no Paper Sizes
             '(Like Virtual FoxIt Reader Printer) or ServerSide Print Queues 
             If mPageDefaults.PrinterSettings.PaperSizes.Count < 1 Then
+                cboPageSize.Items.Clear()
                 Exit Sub
             Else
                 cboPageSize.Items.Clear()
