@@ -5,6 +5,7 @@ Public Class frmPrinterError
         InitializeComponent()
         If pPD Is Nothing Then
             Me.Close()
+            Exit Sub
         End If
         mPS = pPD.PrinterSettings
         mPD = pPD.DefaultPageSettings
@@ -16,6 +17,7 @@ Public Class frmPrinterError
         InitializeComponent()
         If pPD Is Nothing Then
             Me.Close()
+            Exit Sub
         End If
         mPS = pPD.PrinterSettings
         mPD = pPD.DefaultPageSettings
@@ -99,7 +101,9 @@ Public Class frmPrinterError
         Me.DontShowErrorAgain = chkDontShow.Checked
         Me.ChangePrinterForAllPrintZones = chkChangeAllPrintZones.Checked
         ' NewPrinterName is only set on OK. After Cancel it stays Nothing.
-        Me.NewPrinterName = Me.cboPrinter.SelectedItem.ToString
+        If Me.cboPrinter.SelectedItem IsNot Nothing Then
+            Me.NewPrinterName = Me.cboPrinter.SelectedItem.ToString
+        End If
         Me.Close()
     End Sub
 
