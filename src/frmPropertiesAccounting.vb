@@ -68,14 +68,15 @@ Public Class frmPropertiesAccounting
     ''' </summary>
     Private Sub Cancel_Button_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnCancel.Click
 
-        Me.DialogResult = System.Windows.Forms.DialogResult.Cancel
+        ' The button has no DialogResult of its own: under Mono a modal dialog closes as soon as
+        ' its DialogResult is set, so it is set only once the close is sure.
         Dim ures As System.Windows.Forms.DialogResult
         If bNeedToSaveChanges Then
             ures = MsgBox("Abort Changes?", MsgBoxStyle.Question + MsgBoxStyle.YesNo)
-            If ures = System.Windows.Forms.DialogResult.Yes Then
-                Me.Close()
-            End If
+            If ures <> System.Windows.Forms.DialogResult.Yes Then Exit Sub
         End If
+        Me.DialogResult = System.Windows.Forms.DialogResult.Cancel
+        Me.Close()
 
     End Sub
 
@@ -141,7 +142,7 @@ Public Class frmPropertiesAccounting
 			tbarActualTransparency.Value = .ActualLineTransparency
 			lblActualTransValue.Text = Format(.ActualLineTransparency / 255, "##0%")
 			
-            ' The checkbox handlers have no bFormLoaded check and write to tPropertiesAccounting.
+            ' The checkbox handlers write to tPropertiesAccounting even before bFormLoaded is set.
             ' The working copy must already exist before these Checked values are set.
             chkIncludePlanned.Checked = .mDrawChartAccountingPlanned
             chkIncludeEarned.Checked = .mDrawChartAccountingEarned
@@ -391,17 +392,17 @@ Public Class frmPropertiesAccounting
 	
 	Private Sub chkIncludePlanned_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkIncludePlanned.CheckedChanged
 		tPropertiesAccounting.mDrawChartAccountingPlanned = chkIncludePlanned.Checked
-        Call SetNeedToSave(True)
+        If bFormLoaded Then Call SetNeedToSave(True)
 	End Sub
 	
 	Private Sub chkIncludeEarned_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkIncludeEarned.CheckedChanged
 		tPropertiesAccounting.mDrawChartAccountingEarned = chkIncludeEarned.Checked
-		Call SetNeedToSave(True)
+		If bFormLoaded Then Call SetNeedToSave(True)
 	End Sub
 	
 	Private Sub chkIncludeActual_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkIncludeActual.CheckedChanged
 		tPropertiesAccounting.mDrawChartAccountingActual = chkIncludeActual.Checked
-		Call SetNeedToSave(True)
+		If bFormLoaded Then Call SetNeedToSave(True)
 	End Sub
 	
 	''' <summary>
