@@ -27,9 +27,11 @@ Partial Public Class frmPropertiesBand
         Call InitTempVariables()
 
         'load the controls
-        txtID.Text = mBand.ID.ToString
+        If mBand IsNot Nothing Then
+            txtID.Text = mBand.ID.ToString
 
-        txtGUID.Text = mBand.globalID
+            txtGUID.Text = mBand.globalID
+        End If
 
         'show the properties for the item selected.
         Call LoadDisplayProperties()
