@@ -512,6 +512,7 @@ Partial Public Class frmPropertiesCalendar
             txtProjSpanStart.Text = ox.mvwCal.SelectionStart.Date
         End If
         ox.Close()
+        ox.Dispose()
         ox = Nothing
         ' Marked as changed even when the date picker is cancelled.
         bNeedToSaveChanges = True
@@ -526,6 +527,7 @@ Partial Public Class frmPropertiesCalendar
             txtProjSpanEnd.Text = ox.mvwCal.SelectionStart.Date
         End If
         ox.Close()
+        ox.Dispose()
         ox = Nothing
         bNeedToSaveChanges = True
         bNeedToUpdateCalendarSpan = True
@@ -662,6 +664,7 @@ Partial Public Class frmPropertiesCalendar
                     Dim frm As New frmReportCalendarAssignments(mProject, dsTasks)
                     Me.Cursor = Cursors.Default
                     Call frm.ShowDialog()
+                    frm.Dispose()
                 End If
             Else
                 ' Classes are only checked once no activities use the calendar, so a calendar with
@@ -671,8 +674,13 @@ Partial Public Class frmPropertiesCalendar
                     myResult = MsgBox("Cannot Delete Calendar:" & vbNewLine & "  Classes are assigned to Calendar", vbInformation)
                 Else
                     Try
+                        Dim bWasDisplayed As Boolean = (mCalZID = mProject.mDisplayedCalendarZID)
                         mProjectSpan.Calendars.Remove(mCalendar)
                         mCalendar = mProjectSpan.Calendars.FirstCalendar
+                        If bWasDisplayed Then
+                            mProject.mDisplayedCalendarZID = 0
+                            mProject.ProjChart.mSelectedCalendar = mCalendar
+                        End If
                         ' mCalZID follows the first remaining calendar, so LoadCalIDs selects an
                         ' index that still exists after removal.
                         mCalZID = mCalendar.CalZIndex
