@@ -2,7 +2,7 @@ Public Class frmPropertiesDalrelia
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
         Dim iTmp As Integer
         ' Non-numeric or negative entries store a gap of zero rather than being rejected.
-        If IsNumeric(Me.txtMinGapdays.Text) = True Then
+        If IsNumeric(Me.txtMinGapdays.Text) = True AndAlso Math.Abs(CDbl(Me.txtMinGapdays.Text)) < Integer.MaxValue Then
             iTmp = CInt(Me.txtMinGapdays.Text)
             If iTmp >= 0 Then
                 My.Settings.DalreliaTasksDateMinGap = iTmp
