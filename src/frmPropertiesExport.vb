@@ -133,13 +133,14 @@ Public Class frmPropertiesExport
             Dim lFav As System.IO.FileInfo
             lFav = My.Computer.FileSystem.GetFileInfo(lFilePath)
             ' File.Create overwrites any existing file at the chosen path without asking.
-            Dim myFileStream As FileStream = File.Create(lFilePath)
-            Dim myBinaryFormatter As New Runtime.Serialization.Formatters.Binary.BinaryFormatter()
-            ' BinaryFormatter writes the whole object graph of the collection, so colProperties
-            ' and every item it holds must be serializable, and reading the file back needs the
-            ' same types.
-            myBinaryFormatter.Serialize(myFileStream, pPropertiesCollection)
-            myFileStream.Close()
+            Using myFileStream As FileStream = File.Create(lFilePath)
+                Dim myBinaryFormatter As New Runtime.Serialization.Formatters.Binary.BinaryFormatter()
+                ' BinaryFormatter writes the whole object graph of the collection, so colProperties
+                ' and every item it holds must be serializable, and reading the file back needs the
+                ' same types.
+                myBinaryFormatter.Serialize(myFileStream, pPropertiesCollection)
+                myFileStream.Close()
+            End Using
         End If
     End Sub
 End Class
