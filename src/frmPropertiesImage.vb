@@ -39,6 +39,7 @@ Public Class frmPropertiesImage
 
         Me.Text = "P:" & mProject.ID.ToString & "-Image Properties"
 
+        If mImage IsNot Nothing Then
         With mImage
             txtGuid.Text = .globalID
             txtImageFile.Text = .ImageFile
@@ -56,6 +57,7 @@ Public Class frmPropertiesImage
             ' fires the change handlers, which enable Apply.
             btnApply.Enabled = False
         End With
+        End If
     End Sub
 
     Private Sub btnApply_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnApply.Click
