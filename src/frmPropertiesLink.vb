@@ -492,8 +492,13 @@ Public Class frmPropertiesLink
 
     Private Sub chkLinkLineChamferEnable_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkLinkLineChamferEnable.CheckedChanged
 
-        ' There is no bFormLoaded check here, so during loading this stores the value just loaded.
+        ' The value is stored before the bFormLoaded check, so during loading this stores the value just loaded.
         tLinkLineChamferEnable = chkLinkLineChamferEnable.Checked
+        If Not bFormLoaded Then Exit Sub
+
+        bNeedToSaveChanges = True
+        btnApply.Enabled = True
+        btnOK.Enabled = True
 
     End Sub
 
