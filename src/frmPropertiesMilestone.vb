@@ -81,6 +81,7 @@ Public Class frmPropertiesMilestone
 
         ' activity populate comboboxes and display data
         DisplayMileStone()
+        LoadToolTips()
     End Sub
     Private Sub LoadToolTips()
         ' Delays are in milliseconds: tips appear after 0.7 s and stay for 7 s.
@@ -208,6 +209,10 @@ Public Class frmPropertiesMilestone
             If tDR = Windows.Forms.DialogResult.Yes Then
                 mChart.UpdateActiveBand(tBand, False)
                 mDisplayedMileStone.ChangeBand(tBand)
+            Else
+                bFormLoaded = False
+                cboBands.SelectedItem = mDisplayedMileStone.Band
+                bFormLoaded = True
             End If
         End If
 
@@ -781,8 +786,8 @@ Public Class frmPropertiesMilestone
     Private Sub ResetProperties()
         With mDisplayedMileStone
             .Properties = cboProperties.SelectedItem
-            tPropertiesMileStone = .Properties.MileStoneDefault
-            tPropertiesMileStoneName = .Properties.MileStoneNameDefault
+            tPropertiesMileStone = .Properties.MileStoneDefault.Clone
+            tPropertiesMileStoneName = .Properties.MileStoneNameDefault.Clone
         End With
         LoadMileStoneProperties()
         bNeedToSaveChanges = True
