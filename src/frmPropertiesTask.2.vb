@@ -237,12 +237,8 @@ Partial Public Class frmPropertiesTask
             If Not lCalendar Is Nothing Then
 
                 If Not mDisplayedTask Is Nothing Then
-                    mDisplayedTask.TaskCalendar = lCalendar
-                    ' Only when the project setting is on does the end day get recomputed from the
-                    ' duration under the new calendar.
-                    If mProject.mCalendarUpdateMaintainDuration = True Then
-                        mDisplayedTask.ResetEndDayFromDuration()
-                    End If
+                    ' The picked calendar is applied to the task by SaveTaskPropertyChanges, on
+                    ' Apply or on OK.
                     bNeedToSaveChanges = True
                     btnApply.Enabled = True
                     Refresh()
@@ -312,13 +308,11 @@ Partial Public Class frmPropertiesTask
 
             Case Keys.Escape
                 eventArgs.Handled = True
-                ' Escape restores the stored name and clears the save flag. btnApply keeps
-                ' whatever state it had.
+                ' Escape restores the stored name. The save flag and btnApply keep
+                ' whatever state they had, since other edits may still be pending.
                 txtName.Text = mDisplayedTask.TaskName.Text
                 Refresh()
                 txtName.Focus()
-
-                bNeedToSaveChanges = False
 
 
         End Select

@@ -432,6 +432,15 @@ Partial Public Class frmPropertiesTask
 
     Private Sub SaveTaskPropertyChanges(ByVal pTask As cTask)
         With pTask
+            Dim lCalendar As cCalendar = cboCalendars.SelectedItem
+            If Not lCalendar Is Nothing AndAlso (.TaskCalendar Is Nothing OrElse lCalendar.globalID <> .TaskCalendar.globalID) Then
+                .TaskCalendar = lCalendar
+                ' Only when the project setting is on does the end day get recomputed from the
+                ' duration under the new calendar.
+                If mProject.mCalendarUpdateMaintainDuration = True Then
+                    .ResetEndDayFromDuration()
+                End If
+            End If
             '******************Save information On Constraints*******************************************
             .Constrained = chkConstrained.Checked
             .Properties = cboProperties.SelectedItem
