@@ -58,6 +58,7 @@ Partial Public Class frmPropertiesTask
                             '******************VALID CONSTRAINT Date **************************
                             'SET the new Constraint Date
                             mDisplayedTask.ConstraintDate = tdate
+                            bTaskChanged = True
                         End If
 
                     ' Only txtConstraintDate is handled. Any other box clears the target and
@@ -221,6 +222,10 @@ Partial Public Class frmPropertiesTask
                     tTaskLineNormalColor = txtBox.BackColor
                 Case "txtTaskCompleteColor"
                     tTaskLineCompleteColor = txtBox.BackColor
+                Case "txtTaskNameFontColor"
+                    tPropertiesTaskName.ForeColor = txtBox.BackColor
+                Case "txtTaskNameBackColor"
+                    tPropertiesTaskName.BackColor = txtBox.BackColor
             End Select
             bNeedToSaveChanges = True
             btnApply.Enabled = True
@@ -263,6 +268,7 @@ Partial Public Class frmPropertiesTask
         End If
         '************************************** TASK PROGRESS - Temp variables **********************************************************
         'Progress Line Style
+        If tTaskProgressHatchBrush IsNot Nothing Then tTaskProgressHatchBrush.Dispose()
         tTaskProgressHatchBrush = New System.Drawing.Drawing2D.HatchBrush(tTaskProgressHatchStyle, tTaskProgressHatchForeColor, tTaskProgressHatchBackColor)
         bFormLoaded = True
         gbActivityNameProperties.Text = "Activity Name Properties - " & mPropertiesName.globalID
@@ -281,6 +287,7 @@ Partial Public Class frmPropertiesTask
         txtNormalTaskColor.BackColor = tTaskLineNormalColor
         txtTaskCompleteColor.BackColor = tTaskLineCompleteColor
         'Progress Line Style
+        If tTaskProgressHatchBrush IsNot Nothing Then tTaskProgressHatchBrush.Dispose()
         tTaskProgressHatchBrush = New System.Drawing.Drawing2D.HatchBrush(tTaskProgressHatchStyle, tTaskProgressHatchForeColor, tTaskProgressHatchBackColor)
         With tTaskLineStyle
             txtTaskLineColor.BackColor = .LineColorRGB
@@ -534,8 +541,10 @@ Partial Public Class frmPropertiesTask
             tTaskProgressHatchBackColor = frmHatch.SelectedBackColor
             ' A HatchBrush fixes its style and colours when it is created, so a new brush is built
             ' for the preview after each change.
+            If tTaskProgressHatchBrush IsNot Nothing Then tTaskProgressHatchBrush.Dispose()
             tTaskProgressHatchBrush = New System.Drawing.Drawing2D.HatchBrush(tTaskProgressHatchStyle, tTaskProgressHatchForeColor, tTaskProgressHatchBackColor)
         End If
+        frmHatch.Dispose()
         bNeedToSaveChanges = True
         btnOK.Focus()
     End Sub
