@@ -74,8 +74,12 @@ Partial Public Class frmPropertiesTask
             tTaskProgressHatchBackColor = tfrmSelectLineHatch.SelectedBackColor
             ' The brush is rebuilt only from a confirmed choice, so the preview always matches the
             ' three staged values.
+            If tTaskProgressHatchBrush IsNot Nothing Then tTaskProgressHatchBrush.Dispose()
             tTaskProgressHatchBrush = New Drawing2D.HatchBrush(tTaskProgressHatchStyle, tTaskProgressHatchForeColor, tTaskProgressHatchBackColor)
+            bNeedToSaveChanges = True
+            btnApply.Enabled = True
         End If
+        tfrmSelectLineHatch.Dispose()
         pbxTaskProgressLineHatch.Refresh()
         btnOK.Focus()
 
