@@ -174,7 +174,7 @@ Partial Public Class frmResourcesEdit
 
             If Not pAssignQuantity = 0 Then
                 If pAssignQuantity > 0 And Not pAssignQuantity = 1 Then
-                    sReturn = pAssignQuantity.ToString("(0.#)")
+                    sReturn = pAssignQuantity.ToString("(0.##)")
                 Else
                     sReturn = ""
                 End If
