@@ -303,7 +303,6 @@ Public Class frmSearchActivitiesByCode
                 pTasks.Add(loopTask, False)
             ElseIf pCode2 = pCode1ID Or pCode2 = pCode2ID Or pCode2 = pCode3ID Or pCode2 = pCode4ID Or pCode2 = pCode5ID Or pCode2 = pCode6ID Then
                 pTasks.Add(loopTask, False)
-                mSelectedTasks.Add(loopTask, False)
             ElseIf pCode3 = pCode1ID Or pCode3 = pCode2ID Or pCode3 = pCode3ID Or pCode3 = pCode4ID Or pCode3 = pCode5ID Or pCode3 = pCode6ID Then
                 pTasks.Add(loopTask, False)
             ElseIf pCode4 = pCode1ID Or pCode4 = pCode2ID Or pCode4 = pCode3ID Or pCode4 = pCode4ID Or pCode4 = pCode5ID Or pCode4 = pCode6ID Then
