@@ -70,9 +70,11 @@ Public Class frmSearchActivitiesByName
                 ' set, not just this search's matches.
                 lDataTaskCollection =  lSerachTasks
 
-                ' This path marks the set with SetSearchSelected; the any-fragments select path
-                ' below uses SetSelected.
+                ' The accumulated set, this search's matches included, is marked search-selected,
+                ' so the next search starts from it, and selected again after the reset done
+                ' above, as in the any-fragments select path below.
                 lDataTaskCollection.SetSearchSelected = True
+                lDataTaskCollection.SetSelected = True
 
             ElseIf rbnDeSelectActivities.Checked = True Then
 
@@ -115,6 +117,7 @@ Public Class frmSearchActivitiesByName
                     End If
                 End If
                 lDataTaskCollection =  lSerachTasks
+                lDataTaskCollection.SetSearchSelected = True
                 lDataTaskCollection.SetSelected = True
             ElseIf rbnDeSelectActivities.Checked = True Then
                 lDataTaskCollection = SelectActivitiesWithNameAny()
@@ -613,10 +616,10 @@ Public Class frmSearchActivitiesByName
 
 
     ''' <summary>
-    ''' Hides the count when the output mode or the case option changes, because the shown count
-    ''' would be stale.
+    ''' Hides the count when the output mode, the matching mode or the case option changes, because
+    ''' the shown count would be stale.
     ''' </summary>
-    Private Sub rbnCreateActivityTable_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbnSelectActivities.Click, rbnCreateActivityTable.Click, chkIgnoreCase.Click
+    Private Sub rbnCreateActivityTable_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbnSelectActivities.Click, rbnCreateActivityTable.Click, chkIgnoreCase.Click, rbnDeSelectActivities.Click, rbnActivityNameContainingAll.Click, rbnActivityNameContainingAny.Click
         lblFound.Visible = False
     End Sub
 
