@@ -652,15 +652,23 @@ Partial Public Class frmSearchAll
       lStartNumber = 0
     ElseIf IsNumeric(pStartNumber) Then
       ' A decimal such as "10.6" passes IsNumeric and CLng rounds it to 11. A numeric string
-      ' beyond the Long range makes CLng throw an OverflowException.
-      lStartNumber = CLng(pStartNumber)
+      ' beyond the Long range is treated like a blank bound.
+      Try
+        lStartNumber = CLng(pStartNumber)
+      Catch ex As OverflowException
+        lStartNumber = 0
+      End Try
     Else
       lStartNumber = 0
     End If
     If pEndNumber = "" Then
       lEndNumber = Long.MaxValue
     ElseIf IsNumeric(pEndNumber) Then
-      lEndNumber = CLng(pEndNumber)
+      Try
+        lEndNumber = CLng(pEndNumber)
+      Catch ex As OverflowException
+        lEndNumber = Long.MaxValue
+      End Try
     Else
       lEndNumber = Long.MaxValue
     End If
