@@ -256,7 +256,6 @@ Partial Public Class frmSearchAll
                     lActivitiesFound.Add(lTask, False)
                 ElseIf lTaskC2ID = pCode1ID Or lTaskC2ID = pCode2ID Or lTaskC2ID = pCode3ID Or lTaskC2ID = pCode4ID Or lTaskC2ID = pCode5ID Or lTaskC2ID = pCode6ID Then
                     lActivitiesFound.Add(lTask, False)
-                    mSelectedTasks.Add(lTask, False)
                 ElseIf lTaskC3ID = pCode1ID Or lTaskC3ID = pCode2ID Or lTaskC3ID = pCode3ID Or lTaskC3ID = pCode4ID Or lTaskC3ID = pCode5ID Or lTaskC3ID = pCode6ID Then
                     lActivitiesFound.Add(lTask, False)
                 ElseIf lTaskC4ID = pCode1ID Or lTaskC4ID = pCode2ID Or lTaskC4ID = pCode3ID Or lTaskC4ID = pCode4ID Or lTaskC4ID = pCode5ID Or lTaskC4ID = pCode6ID Then
