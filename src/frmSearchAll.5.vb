@@ -583,6 +583,7 @@ Partial Public Class frmSearchAll
                 Else
                     .Write(0)             ' Number of Criteria
                 End If
+                .Write(1081)              ' End of Search Criteria Section
             End With
             ' True means every row's Save succeeded. An exception shows its message and returns
             ' False, and the caller then shows its own error message as well.
