@@ -52,12 +52,15 @@ Public Class frmSelectDate
         ' Create a graphics object from the form.
         Dim s As Size = Me.Size
         ' Get the size of the form.
+        If memoryImage IsNot Nothing Then memoryImage.Dispose()
         memoryImage = New Bitmap(s.Width, s.Height, myGraphics)
         ' Create a bitmap object.
+        myGraphics.Dispose()
         Dim memoryGraphics As Graphics = Graphics.FromImage(memoryImage)
         ' Create the graphics object from the image
         memoryGraphics.CopyFromScreen(Me.Location.X, Me.Location.Y, 0, 0, s)
         ' Copy screen image to the memory image.
+        memoryGraphics.Dispose()
     End Sub
 
     Private Sub printScreen(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles prtScreen.PrintPage
