@@ -202,12 +202,13 @@ Public Class frmTableAccounting
                 _fileWriter = New IO.StreamWriter(sFileName)
                 WriteTaskHeader(_fileWriter)
                 lRow = WriteBands(mProject.Bands, _fileWriter)
+                _fileWriter.Close()
+                MessageBox.Show("Activities saved to " & sFileName)
             Catch Ex As Exception
                 MessageBox.Show(Ex.ToString)
             Finally
                 If Not _fileWriter Is Nothing Then
                     _fileWriter.Close()
-                    MessageBox.Show("Activities saved to " & sFileName)
                 End If
             End Try
         End If
@@ -231,7 +232,7 @@ Public Class frmTableAccounting
                     Else
                         pStream.Write(loBand.ID & "," & Format(.MspUniqueID, "0") & ",""" & .Name & """,")
                     End If
-                    pStream.Write(loBand.ID & "," & loBand.ChartRow.ID & ",")
+                    pStream.Write(" ," & loBand.ID & "," & loBand.ChartRow.ID & ",")
                     pStream.Write(DateToText(.SpanStart) & "," & DateToText(.SpanEnd) & ",")
                     pStream.Write(" ,")
                     pStream.Write(" ,")
@@ -271,13 +272,13 @@ Public Class frmTableAccounting
                     pStream.Write(" ,")
                     pStream.Write(" ,")
                     pStream.Write(" ,")
-                    pStream.WriteLine("None")
+                    pStream.WriteLine("None,,,,,,")
                     ' A band's tasks are written straight after its own line and before its
                     ' sub-bands.
                     WriteTasks(.Tasks, pStream, lRow)
                     lRow = lRow + .Tasks.Count
                 End If
-                If loBand.SubBands.Count > 0 Then
+                If loBand.ParentBand Is Nothing AndAlso loBand.SubBands.Count > 0 Then
                     WriteSubBands(.SubBands, pStream, lRow)
                 End If
             End With
@@ -303,7 +304,7 @@ Public Class frmTableAccounting
                 Else
                     pStream.Write(loBand.ID & "," & Format(.MspUniqueID, "0") & ",""" & .Name & """,")
                 End If
-                pStream.Write(loBand.ID & "," & loBand.ChartRow.ID & ",")
+                pStream.Write(" ," & loBand.ID & "," & loBand.ChartRow.ID & ",")
                 pStream.Write(DateToText(.SpanStart) & "," & DateToText(.SpanEnd) & ",")
                 pStream.Write(" ,")
                 pStream.Write(" ,")
@@ -341,7 +342,7 @@ Public Class frmTableAccounting
                 pStream.Write(" ,")
                 pStream.Write(" ,")
                 pStream.Write(" ,")
-                pStream.WriteLine("None")
+                pStream.WriteLine("None,,,,,,")
                 WriteTasks(.Tasks, pStream, lRow)
                 lRow = lRow + .Tasks.Count
                 If loBand.SubBands.Count > 0 Then
@@ -864,7 +865,10 @@ Public Class frmTableAccounting
                             btnGotoActivity.Enabled = True
                             loCell = .Cells("TaskID")
                             'goto the task according to the chart
-                            If TypeOf loCell.Value Is System.DBNull Then Exit Sub
+                            If TypeOf loCell.Value Is System.DBNull Then
+                                bFormLoaded = True
+                                Exit Sub
+                            End If
                             lID = loCell.Value
                             loTask = mTasks.Item(lID)
                             If Not loTask Is Nothing Then
