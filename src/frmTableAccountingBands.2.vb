@@ -377,12 +377,14 @@ Partial Public Class frmTableAccountingBands
         If pResult = Windows.Forms.DialogResult.OK Then
             Dim strFileName As String = SaveCSVFileDialog.FileName
             Dim objFileInfo As System.IO.FileInfo = My.Computer.FileSystem.GetFileInfo(strFileName)
+            Dim bSaved As Boolean = False
 
             Try
                 ' This constructor overwrites an existing file and writes UTF-8.
                 objWriter = New System.IO.StreamWriter(strFileName)
                 Call WriteTaskHeader(objWriter)
                 lCount = WriteBands(mProject.Bands, objWriter)
+                bSaved = True
             Catch Except As Exception
                 System.Windows.Forms.MessageBox.Show(Except.ToString)
 
@@ -390,7 +392,7 @@ Partial Public Class frmTableAccountingBands
                 If objWriter IsNot Nothing Then
 
                     objWriter.Close()
-                    System.Windows.Forms.MessageBox.Show("Activities saved to " & strFileName)
+                    If bSaved Then System.Windows.Forms.MessageBox.Show("Activities saved to " & strFileName)
                 End If
             End Try
 
@@ -491,9 +493,9 @@ Partial Public Class frmTableAccountingBands
                     lCount += Band.Tasks.Count
                 End If
 
-                ' This sits outside the parent check, so sub-bands of every band in BandList are
-                ' written through WriteSubBands.
-                If .SubBands.Count > 0 Then
+                ' Only root bands start WriteSubBands, which recurses through all deeper
+                ' sub-bands itself.
+                If .ParentBand Is Nothing AndAlso .SubBands.Count > 0 Then
                     WriteSubBands(Band.SubBands, pStream, lCount)
                 End If
             End With
@@ -508,14 +510,14 @@ Partial Public Class frmTableAccountingBands
     ''' </summary>
     Public Function WriteSubBands(ByVal pBands As colBands, ByVal pStream As StreamWriter, ByVal pRow As Integer) As Integer
 
-        Dim lCount As Integer = 0
+        Dim lCount As Integer = pRow
         Dim lLinked As Boolean = chkIncludeLinkInfo.Checked
 
         For Each Band As cBand In pBands.BandList
             With Band
-                ' Adds pRow + 1 for every band, not 1. With pRow 4 and two sub-bands without
-                ' tasks, lCount becomes 5 and then 10.
-                lCount += pRow + 1
+                ' Starts from pRow and adds 1 for every band. With pRow 4 and two sub-bands without
+                ' tasks, lCount becomes 5 and then 6.
+                lCount += 1
                 If .MspUniqueID = 0 Then
                     pStream.Write(.ID & "," & Format((.ID + 900000), "0") & ",""" & .Name & """,")
                 Else
