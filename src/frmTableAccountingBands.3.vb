@@ -559,10 +559,10 @@ Partial Public Class frmTableAccountingBands
             If lv Is Nothing = False Then
                 Dim lID As System.Windows.Forms.DataGridViewCell = lv.Cells("BandID")
                 If lID Is Nothing = False Then
-                    lID.Selected = True
                     If IsDBNull(lID.Value) = False Then
                         Dim lBandID As Long = CLng(lID.Value)
                         If lBandID = pBand.ID Then
+                            lID.Selected = True
                             If lv.Displayed = False Then
                                 dgvBands.FirstDisplayedScrollingRowIndex = lv.Index
                             End If
@@ -615,7 +615,9 @@ Partial Public Class frmTableAccountingBands
                                     ' Choosing an accounting method resets the accrual method to
                                     ' the band default from settings. It then shows that default
                                     ' in the accrual cell.
-                                    lBand.AccountingMethod = eAccountingMethod.Band
+                                    If TypeOf lCell.Value Is Integer Then
+                                        lBand.AccountingMethod = CType(lCell.Value, eAccountingMethod)
+                                    End If
                                     lBand.AccrualMethod = My.Settings.AccountingDefaultAccrualMethodBand
                                     lAccrualMethodCell.Value = lBand.AccrualMethod
                                     UpdateDataGridBand(pBand:=lBand, pRow:=lRowView, pUpdateSubBands:=bUpdateSubBands)
