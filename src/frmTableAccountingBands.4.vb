@@ -404,7 +404,7 @@ Partial Public Class frmTableAccountingBands
         End If
         newStyle.SelectionBackColor = Color.DarkBlue
         newStyle.SelectionForeColor = Color.White
-        newStyle.BackColor = Color.LightBlue
+        newStyle.BackColor = Color.DarkBlue
         newStyle.ForeColor = Color.White
         newStyle.Font = newFont
 
