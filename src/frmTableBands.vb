@@ -195,12 +195,13 @@ Public Class frmTableBands
                 ' Rows come from mBands, not from mTableBands, so edits made in the grid never
                 ' reach the exported file.
                 Call WriteBands(mBands, vOut)
+                vOut.Close()
+                MessageBox.Show("Bands saved to " + vFile)
             Catch ex As Exception
                 MessageBox.Show(ex.ToString())
             Finally
                 ' The writer is closed on every path, which also flushes what was written.
                 If vOut IsNot Nothing Then vOut.Close()
-                MessageBox.Show("Bands saved to " + vFile)
             End Try
         End If 'FileDialog.ShowDialog = DialogResult.OK
     End Sub
@@ -210,7 +211,7 @@ Public Class frmTableBands
     ''' </summary>
     Public Sub WriteBands(ByVal pBands As colBands, ByVal pStream As StreamWriter)
         Dim i As Integer = 1
-
+        If pBands Is Nothing Then Exit Sub
 
         For Each vBand As cBand In pBands.BandList
             With vBand
@@ -263,7 +264,7 @@ Public Class frmTableBands
     End Sub
     Public Sub WriteBandHeader(ByVal pStream As StreamWriter)
         With pStream
-            .WriteLine("Number,BandID,BandName,RowID,SpanStart,SpanFinish,Frozen,SubBands,ParentID,LocalActivities,TotalActivities")
+            .WriteLine("Number,BandID,BandName,RowID,SpanStart,SpanFinish,Frozen,SubBands,ParentID,LocalActivities,TotalActivities,ResourceAssignments,PlannedBandValue,EarnedBandValue,ActualBandCost,AccrualMethod")
         End With
     End Sub
     Private Sub btnClose_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnClose.Click
