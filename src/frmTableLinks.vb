@@ -210,12 +210,13 @@ Public Class frmTableLinks
 
             Catch ex As Exception
                 MessageBox.Show(ex.ToString)
+                Exit Sub
             Finally
                 If pStream IsNot Nothing Then
                     pStream.Close()
                 End If
-                MessageBox.Show("Links saved to " & pSaveFileName)
             End Try
+            MessageBox.Show("Links saved to " & pSaveFileName)
 
         End If
     End Sub
