@@ -218,6 +218,7 @@ Public Class frmTableTasksImpacted
 
         Dim pCsvFile As System.IO.StreamWriter = Nothing
         Dim InfoFile As System.IO.FileInfo
+        Dim bSaved As Boolean = False
         Dim pResult As DialogResult
         Dim strFilePathName As String
 
@@ -254,13 +255,16 @@ Public Class frmTableTasksImpacted
                 Else
                     WriteTasks(mTasks, pCsvFile, intLastRow)
                 End If
+                bSaved = True
 
             Catch ex
                 MessageBox.Show(ex.ToString)
             Finally
                 If pCsvFile IsNot Nothing Then
                     pCsvFile.Close()
-                    MessageBox.Show("Activities saved to " & strFilePathName)
+                    If bSaved Then
+                        MessageBox.Show("Activities saved to " & strFilePathName)
+                    End If
                 End If
             End Try
 
@@ -341,10 +345,10 @@ Public Class frmTableTasksImpacted
 
                     WriteTasks(.Tasks, pStream, I)
                     I += .Tasks.Count
-                End If
 
-                If .SubBands.Count > 0 Then
-                    WriteSubBands(.SubBands, pStream, I)
+                    If .SubBands.Count > 0 Then
+                        WriteSubBands(.SubBands, pStream, I)
+                    End If
                 End If
 
             End With
@@ -824,7 +828,10 @@ Public Class frmTableTasksImpacted
                 ' do not change which value is read. The first column must hold the task ID.
                 pCell = pRow.Cells(0)
                 ' The blank new row has DBNull in its ID cell and has no task behind it.
-                If TypeOf pCell.Value Is DBNull Then Exit Sub
+                If TypeOf pCell.Value Is DBNull Then
+                    bFormLoaded = True
+                    Exit Sub
+                End If
                 intID = CInt(pCell.Value)
                 pTask = mTasks.Item(intID)
                 If pTask IsNot Nothing Then
