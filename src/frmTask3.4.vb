@@ -33,9 +33,12 @@ Partial Public Class frmTask3
     Dim myGraphics As Graphics = Me.CreateGraphics()
     Dim s As Size = Me.Size
     Dim memoryGraphics As Graphics
+    If memoryImage IsNot Nothing Then memoryImage.Dispose()
     memoryImage = New Bitmap(s.Width, s.Height, myGraphics)
     memoryGraphics = Graphics.FromImage(memoryImage)
     memoryGraphics.CopyFromScreen(Me.Location.X, Me.Location.Y, 0, 0, s)
+    memoryGraphics.Dispose()
+    myGraphics.Dispose()
   End Sub
 
   Private Sub printScreen(ByVal sender As Object, ByVal e As Printing.PrintPageEventArgs) Handles prtScreen.PrintPage
@@ -303,7 +306,7 @@ Partial Public Class frmTask3
         Case "txtDurationComplete" 'This is the % Complete textbox
           If iPercentSignposition > 0 Then ' Percentage Entered so calculate duration from that, else return an ERROR
             ' The text before "%" is read as a percentage, so "25%" gives 0.25.
-            dblPercentage = CDbl(Mid$(txtbox.Text, 1, iPercentSignposition - 1)) / 100
+            If IsNumeric(Mid$(txtbox.Text, 1, iPercentSignposition - 1)) Then dblPercentage = CDbl(Mid$(txtbox.Text, 1, iPercentSignposition - 1)) / 100
             ' Accepted range is above 0 and up to 1, so "0%" is rejected and "0.5%" passes.
             If dblPercentage > 0 And dblPercentage <= 1 Then
               ' Completed minutes are the work span from Start to ScheduledFinish times the
@@ -361,7 +364,7 @@ Partial Public Class frmTask3
           End If
         Case "txtDurationRemaining" 'This is the % Remaining textbox
           If iPercentSignposition > 0 Then ' Percentage Entered so calculate remaining duration from that, else return an ERROR
-            dblPercentage = CDbl(Mid$(txtbox.Text, 1, iPercentSignposition - 1)) / 100
+            If IsNumeric(Mid$(txtbox.Text, 1, iPercentSignposition - 1)) Then dblPercentage = CDbl(Mid$(txtbox.Text, 1, iPercentSignposition - 1)) / 100
             If dblPercentage > 0 And dblPercentage <= 1 Then
               ' Remaining percent is turned into completed work. For example, 30% remaining of
               ' 2400 minutes gives 1680 complete, and 100% remaining gives 0.
@@ -414,6 +417,9 @@ Partial Public Class frmTask3
                 sErr = "Invalid Duration, Must be > than 0"
                 e.Cancel = True
               End If
+            Else
+              sErr = "Invalid Duration: " & txtbox.Text
+              e.Cancel = True
             End If
           End If
 
