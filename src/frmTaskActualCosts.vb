@@ -91,6 +91,13 @@ Public Class frmTaskActualCosts
     ''' Runs on every way of closing, including the window's close box.
     ''' </summary>
     Private Sub frmTaskActualCosts_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        If bNeedToBeSaved AndAlso Not (mTask Is Nothing And mBand Is Nothing) Then
+            Dim DialogResult As DialogResult = MsgBox("Save Changes for " & If(mBand Is Nothing, "Task:" & mTask.ID.ToString & "-" & mTask.Name, "Band:" & mBand.ID.ToString & "-" & mBand.Name), MsgBoxStyle.YesNo + MsgBoxStyle.Question)
+            If DialogResult = Windows.Forms.DialogResult.Yes Then
+                SaveTaskActualCosts()
+            End If
+            bNeedToBeSaved = False
+        End If
         SaveDialogSettingsToFile(Me)
     End Sub
 
@@ -148,7 +155,7 @@ Public Class frmTaskActualCosts
         ' The last account number typed is stored in user settings and saved at once, so it
         ' outlives this dialog.
         If e.ColumnIndex = dgvActualCosts.Columns("AccountNumber").Index Then
-            My.Settings.AccountingLastAccountNumber = dgvActualCosts.CurrentCell.Value
+            My.Settings.AccountingLastAccountNumber = Convert.ToString(dgvActualCosts.CurrentCell.Value)
             My.Settings.Save()
         End If
 
@@ -249,7 +256,7 @@ Public Class frmTaskActualCosts
     Private Sub dgvActualCosts_ColumnAdded(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewColumnEventArgs) Handles dgvActualCosts.ColumnAdded
 
         If e.Column.Name = "ActualCostDate" Then
-            Dim PlanCostDateCellStyle As DataGridViewCellStyle = e.Column.InheritedStyle
+            Dim PlanCostDateCellStyle As DataGridViewCellStyle = e.Column.DefaultCellStyle
             PlanCostDateCellStyle.Format = "d"
         End If
 
@@ -409,10 +416,10 @@ Public Class frmTaskActualCosts
                     ' 1234567.89 becomes 1234568.
                     mActualCost.ActualCost = CSng(.Cells("ActualCost").Value)
                     mActualCost.CostDate = CDate(.Cells("ActualCostDate").Value)
-                    mActualCost.InvoiceNumber = CStr(.Cells("InvoiceNumber").Value)
-                    mActualCost.AccountNumber = CStr(.Cells("AccountNumber").Value)
+                    mActualCost.InvoiceNumber = Convert.ToString(.Cells("InvoiceNumber").Value)
+                    mActualCost.AccountNumber = Convert.ToString(.Cells("AccountNumber").Value)
                     mActualCost.EditDate = CDate(.Cells("EditDate").Value)
-                    mActualCost.EditedBy = CStr(.Cells("EditedBy").Value)
+                    mActualCost.EditedBy = Convert.ToString(.Cells("EditedBy").Value)
                     Dim aDBCell As DataGridViewCell = .Cells("Description")
                     ' CStr throws on DBNull, so an empty description is stored as Nothing instead.
                     If TypeOf aDBCell.Value Is DBNull Then
