@@ -1437,7 +1437,7 @@ Partial Public Class frmTaskClass
         '
         Me.nudMileStoneNameMinLength.DecimalPlaces = 1
         Me.nudMileStoneNameMinLength.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.nudMileStoneNameMinLength.Increment = New Decimal(New Integer() {1, 0, 0, 131072})
+        Me.nudMileStoneNameMinLength.Increment = New Decimal(New Integer() {1, 0, 0, 65536})
         Me.nudMileStoneNameMinLength.Location = New System.Drawing.Point(177, 91)
         Me.nudMileStoneNameMinLength.Maximum = New Decimal(New Integer() {6, 0, 0, 0})
         Me.nudMileStoneNameMinLength.Minimum = New Decimal(New Integer() {1, 0, 0, 65536})
