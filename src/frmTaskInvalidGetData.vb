@@ -53,7 +53,7 @@ Public Class frmTaskInvalidGetData
         Dim tTempFinish As Date
 
         ' An unreadable start falls back to the project start, and an unreadable finish to five
-        ' days after it. Project start day 10 gives finish day 15.
+        ' days after the start. Start day 10 gives finish day 15.
         If IsDate(txtScheduledStart.Text) Then
             tTempStart = txtScheduledStart.Text
         Else
@@ -63,8 +63,12 @@ Public Class frmTaskInvalidGetData
         If IsDate(txtScheduledFinish.Text) Then
             tTempFinish = txtScheduledFinish.Text
         Else
-            tTempFinish = mProject.ProjectStartDay.DayDate.AddDays(5)
+            tTempFinish = tTempStart.AddDays(5)
         End If
+
+        ' A finish before the start, which the date boxes' check refuses, keeps the dialog open and
+        ' the task unchanged.
+        If tTempFinish < tTempStart Then Exit Sub
 
         ' Writes Start and Finish, not the Scheduled properties the dialog was filled from.
         tTask.Start = tTempStart
@@ -81,6 +85,13 @@ Public Class frmTaskInvalidGetData
     Private Sub Cancel_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cancel_Button.Click
         DialogResult = System.Windows.Forms.DialogResult.Cancel
         Me.Close()
+    End Sub
+
+    ''' <summary>
+    ''' Cancel and the close box leave even while a date box holds a date its check refuses.
+    ''' </summary>
+    Private Sub frmTaskInvalidGetData_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        If DialogResult <> System.Windows.Forms.DialogResult.OK Then e.Cancel = False
     End Sub
 
     
@@ -150,8 +161,8 @@ Public Class frmTaskInvalidGetData
         If MonthCal.Visible Then Exit Sub
 
         If mMonthCalTextBox Is Nothing Then
-            Debug.Print("txtStartFinish_Validating - Nothing to validate")
-            Exit Sub
+            ' A typed date is validated in the box that is losing focus.
+            If TypeOf sender Is TextBox Then mMonthCalTextBox = sender
         End If
 
         If tTask Is Nothing Then
@@ -243,15 +254,16 @@ Public Class frmTaskInvalidGetData
             If mMonthCalTextBox Is Nothing Then Exit Sub
             bNeedToSave = True
             e.Handled = True
-            ' Focus goes to the other date box before the text is written, so the user carries on
-            ' with the other date.
+            ' The text is written and its box focused, then focus goes to the other date box so
+            ' the written date is validated and the user carries on with the other date.
+            mMonthCalTextBox.Text = Format(MonthCal.SelectionStart, "MM/dd/yy")
+            mMonthCalTextBox.Focus()
+            MonthCal.Visible = False
             If bEditingStartDate Then
                 txtScheduledFinish.Focus()
             Else
                 txtScheduledStart.Focus()
             End If
-            mMonthCalTextBox.Text = Format(MonthCal.SelectionStart, "MM/dd/yy")
-            MonthCal.Visible = False
             mMonthCalTextBox = Nothing
         ElseIf e.KeyCode = Keys.Escape Then
             MonthCal.Visible = False
