@@ -430,11 +430,12 @@ Public Class frmTaskList
                 WriteTasks(mTasks, sw)
             Catch ex As Exception
                 MessageBox.Show(ex.ToString)
+                Exit Sub
             Finally
                 ' Closing in Finally releases the file even when a write throws.
                 If sw IsNot Nothing Then sw.Close()
-                MessageBox.Show("Activities saved to " & FilePath)
             End Try
+            MessageBox.Show("Activities saved to " & FilePath)
         End If
 
     End Sub
@@ -452,7 +453,7 @@ Public Class frmTaskList
                 pStream.Write(CStr(i) & "," & CStr(.ID) & ",""" & .Name & """,")
 
                 If lTask.Summary = False Then
-                    pStream.Write(CStr(.Band.ID) & "," & .Band.BandName.Text & ",")
+                    pStream.Write(CStr(.Band.ID) & ",""" & .Band.BandName.Text & """,")
                 Else
                     ' Summary tasks get two blank fields in place of band ID and name. This keeps
                     ' later fields in their columns.
