@@ -316,12 +316,12 @@ Public Class frmTaskPlannedValues
                 If Not .IsNewRow AndAlso (mNewRow Is Nothing OrElse Not CType(.DataBoundItem, DataRowView).Row Is mNewRow) Then
                     mPlannedValue = New cPlannedValue
                     mPlannedValue.ID = .Cells("PlannedValueID").Value
-                    mPlannedValue.PlannedValue = .Cells("PlannedValue").Value
-                    mPlannedValue.ValueDate = .Cells("PlannedValueDate").Value
-                    mPlannedValue.InvoiceNumber = .Cells("InvoiceNumber").Value
-                    mPlannedValue.AccountNumber = .Cells("AccountNumber").Value
+                    If Not TypeOf .Cells("PlannedValue").Value Is DBNull Then mPlannedValue.PlannedValue = .Cells("PlannedValue").Value
+                    If Not TypeOf .Cells("PlannedValueDate").Value Is DBNull Then mPlannedValue.ValueDate = .Cells("PlannedValueDate").Value
+                    mPlannedValue.InvoiceNumber = Convert.ToString(.Cells("InvoiceNumber").Value)
+                    mPlannedValue.AccountNumber = Convert.ToString(.Cells("AccountNumber").Value)
                     mPlannedValue.EditDate = .Cells("EditDate").Value
-                    mPlannedValue.EditedBy = .Cells("EditedBy").Value
+                    mPlannedValue.EditedBy = Convert.ToString(.Cells("EditedBy").Value)
                     Dim pCell As DataGridViewCell = .Cells("Description")
                     ' An empty Description cell holds DBNull and is stored as Nothing.
                     If TypeOf pCell.Value Is DBNull Then
