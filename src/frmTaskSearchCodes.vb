@@ -315,6 +315,7 @@ Public Class frmTaskSearchCodes
     End Sub
 
     Private Sub frm_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        If bNeedToSave Then Call SaveTaskChanges()
         Call SaveDialogSettingsToFile(Me)
     End Sub
 
