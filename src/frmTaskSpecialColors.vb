@@ -423,5 +423,6 @@ Public Class frmTaskSpecialColors
         ' The temp value is stored as Single. Decimal steps such as 0.05 may not round-trip
         ' exactly when saved and reloaded.
         tTaskHighLightHeightInches = Convert.ToSingle(nudTaskHighLightHeightInches.Value)
+        If bFormLoaded Then bNeedToSaveChanges = True
     End Sub
 End Class
