@@ -69,6 +69,7 @@ Public Class frmTasksChangeClass
         'save the changes the Class assigned toSelectedTasks
         ' Called by OKButon Click
         Dim iProperties As cProperties = DirectCast(cboProperties.SelectedItem, cProperties)
+        If mSelectedTasks Is Nothing Then Exit Sub
         ' With no class selected, ChangeClass receives Nothing.
         mSelectedTasks.ChangeClass(iProperties)
     End Sub
