@@ -91,7 +91,9 @@ Public Class frmTasksChangeDurationType
         End If
 
         ' One type is applied to every task in the selection, overwriting any mix of types.
-        mSelectedTasks.ChangeDurationType(eDurationType)
+        If (mSelectedTasks IsNot Nothing) Then
+            mSelectedTasks.ChangeDurationType(eDurationType)
+        End If
     End Sub
 
     ''' <summary>
