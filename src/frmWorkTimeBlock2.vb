@@ -410,7 +410,7 @@ Public Class frmWorkTimeBlock2
         Dim sBrush As New SolidBrush(Color.Black)
         Dim sFont As Font
         Dim sPen As New Pen(Color.Gray, 1)
-        sFont = New Font(New FontFamily("Arial"), 7, FontStyle.Bold)
+        sFont = New Font("Arial", 7, FontStyle.Bold)
 
         Dim x As Single
         Dim y As Single
@@ -442,6 +442,10 @@ Public Class frmWorkTimeBlock2
             pG.DrawString(Str(hour), sFont, sBrush, x, mBlockHeight + 2)
 
         Next
+
+        sFont.Dispose()
+        sPen.Dispose()
+        sBrush.Dispose()
 
     End Sub
 
@@ -476,6 +480,7 @@ Public Class frmWorkTimeBlock2
                 ' The selection is cleared first, so the day being replaced keeps no block marked
                 ' selected.
                 mWorkDay.ClearSelected()
+                mSelectedTimeBlock = Nothing
                 temp = mWorkDay.Clone()
                 mWorkDay = temp
             Else
@@ -577,7 +582,7 @@ Public Class frmWorkTimeBlock2
                 ' the start hour is below 22.
                 ElseIf .StartMinute = 59 And nudWtbStartMin.Value = 59 Then
                     bFormLoaded = False
-                    If .StartHour < 22 Then
+                    If .StartHour < 22 And (.StartHour + 1) * 60 < .EndTimeSpan.TotalMinutes Then
 
                         .StartHour = .StartHour + 1
                         .StartMinute = 0
@@ -588,6 +593,7 @@ Public Class frmWorkTimeBlock2
                         bFormLoaded = True
                         pbxTimeBlock.Refresh()
                     End If
+                    bFormLoaded = True
                 ' Down pressed at 0 rolls back, e.g. 9:00 becomes 8:59. This only happens while
                 ' the start hour is above 0.
                 ElseIf .StartMinute = 0 And nudWtbStartMin.Value = 0 Then
@@ -603,6 +609,7 @@ Public Class frmWorkTimeBlock2
                         bFormLoaded = True
                         pbxTimeBlock.Refresh()
                     End If
+                    bFormLoaded = True
                 Else
                     .StartMinute = nudWtbStartMin.Value
                     .SetStartTimeSpan()
@@ -664,10 +671,11 @@ Public Class frmWorkTimeBlock2
                         bFormLoaded = True
                         pbxTimeBlock.Refresh()
                     End If
+                    bFormLoaded = True
                 ' 17:00 plus down gives 16:59, only while the end hour is above 0.
                 ElseIf .EndMinute = 0 And nudWtbEndMin.Value = 0 Then
                     bFormLoaded = False
-                    If .EndHour > 0 Then
+                    If .EndHour > 0 And (.EndHour - 1) * 60 + 59 > .StartTimeSpan.TotalMinutes Then
 
                         .EndHour = .EndHour - 1
                         .EndMinute = 59
@@ -678,6 +686,7 @@ Public Class frmWorkTimeBlock2
                         bFormLoaded = True
                         pbxTimeBlock.Refresh()
                     End If
+                    bFormLoaded = True
                 Else
                     .EndMinute = nudWtbEndMin.Value
                     .SetEndTimeSpan()
@@ -816,6 +825,7 @@ Public Class frmWorkTimeBlock2
             Dim aForm As frmNewName
             aForm = New frmNewName(mWorkDay)
             aForm.ShowDialog()
+            aForm.Dispose()
 
             ' The list is rebuilt so the combo shows the new name.
             LoadWorkDays()
