@@ -198,6 +198,7 @@ Public Class cResourceCategory
     End Sub
 
     Public Sub ResetProject(pProject As cDalreliaProject)
+        mProject = pProject
         mResources.ResetProject(pProject)
         mCategories.ResetProject(pProject)
     End Sub
