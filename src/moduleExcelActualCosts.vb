@@ -80,8 +80,11 @@ Module moduleExcelActualCosts
 
         Dim lActualCostsDataSet As New DataSet
         pCn.Open()
-        lAdapter.Fill(lActualCostsDataSet) 'fill dataset with data from table
-        pCn.Close()
+        Try
+            lAdapter.Fill(lActualCostsDataSet) 'fill dataset with data from table
+        Finally
+            pCn.Close()
+        End Try
 
         Dim lActualCostsTable As DataTable = lActualCostsDataSet.Tables(0)
         For Each lColumn As DataColumn In lActualCostsTable.Columns
@@ -351,9 +354,12 @@ Module moduleExcelActualCosts
                                    "EditedBy TEXT)"
         Dim lOleDbCommand As DbCommand = NewOleDbCommand(lCmd, lCn)
 
-        lOleDbCommand.ExecuteNonQuery()
-        lCn.Close()
-        pProject.ProjChart.Cursor = Cursors.Default
+        Try
+            lOleDbCommand.ExecuteNonQuery()
+        Finally
+            lCn.Close()
+            pProject.ProjChart.Cursor = Cursors.Default
+        End Try
     End Sub
 
 #End Region
