@@ -87,6 +87,7 @@ Module moduleMSProject2007
             '============================================================================
             'Load the Project Information - Start Date
             '============================================================================
+            mActivityIDs.Clear()
             Dim xProject As XElement = pXdoc.Element(MSP07ns + "Project")
             If xProject IsNot Nothing Then
                 '--Load Project Workdays/mo and Workmin/day
@@ -310,8 +311,13 @@ Module moduleMSProject2007
         Dim bWorkDay As Boolean
 
         Dim newColNoWorkDays As New colNoWorkDays
+        ' Each calendar gets its own holidays and work days; this keeps every holiday read, for
+        ' the summary count.
+        Dim lAllHolidays As New colHolidays
         Try
             For Each xCalendar As XElement In pCalendarRecords
+                newColHolidays = New colHolidays
+                newColNoWorkDays = New colNoWorkDays
 
                 '------------------------------------------------------------------------------
                 'Get the Calendar ID
@@ -456,6 +462,7 @@ Module moduleMSProject2007
                         CasProj.ProjSpan.Calendars.Add(newNewCalendar)
                     End If
                 End If
+                lAllHolidays.Add(newColHolidays)
 
             Next
 
@@ -474,7 +481,7 @@ Module moduleMSProject2007
                   , MsgBoxStyle.Information)
         End Try
 
-        Return newColHolidays
+        Return lAllHolidays
     End Function
 
     ''' <summary>
