@@ -806,7 +806,7 @@ Module moduleP6
 
         Catch tEx As Exception
             ' This also catches exceptions that escape the load routines. Examples are a failed
-            ' load of a separate successor or code file and an unconvertible lag or relation type.
+            ' load of a separate successor or code file and an unconvertible lag.
             ' The import then stops partway, with the new project already created.
             MsgBox("Unable to Open P6 XML File:" & vbCr & pFileName & vbCr & tEx.Message, MsgBoxStyle.Information)
             Exit Sub
@@ -957,6 +957,10 @@ Module moduleP6
             MsgBox("Invalid Project Date Formats", MsgBoxStyle.Critical)
             Exit Sub
         End Try
+        If tProjStart = Date.MaxValue Then
+            MsgBox("Cannot Create Project - Unable to read Project Record in XML File", MsgBoxStyle.Critical)
+            Exit Sub
+        End If
 
         Dim tWBSRecords As IEnumerable(Of XElement)
         ' WBS elements are found at any depth. Count walks the deferred query once, and the band
@@ -1839,12 +1843,12 @@ Module moduleP6
     End Function
     Private Function P6ProjectEndDate(ByVal pProject As XElement, ByVal pP6XmlMap As cP6v2ImportMap) As DateTime
         ' The project end comes from ScheduledFinishDate on the Project element. A missing, empty
-        ' or unparsable value gives Date.MaxValue.
+        ' or unparsable value gives Date.MinValue.
         Const P6ProjectEndDateFieldName = "ScheduledFinishDate"
         Dim tValue As String = ""
         Dim tRec As XElement
-        Dim tDateValue As DateTime = Date.MaxValue
-        If pProject Is Nothing Then Return Date.MaxValue
+        Dim tDateValue As DateTime = Date.MinValue
+        If pProject Is Nothing Then Return Date.MinValue
         tRec = pProject.Element(P6v2ns + P6ProjectEndDateFieldName)
         If Not (tRec Is Nothing) Then
             tValue = tRec.Value
@@ -1905,6 +1909,8 @@ Module moduleP6
         '++++get timing intervals
         For Each tRec0 In pXMLRecords
             tRec = tRec0
+            tP6PredActivityID = 0
+            tP6SuccActivityID = 0
             tLinkRec = tRec.Element(P6v2ns + pP6XmlMap.P6SuccessorPredecessorActivityIDName)
             If Not (tLinkRec Is Nothing) Then
                 tP6PredecessorUID = tLinkRec.Value
@@ -1920,11 +1926,9 @@ Module moduleP6
             Else
                 tP6PredecessorUID = ""
                 Debug.Print("Invalid Predecessor")
-                ' A record without a predecessor element ends the whole routine here. The links
-                ' gathered from earlier records are never passed to
-                ' AddRelationshipsCheckLinkIntegrity, so none of this batch is added. The callers
-                ' ignore the False.
-                Return False
+                ' A record without a predecessor element is skipped, and the links from the
+                ' other records are still added.
+                Continue For
             End If
 
             tLinkRec = tRec.Element(P6v2ns + pP6XmlMap.P6SuccessorActivityIDName)
@@ -1941,19 +1945,18 @@ Module moduleP6
             Else
                 tP6SuccessorUID = ""
                 Debug.Print("Invalid Successor")
-                ' A missing successor element also ends the routine. Every link queued so far is
-                ' dropped along with it.
-                Return False
+                ' A missing successor element also skips the record.
+                Continue For
             End If
             'MSP and P6 only, need to update all others
             tLinkRec = tRec.Element(P6v2ns + pP6XmlMap.P6SuccessorRelationTypeName)
-            If Not (tLinkRec Is Nothing) Then
-                ' CInt throws on a non-numeric type, and no handler in this routine catches it.
-                ' The integer is then mapped by the map's DalreliaLinkType.
+            If Not (tLinkRec Is Nothing) AndAlso IsNumeric(tLinkRec.Value) Then
+                ' Only a numeric type reaches CInt. The integer is then mapped by the map's
+                ' DalreliaLinkType.
                 tP6RelationType = CInt(tLinkRec.Value)
                 tDalreliaLinkType = pP6XmlMap.DalreliaLinkType(tP6RelationType)
             Else
-                ' A record without a type element becomes finish-to-start.
+                ' A record without a numeric type element becomes finish-to-start.
                 tDalreliaLinkType = DalreliaGeneral.eRelationType.FinishToStart
                 Debug.Print("Invalid Link Type")
             End If
@@ -1975,9 +1978,8 @@ Module moduleP6
             Else
                 tP6LinkLag = ""
                 Debug.Print("Invalid Link Lag")
-                ' A missing lag element ends the routine the same way, and the links queued so far
-                ' are never added.
-                Return False
+                ' A missing lag element skips the record the same way.
+                Continue For
             End If
             ' Only links whose two ids are both above 0 are queued. The others are logged and
             ' skipped.
@@ -2002,8 +2004,7 @@ Module moduleP6
                 tfrmResource.Show()
             End If
         End If
-        ' True is returned even when records were skipped. Only the three early exits above return
-        ' False.
+        ' True is returned even when records were skipped.
         Return True
     End Function
     Private Function AddP6LinkRecordsWithImportMap(ByVal pProject As cDalreliaProject, ByVal pXMLRecords As IEnumerable(Of XElement), _
@@ -2031,6 +2032,8 @@ Module moduleP6
         '++++get timing intervals
         For Each tRec0 In pXMLRecords
             tRec = tRec0
+            tP6PredActivityID = 0
+            tP6SuccActivityID = 0
             tLinkRec = tRec.Element(P6v7ns + pP6XmlMap.P6SuccessorPredecessorActivityIDName)
             If Not (tLinkRec Is Nothing) Then
                 tP6PredecessorUID = tLinkRec.Value
@@ -2670,7 +2673,7 @@ Module moduleP6
                             If tLevel5Band Is Nothing Then
                                 tLevel5Band = GetBandFromCodeName(tP6ProjectBandId, pProject, tBands, tProperties, tRows)
                             Else
-                                If (tLevel4Band.Name <> tP6ProjectBandId) Then
+                                If (tLevel5Band.Name <> tP6ProjectBandId) Then
                                     tLevel5Band = GetBandFromCodeName(tP6ProjectBandId, pProject, tBands, tProperties, tRows)
                                 End If
                             End If
@@ -2687,7 +2690,7 @@ Module moduleP6
                             If tLevel6Band Is Nothing Then
                                 tLevel6Band = GetBandFromCodeName(tP6ProjectBandId, pProject, tBands, tProperties, tRows)
                             Else
-                                If (tLevel4Band.Name <> tP6ProjectBandId) Then
+                                If (tLevel6Band.Name <> tP6ProjectBandId) Then
                                     tLevel6Band = GetBandFromCodeName(tP6ProjectBandId, pProject, tBands, tProperties, tRows)
                                 End If
                             End If
@@ -2927,7 +2930,7 @@ Module moduleP6
                             If tLevel5Band Is Nothing Then
                                 tLevel5Band = GetBandFromCodeName(tP6ProjectBandId, pProject, tBands, tProperties, tRows)
                             Else
-                                If (tLevel4Band.Name <> tP6ProjectBandId) Then
+                                If (tLevel5Band.Name <> tP6ProjectBandId) Then
                                     tLevel5Band = GetBandFromCodeName(tP6ProjectBandId, pProject, tBands, tProperties, tRows)
                                 End If
                             End If
@@ -2944,7 +2947,7 @@ Module moduleP6
                             If tLevel6Band Is Nothing Then
                                 tLevel6Band = GetBandFromCodeName(tP6ProjectBandId, pProject, tBands, tProperties, tRows)
                             Else
-                                If (tLevel4Band.Name <> tP6ProjectBandId) Then
+                                If (tLevel6Band.Name <> tP6ProjectBandId) Then
                                     tLevel6Band = GetBandFromCodeName(tP6ProjectBandId, pProject, tBands, tProperties, tRows)
                                 End If
                             End If
