@@ -68,6 +68,7 @@ Module moduleXML
             ' The file info is taken before the Try so the Finally block can read its Name
             ' whatever happens inside.
             XMLFileInfo = My.Computer.FileSystem.GetFileInfo(vFileName)
+            Dim vSaved As Boolean = False
             Try
                 ' File.Create overwrites any existing file at the chosen path.
                 vFStream = File.Create(vFileName)
@@ -79,6 +80,7 @@ Module moduleXML
                 vXmlTextWriter.WriteStartDocument(True)
                 WriteDalreliaProjectAsXML(pProject, vXmlTextWriter)
                 vXmlTextWriter.WriteEndDocument()
+                vSaved = True
             Catch ex As Exception
                 MessageBox.Show(ex.ToString)
             Finally
@@ -87,9 +89,11 @@ Module moduleXML
                 If vXmlTextWriter IsNot Nothing Then vXmlTextWriter.Close()
                 If vFStream IsNot Nothing Then vFStream.Close()
                 ' Only the file name, without its folder, is stored in the setting.
-                My.Settings.DalreliaXMLFileName = XMLFileInfo.Name
-                MsgBox("MS Project 2007 XML File has been Saved" & vbCrLf & vFileName, _
-                       MsgBoxStyle.Information)
+                If vSaved Then
+                    My.Settings.DalreliaXMLFileName = XMLFileInfo.Name
+                    MsgBox("MS Project 2007 XML File has been Saved" & vbCrLf & vFileName, _
+                           MsgBoxStyle.Information)
+                End If
             End Try
         End If
 
@@ -114,7 +118,7 @@ Module moduleXML
             ' still open.
             If WriteAssignmentsAsXML(pProject, pXmlTextWriter) Then pXmlTextWriter.WriteEndElement()
         Catch ex As Exception
-            MessageBox.Show(ex.ToString)
+            Throw
         Finally
 
         End Try
@@ -206,14 +210,13 @@ Module moduleXML
     Private Function WriteAssignmentsAsXML(ByVal pProject As cDalreliaProject, ByVal pXmlTextWriter As XmlTextWriter) As Boolean
         With pProject
             pXmlTextWriter.WriteStartElement("Assignments")
-            ' Resource assignments are written only after at least one progress row has been
-            ' written. Both kinds share the Assignments element and the mAssignmentNumber UID
+            ' Resource assignments are written after the progress rows. Both kinds share the
+            ' Assignments element and the mAssignmentNumber UID
             ' sequence.
-            If WriteTaskProgressAssignmentsAsXML(.Tasks, pXmlTextWriter) > 0 Then
-                If WriteResourceAssignmentsAsXML(.Tasks, pXmlTextWriter) Then
-                    pXmlTextWriter.WriteEndElement()
-                    Return True
-                End If
+            WriteTaskProgressAssignmentsAsXML(.Tasks, pXmlTextWriter)
+            If WriteResourceAssignmentsAsXML(.Tasks, pXmlTextWriter) Then
+                pXmlTextWriter.WriteEndElement()
+                Return True
             End If
         End With
         Return False
@@ -402,9 +405,9 @@ Module moduleXML
                         WriteXmlStringElement(pXmlTextWriter, "OutlineLevel", .MspOutlineLevel.ToString)
                         WriteXmlStringElement(pXmlTextWriter, "Start", Format(.SpanStart, "yyyy-MM-ddT08:00:00"))
                         WriteXmlStringElement(pXmlTextWriter, "Finish", Format(.SpanEnd, "yyyy-MM-ddT17:00:00"))
-                        ' The span is counted as 24 hours per work day and then flattened to
-                        ' hours. For example, 3 work days gives "PT72H0M0S".
-                        vDurationTimeSpan = (New TimeSpan(.SpanWorkDays * 24, 0, 0))
+                        ' The span is counted as conWorkHoursPerDay hours per work day and then
+                        ' flattened to hours. For example, 3 work days at 8 hours gives "PT24H0M0S".
+                        vDurationTimeSpan = (New TimeSpan(CInt(.SpanWorkDays * conWorkHoursPerDay), 0, 0))
                         vWorkHours = vDurationTimeSpan.Days * 24 + vDurationTimeSpan.Hours
                         vDuration = "PT" & vWorkHours.ToString("0H") & vDurationTimeSpan.Minutes.ToString("0M") & vDurationTimeSpan.Seconds.ToString("0S")
                         WriteXmlStringElement(pXmlTextWriter, "Duration", vDuration)
