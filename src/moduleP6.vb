@@ -1088,6 +1088,10 @@ Module moduleP6
             MsgBox("Invalid Project Date Formats", MsgBoxStyle.Critical)
             Exit Sub
         End Try
+        If tProjStart = Date.MaxValue Then
+            MsgBox("Cannot Create Project - Unable to read Project Record in XML File", MsgBoxStyle.Critical)
+            Exit Sub
+        End If
 
         Dim tWBSRecords As IEnumerable(Of XElement)
         ' v7 WBS elements at any depth. Count and the band loop each walk the document.
@@ -1864,12 +1868,12 @@ Module moduleP6
     End Function
     Private Function P6ProjectEndDate(ByVal pProject As XElement, ByVal pP6XmlMap As cP6v7ImportMap) As DateTime
         ' ScheduledFinishDate of the v7 Project element. A missing, empty or unparsable value
-        ' gives Date.MaxValue.
+        ' gives Date.MinValue.
         Const P6ProjectEndDateFieldName = "ScheduledFinishDate"
         Dim tValue As String = ""
         Dim tRec As XElement
-        Dim tDateValue As DateTime = Date.MaxValue
-        If pProject Is Nothing Then Return Date.MaxValue
+        Dim tDateValue As DateTime = Date.MinValue
+        If pProject Is Nothing Then Return Date.MinValue
         tRec = pProject.Element(P6v7ns + P6ProjectEndDateFieldName)
         If Not (tRec Is Nothing) Then
             tValue = tRec.Value
@@ -2024,8 +2028,7 @@ Module moduleP6
         Dim tLinkRec As XElement
         Dim tRec0 As XElement
         Dim tRec As XElement
-        ' Links are collected and added in one batch after the loop. Any early Return False
-        ' discards them all.
+        ' Links are collected and added in one batch after the loop.
         Dim tCopiedLinksList As New cCopiedLinksList
         Dim tTasks As colTasks = pProject.Tasks
         Dim tRelations As colRelationships
@@ -2049,9 +2052,8 @@ Module moduleP6
             Else
                 tP6PredecessorUID = ""
                 Debug.Print("Invalid Predecessor")
-                ' As in the v2 overload, a missing predecessor element returns False before any
-                ' queued link is added. The callers ignore that result.
-                Return False
+                ' As in the v2 overload, a record without a predecessor element is skipped.
+                Continue For
             End If
 
             tLinkRec = tRec.Element(P6v7ns + pP6XmlMap.P6SuccessorActivityIDName)
@@ -2068,8 +2070,8 @@ Module moduleP6
             Else
                 tP6SuccessorUID = ""
                 Debug.Print("Invalid Successor")
-                ' A missing successor element drops the whole batch queued so far.
-                Return False
+                ' A missing successor element also skips the record.
+                Continue For
             End If
             'MSP and P6 only, need to update all others
             tLinkRec = tRec.Element(P6v7ns + pP6XmlMap.P6SuccessorRelationTypeName)
@@ -2102,8 +2104,8 @@ Module moduleP6
             Else
                 tP6LinkLag = ""
                 Debug.Print("Invalid Link Lag")
-                ' A missing lag element drops the whole batch queued so far.
-                Return False
+                ' A missing lag element skips the record the same way.
+                Continue For
             End If
             If tP6PredActivityID > 0 Then
                 If tP6SuccActivityID > 0 Then
