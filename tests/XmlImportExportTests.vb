@@ -467,4 +467,70 @@ Public Class XmlImportExportTests
         Assert.Equal({"Pour>Roof FinishToStart 0"}, LinkList(lImported))
     End Sub
 
+    <Fact>
+    Public Sub AP6RelationshipWithoutLagIsSkippedAndTheOtherLinksAreKept()
+        Dim lSaved As cDalreliaProject = MakeProject()
+        Dim lFile As String = WriteFile("Clinic62.xml", Sub(w) moduleP6Export.WriteDalreliaProjectAsP6XML(lSaved, w, "http://schemas.primavera.com/2008/API/6.2/prmbo"))
+        Dim lDoc As XDocument = XDocument.Load(lFile)
+        Dim lNs As XNamespace = "http://schemas.primavera.com/2008/API/6.2/prmbo"
+        Dim lFrameId As String = lDoc.Descendants(lNs + "Activity").Single(Function(t) t.Element(lNs + "Name").Value = "Frame").Element(lNs + "ObjectId").Value
+        Dim lToFrame As XElement = lDoc.Descendants(lNs + "Relationship").Single(Function(r) r.Element(lNs + "SuccessorActivityObjectId").Value = lFrameId)
+        lToFrame.Element(lNs + "Lag").Remove()
+        lDoc.Save(lFile)
+
+        Dim lMap As New cP6v2ImportMap
+        lMap.UseWbsForActivityBands = True
+        lMap.P6SuccessorIncludeRelationships = True
+        lMap.P6SuccessorsXMLDataLocation = eP6XMLDataLocation.EmbeddedInActivitiesXMLFile
+        lMap.P6CodeIncludeActivityCodes = False
+        Dim lImported As cDalreliaProject = RunImport(Sub() moduleP6.OpenP6v2XMLFile(lFile, lMap))
+
+        Assert.NotNull(lImported)
+        Assert.Equal(4, lImported.Tasks.Count)
+        Assert.Equal({"Drawings>Foundations FinishToStart 480", "Survey>Drawings FinishToStart 0"}, LinkList(lImported))
+    End Sub
+
+    <Fact>
+    Public Sub AP6FileGroupedOnlyAtLevelFiveGetsABandPerName()
+        Dim lFile As String = WriteFile("Clinic62.xml", Sub(w) moduleP6Export.WriteDalreliaProjectAsP6XML(MakeProject(), w, "http://schemas.primavera.com/2008/API/6.2/prmbo"))
+        Dim lMap As New cP6v2ImportMap
+        lMap.UseWbsForActivityBands = False
+        lMap.UseCustomBandGroups = True
+        lMap.GroupLevel1 = eP6GroupItem.None
+        lMap.GroupLevel2 = eP6GroupItem.None
+        lMap.GroupLevel3 = eP6GroupItem.None
+        lMap.GroupLevel4 = eP6GroupItem.None
+        lMap.GroupLevel5 = eP6GroupItem.ActivityDescription
+        lMap.GroupDescriptionCharacters = 3
+        lMap.GroupLevel6 = eP6GroupItem.None
+        lMap.P6SuccessorIncludeRelationships = False
+        lMap.P6CodeIncludeActivityCodes = False
+        Dim lImported As cDalreliaProject = RunImport(Sub() moduleP6.OpenP6v2XMLFile(lFile, lMap))
+
+        Assert.NotNull(lImported)
+        Assert.Equal({"Dra", "Fou", "Fra", "Sur"}, lImported.Tasks.TaskList.Select(Function(t) t.Band.Name).OrderBy(Function(n) n).ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub AP6v7RelationshipWithAnEmptyPredecessorAddsNoLinkOfItsOwn()
+        Dim lSaved As cDalreliaProject = MakeProject()
+        Dim lFile As String = WriteFile("Clinic7.xml", Sub(w) moduleP6Export.WriteDalreliaProjectAsP6XML(lSaved, w, "http://xmlns.oracle.com/Primavera/P6/V7/API/BusinessObjects"))
+        Dim lDoc As XDocument = XDocument.Load(lFile)
+        Dim lNs As XNamespace = "http://xmlns.oracle.com/Primavera/P6/V7/API/BusinessObjects"
+        Dim lFrameId As String = lDoc.Descendants(lNs + "Activity").Single(Function(t) t.Element(lNs + "Name").Value = "Frame").Element(lNs + "ObjectId").Value
+        Dim lToFrame As XElement = lDoc.Descendants(lNs + "Relationship").Single(Function(r) r.Element(lNs + "SuccessorActivityObjectId").Value = lFrameId)
+        lToFrame.Element(lNs + "PredecessorActivityObjectId").Value = ""
+        lDoc.Save(lFile)
+
+        Dim lMap As New cP6v7ImportMap
+        lMap.UseWbsForActivityBands = True
+        lMap.P6SuccessorIncludeRelationships = True
+        lMap.P6SuccessorsXMLDataLocation = eP6XMLDataLocation.EmbeddedInActivitiesXMLFile
+        lMap.P6CodeIncludeActivityCodes = False
+        Dim lImported As cDalreliaProject = RunImport(Sub() moduleP6.OpenP6v7XMLFile(lFile, lMap))
+
+        Assert.NotNull(lImported)
+        Assert.Equal({"Drawings>Foundations FinishToStart 480", "Survey>Drawings FinishToStart 0"}, LinkList(lImported))
+    End Sub
+
 End Class
