@@ -374,6 +374,7 @@ Public Class frmMain
             SetActiveProject(CasProj)
             Me.Cursor = Cursors.Default
         End If
+        lMapForm.Dispose()
     End Sub
 
     Private Sub mnuFileImportP6v7XML_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFileImportP6v7XML.Click
@@ -385,6 +386,7 @@ Public Class frmMain
             SetActiveProject(CasProj)
             Me.Cursor = Cursors.Default
         End If
+        lMapForm.Dispose()
     End Sub
 
     Private Sub mnuFileImportP3XML_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFileImportP3XML.Click
@@ -396,6 +398,7 @@ Public Class frmMain
             SetActiveProject(CasProj)
             Me.Cursor = Cursors.Default
         End If
+        lMapForm.Dispose()
     End Sub
 
 #End Region
