@@ -355,13 +355,16 @@ Public Class frmMain
         Dim lMapForm As New frmImportMSP07Map(lMap)
         ' The map form picks the activities file and opens the calendar and resource maps; only
         ' its Import button answers OK.
-        If lMapForm.ShowDialog(Me) <> Windows.Forms.DialogResult.OK Then Exit Sub
+        Dim lResult As DialogResult = lMapForm.ShowDialog(Me)
+        lMapForm.Dispose()
+        If lResult <> Windows.Forms.DialogResult.OK Then Exit Sub
         Dim lStatus As New frmImportStatus
         Me.Cursor = Cursors.WaitCursor
         OpenMSP07XMLFile(lMap.ActivitysLastXMLFilePath, lMap, lStatus)
         SetActiveProject(CasProj)
         Me.Cursor = Cursors.Default
         lStatus.ShowDialog(Me)
+        lStatus.Dispose()
     End Sub
 
     Private Sub mnuFileImportP6v2XML_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFileImportP6v2XML.Click
