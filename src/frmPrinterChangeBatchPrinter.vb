@@ -103,7 +103,9 @@ Public Class frmPrinterChangeBatchPrinter
     End Sub
 
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
-        NewPrinterName = cboPrinter.SelectedItem.ToString
+        If cboPrinter.SelectedItem IsNot Nothing Then
+            NewPrinterName = cboPrinter.SelectedItem.ToString
+        End If
         ' OK neither closes the dialog nor sets DialogResult, so several changes can be applied in
         ' one session.
         Call ChangePrintZonePrinters()
