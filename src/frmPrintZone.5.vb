@@ -231,6 +231,7 @@ Partial Public Class frmPrintZone
                     ofPrintToFileName.ShowDialog()
                     ' The name is taken from the dialog whatever button closed it.
                     .PrintToFileName = ofPrintToFileName.mPrintToFileName
+                    ofPrintToFileName.Dispose()
                     ofPrintToFileName = Nothing
                 End With
             Else
