@@ -736,6 +736,7 @@ Partial Public Class frmChart
             Dim retnValue As DialogResult = frmChangePrinter.ShowDialog
             If retnValue = DialogResult.OK Then
             End If
+            frmChangePrinter.Dispose()
             frmChangePrinter = Nothing
         End If
     End Sub
