@@ -531,4 +531,61 @@ Public Class PrintingTests
 
 #End Region
 
+    <Fact>
+    Public Sub TheBatchPrinterDialogOffersTheCustomPapersOfEveryZone()
+        Dim lFirst As cPrintZone = NewZone(#3/2/2026#, #3/21/2026#, 1, 8)
+        Dim lSecond As cPrintZone = NewZone(#4/1/2026#, #4/20/2026#, 1, 8)
+        lFirst.CustomPageSizes.Add("Custom: 5.00 x 7.00", New PaperSize("Custom: 5.00 x 7.00", 500, 700))
+        lSecond.CustomPageSizes.Add("Custom: 9.00 x 12.00", New PaperSize("Custom: 9.00 x 12.00", 900, 1200))
+        Dim lDialog As New frmPrinterChangeBatchPrinter(mChart.PrintZones)
+        lDialog.Show()
+        Application.DoEvents()
+
+        Dim lPapers As ComboBox = CType(lDialog.Controls.Find("cboPageSize", True)(0), ComboBox)
+        Assert.Contains("Custom: 5.00 x 7.00", lPapers.Items.Cast(Of String)())
+        Assert.Contains("Custom: 9.00 x 12.00", lPapers.Items.Cast(Of String)())
+        lDialog.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub CreateCustomAfterAnEscapedPageSizeStartsEditingAgain()
+        Dim lPicture As Control = mChart.Controls.Find("pbxChart", True)(0)
+        CType(mChart.Controls.Find("tsPrintZones", True)(0), ToolStrip).Items("tsbPrintZoneNew").PerformClick()
+        Mouse(lPicture, "OnMouseDown", New Point(100, 50))
+        Mouse(lPicture, "OnMouseMove", New Point(300, 150))
+        Mouse(lPicture, "OnMouseUp", New Point(300, 150))
+        Dim lZone As cPrintZone = mChart.SelectedPrintZone
+        Dim lPaper As String = lZone.PageSize.PaperName
+        Dim lDialog As frmPrintZone = mChart.ofPrintZone
+        Dim lCreate As Button = CType(lDialog.Controls.Find("btnCreateNewSize", True)(0), Button)
+        Dim lHeight As TextBox = CType(lDialog.Controls.Find("txtPageHeight", True)(0), TextBox)
+
+        lCreate.PerformClick()
+        GetType(Control).GetMethod("OnKeyUp", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(lHeight, New Object() {New KeyEventArgs(Keys.Escape)})
+        lCreate.PerformClick()
+
+        Assert.Equal("Accept", lCreate.Text)
+        Assert.True(lHeight.Enabled)
+        Assert.Equal(lPaper, lZone.PageSize.PaperName)
+    End Sub
+
+    <Fact>
+    Public Sub OnASequentialCalendarAProjectDayTypedAsTheStartDayMovesTheZone()
+        Dim lPicture As Control = mChart.Controls.Find("pbxChart", True)(0)
+        CType(mChart.Controls.Find("tsPrintZones", True)(0), ToolStrip).Items("tsbPrintZoneNew").PerformClick()
+        Mouse(lPicture, "OnMouseDown", New Point(100, 50))
+        Mouse(lPicture, "OnMouseMove", New Point(300, 150))
+        Mouse(lPicture, "OnMouseUp", New Point(300, 150))
+        Dim lZone As cPrintZone = mChart.SelectedPrintZone
+        Dim lDay As cCalendarDay = mProject.ProjSpan.Day(lZone.StartDay.DayDate.AddDays(-2))
+        mChart.mSelectedCalendar.CalendarSequential = True
+        Dim lDialog As frmPrintZone = mChart.ofPrintZone
+        CType(lDialog.Controls.Find("txtStartDay", True)(0), TextBox).Text = CStr(lDay.DayOfProject)
+
+        GetType(frmPrintZone).GetMethod("txtStartDay_Validated", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(lDialog, New Object() {Nothing, EventArgs.Empty})
+
+        Assert.Same(lDay, lZone.StartDay)
+        Assert.Equal(CStr(lDay.DayOfProject), CType(lDialog.Controls.Find("txtStartDay", True)(0), TextBox).Text)
+    End Sub
+
 End Class
