@@ -104,7 +104,6 @@ Partial Class frmPropertiesLink
     'btnCancel
     '
     Me.btnCancel.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-    Me.btnCancel.DialogResult = System.Windows.Forms.DialogResult.Cancel
     Me.btnCancel.Location = New System.Drawing.Point(140, 182)
     Me.btnCancel.Name = "btnCancel"
     Me.btnCancel.Size = New System.Drawing.Size(67, 23)

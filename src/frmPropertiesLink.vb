@@ -66,12 +66,15 @@ Public Class frmPropertiesLink
 
     Private Sub Cancel_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
 
-        Me.DialogResult = System.Windows.Forms.DialogResult.Cancel
-
+        ' The button has no DialogResult of its own: under Mono a modal dialog closes as soon as
+        ' its DialogResult is set, so it is set only once the close is sure.
         If bNeedToSaveChanges Then
             Dim lResult As MsgBoxResult = MsgBox("Abort Changes?", MsgBoxStyle.Question Or MsgBoxStyle.YesNo)
-            If lResult = MsgBoxResult.Yes Then Close()
+            If lResult <> MsgBoxResult.Yes Then Exit Sub
         End If
+
+        Me.DialogResult = System.Windows.Forms.DialogResult.Cancel
+        Close()
 
     End Sub
 
