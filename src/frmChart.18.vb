@@ -184,6 +184,7 @@ Partial Public Class frmChart
         Me.Cursor = Cursors.Default
 
         f.ShowDialog()
+        f.Dispose()
 
     End Sub
 
@@ -562,6 +563,7 @@ Partial Public Class frmChart
         End If
 
         f.Close()
+        f.Dispose()
         f = Nothing
 
         Me.Cursor = Cursors.Default
