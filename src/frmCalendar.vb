@@ -703,6 +703,7 @@ Public Class frmCalendar
                     frmRpt = New frmReportCalendarAssignments(mProject, dsAct)
                     Me.Cursor = Cursors.Default
                     frmRpt.ShowDialog()
+                    frmRpt.Dispose()
                 End If
             Else
                 'CHECK IF CALENDAR IS ASSIGNED TO AN ACTIVITY CLASS
