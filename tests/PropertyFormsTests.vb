@@ -592,4 +592,79 @@ Public Class PropertyFormsTests
 
 #End Region
 
+#Region " Accounting and calendar properties (frmPropertiesAccounting, frmPropertiesCalendar) "
+
+    <Fact>
+    Public Sub TheAccountingDialogAsksOnlyAfterAnEditAndNoKeepsItOpen()
+        Dim lAccounting As cPropertiesAccounting = mProject.ProjSpan.PropertiesAccounting
+        ' The planned line is drawn by default; loading its check box is no edit, so Cancel asks nothing.
+        Dim lForm As New frmPropertiesAccounting(mProject, lAccounting)
+        lForm.Show()
+        Application.DoEvents()
+        Assert.Empty(AnsweringMessageBoxes(Sub() lForm.btnCancel.PerformClick()))
+        lForm.Dispose()
+
+        ' Shown modally, as the chart does: Cancel after an edit answered No keeps the dialog open,
+        ' answered Yes closes it. Each step runs from the dialog's own message loop.
+        Dim lAsked As New List(Of String)
+        Dim lOpenAfterNo As Boolean = False
+        Dim lTicks As Integer = 0
+        Dim lResult As DialogResult
+        lForm = New frmPropertiesAccounting(mProject, lAccounting)
+        Using lTimer As New System.Windows.Forms.Timer()
+            lTimer.Interval = 50
+            ' The check waits for a second tick: the dialog's loop ends after the first one when
+            ' the No answer has left the dialog closing.
+            AddHandler lTimer.Tick,
+                Sub()
+                    lTicks += 1
+                    If lTicks < 2 Then Return
+                    lTimer.Stop()
+                    lOpenAfterNo = lForm.Visible
+                    lAsked.AddRange(AnsweringMessageBoxes(Sub() lForm.btnCancel.PerformClick(), "Yes"))
+                End Sub
+            AddHandler lForm.Shown,
+                Sub() lForm.BeginInvoke(New Action(
+                    Sub()
+                        lForm.chkIncludeEarned.Checked = Not lForm.chkIncludeEarned.Checked
+                        lAsked.AddRange(AnsweringMessageBoxes(Sub() lForm.btnCancel.PerformClick(), "No"))
+                        lTimer.Start()
+                    End Sub))
+            lResult = lForm.ShowDialog()
+            lTimer.Stop()
+        End Using
+        lForm.Dispose()
+        Assert.True(lOpenAfterNo)
+        Assert.Equal(2, lAsked.Count)
+        Assert.Equal(DialogResult.Cancel, lResult)
+    End Sub
+
+    <Fact>
+    Public Sub DeletingTheDisplayedCalendarDisplaysTheFirstCalendarAgain()
+        Dim lFirst As cCalendar = mProject.ProjSpan.Calendars.FirstCalendar
+        With mProject.ProjSpan
+            Dim lSecond As cCalendar = .AddCalendar(2, "Second", .NoWorkDays.Clone)
+            .SetHolidaysForCalendar(lSecond)
+            .SetWorkDaysForCalendar(lSecond)
+            .InitializeCalendarDays(mProject)
+        End With
+        Dim lForm As New frmPropertiesCalendar(mProject)
+        lForm.Show()
+        Application.DoEvents()
+        Try
+            lForm.cboCalendarID.SelectedIndex = 1
+            lForm.chkDisplayedCalendar.Checked = True
+            Assert.Equal(1, mProject.mDisplayedCalendarZID)
+            AnsweringMessageBoxes(Sub() lForm.btnDelete.PerformClick())
+        Finally
+            lForm.Dispose()
+        End Try
+
+        Assert.Equal(1, mProject.ProjSpan.Calendars.Count)
+        Assert.Equal(0, mProject.mDisplayedCalendarZID)
+        Assert.Same(lFirst, mChart.mSelectedCalendar)
+    End Sub
+
+#End Region
+
 End Class
