@@ -326,7 +326,7 @@ Public Class frmPropertiesMilestone
     ''' <summary>
     ''' Typing alone does not set bNeedToSaveChanges; only Enter does, so OK will not prompt for a
     ''' name typed without Enter. Escape reloads the name from the task and redisplays the working
-    ''' copies as they stand, then clears the flag.
+    ''' copies as they stand; the flag keeps its state, since other edits may still be pending.
     ''' </summary>
     Private Sub InfotxtBox_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtName.KeyUp
         If e.KeyCode = Keys.Enter Then
@@ -337,7 +337,6 @@ Public Class frmPropertiesMilestone
             e.Handled = True
             DisplayMileStone(mDisplayedMileStone)
             txtName.Focus()
-            bNeedToSaveChanges = False
         End If
     End Sub
 
