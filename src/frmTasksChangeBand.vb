@@ -82,6 +82,7 @@ Public Class frmTasksChangeBand
         'save the changes the band of the Selected Tasks
         ' Called by OKButon Click
         Dim iBand As cBand = DirectCast(cboBands.SelectedItem, cBand)
+        If mSelectedTasks Is Nothing Then Exit Sub
         ' With no band selected, ChangeBand receives Nothing.
         mSelectedTasks.ChangeBand(iBand)
     End Sub
