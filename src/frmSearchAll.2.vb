@@ -110,6 +110,7 @@ Partial Public Class frmSearchAll
             Me.btnTopmost.Image = My.Resources.PushpinHS1
         End If
 
+        LoadToolTips()
         RefreshEnabled()
     End Sub
 #End Region
