@@ -559,21 +559,20 @@ Public Class frmPropertiesName
     End Function
 
     ''' <summary>
-    ''' The note is pointed at the class default object itself. In the activity case the dialog
-    ''' edits a clone, so changes stay off the shared default until a class-wide save copies them
-    ''' in.
+    ''' The note is pointed at the class default object itself. The dialog edits a clone, so changes
+    ''' stay off the shared default until a class-wide save copies them in.
     ''' </summary>
     Private Sub btnSetToDefault_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnResetToDefault.Click
         Select Case mNote.NoteType
             Case DalreliaGeneral.eNoteType.BandName
                 mNote.PropertiesNote = tPropertiesClass.BandNameDefault
-                tPropertiesName = mProject.Properties.BandNameDefault
+                tPropertiesName = mProject.Properties.BandNameDefault.Clone
             Case DalreliaGeneral.eNoteType.TaskName
                 mNote.PropertiesNote = tPropertiesClass.TaskNameDefault
                 tPropertiesName = tPropertiesClass.TaskNameDefault.Clone
             Case DalreliaGeneral.eNoteType.MileStoneName
                 mNote.PropertiesNote = tPropertiesClass.MileStoneNameDefault
-                tPropertiesName = tPropertiesClass.MileStoneNameDefault
+                tPropertiesName = tPropertiesClass.MileStoneNameDefault.Clone
             Case Else
                 Exit Sub
         End Select
