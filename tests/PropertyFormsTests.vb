@@ -667,4 +667,36 @@ Public Class PropertyFormsTests
 
 #End Region
 
+#Region " Refused durations (frmTask3), milestone reset (frmPropertiesMilestone) "
+
+    <Fact>
+    Public Sub ActivityDetailsRefuseAPercentOfNoNumberAndARemainingDurationOfNoNumber()
+        Dim lForm As frmTask3 = ShowActivityDetails(mTaskA)
+        Try
+            Assert.False(Enter(lForm.txtDurationComplete, "abc%"))
+            Assert.False(Enter(lForm.txtDurationRemaining, "abc"))
+        Finally
+            lForm.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub AMilestoneEditedAfterResetAndCancelledLeavesTheClassDefaultAsItWas()
+        Dim lMilestone As New cTask(mProject, mProject.DefaultTaskProperties, 0, "M", #3/20/2026#, #3/20/2026#, True)
+        mProject.Tasks.Add(lMilestone, False)
+        mBand.AddTaskToBandAndRow(lMilestone, mProject.ChartRows, True, 0, False)
+        Dim lDefault As cPropertiesMileStone = lMilestone.Properties.MileStoneDefault
+        Dim lHeight As Single = lDefault.HeightInches
+        Dim lDialog As New frmPropertiesMilestone(mProject, lMilestone, mChart, mProject.ProjSpan)
+        WithDialog(Of frmPropertiesMilestone)(Sub() lDialog.ShowDialog(),
+                                              Sub(d)
+                                                  d.btnReset.PerformClick()
+                                                  d.nudMileStoneHeight.Value = If(lHeight = 0.5F, 0.4D, 0.5D)
+                                                  d.btnCancel.PerformClick()
+                                              End Sub)
+        Assert.Equal(lHeight, lDefault.HeightInches)
+    End Sub
+
+#End Region
+
 End Class
