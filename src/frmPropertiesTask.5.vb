@@ -34,6 +34,7 @@ Partial Public Class frmPropertiesTask
         tPropertiesTaskName = mPropertiesName.Clone
         tTaskDurationType = mDisplayedTask.DurationType
 
+        If tTaskProgressHatchBrush IsNot Nothing Then tTaskProgressHatchBrush.Dispose()
         tTaskProgressHatchBrush = New HatchBrush(tTaskProgressHatchStyle, tTaskProgressHatchForeColor, tTaskProgressHatchBackColor)
         tTaskProgressHatchBox = New Rectangle(0, 0, pbxTaskProgressLineHatch.Width, pbxTaskProgressLineHatch.Height)
     End Sub
