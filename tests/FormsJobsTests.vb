@@ -930,4 +930,45 @@ Public Class FormsJobsTests
 
 #End Region
 
+#Region " Search results on the chart "
+
+    ''' <summary>
+    ''' Search > Activities by Name, Select, once with all fragments and then with any fragment:
+    ''' each search's matches join the search selection, so the second search adds to the first.
+    ''' </summary>
+    <Fact>
+    Public Sub SearchesByNameAddTheirMatchesToTheSearchSelection()
+        Dim lMainBefore As frmMain = MainModule.ofMain
+        Dim lProjectBefore As cDalreliaProject = MainModule.CasProj
+        Dim lChart As frmChart = NewChartFromFileNew()
+        Dim lProject As cDalreliaProject = lChart.Project
+        Try
+            lProject.ChartRows.AddRows(8)
+            Dim lBand As cBand = lProject.Bands.FirstBand
+            AddTask(lProject, lBand, "Pour Slab L2", #3/2/2026#, #3/6/2026#, 3)
+            AddTask(lProject, lBand, "Pour Wall", #3/9/2026#, #3/13/2026#, 4)
+            AddTask(lProject, lBand, "Slab Edge", #3/16/2026#, #3/20/2026#, 5)
+            AddTask(lProject, lBand, "Roof", #3/23/2026#, #3/27/2026#, 6)
+
+            Dim lSearch As New frmSearchActivitiesByName(lProject.Tasks, lChart.SelectedTasks, lProject)
+            mForms.Add(lSearch)
+            lSearch.Show()
+            lSearch.rbnSelectActivities.Checked = True
+            lSearch.rbnActivityNameContainingAll.Checked = True
+            lSearch.txtName1.Text = "slab"
+            lSearch.btnSearch.PerformClick()
+            lSearch.rbnActivityNameContainingAny.Checked = True
+            lSearch.txtName1.Text = "roof"
+            lSearch.btnSearch.PerformClick()
+
+            Assert.Equal("Pour Slab L2,Roof,Slab Edge", Names(lProject.Tasks.SearchSelected()))
+            Assert.Equal("Pour Slab L2,Roof,Slab Edge", Names(lChart.SelectedTasks))
+        Finally
+            MainModule.ofMain = lMainBefore
+            MainModule.CasProj = lProjectBefore
+        End Try
+    End Sub
+
+#End Region
+
 End Class
