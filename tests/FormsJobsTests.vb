@@ -969,6 +969,42 @@ Public Class FormsJobsTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Search > Search All, activity number tab: a start number too long for a whole number opens
+    ''' the range like a blank start, and the search runs.
+    ''' </summary>
+    <Fact>
+    Public Sub SearchAllTakesAStartNumberBeyondTheLongRangeAsABlankStart()
+        Dim lMainBefore As frmMain = MainModule.ofMain
+        Dim lProjectBefore As cDalreliaProject = MainModule.CasProj
+        Dim lChart As frmChart = NewChartFromFileNew()
+        Dim lProject As cDalreliaProject = lChart.Project
+        Try
+            lProject.ChartRows.AddRows(8)
+            Dim lBand As cBand = lProject.Bands.FirstBand
+            AddTask(lProject, lBand, "Survey", #3/2/2026#, #3/6/2026#, 3)
+            AddTask(lProject, lBand, "Design", #3/9/2026#, #3/13/2026#, 4)
+
+            Dim lSearch As New frmSearchAll(lProject, lProject.Bands, lProject.Tasks, lChart.SelectedTasks)
+            mForms.Add(lSearch)
+            lSearch.Show()
+            lSearch.tabcontrolSearchAll.SelectedIndex = 0
+            lSearch.rbnActivityNumberSearchSourceAll.Checked = True
+            lSearch.rbnActivityNumberResultSelect.Checked = True
+            lSearch.txtActivityNumber.Text = ""
+            lSearch.txtActivityNumberStartRange.Text = "99999999999999999999"
+            lSearch.txtActivityNumberEndRange.Text = ""
+            lSearch.btnAdd.PerformClick()
+            lSearch.btnSearch.PerformClick()
+
+            Assert.Equal("Design,Survey", Names(lChart.SelectedTasks))
+            Assert.Equal("2 Activities Found", lSearch.lblActivitiesFound.Text)
+        Finally
+            MainModule.ofMain = lMainBefore
+            MainModule.CasProj = lProjectBefore
+        End Try
+    End Sub
+
 #End Region
 
 End Class
