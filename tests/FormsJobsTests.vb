@@ -1005,6 +1005,46 @@ Public Class FormsJobsTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Search > Search All, activity code tab, containing any, searching the current selection: an
+    ''' activity that has the code as its second code is found, and the selection being searched
+    ''' stays as it was.
+    ''' </summary>
+    <Fact>
+    Public Sub SearchAllFindsASecondCodeInTheSelectionWithoutChangingIt()
+        Dim lMainBefore As frmMain = MainModule.ofMain
+        Dim lProjectBefore As cDalreliaProject = MainModule.CasProj
+        Dim lChart As frmChart = NewChartFromFileNew()
+        Dim lProject As cDalreliaProject = lChart.Project
+        Try
+            lProject.ChartRows.AddRows(8)
+            Dim lBand As cBand = lProject.Bands.FirstBand
+            Dim lArea As New cActivitySearchCode(lProject, "Area", "North", "")
+            lArea.ID = 7
+            Dim lPhase As New cActivitySearchCode(lProject, "Phase", "One", "")
+            lPhase.ID = 8
+            Dim lSurvey As cTask = AddTask(lProject, lBand, "Survey", #3/2/2026#, #3/6/2026#, 3)
+            lSurvey.TaskSearchCode1 = lPhase
+            lSurvey.TaskSearchCode2 = lArea
+            Dim lDesign As cTask = AddTask(lProject, lBand, "Design", #3/9/2026#, #3/13/2026#, 4)
+            lDesign.TaskSearchCode1 = lPhase
+
+            Dim lSelected As colTasks = lChart.SelectedTasks
+            lSelected.Add(lSurvey, False)
+            lSelected.Add(lDesign, False)
+            Dim lSearch As New frmSearchAll(lProject, lProject.Bands, lProject.Tasks, lSelected)
+            mForms.Add(lSearch)
+
+            Dim lFound As colTasks = lSearch.ActivitiesWithSearchCodeContaining(Nothing, lSelected, lSelected, 7, 0, 0, 0, 0, 0)
+
+            Assert.Equal("Survey", Names(lFound))
+            Assert.Equal("Design,Survey", Names(lSelected))
+        Finally
+            MainModule.ofMain = lMainBefore
+            MainModule.CasProj = lProjectBefore
+        End Try
+    End Sub
+
 #End Region
 
 End Class
