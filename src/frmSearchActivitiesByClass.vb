@@ -297,7 +297,7 @@ Public Class frmSearchActivitiesByClass
         End If
     End Sub
 
-    Private Sub rbnCreateActivityTable_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbnCreateActivityTable.Click, rbnSelectActivities.Click
+    Private Sub rbnCreateActivityTable_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbnCreateActivityTable.Click, rbnSelectActivities.Click, rbnDeSelectActivities.Click
         lblFound.Visible = False
     End Sub
 
