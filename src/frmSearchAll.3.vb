@@ -751,8 +751,8 @@ Partial Public Class frmSearchAll
         lTasksToSearch = pExistingSelections
       End If
       ' On the select side, the AND path flags the found tasks before merging them. The OR path
-      ' merges first and then flags the whole existing selection with SetSelected. Both deselect
-      ' paths clear the found tasks' flag before removing them.
+      ' merges first and then flags the whole existing selection. Both deselect paths clear the
+      ' found tasks' flag before removing them.
       Select Case .SearchMethodAND
         Case True
           lNameFoundTasks = SelectActivitiesWithNameAll(pSearchCriteria, pExistingSelections, pProjectTasks, .SearchIgnoreCase, lTasksToSearch)
@@ -789,7 +789,7 @@ Partial Public Class frmSearchAll
             lNameFoundTasks = pExistingSelections
             ' Same aliasing as above: every task still in pExistingSelections is flagged,
             ' including ones selected by earlier criteria rows.
-            lNameFoundTasks.SetSelected = True
+            lNameFoundTasks.SetSearchAndSelected = True
           Else
             'remove all tasks in found list
             If Not lNameFoundTasks Is Nothing Then
