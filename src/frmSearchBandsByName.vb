@@ -502,7 +502,7 @@ Public Class frmSearchBandsByName
 
     End Sub
 
-    Private Sub rbnCreateActivityTable_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles rbnCreateBandTable.Click, rbnSelectBands.Click, chkIgnoreCase.Click
+    Private Sub rbnCreateActivityTable_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles rbnCreateBandTable.Click, rbnSelectBands.Click, chkIgnoreCase.Click, rbnDeSelectBands.Click, rbnBandNameContainingAll.Click, rbnBandNameContainingAny.Click
         ' Hides the count so that an old result is not shown after the options change.
         lblFound.Visible = False
     End Sub
