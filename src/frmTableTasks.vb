@@ -211,14 +211,14 @@ Public Class frmTableTasks
                 Dim lCurRow As Integer
 
                 lCurRow = WriteBands(mProject.Bands, lStreamWriter)
+                lStreamWriter.Close()
+                MessageBox.Show("Activities saved to " & lFullPath)
 
             Catch ex As Exception
                 MessageBox.Show(ex.ToString())
             Finally
                 If Not lStreamWriter Is Nothing Then
                     lStreamWriter.Close()
-                    ' Shown whenever the writer was opened, after it has been closed.
-                    MessageBox.Show("Activities saved to " & lFullPath)
                 End If
             End Try
         End If
