@@ -243,7 +243,7 @@ Public Class frmTableTasks
                     Else
                         pStream.Write(.Id & ","c & Format(.MspUniqueID, "0") & ","c & """" & .Name & """" & ","c)
                     End If
-                    pStream.Write(.Id & ","c & .ChartRow.ID & ","c)
+                    pStream.Write(" "c & ","c & .Id & ","c & .ChartRow.ID & ","c) 'ActivityID, BandID, RowID
                     pStream.Write(DateToText(.SpanStart) & ","c & DateToText(.SpanEnd) & ","c)
                     pStream.Write(" "c & ","c)  'DurationDays
                     pStream.Write(" "c & ","c) 'DurationType
@@ -281,8 +281,8 @@ Public Class frmTableTasks
                     pStream.Write(" "c & ","c) 'PlannedValue
                     pStream.Write(" "c & ","c) 'EarnedValue
                     pStream.Write(" "c & ","c) 'ActualCost
-                    ' Ends the band row with None. Band rows carry no search-code fields.
-                    pStream.WriteLine("None")
+                    ' Ends the band row with None and leaves the search-code fields empty.
+                    pStream.WriteLine("None,,,,,,") 'AccrualMethod, Code1-Code6
 
                     ' The band's own activities follow directly after its row.
                     WriteTasks(.Tasks, pStream, lCurRow)
@@ -310,7 +310,7 @@ Public Class frmTableTasks
                 Else
                     pStream.Write(.Id & ","c & Format(.MspUniqueID, "0") & ","c & """" & .Name & """" & ","c)
                 End If
-                pStream.Write(.Id & ","c & .ChartRow.ID & ","c)
+                pStream.Write(" "c & ","c & .Id & ","c & .ChartRow.ID & ","c) 'ActivityID, BandID, RowID
                 pStream.Write(DateToText(.SpanStart) & ","c & DateToText(.SpanEnd) & ","c)
                 pStream.Write(" "c & ","c)  'DurationDays
                 pStream.Write(" "c & ","c) 'DurationType
@@ -349,7 +349,7 @@ Public Class frmTableTasks
                 pStream.Write(" "c & ","c) 'PlannedValue
                 pStream.Write(" "c & ","c) 'EarnedValue
                 pStream.Write(" "c & ","c) 'ActualCost
-                pStream.WriteLine("None")
+                pStream.WriteLine("None,,,,,,") 'AccrualMethod, Code1-Code6
 
                 WriteTasks(.Tasks, pStream, lCurRow)
                 lCurRow += .Tasks.Count
