@@ -231,8 +231,8 @@ Public Class frmTableTasks
         For Each lBand As cBand In pBands.BandList
             With lBand
                 lCurRow += 1
-                ' Only bands without a parent get a row here. Sub-bands of every band in the list
-                ' are still passed to WriteSubBands.
+                ' Only bands without a parent get a row here. Their sub-bands are written by
+                ' WriteSubBands, which recurses through the whole subtree.
                 If .ParentBand Is Nothing Then
                     ' A band with no MspUniqueID gets a generated UniqueID of Id + 900000, e.g.
                     ' band 12 is written as 900012.
@@ -288,7 +288,7 @@ Public Class frmTableTasks
                     WriteTasks(.Tasks, pStream, lCurRow)
                     lCurRow += .Tasks.Count
                 End If
-                If .SubBands.Count > 0 Then
+                If .ParentBand Is Nothing AndAlso .SubBands.Count > 0 Then
                     ' Recurses into nested bands, so each sub-band row is followed by its
                     ' activities and then its own sub-bands.
                     WriteSubBands(.SubBands, pStream, lCurRow)
