@@ -294,7 +294,7 @@ Public Class frmTableTasksImpacted
                         pStream.Write(.ID & "," & Format$(.MspUniqueID, "0") & ",""" & .Name & """,")
                     End If
 
-                    pStream.Write(.ID & "," & .ChartRow.ID & ",")
+                    pStream.Write(" ," & .ID & "," & .ChartRow.ID & ",")
                     pStream.Write(DateToText(.SpanStart) & "," & DateToText(.SpanEnd) & ",")
                     ' Band rows use blank placeholder fields. Each Write adds one or two
                     ' comma-ended fields, so adding or removing one shifts every later column of
@@ -341,7 +341,7 @@ Public Class frmTableTasksImpacted
                     pStream.Write(" ,") 'PlannedValue
                     pStream.Write(" ,") 'EarnedValue
                     pStream.Write(" ,") 'ActualCost
-                    pStream.WriteLine("None") 'TaskSearchCode1
+                    pStream.WriteLine("None,,,,,,") 'AccrualMethod, Code1-Code6
 
                     WriteTasks(.Tasks, pStream, I)
                     I += .Tasks.Count
@@ -377,7 +377,7 @@ Public Class frmTableTasksImpacted
                     pStream.Write(.ID & "," & Format$(.MspUniqueID, "0") & ",""" & .Name & """,")
                 End If
 
-                pStream.Write(.ID & "," & .ChartRow.ID & ",")
+                pStream.Write(" ," & .ID & "," & .ChartRow.ID & ",")
                 pStream.Write(DateToText(.SpanStart) & "," & DateToText(.SpanEnd) & ",")
                 pStream.Write(" ,")
                 pStream.Write(" ,")
@@ -421,7 +421,7 @@ Public Class frmTableTasksImpacted
                 pStream.Write(" ,") 'PlannedValue
                 pStream.Write(" ,") 'EarnedValue
                 pStream.Write(" ,") 'ActualCost
-                pStream.WriteLine("None") 'TaskSearchCode1
+                pStream.WriteLine("None,,,,,,") 'AccrualMethod, Code1-Code6
 
                 WriteTasks(.Tasks, pStream, I)
                 I += .Tasks.Count
