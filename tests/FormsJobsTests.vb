@@ -1047,4 +1047,80 @@ Public Class FormsJobsTests
 
 #End Region
 
+#Region " Activity CSV "
+
+    ''' <summary>
+    ''' A project with band Design, its sub-band Walls and Walls' sub-band Doors, one activity in
+    ''' each.
+    ''' </summary>
+    Private Shared Function NestedBandsProject() As cDalreliaProject
+        Dim lProject As cDalreliaProject = NewProject()
+        Dim lDesign As cBand = AddBand(lProject, "Design", 1, #3/2/2026#)
+        Dim lWalls As cBand = AddBand(lProject, "Walls", 3, #3/9/2026#)
+        Dim lDoors As cBand = AddBand(lProject, "Doors", 5, #3/16/2026#)
+        lWalls.ChangeToSubBandofParentBand(lDesign)
+        lDoors.ChangeToSubBandofParentBand(lWalls)
+        AddTask(lProject, lDesign, "Survey", #3/2/2026#, #3/6/2026#, 2)
+        AddTask(lProject, lWalls, "Brick", #3/9/2026#, #3/13/2026#, 4)
+        AddTask(lProject, lDoors, "Hang", #3/16/2026#, #3/20/2026#, 6)
+        Return lProject
+    End Function
+
+    ''' <summary>
+    ''' The fields of each line pWrite writes after pHeader, read as a CSV reader reads them.
+    ''' </summary>
+    Private Shared Function CsvLines(ByVal pHeader As Action(Of IO.StreamWriter), ByVal pWrite As Action(Of IO.StreamWriter)) As List(Of String())
+        Dim lStream As New IO.MemoryStream
+        Dim lWriter As New IO.StreamWriter(lStream)
+        pHeader(lWriter)
+        pWrite(lWriter)
+        lWriter.Flush()
+        lStream.Position = 0
+        Dim lLines As New List(Of String())
+        Using lParser As New Microsoft.VisualBasic.FileIO.TextFieldParser(lStream)
+            lParser.SetDelimiters(",")
+            While Not lParser.EndOfData
+                lLines.Add(lParser.ReadFields())
+            End While
+        End Using
+        Return lLines
+    End Function
+
+    ''' <summary>
+    ''' Save CSV of the Cost Accounting, Activities and Activities Impacted tables, for bands three
+    ''' levels deep: each band and activity is written once, each line has a field under each
+    ''' heading, and a band's ID is under BandID.
+    ''' </summary>
+    <Fact>
+    Public Sub TheActivitiesCsvWritesEachBandOnceWithItsFieldsUnderTheHeadings()
+        Dim lProject As cDalreliaProject = NestedBandsProject()
+        Dim lAccounting As New frmTableAccounting(lProject, lProject.Tasks)
+        mForms.Add(lAccounting)
+        Dim lActivities As New frmTableTasks(lProject, lProject.Tasks)
+        mForms.Add(lActivities)
+        Dim lImpacted As New frmTableTasksImpacted(lProject, lProject.Tasks, eDataSetTableType.Impacted)
+        mForms.Add(lImpacted)
+
+        Dim lFiles As New List(Of List(Of String()))
+        lFiles.Add(CsvLines(AddressOf lAccounting.WriteTaskHeader, Sub(w) lAccounting.WriteBands(lProject.Bands, w)))
+        lFiles.Add(CsvLines(AddressOf lActivities.WriteTaskHeader, Sub(w) lActivities.WriteBands(lProject.Bands, w)))
+        lFiles.Add(CsvLines(AddressOf lImpacted.WriteTaskHeader, Sub(w) lImpacted.WriteBands(lProject.Bands, w)))
+
+        For Each lLines As List(Of String()) In lFiles
+            Dim lHeader As String() = lLines(0)
+            Assert.Equal(47, lHeader.Length)
+            Assert.Equal({"Design", "Survey", "Walls", "Brick", "Doors", "Hang"}, lLines.Skip(1).Select(Function(f) f(2)).ToArray())
+            For Each lFields As String() In lLines
+                Assert.Equal(lHeader.Length, lFields.Length)
+            Next
+            For Each lBand As cBand In lProject.Bands.BandList
+                Dim lLine As String() = lLines.Single(Function(f) f(2) = lBand.Name)
+                Assert.Equal(lBand.ID.ToString, lLine(Array.IndexOf(lHeader, "BandID")))
+                Assert.Equal("None", lLine(Array.IndexOf(lHeader, "AccrualMethod")))
+            Next
+        Next
+    End Sub
+
+#End Region
+
 End Class
