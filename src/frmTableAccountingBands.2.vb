@@ -400,9 +400,10 @@ Partial Public Class frmTableAccountingBands
 
     End Sub
     ''' <summary>
-    ''' Writes each parentless band as one comma-separated row with a fixed column order. Each blank
-    ''' field is a space followed by a comma. The band row ends with "None"; its resource IDs start
-    ''' the next line, followed by its task rows.
+    ''' Writes each parentless band as one comma-separated row with a field under each heading of
+    ''' WriteTaskHeader. Each blank field is a space followed by a comma, except the empty Code1 to
+    ''' Code6 fields that end the row. The band's resource IDs are in one field under ResourceID,
+    ''' and its task rows follow the band row.
     ''' </summary>
     Public Function WriteBands(ByVal pBands As colBands, ByVal pStream As StreamWriter) As Integer
 
@@ -421,7 +422,7 @@ Partial Public Class frmTableAccountingBands
                     Else
                         pStream.Write(.ID & "," & Format(.MspUniqueID, "0") & ",""" & .Name & """,")
                     End If
-                    pStream.Write(.ID & "," & .ChartRow.ID & ",")
+                    pStream.Write(" ," & .ID & "," & .ChartRow.ID & ",")
 
                     pStream.Write(DateToText(.SpanStart) & "," & DateToText(.SpanEnd) & ",")
 
@@ -429,12 +430,10 @@ Partial Public Class frmTableAccountingBands
                     pStream.Write(" ,") 'TargetFinish
                     pStream.Write(" ,") 'TargetAccrualDate
                     pStream.Write(" ,") 'CustomStart
-                    pStream.Write(" ,") 'CustomFinish
                     pStream.Write(" , ,") 'TargetBudget
                     pStream.Write(" , ,") 'AuthorizedWork
                     pStream.Write(" , ,") 'Actual Cost
                     pStream.Write(" , ,") 'EarnedValue
-                    pStream.Write(" , ,") 'PlannedValue
                     pStream.Write(" ,") 'BandTitle
                     pStream.Write(" ,") 'PercentComplete
                     pStream.Write(" ,") 'SpreadMethod
@@ -456,15 +455,6 @@ Partial Public Class frmTableAccountingBands
                         pStream.Write("No,")
                     End If
                     pStream.Write("""" & .Properties.ToString & """,")
-                    pStream.Write(" ,") 'PlannedStart,
-                    pStream.Write(" ,") 'PlannedFinish,
-                    pStream.Write(.MspOutlineLevel & " ,") 'OutlineLevel,
-                    pStream.Write(.MspOutlineNumber & " ,") 'OutlineNumber,
-                    pStream.Write(" ,") 'PredecessorID,
-                    pStream.Write(" ,") 'PredecessorLink(string),
-                    pStream.Write(" ,") 'PredecessorType,
-                    pStream.WriteLine("None") 'ConstraintType)
-
                     If .ResourceAssignments.Count > 0 Then
 
                         Dim i = 0
@@ -485,6 +475,13 @@ Partial Public Class frmTableAccountingBands
                     Else
                         pStream.Write(",")
                     End If
+                    pStream.Write(" ,") 'CalendarID,
+                    pStream.Write(.MspOutlineLevel & " ,") 'OutlineLevel,
+                    pStream.Write(.MspOutlineNumber & " ,") 'OutlineNumber,
+                    pStream.Write(" ,") 'PlannedValue,
+                    pStream.Write(" ,") 'EarnedValue,
+                    pStream.Write(" ,") 'ActualCost,
+                    pStream.WriteLine("None,,,,,,") 'AccrualMethod, Code1-Code6
 
                     ' lCount is passed as the starting row number for this band's tasks, then
                     ' advanced past them. For example, the first root band with 3 tasks passes 1
@@ -523,7 +520,7 @@ Partial Public Class frmTableAccountingBands
                 Else
                     pStream.Write(.ID & "," & Format(.MspUniqueID, "0") & ",""" & .Name & """,")
                 End If
-                pStream.Write(.ID & "," & .ChartRow.ID & ",")
+                pStream.Write(" ," & .ID & "," & .ChartRow.ID & ",")
 
                 pStream.Write(DateToText(.SpanStart) & "," & DateToText(.SpanEnd) & ",")
 
@@ -531,12 +528,10 @@ Partial Public Class frmTableAccountingBands
                 pStream.Write(" ,") 'TargetFinish 
                 pStream.Write(" ,") 'TargetAccrualDate
                 pStream.Write(" ,") 'CustomStart
-                pStream.Write(" ,") 'CustomFinish
                 pStream.Write(" , ,") 'TargetBudget
                 pStream.Write(" , ,") 'AuthorizedWork
                 pStream.Write(" , ,") 'Actual Cost
                 pStream.Write(" , ,") 'EarnedValue
-                pStream.Write(" , ,") 'PlannedValue
                 pStream.Write(" ,") 'BandTitle
                 pStream.Write(" ,") 'PercentComplete
                 pStream.Write(" ,") 'SpreadMethod
@@ -558,15 +553,6 @@ Partial Public Class frmTableAccountingBands
                     pStream.Write("No,")
                 End If
                 pStream.Write("""" & .Properties.ToString & """,")
-                pStream.Write(" ,") 'PlannedStart,
-                pStream.Write(" ,") 'PlannedFinish,
-                pStream.Write(.MspOutlineLevel & ",") 'OutlineLevel,
-                pStream.Write(.MspOutlineNumber & ",") 'OutlineNumber,
-                pStream.Write(" ,") 'PredecessorID,
-                pStream.Write(" ,") 'PredecessorLink(string),
-                pStream.Write(" ,") 'PredecessorType,
-                pStream.WriteLine("None") 'ConstraintType
-
                 If .ResourceAssignments.Count > 0 Then
 
                     Dim i = 0
@@ -585,6 +571,13 @@ Partial Public Class frmTableAccountingBands
                 Else
                     pStream.Write(",")
                 End If
+                pStream.Write(" ,") 'CalendarID,
+                pStream.Write(.MspOutlineLevel & ",") 'OutlineLevel,
+                pStream.Write(.MspOutlineNumber & ",") 'OutlineNumber,
+                pStream.Write(" ,") 'PlannedValue,
+                pStream.Write(" ,") 'EarnedValue,
+                pStream.Write(" ,") 'ActualCost,
+                pStream.WriteLine("None,,,,,,") 'AccrualMethod, Code1-Code6
 
                 Call WriteTasks(Band.Tasks, pStream, lCount)
                 lCount += Band.Tasks.Count
