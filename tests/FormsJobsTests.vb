@@ -1087,9 +1087,9 @@ Public Class FormsJobsTests
     End Function
 
     ''' <summary>
-    ''' Save CSV of the Cost Accounting, Activities and Activities Impacted tables, for bands three
-    ''' levels deep: each band and activity is written once, each line has a field under each
-    ''' heading, and a band's ID is under BandID.
+    ''' Save CSV of the Cost Accounting, Activities, Activities Impacted and Band Earned Value
+    ''' tables, for bands three levels deep: each band and activity is written once, each line has a
+    ''' field under each heading, and a band's ID is under BandID.
     ''' </summary>
     <Fact>
     Public Sub TheActivitiesCsvWritesEachBandOnceWithItsFieldsUnderTheHeadings()
@@ -1100,11 +1100,14 @@ Public Class FormsJobsTests
         mForms.Add(lActivities)
         Dim lImpacted As New frmTableTasksImpacted(lProject, lProject.Tasks, eDataSetTableType.Impacted)
         mForms.Add(lImpacted)
+        Dim lEarnedValue As New frmTableAccountingBands(lProject, lProject.Tasks)
+        mForms.Add(lEarnedValue)
 
         Dim lFiles As New List(Of List(Of String()))
         lFiles.Add(CsvLines(AddressOf lAccounting.WriteTaskHeader, Sub(w) lAccounting.WriteBands(lProject.Bands, w)))
         lFiles.Add(CsvLines(AddressOf lActivities.WriteTaskHeader, Sub(w) lActivities.WriteBands(lProject.Bands, w)))
         lFiles.Add(CsvLines(AddressOf lImpacted.WriteTaskHeader, Sub(w) lImpacted.WriteBands(lProject.Bands, w)))
+        lFiles.Add(CsvLines(AddressOf lEarnedValue.WriteTaskHeader, Sub(w) lEarnedValue.WriteBands(lProject.Bands, w)))
 
         For Each lLines As List(Of String()) In lFiles
             Dim lHeader As String() = lLines(0)
