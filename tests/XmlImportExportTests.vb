@@ -533,4 +533,42 @@ Public Class XmlImportExportTests
         Assert.Equal({"Drawings>Foundations FinishToStart 480", "Survey>Drawings FinishToStart 0"}, LinkList(lImported))
     End Sub
 
+    ''' <summary>
+    ''' Each calendar of an MS Project file keeps its own holidays and work week: a second calendar
+    ''' that works on Saturday and has a holiday of its own changes nothing on the first calendar,
+    ''' and the summary counts the holidays of both.
+    ''' </summary>
+    <Fact>
+    Public Sub AnMSProjectCalendarKeepsItsOwnHolidaysAndWorkWeek()
+        Dim lFile As String = WriteFile("Clinic.xml", Sub(w) moduleXML.WriteDalreliaProjectAsXML(MakeProject(), w))
+        Dim lDoc As XDocument = XDocument.Load(lFile)
+        Dim lNs As XNamespace = "http://schemas.microsoft.com/project"
+        lDoc.Root.Element(lNs + "Calendars").Add(
+            New XElement(lNs + "Calendar",
+                New XElement(lNs + "UID", "2"),
+                New XElement(lNs + "Name", "Weekend Crew"),
+                New XElement(lNs + "IsBaseCalendar", "0"),
+                New XElement(lNs + "WeekDays",
+                    New XElement(lNs + "WeekDay", New XElement(lNs + "DayType", "7"), New XElement(lNs + "DayWorking", "1")),
+                    New XElement(lNs + "WeekDay", New XElement(lNs + "DayType", "2"), New XElement(lNs + "DayWorking", "0"))),
+                New XElement(lNs + "Exceptions",
+                    New XElement(lNs + "Exception",
+                        New XElement(lNs + "TimePeriod", New XElement(lNs + "FromDate", "2026-03-16T00:00:00"), New XElement(lNs + "ToDate", "2026-03-16T23:59:00")),
+                        New XElement(lNs + "DayWorking", "0")))))
+        lDoc.Save(lFile)
+
+        Dim lMap As New cMSP07ImportMap
+        lMap.UseWbsForActivityBands = True
+        lMap.PredecessorIncludeRelationships = True
+        Dim lImported As cDalreliaProject = RunImport(Sub() moduleMSProject2007.OpenMSP07XMLFile(lFile, lMap, New frmImportStatus))
+
+        Assert.NotNull(lImported)
+        Dim lFirst As cCalendar = lImported.ProjSpan.Calendars.FirstCalendar
+        Assert.NotNull(lFirst.Holidays(#2/16/2026#))
+        Assert.Null(lFirst.Holidays(#3/16/2026#))
+        Assert.True(lFirst.NoWorkDays("Saturday").NoWork)
+        Assert.NotNull(lImported.ProjSpan.Calendars.ItemNameof("Weekend Crew").Holidays(#3/16/2026#))
+        Assert.Contains(mMessages, Function(m) m.Contains("Holidays:" & vbTab & vbTab & vbTab & "2"))
+    End Sub
+
 End Class
