@@ -571,4 +571,36 @@ Public Class XmlImportExportTests
         Assert.Contains(mMessages, Function(m) m.Contains("Holidays:" & vbTab & vbTab & vbTab & "2"))
     End Sub
 
+    ''' <summary>
+    ''' An MS Project export of a project that has not started yet carries its resource
+    ''' assignments, which the import gives back to the activity, and gives a band's summary task
+    ''' its work days in hours of a work day (8), as the file's MinutesPerDay says.
+    ''' </summary>
+    <Fact>
+    Public Sub AnMSProjectExportBeforeAnyProgressKeepsAssignmentsAndBandWorkHours()
+        Dim lSaved As cDalreliaProject = MakeProject()
+        Dim lFoundations As cTask = lSaved.Tasks.TaskList.Single(Function(t) t.Name = "Foundations")
+        Dim lCrew As cResource = lSaved.Resources.ItemWithResourceName("Crew")
+        Dim lAssignment As New cResourceAssignment(lCrew, lFoundations, eWorkType.WorkAmountFromDuration, 0, eFixedWorkAmountUnits.WorkAmountHours, 1)
+        lFoundations.ResourceAssignments.Add(lAssignment)
+        lCrew.ResourceAssignments.Add(lAssignment)
+        Dim lFile As String = WriteFile("Clinic.xml", Sub(w) moduleXML.WriteDalreliaProjectAsXML(lSaved, w))
+
+        Dim lNs As XNamespace = "http://schemas.microsoft.com/project"
+        Dim lRoot As XElement = XDocument.Load(lFile).Root
+        Assert.Equal("480", lRoot.Element(lNs + "MinutesPerDay").Value)
+        ' Design runs from Monday 12 January to Friday 6 February 2026: 20 work days.
+        Dim lDesign As XElement = lRoot.Descendants(lNs + "Task").Single(Function(t) t.Element(lNs + "Name").Value = "Design")
+        Assert.Equal("PT160H0M0S", lDesign.Element(lNs + "Duration").Value)
+
+        Dim lMap As New cMSP07ImportMap
+        lMap.UseWbsForActivityBands = True
+        lMap.PredecessorIncludeRelationships = True
+        Dim lImported As cDalreliaProject = RunImport(Sub() moduleMSProject2007.OpenMSP07XMLFile(lFile, lMap, New frmImportStatus))
+
+        Assert.NotNull(lImported)
+        Dim lImportedFoundations As cTask = lImported.Tasks.TaskList.Single(Function(t) t.Name = "Foundations")
+        Assert.Equal("Crew", lImportedFoundations.ResourceAssignments.ResourceAssignmentList.Single().Resource.Name)
+    End Sub
+
 End Class
