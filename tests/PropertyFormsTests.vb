@@ -5,8 +5,9 @@ Imports System.Reflection
 ''' The property forms on a project with a chart, one band and two activities: the cost values
 ''' window (frmAccountingCost3), the band properties (frmPropertiesBand), the class properties
 ''' (frmTaskClass), the P3 XML map (frmImportP3Map), the activity details (frmTask3) and the
-''' note, image and milestone properties the chart opens. Each form is shown, edited through its
-''' controls' own events and its edits are read back from the project.
+''' note, image and milestone properties the chart opens, and the work time dialog
+''' (frmWorkTimeBlock2). Each form is shown, edited through its controls' own events and its
+''' edits are read back from the project.
 ''' </summary>
 Public Class PropertyFormsTests
     Implements IDisposable
@@ -695,6 +696,42 @@ Public Class PropertyFormsTests
                                                   d.btnCancel.PerformClick()
                                               End Sub)
         Assert.Equal(lHeight, lDefault.HeightInches)
+    End Sub
+
+#End Region
+
+#Region " Work times (frmWorkTimeBlock2) "
+
+    ''' <summary>
+    ''' In the work time dialog a new block is set to 13:59-14:00 with its spinners; the up arrow
+    ''' of the start minute, at its top of 59, would roll the start onto the end. The block keeps
+    ''' its minute of work, and the end hour spinner still moves the end afterwards.
+    ''' </summary>
+    <Fact>
+    Public Sub AStartMinuteRolledUpOntoTheEndOfItsWorkTimeBlockIsRefused()
+        Dim lForm As New frmWorkTimeBlock2(New colWorkDayTimes)
+        Try
+            lForm.Show()
+            Application.DoEvents()
+            lForm.btnNewTimeBlock.PerformClick()
+            Dim lBlock As cWorkTimeBlock = lForm.WorkTimes.WorkTimeList.Single(Function(b) b.Selected)
+            lForm.nudWtbEndMin.Value = 0
+            Raise(lForm.nudWtbEndMin, "OnClick")
+            lForm.nudWtbStartHr.Value = 13
+            lForm.nudWtbStartMin.Value = 59
+            Raise(lForm.nudWtbStartMin, "OnClick")
+            Assert.Equal(New TimeSpan(13, 59, 0), lBlock.StartTimeSpan)
+            Assert.Equal(New TimeSpan(14, 0, 0), lBlock.EndTimeSpan)
+
+            lForm.nudWtbStartMin.UpButton()
+            Raise(lForm.nudWtbStartMin, "OnClick")
+            Assert.Equal(New TimeSpan(13, 59, 0), lBlock.StartTimeSpan)
+
+            lForm.nudWtbEndHr.Value = 16
+            Assert.Equal(New TimeSpan(16, 0, 0), lBlock.EndTimeSpan)
+        Finally
+            lForm.Dispose()
+        End Try
     End Sub
 
 #End Region
