@@ -736,4 +736,38 @@ Public Class PropertyFormsTests
 
 #End Region
 
+#Region " Cost tables closed by the window's close box "
+
+    <Fact>
+    Public Sub ACostTypedInTheBandsActualCostTableIsSavedWhenTheTableIsClosedByItsCloseBoxAndYesIsAnswered()
+        Dim lForm As New frmAccountingCost3(mProject, mBand)
+        lForm.Show()
+        lForm.DisplayBand(mBand, True)
+        Application.DoEvents()
+        Try
+            WithDialog(Of frmTaskActualCosts)(Sub() lForm.btnBandActualCostTable.PerformClick(),
+                                              Sub(d)
+                                                  Try
+                                                      With d.dgvActualCosts
+                                                          .CurrentCell = .Rows(.NewRowIndex).Cells("ActualCost")
+                                                          .CurrentCell = .CurrentRow.Cells("ActualCost")
+                                                          .BeginEdit(False)
+                                                          .EditingControl.Text = "250"
+                                                          .EndEdit()
+                                                          Application.DoEvents()
+                                                      End With
+                                                  Finally
+                                                      ' The save question is answered Yes by WithDialog.
+                                                      d.Close()
+                                                  End Try
+                                              End Sub)
+            Assert.Equal(1, mBand.ActualCosts.Count)
+            Assert.Equal(250.0F, mBand.ActualBandCost)
+        Finally
+            lForm.Close()
+        End Try
+    End Sub
+
+#End Region
+
 End Class
