@@ -770,4 +770,22 @@ Public Class PropertyFormsTests
 
 #End Region
 
+#Region " Invalid dates dialog (frmTaskInvalidGetData) "
+
+    <Fact>
+    Public Sub AnUnreadableFinishInTheInvalidDatesDialogFallsFiveDaysAfterTheStartTyped()
+        Dim lDialog As New frmTaskInvalidGetData(mProject, mTaskA)
+        Try
+            lDialog.txtScheduledStart.Text = CStr(#4/20/2026#)
+            lDialog.txtScheduledFinish.Text = "?"
+            Raise(lDialog.OK_Button, "OnClick")
+            Assert.Equal(#4/20/2026#, mTaskA.Start)
+            Assert.Equal(#4/25/2026#, mTaskA.Finish.Date)
+        Finally
+            lDialog.Dispose()
+        End Try
+    End Sub
+
+#End Region
+
 End Class
