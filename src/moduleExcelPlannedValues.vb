@@ -94,8 +94,11 @@ Module moduleExcelPlannedValues
         lDataSet = New DataSet
 
         pCn.Open()
-        lDataAdapter.Fill(lDataSet)
-        pCn.Close()
+        Try
+            lDataAdapter.Fill(lDataSet)
+        Finally
+            pCn.Close()
+        End Try
 
         ' Check for Column Names
         lDataTable = lDataSet.Tables(0)
@@ -371,10 +374,12 @@ Module moduleExcelPlannedValues
         ' generated sheet will fail validation.
         lcreateSQL = "CREATE TABLE PlannedValues (BandNumber INTEGER, ActivityNumber INTEGER, InvoiceNumber TEXT, AccountNumber TEXT, ValueDate DATETIME, PlannedValue REAL, Description TEXT, EditedBy TEXT)"
         lCommand = NewOleDbCommand(lcreateSQL, lConn)
-        lCommand.ExecuteNonQuery()
-        lConn.Close()
-
-        pProject.ProjChart.Cursor = Cursors.Default
+        Try
+            lCommand.ExecuteNonQuery()
+        Finally
+            lConn.Close()
+            pProject.ProjChart.Cursor = Cursors.Default
+        End Try
 
     End Sub
 End Module
