@@ -136,8 +136,11 @@ Module moduleExcelResources
         ' Opened only for the Fill and closed straight after, because the rows are held in the
         ' DataSet.
         pCn.Open()
-        adpt.Fill(ds)
-        pCn.Close()
+        Try
+            adpt.Fill(ds)
+        Finally
+            pCn.Close()
+        End Try
         ' One DataTable, whose column names come from the worksheet's first row.
         oDataTable = ds.Tables.Item(0)
 
@@ -263,8 +266,11 @@ Module moduleExcelResources
         ' Fill DataSet with Excel Data
         ds = New DataSet()
         pCn.Open()
-        adpt.Fill(ds)
-        pCn.Close()
+        Try
+            adpt.Fill(ds)
+        Finally
+            pCn.Close()
+        End Try
         Dim oDataTable As DataTable = Nothing
         oDataTable = ds.Tables.Item(0)
 
@@ -535,8 +541,11 @@ Module moduleExcelResources
         Dim ds As DataSet
         ds = New DataSet()
         pCn.Open()
-        adpt.Fill(ds)
-        pCn.Close()
+        Try
+            adpt.Fill(ds)
+        Finally
+            pCn.Close()
+        End Try
         Dim oDataTable As DataTable
         oDataTable = ds.Tables.Item(0)
 
@@ -830,8 +839,11 @@ Module moduleExcelResources
         Dim ds As DataSet
         ds = New DataSet()
         pCn.Open()
-        adpt.Fill(ds)
-        pCn.Close()
+        Try
+            adpt.Fill(ds)
+        Finally
+            pCn.Close()
+        End Try
         Dim oDataTable As DataTable
         oDataTable = ds.Tables.Item(0)
 
