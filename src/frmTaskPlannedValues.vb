@@ -175,7 +175,7 @@ Public Class frmTaskPlannedValues
     End Sub
     Private Sub dgvPlannedValues_ColumnAdded(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewColumnEventArgs) Handles dgvPlannedValues.ColumnAdded
         If e.Column.Name = "PlannedValueDate" Then
-            Dim pStyle As DataGridViewCellStyle = e.Column.InheritedStyle
+            Dim pStyle As DataGridViewCellStyle = e.Column.DefaultCellStyle
             pStyle.Format = "d"
         End If
     End Sub
