@@ -53,6 +53,12 @@ Public Class frmTaskPlannedValues
     ''' Runs on every close path, including the window's own close box.
     ''' </summary>
     Private Sub frmTaskPlannedValues_FormClosing(sender As System.Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        If bNeedToBeSaved AndAlso Not mTask Is Nothing Then
+            If MsgBox("Save Changes for Task:" & mTask.ID.ToString & "-" & mTask.Name, MsgBoxStyle.Question + MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
+                Call SaveTaskPlannedValues()
+            End If
+            bNeedToBeSaved = False
+        End If
         Call SaveDialogSettingsToFile(Me)
     End Sub
 
