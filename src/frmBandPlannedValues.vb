@@ -74,6 +74,12 @@ Public Class frmBandPlannedValues
                                                  ByVal e As System.Windows.Forms.FormClosingEventArgs) _
                                                  Handles Me.FormClosing
 
+        If bNeedToBeSaved Then
+            Dim result As DialogResult = MsgBox("Save Changes for Band:" & mBand.ID.ToString & "-" & mBand.Name, MsgBoxStyle.Question + MsgBoxStyle.YesNo)
+            If result = Windows.Forms.DialogResult.Yes Then SaveBandPlannedValues()
+            bNeedToBeSaved = False
+        End If
+
         ' Settings are saved on every close, whether from the Close button or the window frame.
         SaveDialogSettingsToFile(Me)
 
