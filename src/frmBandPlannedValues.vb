@@ -524,12 +524,12 @@ Public Class frmBandPlannedValues
                     mPlannedValue.ID = CInt(.Cells("PlannedValueID").Value)
                     mPlannedValue.PlannedValue = CSng(.Cells("PlannedValue").Value)
                     mPlannedValue.ValueDate = CDate(.Cells("PlannedValueDate").Value)
-                    mPlannedValue.InvoiceNumber = CStr(.Cells("InvoiceNumber").Value)
-                    mPlannedValue.AccountNumber = CStr(.Cells("AccountNumber").Value)
+                    mPlannedValue.InvoiceNumber = Convert.ToString(.Cells("InvoiceNumber").Value)
+                    mPlannedValue.AccountNumber = Convert.ToString(.Cells("AccountNumber").Value)
                     mPlannedValue.EditDate = CDate(.Cells("EditDate").Value)
-                    mPlannedValue.EditedBy = CStr(.Cells("EditedBy").Value)
+                    mPlannedValue.EditedBy = Convert.ToString(.Cells("EditedBy").Value)
 
-                    ' Only Description is checked for DBNull; the other cells are cast directly.
+                    ' An empty Description is stored as Nothing; the other text cells give an empty string.
                     If TypeOf .Cells("Description").Value Is DBNull Then
                         mPlannedValue.Description = Nothing
                     Else
