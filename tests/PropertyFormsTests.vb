@@ -788,4 +788,25 @@ Public Class PropertyFormsTests
 
 #End Region
 
+#Region " Search codes (frmTaskSearchCodes) "
+
+    <Fact>
+    Public Sub ASearchCodeChosenForAnActivityIsKeptWhenTheWindowIsClosedByItsCloseBox()
+        Dim lCode As New cActivitySearchCode(mProject, "Phase", "P1", "First phase")
+        lCode = mProject.ActivityCodes.Add(lCode)
+        Dim lForm As New frmTaskSearchCodes(mProject, mTaskA)
+        Try
+            lForm.Show()
+            Application.DoEvents()
+            lForm.cboSearchCode1.SelectedItem = lCode
+            Raise(lForm.cboSearchCode1, "OnClick")
+            lForm.Close()
+            Assert.Same(lCode, mTaskA.TaskSearchCode1)
+        Finally
+            lForm.Dispose()
+        End Try
+    End Sub
+
+#End Region
+
 End Class
