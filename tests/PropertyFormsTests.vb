@@ -809,4 +809,33 @@ Public Class PropertyFormsTests
 
 #End Region
 
+#Region " Invalid dates dialog closed by its close box "
+
+    <Fact>
+    Public Sub TheInvalidDatesDialogClosesByItsCloseBoxWhileItsStartBoxHoldsAStartAfterTheFinish()
+        Dim lResult As DialogResult = DialogResult.None
+        Dim lClosed As Boolean = False
+        Dim lDialog As New frmTaskInvalidGetData(mProject, mTaskA)
+        WithDialog(Of frmTaskInvalidGetData)(Sub() lResult = lDialog.ShowDialog(),
+                                             Sub(d)
+                                                 d.txtScheduledStart.Focus()
+                                                 d.txtScheduledStart.Text = CStr(#4/20/2026#)
+                                                 ' Refused: the start is after the finish, so focus stays in the box.
+                                                 d.txtScheduledFinish.Focus()
+                                                 ' The close box sends the same close as Close.
+                                                 d.Close()
+                                                 Application.DoEvents()
+                                                 lClosed = Not d.Visible
+                                                 If Not lClosed Then
+                                                     d.txtScheduledStart.Text = CStr(#3/9/2026#)
+                                                     d.Close()
+                                                 End If
+                                             End Sub)
+        Assert.True(lClosed)
+        Assert.Equal(DialogResult.Cancel, lResult)
+        Assert.Equal(#3/9/2026#, mTaskA.Start)
+    End Sub
+
+#End Region
+
 End Class
