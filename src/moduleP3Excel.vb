@@ -421,8 +421,11 @@ Module moduleP3Excel
             ds = New System.Data.DataSet
 
             pCn.Open()
-            da.Fill(ds)
-            pCn.Close()
+            Try
+                da.Fill(ds)
+            Finally
+                pCn.Close()
+            End Try
 
             dt = ds.Tables(0)
         Catch ex As Exception
@@ -593,8 +596,11 @@ Module moduleP3Excel
         ' The sheet is loaded in full into a DataSet, and the connection is closed before any row
         ' is processed.
         pCn.Open()
-        da.Fill(ds)
-        pCn.Close()
+        Try
+            da.Fill(ds)
+        Finally
+            pCn.Close()
+        End Try
 
         dt = ds.Tables(0)
 
@@ -1428,8 +1434,11 @@ Module moduleP3Excel
         ds = New System.Data.DataSet
 
         pCn.Open()
-        da.Fill(ds)
-        pCn.Close()
+        Try
+            da.Fill(ds)
+        Finally
+            pCn.Close()
+        End Try
 
         dt = ds.Tables(0)
 
@@ -1623,8 +1632,11 @@ Module moduleP3Excel
         ds = New System.Data.DataSet
 
         pCn.Open()
-        da.Fill(ds)
-        pCn.Close()
+        Try
+            da.Fill(ds)
+        Finally
+            pCn.Close()
+        End Try
 
         dt = ds.Tables(0)
 
