@@ -1646,11 +1646,14 @@ Module moduleExcelResources
             conn.Open()
             ' Run in order on one open connection. If one fails, the later ones are skipped and
             ' the message below is shown.
-            cmdCats.ExecuteNonQuery()
-            cmdResources.ExecuteNonQuery()
-            cmdBands.ExecuteNonQuery()
-            cmdActivities.ExecuteNonQuery()
-            conn.Close()
+            Try
+                cmdCats.ExecuteNonQuery()
+                cmdResources.ExecuteNonQuery()
+                cmdBands.ExecuteNonQuery()
+                cmdActivities.ExecuteNonQuery()
+            Finally
+                conn.Close()
+            End Try
 
         Catch ex As Exception
 
