@@ -74,6 +74,12 @@ Public Class frmBandPlannedValues
                                                  ByVal e As System.Windows.Forms.FormClosingEventArgs) _
                                                  Handles Me.FormClosing
 
+        If bNeedToBeSaved Then
+            Dim result As DialogResult = MsgBox("Save Changes for Band:" & mBand.ID.ToString & "-" & mBand.Name, MsgBoxStyle.Question + MsgBoxStyle.YesNo)
+            If result = Windows.Forms.DialogResult.Yes Then SaveBandPlannedValues()
+            bNeedToBeSaved = False
+        End If
+
         ' Settings are saved on every close, whether from the Close button or the window frame.
         SaveDialogSettingsToFile(Me)
 
@@ -518,12 +524,12 @@ Public Class frmBandPlannedValues
                     mPlannedValue.ID = CInt(.Cells("PlannedValueID").Value)
                     mPlannedValue.PlannedValue = CSng(.Cells("PlannedValue").Value)
                     mPlannedValue.ValueDate = CDate(.Cells("PlannedValueDate").Value)
-                    mPlannedValue.InvoiceNumber = CStr(.Cells("InvoiceNumber").Value)
-                    mPlannedValue.AccountNumber = CStr(.Cells("AccountNumber").Value)
+                    mPlannedValue.InvoiceNumber = Convert.ToString(.Cells("InvoiceNumber").Value)
+                    mPlannedValue.AccountNumber = Convert.ToString(.Cells("AccountNumber").Value)
                     mPlannedValue.EditDate = CDate(.Cells("EditDate").Value)
-                    mPlannedValue.EditedBy = CStr(.Cells("EditedBy").Value)
+                    mPlannedValue.EditedBy = Convert.ToString(.Cells("EditedBy").Value)
 
-                    ' Only Description is checked for DBNull; the other cells are cast directly.
+                    ' An empty Description is stored as Nothing; the other text cells give an empty string.
                     If TypeOf .Cells("Description").Value Is DBNull Then
                         mPlannedValue.Description = Nothing
                     Else

@@ -81,6 +81,7 @@ Public Class frmPropertiesMilestone
 
         ' activity populate comboboxes and display data
         DisplayMileStone()
+        LoadToolTips()
     End Sub
     Private Sub LoadToolTips()
         ' Delays are in milliseconds: tips appear after 0.7 s and stay for 7 s.
@@ -208,6 +209,10 @@ Public Class frmPropertiesMilestone
             If tDR = Windows.Forms.DialogResult.Yes Then
                 mChart.UpdateActiveBand(tBand, False)
                 mDisplayedMileStone.ChangeBand(tBand)
+            Else
+                bFormLoaded = False
+                cboBands.SelectedItem = mDisplayedMileStone.Band
+                bFormLoaded = True
             End If
         End If
 
@@ -321,7 +326,7 @@ Public Class frmPropertiesMilestone
     ''' <summary>
     ''' Typing alone does not set bNeedToSaveChanges; only Enter does, so OK will not prompt for a
     ''' name typed without Enter. Escape reloads the name from the task and redisplays the working
-    ''' copies as they stand, then clears the flag.
+    ''' copies as they stand; the flag keeps its state, since other edits may still be pending.
     ''' </summary>
     Private Sub InfotxtBox_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtName.KeyUp
         If e.KeyCode = Keys.Enter Then
@@ -332,7 +337,6 @@ Public Class frmPropertiesMilestone
             e.Handled = True
             DisplayMileStone(mDisplayedMileStone)
             txtName.Focus()
-            bNeedToSaveChanges = False
         End If
     End Sub
 
@@ -781,8 +785,8 @@ Public Class frmPropertiesMilestone
     Private Sub ResetProperties()
         With mDisplayedMileStone
             .Properties = cboProperties.SelectedItem
-            tPropertiesMileStone = .Properties.MileStoneDefault
-            tPropertiesMileStoneName = .Properties.MileStoneNameDefault
+            tPropertiesMileStone = .Properties.MileStoneDefault.Clone
+            tPropertiesMileStoneName = .Properties.MileStoneNameDefault.Clone
         End With
         LoadMileStoneProperties()
         bNeedToSaveChanges = True

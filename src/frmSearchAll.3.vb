@@ -652,15 +652,23 @@ Partial Public Class frmSearchAll
       lStartNumber = 0
     ElseIf IsNumeric(pStartNumber) Then
       ' A decimal such as "10.6" passes IsNumeric and CLng rounds it to 11. A numeric string
-      ' beyond the Long range makes CLng throw an OverflowException.
-      lStartNumber = CLng(pStartNumber)
+      ' beyond the Long range is treated like a blank bound.
+      Try
+        lStartNumber = CLng(pStartNumber)
+      Catch ex As OverflowException
+        lStartNumber = 0
+      End Try
     Else
       lStartNumber = 0
     End If
     If pEndNumber = "" Then
       lEndNumber = Long.MaxValue
     ElseIf IsNumeric(pEndNumber) Then
-      lEndNumber = CLng(pEndNumber)
+      Try
+        lEndNumber = CLng(pEndNumber)
+      Catch ex As OverflowException
+        lEndNumber = Long.MaxValue
+      End Try
     Else
       lEndNumber = Long.MaxValue
     End If
@@ -743,8 +751,8 @@ Partial Public Class frmSearchAll
         lTasksToSearch = pExistingSelections
       End If
       ' On the select side, the AND path flags the found tasks before merging them. The OR path
-      ' merges first and then flags the whole existing selection with SetSelected. Both deselect
-      ' paths clear the found tasks' flag before removing them.
+      ' merges first and then flags the whole existing selection. Both deselect paths clear the
+      ' found tasks' flag before removing them.
       Select Case .SearchMethodAND
         Case True
           lNameFoundTasks = SelectActivitiesWithNameAll(pSearchCriteria, pExistingSelections, pProjectTasks, .SearchIgnoreCase, lTasksToSearch)
@@ -781,7 +789,7 @@ Partial Public Class frmSearchAll
             lNameFoundTasks = pExistingSelections
             ' Same aliasing as above: every task still in pExistingSelections is flagged,
             ' including ones selected by earlier criteria rows.
-            lNameFoundTasks.SetSelected = True
+            lNameFoundTasks.SetSearchAndSelected = True
           Else
             'remove all tasks in found list
             If Not lNameFoundTasks Is Nothing Then

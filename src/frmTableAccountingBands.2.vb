@@ -377,12 +377,14 @@ Partial Public Class frmTableAccountingBands
         If pResult = Windows.Forms.DialogResult.OK Then
             Dim strFileName As String = SaveCSVFileDialog.FileName
             Dim objFileInfo As System.IO.FileInfo = My.Computer.FileSystem.GetFileInfo(strFileName)
+            Dim bSaved As Boolean = False
 
             Try
                 ' This constructor overwrites an existing file and writes UTF-8.
                 objWriter = New System.IO.StreamWriter(strFileName)
                 Call WriteTaskHeader(objWriter)
                 lCount = WriteBands(mProject.Bands, objWriter)
+                bSaved = True
             Catch Except As Exception
                 System.Windows.Forms.MessageBox.Show(Except.ToString)
 
@@ -390,7 +392,7 @@ Partial Public Class frmTableAccountingBands
                 If objWriter IsNot Nothing Then
 
                     objWriter.Close()
-                    System.Windows.Forms.MessageBox.Show("Activities saved to " & strFileName)
+                    If bSaved Then System.Windows.Forms.MessageBox.Show("Activities saved to " & strFileName)
                 End If
             End Try
 
@@ -398,9 +400,10 @@ Partial Public Class frmTableAccountingBands
 
     End Sub
     ''' <summary>
-    ''' Writes each parentless band as one comma-separated row with a fixed column order. Each blank
-    ''' field is a space followed by a comma. The band row ends with "None"; its resource IDs start
-    ''' the next line, followed by its task rows.
+    ''' Writes each parentless band as one comma-separated row with a field under each heading of
+    ''' WriteTaskHeader. Each blank field is a space followed by a comma, except the empty Code1 to
+    ''' Code6 fields that end the row. The band's resource IDs are in one field under ResourceID,
+    ''' and its task rows follow the band row.
     ''' </summary>
     Public Function WriteBands(ByVal pBands As colBands, ByVal pStream As StreamWriter) As Integer
 
@@ -419,7 +422,7 @@ Partial Public Class frmTableAccountingBands
                     Else
                         pStream.Write(.ID & "," & Format(.MspUniqueID, "0") & ",""" & .Name & """,")
                     End If
-                    pStream.Write(.ID & "," & .ChartRow.ID & ",")
+                    pStream.Write(" ," & .ID & "," & .ChartRow.ID & ",")
 
                     pStream.Write(DateToText(.SpanStart) & "," & DateToText(.SpanEnd) & ",")
 
@@ -427,12 +430,10 @@ Partial Public Class frmTableAccountingBands
                     pStream.Write(" ,") 'TargetFinish
                     pStream.Write(" ,") 'TargetAccrualDate
                     pStream.Write(" ,") 'CustomStart
-                    pStream.Write(" ,") 'CustomFinish
                     pStream.Write(" , ,") 'TargetBudget
                     pStream.Write(" , ,") 'AuthorizedWork
                     pStream.Write(" , ,") 'Actual Cost
                     pStream.Write(" , ,") 'EarnedValue
-                    pStream.Write(" , ,") 'PlannedValue
                     pStream.Write(" ,") 'BandTitle
                     pStream.Write(" ,") 'PercentComplete
                     pStream.Write(" ,") 'SpreadMethod
@@ -454,15 +455,6 @@ Partial Public Class frmTableAccountingBands
                         pStream.Write("No,")
                     End If
                     pStream.Write("""" & .Properties.ToString & """,")
-                    pStream.Write(" ,") 'PlannedStart,
-                    pStream.Write(" ,") 'PlannedFinish,
-                    pStream.Write(.MspOutlineLevel & " ,") 'OutlineLevel,
-                    pStream.Write(.MspOutlineNumber & " ,") 'OutlineNumber,
-                    pStream.Write(" ,") 'PredecessorID,
-                    pStream.Write(" ,") 'PredecessorLink(string),
-                    pStream.Write(" ,") 'PredecessorType,
-                    pStream.WriteLine("None") 'ConstraintType)
-
                     If .ResourceAssignments.Count > 0 Then
 
                         Dim i = 0
@@ -483,6 +475,13 @@ Partial Public Class frmTableAccountingBands
                     Else
                         pStream.Write(",")
                     End If
+                    pStream.Write(" ,") 'CalendarID,
+                    pStream.Write(.MspOutlineLevel & " ,") 'OutlineLevel,
+                    pStream.Write(.MspOutlineNumber & " ,") 'OutlineNumber,
+                    pStream.Write(" ,") 'PlannedValue,
+                    pStream.Write(" ,") 'EarnedValue,
+                    pStream.Write(" ,") 'ActualCost,
+                    pStream.WriteLine("None,,,,,,") 'AccrualMethod, Code1-Code6
 
                     ' lCount is passed as the starting row number for this band's tasks, then
                     ' advanced past them. For example, the first root band with 3 tasks passes 1
@@ -491,9 +490,9 @@ Partial Public Class frmTableAccountingBands
                     lCount += Band.Tasks.Count
                 End If
 
-                ' This sits outside the parent check, so sub-bands of every band in BandList are
-                ' written through WriteSubBands.
-                If .SubBands.Count > 0 Then
+                ' Only root bands start WriteSubBands, which recurses through all deeper
+                ' sub-bands itself.
+                If .ParentBand Is Nothing AndAlso .SubBands.Count > 0 Then
                     WriteSubBands(Band.SubBands, pStream, lCount)
                 End If
             End With
@@ -508,20 +507,20 @@ Partial Public Class frmTableAccountingBands
     ''' </summary>
     Public Function WriteSubBands(ByVal pBands As colBands, ByVal pStream As StreamWriter, ByVal pRow As Integer) As Integer
 
-        Dim lCount As Integer = 0
+        Dim lCount As Integer = pRow
         Dim lLinked As Boolean = chkIncludeLinkInfo.Checked
 
         For Each Band As cBand In pBands.BandList
             With Band
-                ' Adds pRow + 1 for every band, not 1. With pRow 4 and two sub-bands without
-                ' tasks, lCount becomes 5 and then 10.
-                lCount += pRow + 1
+                ' Starts from pRow and adds 1 for every band. With pRow 4 and two sub-bands without
+                ' tasks, lCount becomes 5 and then 6.
+                lCount += 1
                 If .MspUniqueID = 0 Then
                     pStream.Write(.ID & "," & Format((.ID + 900000), "0") & ",""" & .Name & """,")
                 Else
                     pStream.Write(.ID & "," & Format(.MspUniqueID, "0") & ",""" & .Name & """,")
                 End If
-                pStream.Write(.ID & "," & .ChartRow.ID & ",")
+                pStream.Write(" ," & .ID & "," & .ChartRow.ID & ",")
 
                 pStream.Write(DateToText(.SpanStart) & "," & DateToText(.SpanEnd) & ",")
 
@@ -529,12 +528,10 @@ Partial Public Class frmTableAccountingBands
                 pStream.Write(" ,") 'TargetFinish 
                 pStream.Write(" ,") 'TargetAccrualDate
                 pStream.Write(" ,") 'CustomStart
-                pStream.Write(" ,") 'CustomFinish
                 pStream.Write(" , ,") 'TargetBudget
                 pStream.Write(" , ,") 'AuthorizedWork
                 pStream.Write(" , ,") 'Actual Cost
                 pStream.Write(" , ,") 'EarnedValue
-                pStream.Write(" , ,") 'PlannedValue
                 pStream.Write(" ,") 'BandTitle
                 pStream.Write(" ,") 'PercentComplete
                 pStream.Write(" ,") 'SpreadMethod
@@ -556,15 +553,6 @@ Partial Public Class frmTableAccountingBands
                     pStream.Write("No,")
                 End If
                 pStream.Write("""" & .Properties.ToString & """,")
-                pStream.Write(" ,") 'PlannedStart,
-                pStream.Write(" ,") 'PlannedFinish,
-                pStream.Write(.MspOutlineLevel & ",") 'OutlineLevel,
-                pStream.Write(.MspOutlineNumber & ",") 'OutlineNumber,
-                pStream.Write(" ,") 'PredecessorID,
-                pStream.Write(" ,") 'PredecessorLink(string),
-                pStream.Write(" ,") 'PredecessorType,
-                pStream.WriteLine("None") 'ConstraintType
-
                 If .ResourceAssignments.Count > 0 Then
 
                     Dim i = 0
@@ -583,6 +571,13 @@ Partial Public Class frmTableAccountingBands
                 Else
                     pStream.Write(",")
                 End If
+                pStream.Write(" ,") 'CalendarID,
+                pStream.Write(.MspOutlineLevel & ",") 'OutlineLevel,
+                pStream.Write(.MspOutlineNumber & ",") 'OutlineNumber,
+                pStream.Write(" ,") 'PlannedValue,
+                pStream.Write(" ,") 'EarnedValue,
+                pStream.Write(" ,") 'ActualCost,
+                pStream.WriteLine("None,,,,,,") 'AccrualMethod, Code1-Code6
 
                 Call WriteTasks(Band.Tasks, pStream, lCount)
                 lCount += Band.Tasks.Count

@@ -211,14 +211,14 @@ Public Class frmTableTasks
                 Dim lCurRow As Integer
 
                 lCurRow = WriteBands(mProject.Bands, lStreamWriter)
+                lStreamWriter.Close()
+                MessageBox.Show("Activities saved to " & lFullPath)
 
             Catch ex As Exception
                 MessageBox.Show(ex.ToString())
             Finally
                 If Not lStreamWriter Is Nothing Then
                     lStreamWriter.Close()
-                    ' Shown whenever the writer was opened, after it has been closed.
-                    MessageBox.Show("Activities saved to " & lFullPath)
                 End If
             End Try
         End If
@@ -231,8 +231,8 @@ Public Class frmTableTasks
         For Each lBand As cBand In pBands.BandList
             With lBand
                 lCurRow += 1
-                ' Only bands without a parent get a row here. Sub-bands of every band in the list
-                ' are still passed to WriteSubBands.
+                ' Only bands without a parent get a row here. Their sub-bands are written by
+                ' WriteSubBands, which recurses through the whole subtree.
                 If .ParentBand Is Nothing Then
                     ' A band with no MspUniqueID gets a generated UniqueID of Id + 900000, e.g.
                     ' band 12 is written as 900012.
@@ -243,7 +243,7 @@ Public Class frmTableTasks
                     Else
                         pStream.Write(.Id & ","c & Format(.MspUniqueID, "0") & ","c & """" & .Name & """" & ","c)
                     End If
-                    pStream.Write(.Id & ","c & .ChartRow.ID & ","c)
+                    pStream.Write(" "c & ","c & .Id & ","c & .ChartRow.ID & ","c) 'ActivityID, BandID, RowID
                     pStream.Write(DateToText(.SpanStart) & ","c & DateToText(.SpanEnd) & ","c)
                     pStream.Write(" "c & ","c)  'DurationDays
                     pStream.Write(" "c & ","c) 'DurationType
@@ -281,14 +281,14 @@ Public Class frmTableTasks
                     pStream.Write(" "c & ","c) 'PlannedValue
                     pStream.Write(" "c & ","c) 'EarnedValue
                     pStream.Write(" "c & ","c) 'ActualCost
-                    ' Ends the band row with None. Band rows carry no search-code fields.
-                    pStream.WriteLine("None")
+                    ' Ends the band row with None and leaves the search-code fields empty.
+                    pStream.WriteLine("None,,,,,,") 'AccrualMethod, Code1-Code6
 
                     ' The band's own activities follow directly after its row.
                     WriteTasks(.Tasks, pStream, lCurRow)
                     lCurRow += .Tasks.Count
                 End If
-                If .SubBands.Count > 0 Then
+                If .ParentBand Is Nothing AndAlso .SubBands.Count > 0 Then
                     ' Recurses into nested bands, so each sub-band row is followed by its
                     ' activities and then its own sub-bands.
                     WriteSubBands(.SubBands, pStream, lCurRow)
@@ -310,7 +310,7 @@ Public Class frmTableTasks
                 Else
                     pStream.Write(.Id & ","c & Format(.MspUniqueID, "0") & ","c & """" & .Name & """" & ","c)
                 End If
-                pStream.Write(.Id & ","c & .ChartRow.ID & ","c)
+                pStream.Write(" "c & ","c & .Id & ","c & .ChartRow.ID & ","c) 'ActivityID, BandID, RowID
                 pStream.Write(DateToText(.SpanStart) & ","c & DateToText(.SpanEnd) & ","c)
                 pStream.Write(" "c & ","c)  'DurationDays
                 pStream.Write(" "c & ","c) 'DurationType
@@ -349,7 +349,7 @@ Public Class frmTableTasks
                 pStream.Write(" "c & ","c) 'PlannedValue
                 pStream.Write(" "c & ","c) 'EarnedValue
                 pStream.Write(" "c & ","c) 'ActualCost
-                pStream.WriteLine("None")
+                pStream.WriteLine("None,,,,,,") 'AccrualMethod, Code1-Code6
 
                 WriteTasks(.Tasks, pStream, lCurRow)
                 lCurRow += .Tasks.Count

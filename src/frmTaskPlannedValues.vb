@@ -53,6 +53,12 @@ Public Class frmTaskPlannedValues
     ''' Runs on every close path, including the window's own close box.
     ''' </summary>
     Private Sub frmTaskPlannedValues_FormClosing(sender As System.Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        If bNeedToBeSaved AndAlso Not mTask Is Nothing Then
+            If MsgBox("Save Changes for Task:" & mTask.ID.ToString & "-" & mTask.Name, MsgBoxStyle.Question + MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
+                Call SaveTaskPlannedValues()
+            End If
+            bNeedToBeSaved = False
+        End If
         Call SaveDialogSettingsToFile(Me)
     End Sub
 
@@ -175,7 +181,7 @@ Public Class frmTaskPlannedValues
     End Sub
     Private Sub dgvPlannedValues_ColumnAdded(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewColumnEventArgs) Handles dgvPlannedValues.ColumnAdded
         If e.Column.Name = "PlannedValueDate" Then
-            Dim pStyle As DataGridViewCellStyle = e.Column.InheritedStyle
+            Dim pStyle As DataGridViewCellStyle = e.Column.DefaultCellStyle
             pStyle.Format = "d"
         End If
     End Sub
@@ -316,12 +322,12 @@ Public Class frmTaskPlannedValues
                 If Not .IsNewRow AndAlso (mNewRow Is Nothing OrElse Not CType(.DataBoundItem, DataRowView).Row Is mNewRow) Then
                     mPlannedValue = New cPlannedValue
                     mPlannedValue.ID = .Cells("PlannedValueID").Value
-                    mPlannedValue.PlannedValue = .Cells("PlannedValue").Value
-                    mPlannedValue.ValueDate = .Cells("PlannedValueDate").Value
-                    mPlannedValue.InvoiceNumber = .Cells("InvoiceNumber").Value
-                    mPlannedValue.AccountNumber = .Cells("AccountNumber").Value
+                    If Not TypeOf .Cells("PlannedValue").Value Is DBNull Then mPlannedValue.PlannedValue = .Cells("PlannedValue").Value
+                    If Not TypeOf .Cells("PlannedValueDate").Value Is DBNull Then mPlannedValue.ValueDate = .Cells("PlannedValueDate").Value
+                    mPlannedValue.InvoiceNumber = Convert.ToString(.Cells("InvoiceNumber").Value)
+                    mPlannedValue.AccountNumber = Convert.ToString(.Cells("AccountNumber").Value)
                     mPlannedValue.EditDate = .Cells("EditDate").Value
-                    mPlannedValue.EditedBy = .Cells("EditedBy").Value
+                    mPlannedValue.EditedBy = Convert.ToString(.Cells("EditedBy").Value)
                     Dim pCell As DataGridViewCell = .Cells("Description")
                     ' An empty Description cell holds DBNull and is stored as Nothing.
                     If TypeOf pCell.Value Is DBNull Then

@@ -930,4 +930,200 @@ Public Class FormsJobsTests
 
 #End Region
 
+#Region " Search results on the chart "
+
+    ''' <summary>
+    ''' Search > Activities by Name, Select, once with all fragments and then with any fragment:
+    ''' each search's matches join the search selection, so the second search adds to the first.
+    ''' </summary>
+    <Fact>
+    Public Sub SearchesByNameAddTheirMatchesToTheSearchSelection()
+        Dim lMainBefore As frmMain = MainModule.ofMain
+        Dim lProjectBefore As cDalreliaProject = MainModule.CasProj
+        Dim lChart As frmChart = NewChartFromFileNew()
+        Dim lProject As cDalreliaProject = lChart.Project
+        Try
+            lProject.ChartRows.AddRows(8)
+            Dim lBand As cBand = lProject.Bands.FirstBand
+            AddTask(lProject, lBand, "Pour Slab L2", #3/2/2026#, #3/6/2026#, 3)
+            AddTask(lProject, lBand, "Pour Wall", #3/9/2026#, #3/13/2026#, 4)
+            AddTask(lProject, lBand, "Slab Edge", #3/16/2026#, #3/20/2026#, 5)
+            AddTask(lProject, lBand, "Roof", #3/23/2026#, #3/27/2026#, 6)
+
+            Dim lSearch As New frmSearchActivitiesByName(lProject.Tasks, lChart.SelectedTasks, lProject)
+            mForms.Add(lSearch)
+            lSearch.Show()
+            lSearch.rbnSelectActivities.Checked = True
+            lSearch.rbnActivityNameContainingAll.Checked = True
+            lSearch.txtName1.Text = "slab"
+            lSearch.btnSearch.PerformClick()
+            lSearch.rbnActivityNameContainingAny.Checked = True
+            lSearch.txtName1.Text = "roof"
+            lSearch.btnSearch.PerformClick()
+
+            Assert.Equal("Pour Slab L2,Roof,Slab Edge", Names(lProject.Tasks.SearchSelected()))
+            Assert.Equal("Pour Slab L2,Roof,Slab Edge", Names(lChart.SelectedTasks))
+        Finally
+            MainModule.ofMain = lMainBefore
+            MainModule.CasProj = lProjectBefore
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Search > Search All, activity number tab: a start number too long for a whole number opens
+    ''' the range like a blank start, and the search runs.
+    ''' </summary>
+    <Fact>
+    Public Sub SearchAllTakesAStartNumberBeyondTheLongRangeAsABlankStart()
+        Dim lMainBefore As frmMain = MainModule.ofMain
+        Dim lProjectBefore As cDalreliaProject = MainModule.CasProj
+        Dim lChart As frmChart = NewChartFromFileNew()
+        Dim lProject As cDalreliaProject = lChart.Project
+        Try
+            lProject.ChartRows.AddRows(8)
+            Dim lBand As cBand = lProject.Bands.FirstBand
+            AddTask(lProject, lBand, "Survey", #3/2/2026#, #3/6/2026#, 3)
+            AddTask(lProject, lBand, "Design", #3/9/2026#, #3/13/2026#, 4)
+
+            Dim lSearch As New frmSearchAll(lProject, lProject.Bands, lProject.Tasks, lChart.SelectedTasks)
+            mForms.Add(lSearch)
+            lSearch.Show()
+            lSearch.tabcontrolSearchAll.SelectedIndex = 0
+            lSearch.rbnActivityNumberSearchSourceAll.Checked = True
+            lSearch.rbnActivityNumberResultSelect.Checked = True
+            lSearch.txtActivityNumber.Text = ""
+            lSearch.txtActivityNumberStartRange.Text = "99999999999999999999"
+            lSearch.txtActivityNumberEndRange.Text = ""
+            lSearch.btnAdd.PerformClick()
+            lSearch.btnSearch.PerformClick()
+
+            Assert.Equal("Design,Survey", Names(lChart.SelectedTasks))
+            Assert.Equal("2 Activities Found", lSearch.lblActivitiesFound.Text)
+        Finally
+            MainModule.ofMain = lMainBefore
+            MainModule.CasProj = lProjectBefore
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Search > Search All, activity code tab, containing any, searching the current selection: an
+    ''' activity that has the code as its second code is found, and the selection being searched
+    ''' stays as it was.
+    ''' </summary>
+    <Fact>
+    Public Sub SearchAllFindsASecondCodeInTheSelectionWithoutChangingIt()
+        Dim lMainBefore As frmMain = MainModule.ofMain
+        Dim lProjectBefore As cDalreliaProject = MainModule.CasProj
+        Dim lChart As frmChart = NewChartFromFileNew()
+        Dim lProject As cDalreliaProject = lChart.Project
+        Try
+            lProject.ChartRows.AddRows(8)
+            Dim lBand As cBand = lProject.Bands.FirstBand
+            Dim lArea As New cActivitySearchCode(lProject, "Area", "North", "")
+            lArea.ID = 7
+            Dim lPhase As New cActivitySearchCode(lProject, "Phase", "One", "")
+            lPhase.ID = 8
+            Dim lSurvey As cTask = AddTask(lProject, lBand, "Survey", #3/2/2026#, #3/6/2026#, 3)
+            lSurvey.TaskSearchCode1 = lPhase
+            lSurvey.TaskSearchCode2 = lArea
+            Dim lDesign As cTask = AddTask(lProject, lBand, "Design", #3/9/2026#, #3/13/2026#, 4)
+            lDesign.TaskSearchCode1 = lPhase
+
+            Dim lSelected As colTasks = lChart.SelectedTasks
+            lSelected.Add(lSurvey, False)
+            lSelected.Add(lDesign, False)
+            Dim lSearch As New frmSearchAll(lProject, lProject.Bands, lProject.Tasks, lSelected)
+            mForms.Add(lSearch)
+
+            Dim lFound As colTasks = lSearch.ActivitiesWithSearchCodeContaining(Nothing, lSelected, lSelected, 7, 0, 0, 0, 0, 0)
+
+            Assert.Equal("Survey", Names(lFound))
+            Assert.Equal("Design,Survey", Names(lSelected))
+        Finally
+            MainModule.ofMain = lMainBefore
+            MainModule.CasProj = lProjectBefore
+        End Try
+    End Sub
+
+#End Region
+
+#Region " Activity CSV "
+
+    ''' <summary>
+    ''' A project with band Design, its sub-band Walls and Walls' sub-band Doors, one activity in
+    ''' each.
+    ''' </summary>
+    Private Shared Function NestedBandsProject() As cDalreliaProject
+        Dim lProject As cDalreliaProject = NewProject()
+        Dim lDesign As cBand = AddBand(lProject, "Design", 1, #3/2/2026#)
+        Dim lWalls As cBand = AddBand(lProject, "Walls", 3, #3/9/2026#)
+        Dim lDoors As cBand = AddBand(lProject, "Doors", 5, #3/16/2026#)
+        lWalls.ChangeToSubBandofParentBand(lDesign)
+        lDoors.ChangeToSubBandofParentBand(lWalls)
+        AddTask(lProject, lDesign, "Survey", #3/2/2026#, #3/6/2026#, 2)
+        AddTask(lProject, lWalls, "Brick", #3/9/2026#, #3/13/2026#, 4)
+        AddTask(lProject, lDoors, "Hang", #3/16/2026#, #3/20/2026#, 6)
+        Return lProject
+    End Function
+
+    ''' <summary>
+    ''' The fields of each line pWrite writes after pHeader, read as a CSV reader reads them.
+    ''' </summary>
+    Private Shared Function CsvLines(ByVal pHeader As Action(Of IO.StreamWriter), ByVal pWrite As Action(Of IO.StreamWriter)) As List(Of String())
+        Dim lStream As New IO.MemoryStream
+        Dim lWriter As New IO.StreamWriter(lStream)
+        pHeader(lWriter)
+        pWrite(lWriter)
+        lWriter.Flush()
+        lStream.Position = 0
+        Dim lLines As New List(Of String())
+        Using lParser As New Microsoft.VisualBasic.FileIO.TextFieldParser(lStream)
+            lParser.SetDelimiters(",")
+            While Not lParser.EndOfData
+                lLines.Add(lParser.ReadFields())
+            End While
+        End Using
+        Return lLines
+    End Function
+
+    ''' <summary>
+    ''' Save CSV of the Cost Accounting, Activities, Activities Impacted and Band Earned Value
+    ''' tables, for bands three levels deep: each band and activity is written once, each line has a
+    ''' field under each heading, and a band's ID is under BandID.
+    ''' </summary>
+    <Fact>
+    Public Sub TheActivitiesCsvWritesEachBandOnceWithItsFieldsUnderTheHeadings()
+        Dim lProject As cDalreliaProject = NestedBandsProject()
+        Dim lAccounting As New frmTableAccounting(lProject, lProject.Tasks)
+        mForms.Add(lAccounting)
+        Dim lActivities As New frmTableTasks(lProject, lProject.Tasks)
+        mForms.Add(lActivities)
+        Dim lImpacted As New frmTableTasksImpacted(lProject, lProject.Tasks, eDataSetTableType.Impacted)
+        mForms.Add(lImpacted)
+        Dim lEarnedValue As New frmTableAccountingBands(lProject, lProject.Tasks)
+        mForms.Add(lEarnedValue)
+
+        Dim lFiles As New List(Of List(Of String()))
+        lFiles.Add(CsvLines(AddressOf lAccounting.WriteTaskHeader, Sub(w) lAccounting.WriteBands(lProject.Bands, w)))
+        lFiles.Add(CsvLines(AddressOf lActivities.WriteTaskHeader, Sub(w) lActivities.WriteBands(lProject.Bands, w)))
+        lFiles.Add(CsvLines(AddressOf lImpacted.WriteTaskHeader, Sub(w) lImpacted.WriteBands(lProject.Bands, w)))
+        lFiles.Add(CsvLines(AddressOf lEarnedValue.WriteTaskHeader, Sub(w) lEarnedValue.WriteBands(lProject.Bands, w)))
+
+        For Each lLines As List(Of String()) In lFiles
+            Dim lHeader As String() = lLines(0)
+            Assert.Equal(47, lHeader.Length)
+            Assert.Equal({"Design", "Survey", "Walls", "Brick", "Doors", "Hang"}, lLines.Skip(1).Select(Function(f) f(2)).ToArray())
+            For Each lFields As String() In lLines
+                Assert.Equal(lHeader.Length, lFields.Length)
+            Next
+            For Each lBand As cBand In lProject.Bands.BandList
+                Dim lLine As String() = lLines.Single(Function(f) f(2) = lBand.Name)
+                Assert.Equal(lBand.ID.ToString, lLine(Array.IndexOf(lHeader, "BandID")))
+                Assert.Equal("None", lLine(Array.IndexOf(lHeader, "AccrualMethod")))
+            Next
+        Next
+    End Sub
+
+#End Region
+
 End Class

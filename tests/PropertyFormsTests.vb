@@ -5,8 +5,9 @@ Imports System.Reflection
 ''' The property forms on a project with a chart, one band and two activities: the cost values
 ''' window (frmAccountingCost3), the band properties (frmPropertiesBand), the class properties
 ''' (frmTaskClass), the P3 XML map (frmImportP3Map), the activity details (frmTask3) and the
-''' note, image and milestone properties the chart opens. Each form is shown, edited through its
-''' controls' own events and its edits are read back from the project.
+''' note, image and milestone properties the chart opens, and the work time dialog
+''' (frmWorkTimeBlock2). Each form is shown, edited through its controls' own events and its
+''' edits are read back from the project.
 ''' </summary>
 Public Class PropertyFormsTests
     Implements IDisposable
@@ -588,6 +589,251 @@ Public Class PropertyFormsTests
         Finally
             lForm.Close()
         End Try
+    End Sub
+
+#End Region
+
+#Region " Accounting and calendar properties (frmPropertiesAccounting, frmPropertiesCalendar) "
+
+    <Fact>
+    Public Sub TheAccountingDialogAsksOnlyAfterAnEditAndNoKeepsItOpen()
+        Dim lAccounting As cPropertiesAccounting = mProject.ProjSpan.PropertiesAccounting
+        ' The planned line is drawn by default; loading its check box is no edit, so Cancel asks nothing.
+        Dim lForm As New frmPropertiesAccounting(mProject, lAccounting)
+        lForm.Show()
+        Application.DoEvents()
+        Assert.Empty(AnsweringMessageBoxes(Sub() lForm.btnCancel.PerformClick()))
+        lForm.Dispose()
+
+        ' Shown modally, as the chart does: Cancel after an edit answered No keeps the dialog open,
+        ' answered Yes closes it. Each step runs from the dialog's own message loop.
+        Dim lAsked As New List(Of String)
+        Dim lOpenAfterNo As Boolean = False
+        Dim lTicks As Integer = 0
+        Dim lResult As DialogResult
+        lForm = New frmPropertiesAccounting(mProject, lAccounting)
+        Using lTimer As New System.Windows.Forms.Timer()
+            lTimer.Interval = 50
+            ' The check waits for a second tick: the dialog's loop ends after the first one when
+            ' the No answer has left the dialog closing.
+            AddHandler lTimer.Tick,
+                Sub()
+                    lTicks += 1
+                    If lTicks < 2 Then Return
+                    lTimer.Stop()
+                    lOpenAfterNo = lForm.Visible
+                    lAsked.AddRange(AnsweringMessageBoxes(Sub() lForm.btnCancel.PerformClick(), "Yes"))
+                End Sub
+            AddHandler lForm.Shown,
+                Sub() lForm.BeginInvoke(New Action(
+                    Sub()
+                        lForm.chkIncludeEarned.Checked = Not lForm.chkIncludeEarned.Checked
+                        lAsked.AddRange(AnsweringMessageBoxes(Sub() lForm.btnCancel.PerformClick(), "No"))
+                        lTimer.Start()
+                    End Sub))
+            lResult = lForm.ShowDialog()
+            lTimer.Stop()
+        End Using
+        lForm.Dispose()
+        Assert.True(lOpenAfterNo)
+        Assert.Equal(2, lAsked.Count)
+        Assert.Equal(DialogResult.Cancel, lResult)
+    End Sub
+
+    <Fact>
+    Public Sub DeletingTheDisplayedCalendarDisplaysTheFirstCalendarAgain()
+        Dim lFirst As cCalendar = mProject.ProjSpan.Calendars.FirstCalendar
+        With mProject.ProjSpan
+            Dim lSecond As cCalendar = .AddCalendar(2, "Second", .NoWorkDays.Clone)
+            .SetHolidaysForCalendar(lSecond)
+            .SetWorkDaysForCalendar(lSecond)
+            .InitializeCalendarDays(mProject)
+        End With
+        Dim lForm As New frmPropertiesCalendar(mProject)
+        lForm.Show()
+        Application.DoEvents()
+        Try
+            lForm.cboCalendarID.SelectedIndex = 1
+            lForm.chkDisplayedCalendar.Checked = True
+            Assert.Equal(1, mProject.mDisplayedCalendarZID)
+            AnsweringMessageBoxes(Sub() lForm.btnDelete.PerformClick())
+        Finally
+            lForm.Dispose()
+        End Try
+
+        Assert.Equal(1, mProject.ProjSpan.Calendars.Count)
+        Assert.Equal(0, mProject.mDisplayedCalendarZID)
+        Assert.Same(lFirst, mChart.mSelectedCalendar)
+    End Sub
+
+#End Region
+
+#Region " Refused durations (frmTask3), milestone reset (frmPropertiesMilestone) "
+
+    <Fact>
+    Public Sub ActivityDetailsRefuseAPercentOfNoNumberAndARemainingDurationOfNoNumber()
+        Dim lForm As frmTask3 = ShowActivityDetails(mTaskA)
+        Try
+            Assert.False(Enter(lForm.txtDurationComplete, "abc%"))
+            Assert.False(Enter(lForm.txtDurationRemaining, "abc"))
+        Finally
+            lForm.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub AMilestoneEditedAfterResetAndCancelledLeavesTheClassDefaultAsItWas()
+        Dim lMilestone As New cTask(mProject, mProject.DefaultTaskProperties, 0, "M", #3/20/2026#, #3/20/2026#, True)
+        mProject.Tasks.Add(lMilestone, False)
+        mBand.AddTaskToBandAndRow(lMilestone, mProject.ChartRows, True, 0, False)
+        Dim lDefault As cPropertiesMileStone = lMilestone.Properties.MileStoneDefault
+        Dim lHeight As Single = lDefault.HeightInches
+        Dim lDialog As New frmPropertiesMilestone(mProject, lMilestone, mChart, mProject.ProjSpan)
+        WithDialog(Of frmPropertiesMilestone)(Sub() lDialog.ShowDialog(),
+                                              Sub(d)
+                                                  d.btnReset.PerformClick()
+                                                  d.nudMileStoneHeight.Value = If(lHeight = 0.5F, 0.4D, 0.5D)
+                                                  d.btnCancel.PerformClick()
+                                              End Sub)
+        Assert.Equal(lHeight, lDefault.HeightInches)
+    End Sub
+
+#End Region
+
+#Region " Work times (frmWorkTimeBlock2) "
+
+    ''' <summary>
+    ''' In the work time dialog a new block is set to 13:59-14:00 with its spinners; the up arrow
+    ''' of the start minute, at its top of 59, would roll the start onto the end. The block keeps
+    ''' its minute of work, and the end hour spinner still moves the end afterwards.
+    ''' </summary>
+    <Fact>
+    Public Sub AStartMinuteRolledUpOntoTheEndOfItsWorkTimeBlockIsRefused()
+        Dim lForm As New frmWorkTimeBlock2(New colWorkDayTimes)
+        Try
+            lForm.Show()
+            Application.DoEvents()
+            lForm.btnNewTimeBlock.PerformClick()
+            Dim lBlock As cWorkTimeBlock = lForm.WorkTimes.WorkTimeList.Single(Function(b) b.Selected)
+            lForm.nudWtbEndMin.Value = 0
+            Raise(lForm.nudWtbEndMin, "OnClick")
+            lForm.nudWtbStartHr.Value = 13
+            lForm.nudWtbStartMin.Value = 59
+            Raise(lForm.nudWtbStartMin, "OnClick")
+            Assert.Equal(New TimeSpan(13, 59, 0), lBlock.StartTimeSpan)
+            Assert.Equal(New TimeSpan(14, 0, 0), lBlock.EndTimeSpan)
+
+            lForm.nudWtbStartMin.UpButton()
+            Raise(lForm.nudWtbStartMin, "OnClick")
+            Assert.Equal(New TimeSpan(13, 59, 0), lBlock.StartTimeSpan)
+
+            lForm.nudWtbEndHr.Value = 16
+            Assert.Equal(New TimeSpan(16, 0, 0), lBlock.EndTimeSpan)
+        Finally
+            lForm.Dispose()
+        End Try
+    End Sub
+
+#End Region
+
+#Region " Cost tables closed by the window's close box "
+
+    <Fact>
+    Public Sub ACostTypedInTheBandsActualCostTableIsSavedWhenTheTableIsClosedByItsCloseBoxAndYesIsAnswered()
+        Dim lForm As New frmAccountingCost3(mProject, mBand)
+        lForm.Show()
+        lForm.DisplayBand(mBand, True)
+        Application.DoEvents()
+        Try
+            WithDialog(Of frmTaskActualCosts)(Sub() lForm.btnBandActualCostTable.PerformClick(),
+                                              Sub(d)
+                                                  Try
+                                                      With d.dgvActualCosts
+                                                          .CurrentCell = .Rows(.NewRowIndex).Cells("ActualCost")
+                                                          .CurrentCell = .CurrentRow.Cells("ActualCost")
+                                                          .BeginEdit(False)
+                                                          .EditingControl.Text = "250"
+                                                          .EndEdit()
+                                                          Application.DoEvents()
+                                                      End With
+                                                  Finally
+                                                      ' The save question is answered Yes by WithDialog.
+                                                      d.Close()
+                                                  End Try
+                                              End Sub)
+            Assert.Equal(1, mBand.ActualCosts.Count)
+            Assert.Equal(250.0F, mBand.ActualBandCost)
+        Finally
+            lForm.Close()
+        End Try
+    End Sub
+
+#End Region
+
+#Region " Invalid dates dialog (frmTaskInvalidGetData) "
+
+    <Fact>
+    Public Sub AnUnreadableFinishInTheInvalidDatesDialogFallsFiveDaysAfterTheStartTyped()
+        Dim lDialog As New frmTaskInvalidGetData(mProject, mTaskA)
+        Try
+            lDialog.txtScheduledStart.Text = CStr(#4/20/2026#)
+            lDialog.txtScheduledFinish.Text = "?"
+            Raise(lDialog.OK_Button, "OnClick")
+            Assert.Equal(#4/20/2026#, mTaskA.Start)
+            Assert.Equal(#4/25/2026#, mTaskA.Finish.Date)
+        Finally
+            lDialog.Dispose()
+        End Try
+    End Sub
+
+#End Region
+
+#Region " Search codes (frmTaskSearchCodes) "
+
+    <Fact>
+    Public Sub ASearchCodeChosenForAnActivityIsKeptWhenTheWindowIsClosedByItsCloseBox()
+        Dim lCode As New cActivitySearchCode(mProject, "Phase", "P1", "First phase")
+        lCode = mProject.ActivityCodes.Add(lCode)
+        Dim lForm As New frmTaskSearchCodes(mProject, mTaskA)
+        Try
+            lForm.Show()
+            Application.DoEvents()
+            lForm.cboSearchCode1.SelectedItem = lCode
+            Raise(lForm.cboSearchCode1, "OnClick")
+            lForm.Close()
+            Assert.Same(lCode, mTaskA.TaskSearchCode1)
+        Finally
+            lForm.Dispose()
+        End Try
+    End Sub
+
+#End Region
+
+#Region " Invalid dates dialog closed by its close box "
+
+    <Fact>
+    Public Sub TheInvalidDatesDialogClosesByItsCloseBoxWhileItsStartBoxHoldsAStartAfterTheFinish()
+        Dim lResult As DialogResult = DialogResult.None
+        Dim lClosed As Boolean = False
+        Dim lDialog As New frmTaskInvalidGetData(mProject, mTaskA)
+        WithDialog(Of frmTaskInvalidGetData)(Sub() lResult = lDialog.ShowDialog(),
+                                             Sub(d)
+                                                 d.txtScheduledStart.Focus()
+                                                 d.txtScheduledStart.Text = CStr(#4/20/2026#)
+                                                 ' Refused: the start is after the finish, so focus stays in the box.
+                                                 d.txtScheduledFinish.Focus()
+                                                 ' The close box sends the same close as Close.
+                                                 d.Close()
+                                                 Application.DoEvents()
+                                                 lClosed = Not d.Visible
+                                                 If Not lClosed Then
+                                                     d.txtScheduledStart.Text = CStr(#3/9/2026#)
+                                                     d.Close()
+                                                 End If
+                                             End Sub)
+        Assert.True(lClosed)
+        Assert.Equal(DialogResult.Cancel, lResult)
+        Assert.Equal(#3/9/2026#, mTaskA.Start)
     End Sub
 
 #End Region

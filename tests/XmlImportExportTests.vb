@@ -467,4 +467,140 @@ Public Class XmlImportExportTests
         Assert.Equal({"Pour>Roof FinishToStart 0"}, LinkList(lImported))
     End Sub
 
+    <Fact>
+    Public Sub AP6RelationshipWithoutLagIsSkippedAndTheOtherLinksAreKept()
+        Dim lSaved As cDalreliaProject = MakeProject()
+        Dim lFile As String = WriteFile("Clinic62.xml", Sub(w) moduleP6Export.WriteDalreliaProjectAsP6XML(lSaved, w, "http://schemas.primavera.com/2008/API/6.2/prmbo"))
+        Dim lDoc As XDocument = XDocument.Load(lFile)
+        Dim lNs As XNamespace = "http://schemas.primavera.com/2008/API/6.2/prmbo"
+        Dim lFrameId As String = lDoc.Descendants(lNs + "Activity").Single(Function(t) t.Element(lNs + "Name").Value = "Frame").Element(lNs + "ObjectId").Value
+        Dim lToFrame As XElement = lDoc.Descendants(lNs + "Relationship").Single(Function(r) r.Element(lNs + "SuccessorActivityObjectId").Value = lFrameId)
+        lToFrame.Element(lNs + "Lag").Remove()
+        lDoc.Save(lFile)
+
+        Dim lMap As New cP6v2ImportMap
+        lMap.UseWbsForActivityBands = True
+        lMap.P6SuccessorIncludeRelationships = True
+        lMap.P6SuccessorsXMLDataLocation = eP6XMLDataLocation.EmbeddedInActivitiesXMLFile
+        lMap.P6CodeIncludeActivityCodes = False
+        Dim lImported As cDalreliaProject = RunImport(Sub() moduleP6.OpenP6v2XMLFile(lFile, lMap))
+
+        Assert.NotNull(lImported)
+        Assert.Equal(4, lImported.Tasks.Count)
+        Assert.Equal({"Drawings>Foundations FinishToStart 480", "Survey>Drawings FinishToStart 0"}, LinkList(lImported))
+    End Sub
+
+    <Fact>
+    Public Sub AP6FileGroupedOnlyAtLevelFiveGetsABandPerName()
+        Dim lFile As String = WriteFile("Clinic62.xml", Sub(w) moduleP6Export.WriteDalreliaProjectAsP6XML(MakeProject(), w, "http://schemas.primavera.com/2008/API/6.2/prmbo"))
+        Dim lMap As New cP6v2ImportMap
+        lMap.UseWbsForActivityBands = False
+        lMap.UseCustomBandGroups = True
+        lMap.GroupLevel1 = eP6GroupItem.None
+        lMap.GroupLevel2 = eP6GroupItem.None
+        lMap.GroupLevel3 = eP6GroupItem.None
+        lMap.GroupLevel4 = eP6GroupItem.None
+        lMap.GroupLevel5 = eP6GroupItem.ActivityDescription
+        lMap.GroupDescriptionCharacters = 3
+        lMap.GroupLevel6 = eP6GroupItem.None
+        lMap.P6SuccessorIncludeRelationships = False
+        lMap.P6CodeIncludeActivityCodes = False
+        Dim lImported As cDalreliaProject = RunImport(Sub() moduleP6.OpenP6v2XMLFile(lFile, lMap))
+
+        Assert.NotNull(lImported)
+        Assert.Equal({"Dra", "Fou", "Fra", "Sur"}, lImported.Tasks.TaskList.Select(Function(t) t.Band.Name).OrderBy(Function(n) n).ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub AP6v7RelationshipWithAnEmptyPredecessorAddsNoLinkOfItsOwn()
+        Dim lSaved As cDalreliaProject = MakeProject()
+        Dim lFile As String = WriteFile("Clinic7.xml", Sub(w) moduleP6Export.WriteDalreliaProjectAsP6XML(lSaved, w, "http://xmlns.oracle.com/Primavera/P6/V7/API/BusinessObjects"))
+        Dim lDoc As XDocument = XDocument.Load(lFile)
+        Dim lNs As XNamespace = "http://xmlns.oracle.com/Primavera/P6/V7/API/BusinessObjects"
+        Dim lFrameId As String = lDoc.Descendants(lNs + "Activity").Single(Function(t) t.Element(lNs + "Name").Value = "Frame").Element(lNs + "ObjectId").Value
+        Dim lToFrame As XElement = lDoc.Descendants(lNs + "Relationship").Single(Function(r) r.Element(lNs + "SuccessorActivityObjectId").Value = lFrameId)
+        lToFrame.Element(lNs + "PredecessorActivityObjectId").Value = ""
+        lDoc.Save(lFile)
+
+        Dim lMap As New cP6v7ImportMap
+        lMap.UseWbsForActivityBands = True
+        lMap.P6SuccessorIncludeRelationships = True
+        lMap.P6SuccessorsXMLDataLocation = eP6XMLDataLocation.EmbeddedInActivitiesXMLFile
+        lMap.P6CodeIncludeActivityCodes = False
+        Dim lImported As cDalreliaProject = RunImport(Sub() moduleP6.OpenP6v7XMLFile(lFile, lMap))
+
+        Assert.NotNull(lImported)
+        Assert.Equal({"Drawings>Foundations FinishToStart 480", "Survey>Drawings FinishToStart 0"}, LinkList(lImported))
+    End Sub
+
+    ''' <summary>
+    ''' Each calendar of an MS Project file keeps its own holidays and work week: a second calendar
+    ''' that works on Saturday and has a holiday of its own changes nothing on the first calendar,
+    ''' and the summary counts the holidays of both.
+    ''' </summary>
+    <Fact>
+    Public Sub AnMSProjectCalendarKeepsItsOwnHolidaysAndWorkWeek()
+        Dim lFile As String = WriteFile("Clinic.xml", Sub(w) moduleXML.WriteDalreliaProjectAsXML(MakeProject(), w))
+        Dim lDoc As XDocument = XDocument.Load(lFile)
+        Dim lNs As XNamespace = "http://schemas.microsoft.com/project"
+        lDoc.Root.Element(lNs + "Calendars").Add(
+            New XElement(lNs + "Calendar",
+                New XElement(lNs + "UID", "2"),
+                New XElement(lNs + "Name", "Weekend Crew"),
+                New XElement(lNs + "IsBaseCalendar", "0"),
+                New XElement(lNs + "WeekDays",
+                    New XElement(lNs + "WeekDay", New XElement(lNs + "DayType", "7"), New XElement(lNs + "DayWorking", "1")),
+                    New XElement(lNs + "WeekDay", New XElement(lNs + "DayType", "2"), New XElement(lNs + "DayWorking", "0"))),
+                New XElement(lNs + "Exceptions",
+                    New XElement(lNs + "Exception",
+                        New XElement(lNs + "TimePeriod", New XElement(lNs + "FromDate", "2026-03-16T00:00:00"), New XElement(lNs + "ToDate", "2026-03-16T23:59:00")),
+                        New XElement(lNs + "DayWorking", "0")))))
+        lDoc.Save(lFile)
+
+        Dim lMap As New cMSP07ImportMap
+        lMap.UseWbsForActivityBands = True
+        lMap.PredecessorIncludeRelationships = True
+        Dim lImported As cDalreliaProject = RunImport(Sub() moduleMSProject2007.OpenMSP07XMLFile(lFile, lMap, New frmImportStatus))
+
+        Assert.NotNull(lImported)
+        Dim lFirst As cCalendar = lImported.ProjSpan.Calendars.FirstCalendar
+        Assert.NotNull(lFirst.Holidays(#2/16/2026#))
+        Assert.Null(lFirst.Holidays(#3/16/2026#))
+        Assert.True(lFirst.NoWorkDays("Saturday").NoWork)
+        Assert.NotNull(lImported.ProjSpan.Calendars.ItemNameof("Weekend Crew").Holidays(#3/16/2026#))
+        Assert.Contains(mMessages, Function(m) m.Contains("Holidays:" & vbTab & vbTab & vbTab & "2"))
+    End Sub
+
+    ''' <summary>
+    ''' An MS Project export of a project that has not started yet carries its resource
+    ''' assignments, which the import gives back to the activity, and gives a band's summary task
+    ''' its work days in hours of a work day (8), as the file's MinutesPerDay says.
+    ''' </summary>
+    <Fact>
+    Public Sub AnMSProjectExportBeforeAnyProgressKeepsAssignmentsAndBandWorkHours()
+        Dim lSaved As cDalreliaProject = MakeProject()
+        Dim lFoundations As cTask = lSaved.Tasks.TaskList.Single(Function(t) t.Name = "Foundations")
+        Dim lCrew As cResource = lSaved.Resources.ItemWithResourceName("Crew")
+        Dim lAssignment As New cResourceAssignment(lCrew, lFoundations, eWorkType.WorkAmountFromDuration, 0, eFixedWorkAmountUnits.WorkAmountHours, 1)
+        lFoundations.ResourceAssignments.Add(lAssignment)
+        lCrew.ResourceAssignments.Add(lAssignment)
+        Dim lFile As String = WriteFile("Clinic.xml", Sub(w) moduleXML.WriteDalreliaProjectAsXML(lSaved, w))
+
+        Dim lNs As XNamespace = "http://schemas.microsoft.com/project"
+        Dim lRoot As XElement = XDocument.Load(lFile).Root
+        Assert.Equal("480", lRoot.Element(lNs + "MinutesPerDay").Value)
+        ' Design runs from Monday 12 January to Friday 6 February 2026: 20 work days.
+        Dim lDesign As XElement = lRoot.Descendants(lNs + "Task").Single(Function(t) t.Element(lNs + "Name").Value = "Design")
+        Assert.Equal("PT160H0M0S", lDesign.Element(lNs + "Duration").Value)
+
+        Dim lMap As New cMSP07ImportMap
+        lMap.UseWbsForActivityBands = True
+        lMap.PredecessorIncludeRelationships = True
+        Dim lImported As cDalreliaProject = RunImport(Sub() moduleMSProject2007.OpenMSP07XMLFile(lFile, lMap, New frmImportStatus))
+
+        Assert.NotNull(lImported)
+        Dim lImportedFoundations As cTask = lImported.Tasks.TaskList.Single(Function(t) t.Name = "Foundations")
+        Assert.Equal("Crew", lImportedFoundations.ResourceAssignments.ResourceAssignmentList.Single().Resource.Name)
+    End Sub
+
 End Class
