@@ -333,10 +333,7 @@ Partial Public Class frmChart
                     ' Trailing carriage returns, line feeds and form feeds are cut off because a
                     ' newline may already be in the text when this KeyUp runs. "Pour slab"
                     ' followed by CR LF becomes "Pour slab". Line breaks inside the text are kept.
-                    Dim test, tester As String
-                    test = txtTaskName.Text
-                    tester = test.TrimEnd(uThing)
-                    txtTaskName.Text = tester
+                    txtTaskName.Text = txtTaskName.Text.TrimEnd(uThing)
                     txtTaskName.Visible = False
                     SelectNextControl(txtTaskName, True, True, False, False)
                     pbxChart.Focus()
