@@ -328,12 +328,12 @@ Partial Public Class frmChart
                     Exit Sub
                 Else
                     'carriage return characters and line feeds and form feeds
-                    Dim uThing() As Char = {ControlChars.Cr, ControlChars.Lf, ControlChars.FormFeed}
+                    Dim lineBreakChars() As Char = {ControlChars.Cr, ControlChars.Lf, ControlChars.FormFeed}
 
                     ' Trailing carriage returns, line feeds and form feeds are cut off because a
                     ' newline may already be in the text when this KeyUp runs. "Pour slab"
                     ' followed by CR LF becomes "Pour slab". Line breaks inside the text are kept.
-                    txtTaskName.Text = txtTaskName.Text.TrimEnd(uThing)
+                    txtTaskName.Text = txtTaskName.Text.TrimEnd(lineBreakChars)
                     txtTaskName.Visible = False
                     SelectNextControl(txtTaskName, True, True, False, False)
                     pbxChart.Focus()
