@@ -762,7 +762,7 @@ Partial Public Class frmChart
             ' Mono: SelectionAlignment throws while the caret is on a wrapped line of the first
             ' paragraph (its Document.ParagraphStart reads before line 1); the buttons stay as they are.
         End Try
-        tbRtfColor.BackColor = CType(rtbText.SelectionColor, System.Drawing.Color)
+        tbRtfColor.BackColor = rtbText.SelectionColor
 
     End Sub
 #End Region
