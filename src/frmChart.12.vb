@@ -543,7 +543,7 @@ Partial Public Class frmChart
 
       Dim lRTScale As Single = CSng(mi.Tag)
       If mSelectedTextBox Is Nothing Then Exit Sub
-      Dim oldW As Single = CSng(mSelectedTextBox.Width)
+      Dim oldW As Single = mSelectedTextBox.Width
       Dim newW As Single = lRTScale * oldW
       ' Sizes the editor to the note's width times the chosen scale. For a note 200 wide in an
       ' editor 400 wide at 1.5, Scale = (200 / 400) * 1.5 = 0.75. Control.Scale multiplies the
