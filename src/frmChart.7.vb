@@ -270,7 +270,6 @@ Partial Public Class frmChart
     Private Function GetCalendarDayFromX(ByVal pX As Integer) As cCalendarDay
         Dim tmpDate As Date
         Dim I As Integer
-        Dim tDay As cCalendarDay
         Dim FirstDay As cCalendarDay
         Dim tProjSpan As cProjectSpan
 
@@ -284,8 +283,7 @@ Partial Public Class frmChart
         If FirstDay.SpanDays + I > tProjSpan.TotalSpanDays Then Return Nothing
 
         tmpDate = FirstDay.DayDate
-        tDay = tProjSpan.Day(tmpDate.AddDays(I))
-        Return tDay
+        Return tProjSpan.Day(tmpDate.AddDays(I))
     End Function
 
     Private Sub pbxCalendar_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles pbxCalendar.MouseDown
