@@ -978,7 +978,7 @@ Partial Public Class frmChart
 
    End Sub
 
-   Private Sub mnuViewReportAccountingByQuarterGraph_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuViewReportAccountingByQuarter.Click
+   Private Sub mnuViewReportAccountingByQuarter_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuViewReportAccountingByQuarter.Click
 
       'set the cursor to 'wait'
       Cursor = Cursors.WaitCursor

@@ -17,7 +17,7 @@ Partial Public Class frmChart
 
 #Region " Accounting Reports "
 
-    Private Sub mnuViewReportAccountingByQuarter_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuViewReportAccountingByQuarterGraph.Click
+    Private Sub mnuViewReportAccountingByQuarterGraph_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuViewReportAccountingByQuarterGraph.Click
         Me.Cursor = Cursors.WaitCursor
         ' Assignments are updated before accounting values are set, so the report uses the current
         ' resource assignments.
