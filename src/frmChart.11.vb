@@ -170,7 +170,7 @@ Partial Public Class frmChart
 #End Region
 
 #Region "ChartSelectionKeyListeners"
-    Private Sub GotoToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuViewGoToActivity.Click
+    Private Sub mnuViewGoToActivity_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuViewGoToActivity.Click
         Using ofGotoActivity As New frmGotoActivity
         ofGotoActivity.Text = "Goto Activity #"
         ofGotoActivity.lblGoto.Text = "Activity #:"

@@ -749,7 +749,7 @@ Partial Public Class frmChart
             ofTasksChangeBand.ShowDialog()
         End If
     End Sub
-    Private Sub DurationTypeToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuChartActivityDurationType.Click
+    Private Sub mnuChartActivityDurationType_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuChartActivityDurationType.Click
         If Me.mSelectedTasks.Count > 0 Then
             Dim ofTasksChangeDurationType As New frmTasksChangeDurationType(Me.mSelectedTasks)
             ofTasksChangeDurationType.ShowDialog()

@@ -102,7 +102,7 @@ Partial Public Class frmChart
 
    End Sub
 
-   Private Sub TestReportToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuViewActivityReport.Click
+   Private Sub mnuViewActivityReport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuViewActivityReport.Click
 
       Dim ofRpt As New frmMSRVActivityReport(mProject)
       ofRpt.ShowDialog()
@@ -950,7 +950,7 @@ Partial Public Class frmChart
 
    End Sub
 
-   Private Sub InsertRowsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmuBandInsertRows.Click
+   Private Sub cmuBandInsertRows_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmuBandInsertRows.Click
 
       If mSelectedBand Is Nothing Then Exit Sub
 

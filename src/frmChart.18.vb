@@ -122,7 +122,7 @@ Partial Public Class frmChart
 #Region " Import "
 
 #Region " Import Primavera 3 Excel "
-    Private Sub P3ExcelToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFileImportPrimaveraP3Excel.Click
+    Private Sub mnuFileImportPrimaveraP3Excel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFileImportPrimaveraP3Excel.Click
 
         ' The grouping map dialog is shown before the file is chosen, so the mapping is set before
         ' the import reads the spreadsheet.
@@ -909,7 +909,7 @@ Partial Public Class frmChart
 
 #Region " Search "
 
-    Private Sub AllToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSearchCombined.Click
+    Private Sub mnuSearchCombined_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSearchCombined.Click
         ' displays combined search form - tasks, bands, trend data, etc.
         ResetSelections()
         Dim fsa As New frmSearchAll(mProject, mBands, mTasks, mSelectedTasks)

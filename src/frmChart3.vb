@@ -35,7 +35,7 @@ Partial Public Class frmChart
     ''' 1000 = 300000. The setting must be at least 1, because a Windows Forms Timer rejects an
     ''' interval of zero.
     ''' </summary>
-    Private Sub ProjectAutoSaveSettingsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles mnuEditAutoSaveSettings.Click
+    Private Sub mnuEditAutoSaveSettings_Click(sender As Object, e As EventArgs) Handles mnuEditAutoSaveSettings.Click
         Dim ofAutoSaveSettings As New frmDalreliaSettings(mProject, 1)
         ofAutoSaveSettings.ShowDialog()
         tmrAutoSave.Stop()
@@ -49,7 +49,7 @@ Partial Public Class frmChart
         pbxChartRefresh()
     End Sub
 
-    Private Sub ProjectPropertiesToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles mnuEditProjectProperties.Click
+    Private Sub mnuEditProjectProperties_Click(sender As Object, e As EventArgs) Handles mnuEditProjectProperties.Click
         If mProject Is Nothing Then Exit Sub
         Dim ofProperties As New frmProperties(mProject, mProject.Properties)
         ofProperties.ShowDialog()
