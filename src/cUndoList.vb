@@ -120,8 +120,7 @@ Public Class cUndoList
                 ' the top entry stays on the stack.
                 Return Nothing
             Else
-                Dim lTask As cUndoTask = TryCast(mUndos.Peek(), cUndoTask)
-                Return lTask
+                Return TryCast(mUndos.Peek(), cUndoTask)
             End If
         End Get
     End Property
