@@ -346,8 +346,7 @@ Imports System.Runtime.Serialization
     Public ReadOnly Property ItemIndexOf(pIndex As Integer) As cHoliday
         Get
             Try
-                Dim lHoliday As cHoliday = mHolidayList.Item(pIndex - 1)
-                Return lHoliday
+                Return mHolidayList.Item(pIndex - 1)
             Catch ex As Exception
                 Debug.Print("colHolidays:ItemIndexOf: " & ex.Message)
                 Return Nothing
