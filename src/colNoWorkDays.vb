@@ -230,8 +230,7 @@ Imports System.Runtime.Serialization
     Public ReadOnly Property ItemIndexOf(pIndex As Long) As cNoWorkDay
         Get
             Try
-                Dim lNoWorkDay As cNoWorkDay = mNoWorkDayList.Item(CInt(pIndex - 1))
-                Return lNoWorkDay
+                Return mNoWorkDayList.Item(CInt(pIndex - 1))
             Catch ex As Exception
                 Debug.Print("colProjectNoWorkDays:ItemIndexOf: " & ex.Message)
                 Return Nothing
