@@ -371,8 +371,8 @@ Imports System.Math
                     End If
                     ' Files before build 126 have no end marker.
                     If pProject.sLoadFileVersion.Build >= 126 Then
-                        Dim lngtest3 As Integer = .ReadInt32
-                        If lngtest3 <> 1025 Then
+                        Dim lEndRecord As Integer = .ReadInt32
+                        If lEndRecord <> 1025 Then
                             MsgBox("Error Reading Calendar Day Record")
                             Return False
                         End If
