@@ -298,7 +298,7 @@
             End If
             mBF.Write(mMaxID)
 
-            mBF.Write(CInt(1073))
+            mBF.Write(1073)
 
             Return True
         Catch ex As Exception
@@ -643,7 +643,7 @@ End Class
             End If
             mBF.Write(mMaxID)
 
-            mBF.Write(CInt(1077))
+            mBF.Write(1077)
             Return True
         Catch ex As Exception
             MsgBox("Error Saving Planned Value Collection:" & vbCrLf & ex.Message, MsgBoxStyle.Critical)
