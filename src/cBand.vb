@@ -404,7 +404,7 @@ Imports System.Runtime.Serialization
                     SaveLongArray(pBF, mTaskNumbers)
                 Else
                     ' A zero count takes the place of the array, so the reader gets an empty list.
-                    pBF.Write(CInt(0)) 'no tasks
+                    pBF.Write(0) 'no tasks
                 End If
 
                 'now save note collection
@@ -425,7 +425,7 @@ Imports System.Runtime.Serialization
                     mSubBandNumbers = mSubBands.BandNumbers
                     SaveLongArray(pBF, mSubBandNumbers)
                 Else
-                    pBF.Write(CInt(0)) 'no Sub Bands
+                    pBF.Write(0) 'no Sub Bands
                 End If
 
                 ' The parent is stored by ID, and the loaders look it up again from mParentBandID.
@@ -506,7 +506,7 @@ Imports System.Runtime.Serialization
                         Return False
                     End If
                 Else
-                    pBF.Write(CInt(0))
+                    pBF.Write(0)
                 End If
                 If Not mPlannedValues Is Nothing Then
                     If mPlannedValues.Save(pBF) = False Then
@@ -514,7 +514,7 @@ Imports System.Runtime.Serialization
                         Return False
                     End If
                 Else
-                    pBF.Write(CInt(0))
+                    pBF.Write(0)
                 End If
                 SaveString(pBF, mAccountNumber)
 
