@@ -268,7 +268,7 @@ Imports System.IO
                 .Write(mCalendarSeqYear)
                 .Write(mCalendarSeqFirstDayOfWeek)
                 ' A fixed trailing value closes the record after the last field.
-                .Write(CInt(&H427))
+                .Write(&H427)
             End With
 
             Return True
