@@ -174,7 +174,7 @@ Public Class cColorChart
                 .Write(mTaskNoteFontColor.ToArgb())
                 .Write(mTaskNoteBackColor.ToArgb())
                 .Write(mTaskNoteBorderColor.ToArgb())
-                .Write(CInt(1053))
+                .Write(1053)
             End With
             Save = True
         Catch ex As Exception
