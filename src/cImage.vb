@@ -59,8 +59,8 @@ Imports System.Drawing.Text
     ''' <summary>
     ''' Stored as whole pixels. The Single properties round through CInt, so 2.5 becomes 2.
     ''' </summary>
-    Private mImageDeltaXLoc As Integer = CInt(0) 'Delta X from pointer to the Image.X coordinate
-    Private mImageDeltaYLoc As Integer = CInt(0) 'Delta Y from pointer to the Image.Y coordinate
+    Private mImageDeltaXLoc As Integer = 0 'Delta X from pointer to the Image.X coordinate
+    Private mImageDeltaYLoc As Integer = 0 'Delta Y from pointer to the Image.Y coordinate
     Private mMoveHandleSelected As Boolean 'true when the move handle is selected
     Private mExpandHandleSelected As Boolean 'true when the expand handle is selected
 
