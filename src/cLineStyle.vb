@@ -476,10 +476,10 @@ Public Class cLineStyle
                 ' GDI+ dash entries are multiples of pen width. At 100 ppi a 0.125 in dash is 12.5
                 ' px, which is entry 12.5 for a 1 px pen and 6.25 for a 2 px pen, so the dash
                 ' keeps the same physical length.
-                DashPatternA(0) = CSng(mDashLenPixels / pLineWidthPixels)
-                DashPatternA(1) = CSng(mDashSpaceLenPixels / pLineWidthPixels)
-                DashPatternA(2) = CSng(mDashLenPixels / pLineWidthPixels)
-                DashPatternA(3) = CSng(mDashSpaceLenPixels / pLineWidthPixels)
+                DashPatternA(0) = mDashLenPixels / pLineWidthPixels
+                DashPatternA(1) = mDashSpaceLenPixels / pLineWidthPixels
+                DashPatternA(2) = mDashLenPixels / pLineWidthPixels
+                DashPatternA(3) = mDashSpaceLenPixels / pLineWidthPixels
                 mDashPattern = DashPatternA
 
                 mLinePen.DashStyle = Drawing2D.DashStyle.Custom
@@ -487,10 +487,10 @@ Public Class cLineStyle
                 mLineDashStyle = pDashStyle
 
             Case Drawing2D.DashStyle.Dot
-                DotPattern(0) = CSng(mDotLenPixels / pLineWidthPixels)
-                DotPattern(1) = CSng(mDotSpaceLenPixels / pLineWidthPixels)
-                DotPattern(2) = CSng(mDotLenPixels / pLineWidthPixels)
-                DotPattern(3) = CSng(mDotSpaceLenPixels / pLineWidthPixels)
+                DotPattern(0) = mDotLenPixels / pLineWidthPixels
+                DotPattern(1) = mDotSpaceLenPixels / pLineWidthPixels
+                DotPattern(2) = mDotLenPixels / pLineWidthPixels
+                DotPattern(3) = mDotSpaceLenPixels / pLineWidthPixels
                 mDashPattern = DotPattern
 
                 mLinePen.DashStyle = Drawing2D.DashStyle.Custom
@@ -499,14 +499,14 @@ Public Class cLineStyle
 
 
             Case Drawing2D.DashStyle.DashDot
-                DashDotPattern(0) = CSng(mDashLenPixels / pLineWidthPixels)
-                DashDotPattern(1) = CSng(mDotSpaceLenPixels / pLineWidthPixels)
-                DashDotPattern(2) = CSng(mDotLenPixels / pLineWidthPixels)
-                DashDotPattern(3) = CSng(mDotSpaceLenPixels / pLineWidthPixels)
-                DashDotPattern(4) = CSng(mDashLenPixels / pLineWidthPixels)
-                DashDotPattern(5) = CSng(mDotSpaceLenPixels / pLineWidthPixels)
-                DashDotPattern(6) = CSng(mDotLenPixels / pLineWidthPixels)
-                DashDotPattern(7) = CSng(mDotSpaceLenPixels / pLineWidthPixels)
+                DashDotPattern(0) = mDashLenPixels / pLineWidthPixels
+                DashDotPattern(1) = mDotSpaceLenPixels / pLineWidthPixels
+                DashDotPattern(2) = mDotLenPixels / pLineWidthPixels
+                DashDotPattern(3) = mDotSpaceLenPixels / pLineWidthPixels
+                DashDotPattern(4) = mDashLenPixels / pLineWidthPixels
+                DashDotPattern(5) = mDotSpaceLenPixels / pLineWidthPixels
+                DashDotPattern(6) = mDotLenPixels / pLineWidthPixels
+                DashDotPattern(7) = mDotSpaceLenPixels / pLineWidthPixels
                 mDashPattern = DashDotPattern
 
                 mLinePen.DashStyle = Drawing2D.DashStyle.Custom
@@ -515,12 +515,12 @@ Public Class cLineStyle
 
 
             Case Drawing2D.DashStyle.DashDotDot
-                DashDotDotPattern(0) = CSng(mDashLenPixels / pLineWidthPixels)
-                DashDotDotPattern(1) = CSng(mDashSpaceLenPixels / pLineWidthPixels)
-                DashDotDotPattern(2) = CSng(mDotLenPixels / pLineWidthPixels)
-                DashDotDotPattern(3) = CSng(mDotSpaceLenPixels / pLineWidthPixels)
-                DashDotDotPattern(4) = CSng(mDotLenPixels / pLineWidthPixels)
-                DashDotDotPattern(5) = CSng(mDashSpaceLenPixels / pLineWidthPixels)
+                DashDotDotPattern(0) = mDashLenPixels / pLineWidthPixels
+                DashDotDotPattern(1) = mDashSpaceLenPixels / pLineWidthPixels
+                DashDotDotPattern(2) = mDotLenPixels / pLineWidthPixels
+                DashDotDotPattern(3) = mDotSpaceLenPixels / pLineWidthPixels
+                DashDotDotPattern(4) = mDotLenPixels / pLineWidthPixels
+                DashDotDotPattern(5) = mDashSpaceLenPixels / pLineWidthPixels
                 mDashPattern = DashDotDotPattern
 
                 mLinePen.DashStyle = Drawing2D.DashStyle.Custom
