@@ -384,7 +384,7 @@ Imports System.Drawing.Drawing2D
 
                 'Print Settings saved
                 '--------------------------------------------------------------------------------
-                .Write(CInt(1043))
+                .Write(1043)
 
             End With
 
@@ -3255,7 +3255,7 @@ Imports System.Drawing.Drawing2D
                 If mChart.pbxResources.Height > 0 Then
                     ' Pixels divided by pixels per inch give inches, the same unit as the other
                     ' terms.
-                    fEPSGraphVerticalOffSet = CSng(mChart.pbxResources.Height / sPixelsYPerInch)
+                    fEPSGraphVerticalOffSet = mChart.pbxResources.Height / sPixelsYPerInch
                 End If
             End If
 
@@ -3593,7 +3593,7 @@ Imports System.Drawing.Drawing2D
 
         End If
 
-        If CBool((pMouseX > (mPrintBox.Left + mPrintBox.Width / 2) - mMouseOverTolerance) And _
+        If ((pMouseX > (mPrintBox.Left + mPrintBox.Width / 2) - mMouseOverTolerance) And _
             (pMouseX < (mPrintBox.Left + mPrintBox.Width / 2) + mMouseOverTolerance) And _
             (pMouseY > (mPrintBox.Top + mPrintBox.Height / 2) - mMouseOverTolerance) And _
             (pMouseY < (mPrintBox.Top + mPrintBox.Height / 2) + mMouseOverTolerance)) = True Then
@@ -3625,10 +3625,10 @@ Imports System.Drawing.Drawing2D
                                   ByVal pY As Integer, _
                                   ByVal pTolerance As Integer) As Boolean
 
-        If CBool((pX > mPrintBox.Left - pTolerance) And _
+        If ((pX > mPrintBox.Left - pTolerance) And _
                               (pX < mPrintBox.Left + pTolerance)) = True Then
 
-            If CBool((pY > mPrintBox.Top - pTolerance) And _
+            If ((pY > mPrintBox.Top - pTolerance) And _
             (pY < mPrintBox.Bottom + pTolerance)) = True Then
                 Return True
             End If
@@ -3642,10 +3642,10 @@ Imports System.Drawing.Drawing2D
                                    ByVal pY As Integer, _
                                    ByVal pTolerance As Integer) As Boolean
 
-        If CBool((pX > mPrintBox.Right - pTolerance) And _
+        If ((pX > mPrintBox.Right - pTolerance) And _
                               (pX < mPrintBox.Right + pTolerance)) = True Then
 
-            If CBool((pY > mPrintBox.Top - pTolerance) And _
+            If ((pY > mPrintBox.Top - pTolerance) And _
             (pY < mPrintBox.Bottom + pTolerance)) = True Then
                 Return True
 
@@ -3661,10 +3661,10 @@ Imports System.Drawing.Drawing2D
                                  ByVal pY As Integer, _
                                  ByVal pTolerance As Integer) As Boolean
 
-        If CBool((pY > mPrintBox.Top - mMouseOverTolerance) And _
+        If ((pY > mPrintBox.Top - mMouseOverTolerance) And _
             (pY < mPrintBox.Top + mMouseOverTolerance)) = True Then
 
-            If CBool((pX > mPrintBox.Left - pTolerance) And _
+            If ((pX > mPrintBox.Left - pTolerance) And _
                 (pX < mPrintBox.Right + pTolerance)) = True Then
                 Return True
 
@@ -3680,10 +3680,10 @@ Imports System.Drawing.Drawing2D
                                     ByVal pY As Integer, _
                                     ByVal pTolerance As Integer) As Boolean
 
-        If CBool((pY > mPrintBox.Bottom - pTolerance) And _
+        If ((pY > mPrintBox.Bottom - pTolerance) And _
                              (pY < mPrintBox.Bottom + pTolerance)) = True Then
 
-            If CBool((pX > mPrintBox.Left - pTolerance) And _
+            If ((pX > mPrintBox.Left - pTolerance) And _
                              (pX < mPrintBox.Right + pTolerance)) = True Then
                 Return True
 
@@ -3698,7 +3698,7 @@ Imports System.Drawing.Drawing2D
     Private Function CheckOverEdge(ByVal pCheckLoc As Integer, _
                                    ByVal pEdgeLoc As Integer, _
                                    ByVal pTolerance As Integer) As Boolean
-        If CBool((pCheckLoc > pEdgeLoc - pTolerance) And _
+        If ((pCheckLoc > pEdgeLoc - pTolerance) And _
            (pCheckLoc < pEdgeLoc + pTolerance)) = True Then
 
             Return True
@@ -3714,7 +3714,7 @@ Imports System.Drawing.Drawing2D
                                       ByVal pEdgeMaxLoc As Integer, _
                                       ByVal pTolerance As Integer) As Boolean
 
-        If CBool((pCheckLoc > pEdgeMinLoc - pTolerance) And _
+        If ((pCheckLoc > pEdgeMinLoc - pTolerance) And _
                              (pCheckLoc < pEdgeMaxLoc + pTolerance)) = True Then
 
             Return True
@@ -3727,7 +3727,7 @@ Imports System.Drawing.Drawing2D
 
     Public ReadOnly Property OverLeft(ByVal pMouseX As Integer) As Boolean
         Get
-            If CBool((pMouseX > mPrintBox.Left - mMouseOverTolerance) And _
+            If ((pMouseX > mPrintBox.Left - mMouseOverTolerance) And _
                               (pMouseX < mPrintBox.Left + mMouseOverTolerance)) = True Then
                 mMouseOverLeft = True
                 Return True
@@ -3743,7 +3743,7 @@ Imports System.Drawing.Drawing2D
 
     Public ReadOnly Property OverRight(ByVal pMouseX As Integer) As Boolean
         Get
-            If CBool((pMouseX > mPrintBox.Right - mMouseOverTolerance) And _
+            If ((pMouseX > mPrintBox.Right - mMouseOverTolerance) And _
                                   (pMouseX < mPrintBox.Right + mMouseOverTolerance)) = True Then
                 mMouseOverRight = True
                 Return True
@@ -3760,7 +3760,7 @@ Imports System.Drawing.Drawing2D
 
     Public ReadOnly Property OverTop(ByVal pMouseY As Integer) As Boolean
         Get
-            If CBool((pMouseY > mPrintBox.Top - mMouseOverTolerance) And _
+            If ((pMouseY > mPrintBox.Top - mMouseOverTolerance) And _
                                    (pMouseY < mPrintBox.Top + mMouseOverTolerance)) = True Then
                 mMouseOverTop = True
                 Return True
@@ -3777,7 +3777,7 @@ Imports System.Drawing.Drawing2D
 
     Public ReadOnly Property OverBottom(ByVal pMouseY As Integer) As Boolean
         Get
-            If CBool((pMouseY > mPrintBox.Bottom - mMouseOverTolerance) And _
+            If ((pMouseY > mPrintBox.Bottom - mMouseOverTolerance) And _
                                    (pMouseY < mPrintBox.Bottom + mMouseOverTolerance)) = True Then
                 mMouseOverBottom = True
                 Return True
