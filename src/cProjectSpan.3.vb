@@ -203,7 +203,7 @@ Partial Public Class cProjectSpan
                             If lMonthStartDay IsNot Nothing Then
                                 If lPreviousDay IsNot Nothing Then
                                     'draw the previous month
-                                    lXStopPixels = CInt(lPreviousDay.XStartPixels - lMonthStartDay.XStartPixels)
+                                    lXStopPixels = lPreviousDay.XStartPixels - lMonthStartDay.XStartPixels
                                     lXStartPixels = CInt((lMonthStartDay.XStartPixels - lChartStartX) * pXscale)
                                     lPreviousDay.DrawMonth(pProject, pGcalendar, lXStartPixels, cCalendarDay.sMonthTextYStartPixels, cCalendarDay.sMonthTextCharWidth, lChartZoomWidth, lCalendarDaysDrawnPerMonth, lXStopPixels)
                                 End If
@@ -234,7 +234,7 @@ Partial Public Class cProjectSpan
                                 If lMonthStartDay IsNot Nothing Then
                                     If lPreviousDay IsNot Nothing Then
 
-                                        lXStopPixels = CInt(lPreviousDay.XStartPixels - lMonthStartDay.XStartPixels)
+                                        lXStopPixels = lPreviousDay.XStartPixels - lMonthStartDay.XStartPixels
                                         lXStartPixels = CInt((lMonthStartDay.XStartPixels - lChartStartX) * pXscale)
                                         lPreviousDay.DrawMonth(pProject, pGcalendar, lXStartPixels, cCalendarDay.sMonthTextYStartPixels, cCalendarDay.sMonthTextCharWidth, lChartZoomWidth, lCalendarDaysDrawnPerMonth, lXStopPixels)
 
@@ -276,7 +276,7 @@ Partial Public Class cProjectSpan
 
                 If lMonthStartDay IsNot Nothing Then
                     If lPreviousDay IsNot Nothing Then
-                        lXStopPixels = CInt(lPreviousDay.XStartPixels - lMonthStartDay.XStartPixels)
+                        lXStopPixels = lPreviousDay.XStartPixels - lMonthStartDay.XStartPixels
                         lXStartPixels = CInt((lMonthStartDay.XStartPixels - lChartStartX) * pXscale)
                         lPreviousDay.DrawMonth(pProject, pGcalendar, lXStartPixels, cCalendarDay.sMonthTextYStartPixels, cCalendarDay.sMonthTextCharWidth, lChartZoomWidth, lCalendarDaysDrawnPerMonth, lXStopPixels)
                     End If
@@ -466,7 +466,7 @@ Partial Public Class cProjectSpan
         ' Draws full-height vertical grid lines and non-work hatching. Print-zone properties
         ' replace the project chart's settings when given. A Y zoom of 0 means the X zoom is used.
         If pZoomScaleY = 0 Then pZoomScaleY = pZoomScaleX
-        lChartStartX = CInt(pChartStartDay.XStartPixels)
+        lChartStartX = pChartStartDay.XStartPixels
 
         If pPropertiesPrintZone Is Nothing Then
             lPropertiesChart = pProject.PropertiesChart
@@ -594,7 +594,7 @@ Partial Public Class cProjectSpan
                     With lCurrentDay
                         ' The line marks the right edge of the last day. It is clamped at 0 and
                         ' skipped past the right bound.
-                        lXScaledPosition = CInt((.XEndPixels - lChartStartX)) * pXscale
+                        lXScaledPosition = (.XEndPixels - lChartStartX) * pXscale
                         If lXScaledPosition < 0 Then lXScaledPosition = 0
                         If lXScaledPosition < (pChartBounds.Right / pZoomScaleX) Then 'dont draw off screen
                             lCurrentDay.DrawEndOfProjectDayLine(pGchart, lXScaledPosition, lYStart, lVertLineHeight)
@@ -722,7 +722,7 @@ Partial Public Class cProjectSpan
 
         If pZoomScaleY = 0 Then pZoomScaleY = pZoomScaleX
 
-        lChartStartX = CInt(pChartStartDay.XStartPixels)
+        lChartStartX = pChartStartDay.XStartPixels
         lCalendarHideNoWorkDays = mPropertiesCalendar.CalendarHideNoWorkDays
 
         lCurrentDay = pChartStartDay
