@@ -222,7 +222,7 @@ Imports System.Runtime.Serialization.Formatters.Binary
                     Return False
                 End If
 
-                .Write(CInt(1027))
+                .Write(1027)
 
             End With
             Return True
@@ -272,7 +272,7 @@ Imports System.Runtime.Serialization.Formatters.Binary
                 Return False
             End If
 
-            .Write(CInt(1070))
+            .Write(1070)
         End With
         Return True
     End Function
