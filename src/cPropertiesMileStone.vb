@@ -257,7 +257,7 @@ Imports Dalrelia.DalreliaGeneral
     Public Property RotatedDegrees() As Integer
       Get
         If mRotatedRadians = 0 Then
-          Return CInt(0)
+          Return 0
         Else
           ' CInt rounds half to even, so 1 rad gives 57 degrees.
           Return CInt(mRotatedRadians * 360 / (2 * Math.PI))
