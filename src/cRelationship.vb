@@ -1637,7 +1637,7 @@ Partial Public Class cRelationship
                         ' back corners are two arrow sizes to the left and one arrow size above
                         ' and below. With an arrow size of 4 and a tip at (100,50), the corners
                         ' are (92,46) and (92,54).
-                        mArrowPoints = New PointF() {New PointF(CSng(pXstop), CSng(vYstopHorizLine)), New PointF(CSng(pXstop - sLinkLineArrow2xSizePixels), CSng(vYstopHorizLine - sLinkLineArrowSizePixels)), New PointF(CSng(pXstop - sLinkLineArrow2xSizePixels), CSng(vYstopHorizLine + sLinkLineArrowSizePixels)), New PointF(CSng(pXstop), CSng(vYstopHorizLine))}
+                        mArrowPoints = New PointF() {New PointF(CSng(pXstop), CSng(vYstopHorizLine)), New PointF(pXstop - sLinkLineArrow2xSizePixels, vYstopHorizLine - sLinkLineArrowSizePixels), New PointF(pXstop - sLinkLineArrow2xSizePixels, vYstopHorizLine + sLinkLineArrowSizePixels), New PointF(CSng(pXstop), CSng(vYstopHorizLine))}
                         pG.FillPolygon(MyLinkBrush, mArrowPoints)
                     End If
                 Else
@@ -2016,8 +2016,8 @@ Partial Public Class cRelationship
             ' corners two arrow sizes back and one arrow size to either side, as for the same-row
             ' arrow.
             mArrowPoints = New PointF() {New PointF(CSng(pXStop), CSng(pYstop)), _
-                                          New PointF(CSng(pXStop - sLinkLineArrowSizePixels), CSng(pYstop - vDirection * sLinkLineArrow2xSizePixels)), _
-                                          New PointF(CSng(pXStop + sLinkLineArrowSizePixels), CSng(pYstop - vDirection * sLinkLineArrow2xSizePixels)), _
+                                          New PointF(pXStop - sLinkLineArrowSizePixels, pYstop - vDirection * sLinkLineArrow2xSizePixels), _
+                                          New PointF(pXStop + sLinkLineArrowSizePixels, pYstop - vDirection * sLinkLineArrow2xSizePixels), _
                                           New PointF(CSng(pXStop), CSng(pYstop))}
             pG.FillPolygon(MyLinkBrush, mArrowPoints)
             If bCriticalLink Then
@@ -2025,7 +2025,7 @@ Partial Public Class cRelationship
             End If
             ' The successor handle is the arrow's box, placed by the side offset Draw3 chose for
             ' the link type.
-            mArrowHandle = New Rectangle(CInt(pXStop + mArrowHandleLeft), CInt(Math.Min(pYstop, pYstop - vDirection * sLinkLineArrow2xSizePixels)), CInt(sLinkLineArrow2xSizePixels), CInt(sLinkLineArrow2xSizePixels))
+            mArrowHandle = New Rectangle(pXStop + mArrowHandleLeft, CInt(Math.Min(pYstop, pYstop - vDirection * sLinkLineArrow2xSizePixels)), CInt(sLinkLineArrow2xSizePixels), CInt(sLinkLineArrow2xSizePixels))
             mLinkSuccessorHandle = mArrowHandle
 
         Catch ex As Exception
@@ -2097,7 +2097,7 @@ Partial Public Class cRelationship
                 pG.DrawLines(pPen, vLinePts)
                 bDoNotDrawPredHandle = True
                 mSelectionZones.Add(New Rectangle(vXstopHorizLine - sSelectionZoneOffsetHalf, vYstopHorizLine - sSelectionZoneOffsetHalf, sSelectionZoneOffset, sSelectionZoneOffset))
-                mArrowPoints = New PointF() {New PointF(CSng(pXstop), CSng(vYstopHorizLine)), New PointF(CSng(pXstop - sLinkLineArrow2xSizePixels), CSng(vYstopHorizLine - sLinkLineArrowSizePixels)), New PointF(CSng(pXstop - sLinkLineArrow2xSizePixels), CSng(vYstopHorizLine + sLinkLineArrowSizePixels)), New PointF(CSng(pXstop), CSng(vYstopHorizLine))}
+                mArrowPoints = New PointF() {New PointF(CSng(pXstop), CSng(vYstopHorizLine)), New PointF(pXstop - sLinkLineArrow2xSizePixels, vYstopHorizLine - sLinkLineArrowSizePixels), New PointF(pXstop - sLinkLineArrow2xSizePixels, vYstopHorizLine + sLinkLineArrowSizePixels), New PointF(CSng(pXstop), CSng(vYstopHorizLine))}
                 pG.FillPolygon(MyLinkBrush, mArrowPoints)
             Else
                 DrawVerticalLinkLineWithUserOffset(pG, pPen, pXstart, pXstop, pYstart, pYstop)
@@ -2351,13 +2351,13 @@ Partial Public Class cRelationship
             mLinkYStartPixels = CInt(StartY + mPredecessor.Properties.TaskLineEndRadiusPixels + sLinkOffsetFromTaskBottomPixels)
             ' The predecessor handle Y includes the chart start offset, but mLinkYStartPixels does
             ' not yet. DrawLinkLine3 adds that offset later.
-            mLinkPredecessorHandleYstart = CInt(mLinkYStartPixels + pChartStartYoffset)
+            mLinkPredecessorHandleYstart = mLinkYStartPixels + pChartStartYoffset
             mStartYChamfer = 0 - sLinkLineChamferSizePixels
         Else    ' pred up succ down
             mLinkYStartPixels = CInt(StartY - mPredecessor.Properties.TaskLineEndRadiusPixels - sLinkOffsetFromTaskTopPixels)
             ' Above the bar, the handle is shifted up by its own size so it sits fully above the
             ' line start instead of straddling it.
-            mLinkPredecessorHandleYstart = CInt(mLinkYStartPixels - sLinkLineHandleSizePixels + pChartStartYoffset)
+            mLinkPredecessorHandleYstart = mLinkYStartPixels - sLinkLineHandleSizePixels + pChartStartYoffset
             mStartYChamfer = sLinkLineChamferSizePixels
         End If
 
@@ -2413,16 +2413,16 @@ Partial Public Class cRelationship
                         'pred is hidden above the succ and the line comes into the top of succ
                         vTmpPredJLoc = CInt(pSuccessor.ChartRow.DisplayRowTop - ((pSuccessor.ChartRow.ID - vPred.ChartRow.ID) * vRowHeightP) + pSuccessor.PageOffset)
                     Else
-                        vTmpPredJLoc = CInt(pSuccessor.ChartRow.DisplayRowTop + pSuccessor.PageOffset)
+                        vTmpPredJLoc = pSuccessor.ChartRow.DisplayRowTop + pSuccessor.PageOffset
                     End If
                 Else
                     If TaskIsOnPageWithBand(pSuccessor, vPred.Band) Then
                         If vPred.ChartRow.DisplayRowTop > pSuccessor.ChartRow.DisplayRowTop Then
-                            vTmpPredJLoc = CInt(vPred.ChartRow.DisplayRowBottom + pSuccessor.PageOffset)
+                            vTmpPredJLoc = vPred.ChartRow.DisplayRowBottom + pSuccessor.PageOffset
                         ElseIf vPred.ChartRow.DisplayRowTop = pSuccessor.ChartRow.DisplayRowTop Then
-                            vTmpPredJLoc = CInt(vPred.ChartRow.DisplayRowCenter + pSuccessor.PageOffset)
+                            vTmpPredJLoc = vPred.ChartRow.DisplayRowCenter + pSuccessor.PageOffset
                         Else
-                            vTmpPredJLoc = CInt(vPred.ChartRow.DisplayRowTop + pSuccessor.PageOffset)
+                            vTmpPredJLoc = vPred.ChartRow.DisplayRowTop + pSuccessor.PageOffset
                         End If
                     Else
                         'this code was originally written when the pred and succ tasks are both offpage, the link comes from the left and ends at the left
@@ -2466,14 +2466,14 @@ Partial Public Class cRelationship
                     Else
                         If vPred.Band.IsExpanded Then
                             If vPred.ChartRow.DisplayRowTop > pSuccessor.ChartRow.DisplayRowTop Then
-                                vTmpPredJLoc = CInt(vPred.ChartRow.DisplayRowBottom + pSuccessor.PageOffset)
+                                vTmpPredJLoc = vPred.ChartRow.DisplayRowBottom + pSuccessor.PageOffset
                             ElseIf vPred.ChartRow.DisplayRowTop = pSuccessor.ChartRow.DisplayRowTop Then
-                                vTmpPredJLoc = CInt(vPred.ChartRow.DisplayRowCenter + pSuccessor.PageOffset)
+                                vTmpPredJLoc = vPred.ChartRow.DisplayRowCenter + pSuccessor.PageOffset
                             Else
-                                vTmpPredJLoc = CInt(vPred.ChartRow.DisplayRowTop + pSuccessor.PageOffset)
+                                vTmpPredJLoc = vPred.ChartRow.DisplayRowTop + pSuccessor.PageOffset
                             End If
                         Else
-                            vTmpPredJLoc = CInt(vPred.BandYLoc + pYoffset + pSuccessor.PageOffset)
+                            vTmpPredJLoc = vPred.BandYLoc + pYoffset + pSuccessor.PageOffset
                         End If
                     End If
                 End If
@@ -2572,16 +2572,16 @@ Partial Public Class cRelationship
                         'succ is below pred by well below. Pred off page above. Succ hidden.
                         vTmpSuccJLoc = CInt(pPredecessor.ChartRow.DisplayRowTop - ((pPredecessor.ChartRow.ID - vSucc.ChartRow.ID) * vRowHeightP) + pPredecessor.PageOffset)
                     Else
-                        vTmpSuccJLoc = CInt(pPredecessor.ChartRow.DisplayRowTop + pPredecessor.PageOffset)
+                        vTmpSuccJLoc = pPredecessor.ChartRow.DisplayRowTop + pPredecessor.PageOffset
                     End If
                 Else
                     If TaskIsOnPageWithBand(pPredecessor, vSucc.Band) Then
                         If vSucc.ChartRow.DisplayRowTop > pPredecessor.ChartRow.DisplayRowTop Then
-                            vTmpSuccJLoc = CInt(vSucc.ChartRow.DisplayRowBottom + pPredecessor.PageOffset)
+                            vTmpSuccJLoc = vSucc.ChartRow.DisplayRowBottom + pPredecessor.PageOffset
                         ElseIf vSucc.ChartRow.DisplayRowTop = pPredecessor.ChartRow.DisplayRowTop Then
-                            vTmpSuccJLoc = CInt(vSucc.ChartRow.DisplayRowCenter + pPredecessor.PageOffset)
+                            vTmpSuccJLoc = vSucc.ChartRow.DisplayRowCenter + pPredecessor.PageOffset
                         Else
-                            vTmpSuccJLoc = CInt(vSucc.ChartRow.DisplayRowTop + pPredecessor.PageOffset)
+                            vTmpSuccJLoc = vSucc.ChartRow.DisplayRowTop + pPredecessor.PageOffset
                         End If
                     Else
                         vTmpSuccJLoc = YlocForTaskOffPage(pPredecessor, pSuccessor, pYoffset, pMaxY)
@@ -2624,14 +2624,14 @@ Partial Public Class cRelationship
                     Else
                         If vSucc.Band.IsExpanded Then
                             If vSucc.ChartRow.DisplayRowTop > pPredecessor.ChartRow.DisplayRowTop Then
-                                vTmpSuccJLoc = CInt(vSucc.ChartRow.DisplayRowBottom + pPredecessor.PageOffset)
+                                vTmpSuccJLoc = vSucc.ChartRow.DisplayRowBottom + pPredecessor.PageOffset
                             ElseIf vSucc.ChartRow.DisplayRowTop = pPredecessor.ChartRow.DisplayRowTop Then
-                                vTmpSuccJLoc = CInt(vSucc.ChartRow.DisplayRowCenter + pPredecessor.PageOffset)
+                                vTmpSuccJLoc = vSucc.ChartRow.DisplayRowCenter + pPredecessor.PageOffset
                             Else
-                                vTmpSuccJLoc = CInt(vSucc.ChartRow.DisplayRowTop + pPredecessor.PageOffset)
+                                vTmpSuccJLoc = vSucc.ChartRow.DisplayRowTop + pPredecessor.PageOffset
                             End If
                         Else
-                            vTmpSuccJLoc = CInt(vSucc.BandYLoc + pYoffset + pPredecessor.PageOffset)
+                            vTmpSuccJLoc = vSucc.BandYLoc + pYoffset + pPredecessor.PageOffset
                         End If
                     End If
                 End If
@@ -2804,9 +2804,9 @@ Partial Public Class cRelationship
         If vPredRowNo = vSuccRowNo Then
             Return CLng((vPredY.RowCenter - pPred.Properties.TaskLineEndRadiusPixels) - sLinkOffsetFromTaskTopPixels - sLinkLineUpOverOffsetPixels)
         ElseIf vPredRowNo > vSuccRowNo Then
-            vDy = CInt(vPredY.RowCenter - vSuccY.RowCenter)
+            vDy = vPredY.RowCenter - vSuccY.RowCenter
         ElseIf vPredRowNo < vSuccRowNo Then
-            vDy = CInt(vSuccY.RowCenter - vPredY.RowCenter)
+            vDy = vSuccY.RowCenter - vPredY.RowCenter
         End If
 
         If vDy > mProject.mRowHeightPixels + mProject.mRowHeightPixelsHalf Then
