@@ -418,7 +418,7 @@ Public Class cResourceAssignment
                     Return .CostRate
                 Case DalreliaGeneral.eResourceCostInterval.perEffortHour, _
                          DalreliaGeneral.eResourceCostInterval.perHour
-                    Return CSng(.CostRate * mTask.DurationHours * Me.mAssignedQuantity)
+                    Return .CostRate * mTask.DurationHours * Me.mAssignedQuantity
                 Case DalreliaGeneral.eResourceCostInterval.perEffortDay, _
                          DalreliaGeneral.eResourceCostInterval.perDay
                     Return CSng(.CostRate * mTask.DurationDays * Me.mAssignedQuantity)
@@ -431,7 +431,7 @@ Public Class cResourceAssignment
                 Case DalreliaGeneral.eResourceCostInterval.perSpanMonth
                     Return CSng(.CostRate * mTask.SpanDurationDays / 30.0 * Me.mAssignedQuantity)
                 Case DalreliaGeneral.eResourceCostInterval.perEffortWeek
-                    Return CSng(.CostRate * mTask.WorkDurationWorkWeeks * Me.mAssignedQuantity)
+                    Return .CostRate * mTask.WorkDurationWorkWeeks * Me.mAssignedQuantity
                 Case DalreliaGeneral.eResourceCostInterval.perEffortWorkWeekWFDR
                     Return CSng(.CostRate * mTask.DurationDays / 5.0 * Me.mAssignedQuantity)
                 Case DalreliaGeneral.eResourceCostInterval.perEffortWorkWeek6dWFDR
@@ -663,13 +663,13 @@ Public Class cResourceAssignment
             Case DalreliaGeneral.eFixedWorkAmountUnits.Minutes
                 Return pAmount
             Case DalreliaGeneral.eFixedWorkAmountUnits.Hours
-                Return CSng(pAmount * 60)
+                Return pAmount * 60
             Case DalreliaGeneral.eFixedWorkAmountUnits.Days
-                Return CSng(pAmount * MainModule.conWorkMinutesPerDay)
+                Return pAmount * MainModule.conWorkMinutesPerDay
             Case DalreliaGeneral.eFixedWorkAmountUnits.Weeks
-                Return CSng(pAmount * MainModule.conWorkMinutesPerWeek5d)
+                Return pAmount * MainModule.conWorkMinutesPerWeek5d
             Case DalreliaGeneral.eFixedWorkAmountUnits.Months
-                Return CSng(pAmount * MainModule.conWorkMinutesPerMonth)
+                Return pAmount * MainModule.conWorkMinutesPerMonth
             Case Else
                 Return pAmount
         End Select
