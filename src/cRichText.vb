@@ -797,7 +797,7 @@ Public Class cRichText
 					lError = DalreliaRTF.eRtfError.BadTable
 				End If
 			Case DalreliaRTF.eRtfDestinationState.ColorTable
-				Select Case CType(pfieldindex, DalreliaRTF.eRtfColorFields)
+				Select Case pfieldindex
 					Case DalreliaRTF.eRtfColorFields.rtfColorRed
 						' In the colour table, components only accumulate; an entry is created
 						' when ";" arrives.
