@@ -105,7 +105,7 @@ Public Class cSearchActClassCriteria
                 .Write(mOutputSelectActivities)
                 .Write(CInt(mSourceActivitiesToSearch))
 
-                .Write(CInt(1084))
+                .Write(1084)
             End With
             Return True
         Catch ex As Exception
