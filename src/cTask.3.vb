@@ -303,7 +303,7 @@ Partial Public Class cTask
                     End If
                 Else
                     ' An Integer zero is written in place of the collection when it is Nothing.
-                    .Write(CInt(0))
+                    .Write(0)
                 End If
 
                 If Not mPlannedValues Is Nothing Then
@@ -313,7 +313,7 @@ Partial Public Class cTask
                         Exit Function
                     End If
                 Else
-                    .Write(CInt(0))
+                    .Write(0)
                 End If
 
 
