@@ -43,8 +43,8 @@ Partial Public Class cTask
         mScheduledFinish = pEndDay.DayDate
         ' Worked example: a finish at 00:00 becomes 23:59:59 on the same date, so the finish
         ' covers the whole last day.
-        If mScheduledFinish.TimeOfDay < CDate(#11:59:59 PM#).TimeOfDay Then _
-                        mScheduledFinish = mScheduledFinish.Date.Add(CDate(#11:59:59 PM#).TimeOfDay)
+        If mScheduledFinish.TimeOfDay < #11:59:59 PM#.TimeOfDay Then _
+                        mScheduledFinish = mScheduledFinish.Date.Add(#11:59:59 PM#.TimeOfDay)
 
         ' Properties is assigned before mProperties.MileStoneDefault is read below.
         Properties = pProperties
@@ -117,8 +117,8 @@ Partial Public Class cTask
         ' An unset finish stays Date.MinValue, so comparisons with Date.MinValue still treat it as
         ' unset.
         If mScheduledFinish > Date.MinValue Then
-            If mScheduledFinish.TimeOfDay < CDate(#11:59:59 PM#).TimeOfDay Then _
-                        mScheduledFinish = mScheduledFinish.Date.Add(CDate(#11:59:59 PM#).TimeOfDay)
+            If mScheduledFinish.TimeOfDay < #11:59:59 PM#.TimeOfDay Then _
+                        mScheduledFinish = mScheduledFinish.Date.Add(#11:59:59 PM#.TimeOfDay)
         End If
 
         mTaskNotes = New colTextBoxes(mProject)
