@@ -523,7 +523,7 @@ Partial Public Class cTask
             ' fractions of a day, returned as a Single.
             Return mProject.ProjSpan.WorkDaysBetweenDates(mTaskCalendarZid, pStartDate, pEndDate, 0) - 1
         Else
-            Return CDbl(pEndDate.Subtract(pStartDate).TotalDays)
+            Return pEndDate.Subtract(pStartDate).TotalDays
         End If
     End Function
     Public Function NextDateFromDate(ByVal pFromDate As Date) As Date
