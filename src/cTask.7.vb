@@ -383,7 +383,7 @@ Partial Public Class cTask
                 Dim vTimespanNewSpanEnd As TimeSpan = vNewDayDate.Subtract(pProjCal.SpanEnd)
                 Dim vAddDaysToCalender As Integer = vTimespanNewSpanEnd.Days + 30
                 If vAddDaysToCalender > 0 Then
-                    pProjCal.AddDays(mProject, CInt(vAddDaysToCalender))
+                    pProjCal.AddDays(mProject, vAddDaysToCalender)
                     mProject.ProjChart.pbxCalendarRefresh()
                 End If
 
@@ -437,7 +437,7 @@ Partial Public Class cTask
                 Dim vTimespanNewSpanEnd As TimeSpan = vNewDateDate.Subtract(pNewProjSpan.SpanEnd)
                 Dim vAddDaysToCalender As Integer = vTimespanNewSpanEnd.Days + 30
                 If vAddDaysToCalender > 0 Then
-                    pNewProjSpan.AddDays(mProject, CInt(vAddDaysToCalender))
+                    pNewProjSpan.AddDays(mProject, vAddDaysToCalender)
                     mProject.ProjChart.pbxCalendarRefresh()
                 End If
 
@@ -672,7 +672,7 @@ Partial Public Class cTask
                 Dim vTimespanNewSpanEnd As TimeSpan = vEndDayDate.Subtract(vProjSpan.SpanEnd)
                 Dim vAddDaysToCalender As Integer = vTimespanNewSpanEnd.Days + 30
                 If vAddDaysToCalender > 0 Then
-                    vProjSpan.AddDays(mProject, CInt(vAddDaysToCalender))
+                    vProjSpan.AddDays(mProject, vAddDaysToCalender)
                     mProject.ProjChart.pbxCalendarRefresh()
                 End If
 
@@ -733,7 +733,7 @@ Partial Public Class cTask
                 Dim vTimespanNewSpanEnd As TimeSpan = vEndDayDate.Subtract(vProjSpan.SpanEnd)
                 Dim vAddDaysToCalender As Integer = vTimespanNewSpanEnd.Days + 30
                 If vAddDaysToCalender > 0 Then
-                    vProjSpan.AddDays(mProject, CInt(vAddDaysToCalender))
+                    vProjSpan.AddDays(mProject, vAddDaysToCalender)
                     mProject.ProjChart.pbxCalendarRefresh()
 
                 End If
@@ -789,7 +789,7 @@ Partial Public Class cTask
                 Dim vTimespanNewSpanEnd As TimeSpan = vEndDayDate.Subtract(vProjSpan.SpanEnd)
                 Dim vAddDaysToCalender As Integer = vTimespanNewSpanEnd.Days + 30
                 If vAddDaysToCalender > 0 Then
-                    vProjSpan.AddDays(mProject, CInt(vAddDaysToCalender))
+                    vProjSpan.AddDays(mProject, vAddDaysToCalender)
                     mProject.ProjChart.pbxCalendarRefresh()
 
                 End If
@@ -1033,7 +1033,7 @@ Partial Public Class cTask
 
         If pLag > 0 Then
             '      Applies only to EF pf Pred Calendar
-            Return DurationEndDate(PDate, CLng(pLag))
+            Return DurationEndDate(PDate, pLag)
 
         ElseIf pLag < 0 Then
             Return WorkStartDateFromEndDateAndDuration(PDate, pLag * -1)
