@@ -105,7 +105,7 @@ Partial Public Class cTask
             If msTimeRemaining = 0 Then
                 ' ToOADate of a time-only value is its fraction of a day. A zero remainder
                 ' therefore lands at 23:59:59 of the end date instead of at its midnight.
-                msFractionDay = CDate(#11:59:59 PM#).ToOADate
+                msFractionDay = #11:59:59 PM#.ToOADate
             Else
                 msFractionDay = msTimeRemaining / msCalDay.MinutesWorking(msCalendarZid)
             End If
@@ -236,7 +236,7 @@ Partial Public Class cTask
                 'Calculate required addition to have the Maximum Time have been worked
                 msTimeRemaining = (mProgressEndDay.MinutesWorking(msCalendarZid) - (msTimeRemaining - msTimeRequired))
                 If msTimeRemaining = 0 Then
-                    msFractionDay = CDate(#11:59:59 PM#).ToOADate
+                    msFractionDay = #11:59:59 PM#.ToOADate
                 Else
                     msFractionDay = msTimeRemaining / mProgressEndDay.MinutesWorking(msCalendarZid)
                 End If
@@ -1168,12 +1168,12 @@ ErrorHandler:
                     mDurationRemaining = 0
                 End If
                 ' The result is rounded to whole minutes even though the property is Double.
-                WorkDurationActualMinutes = CLng(mDurationComplete) 'In minutes
+                WorkDurationActualMinutes = mDurationComplete 'In minutes
             Else
                 ' With an actual finish, completed minutes are recomputed from the actual dates.
                 ' The same call sets mDuration to that value, so the two end up equal.
                 mDurationComplete = CLng(WorkDurationMinutesBetweenDates(mActualStart, mActualFinish))
-                WorkDurationActualMinutes = CLng(mDurationComplete) 'In minutes
+                WorkDurationActualMinutes = mDurationComplete 'In minutes
             End If
         End Get
     End Property
