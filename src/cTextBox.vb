@@ -725,8 +725,8 @@ Imports System.Runtime.Serialization
             ' The offset is pDay's center minus the band start day's center plus the default X
             ' offset. For example, 340 − 300 + 5 = 45 pixels. pDay must not be Nothing when the
             ' band has a start day.
-            mTextDeltaXLoc = CInt(CSng(pDay.XCenterDisplayPixels(CInt(pProject.mChartStartXOffset)) - pBand.SpanStartDay.XCenterDisplayPixels(CInt(pProject.mChartStartXOffset)) _
-                        + mPropertiesTextBox.NameOffsetXPixels))
+            mTextDeltaXLoc = CInt(pDay.XCenterDisplayPixels(CInt(pProject.mChartStartXOffset)) - pBand.SpanStartDay.XCenterDisplayPixels(CInt(pProject.mChartStartXOffset)) _
+                        + mPropertiesTextBox.NameOffsetXPixels)
         End If
 
         mTextDeltaYLoc = CInt(mPropertiesTextBox.NameOffsetYPixels)
@@ -1085,7 +1085,7 @@ Imports System.Runtime.Serialization
                         Next
                     End If
                 Else
-                    .Write(CInt(0))
+                    .Write(0)
                 End If
 
                 ' Saved so that a legend already sized once is not resized again on its first draw
@@ -1542,12 +1542,12 @@ Imports System.Runtime.Serialization
         pBand.BandNote = Me
         If mStartDay IsNot Nothing Then
             ' For example, mTextRect.X 420, band start center 300 and default X offset 5 give 125.
-            mTextDeltaXLoc = CInt(CSng(mTextRect.X - mStartDay.XCenterDisplayPixels(CInt(mProject.mChartStartXOffset)) + mPropertiesTextBox.NameOffsetXPixels))
+            mTextDeltaXLoc = CInt(mTextRect.X - mStartDay.XCenterDisplayPixels(CInt(mProject.mChartStartXOffset)) + mPropertiesTextBox.NameOffsetXPixels)
         End If
         If mStartRow IsNot Nothing Then
             ' For example, mTextRect.Y 260, row center 240, default Y offset 4 and chart Y offset
             ' 10 give 14.
-            mTextDeltaYLoc = CInt(CSng(mTextRect.Y - mStartRow.DisplayRowCenter + mPropertiesTextBox.NameOffsetYPixels - mProject.mChartStartYOffset))
+            mTextDeltaYLoc = CInt(mTextRect.Y - mStartRow.DisplayRowCenter + mPropertiesTextBox.NameOffsetYPixels - mProject.mChartStartYOffset)
         End If
     End Sub
 
@@ -1568,10 +1568,10 @@ Imports System.Runtime.Serialization
         mStartRow = pBand.ChartRow
         If pUpDateDelta Then
             If mStartDay IsNot Nothing Then
-                mTextDeltaXLoc = CInt(CSng(mTextRect.X - mStartDay.XCenterDisplayPixels(CInt(mProject.mChartStartXOffset)) + mPropertiesTextBox.NameOffsetXPixels))
+                mTextDeltaXLoc = CInt(mTextRect.X - mStartDay.XCenterDisplayPixels(CInt(mProject.mChartStartXOffset)) + mPropertiesTextBox.NameOffsetXPixels)
             End If
             If mStartRow IsNot Nothing Then
-                mTextDeltaYLoc = CInt(CSng(mTextRect.Y - mStartRow.DisplayRowCenter + mPropertiesTextBox.NameOffsetYPixels - mProject.mChartStartYOffset))
+                mTextDeltaYLoc = CInt(mTextRect.Y - mStartRow.DisplayRowCenter + mPropertiesTextBox.NameOffsetYPixels - mProject.mChartStartYOffset)
             End If
         End If
     End Sub
@@ -1594,10 +1594,10 @@ Imports System.Runtime.Serialization
         pTask.TaskNote = Me
         If pUpDateDelta Then
             If mStartDay IsNot Nothing Then
-                mTextDeltaXLoc = CInt(CSng(mTextRect.X - mStartDay.XCenterDisplayPixels(CInt(mProject.mChartStartXOffset))))
+                mTextDeltaXLoc = CInt(mTextRect.X - mStartDay.XCenterDisplayPixels(CInt(mProject.mChartStartXOffset)))
             End If
             If mStartRow IsNot Nothing Then
-                mTextDeltaYLoc = CInt(CSng(mTextRect.Y - mStartRow.DisplayRowCenter - mProject.mChartStartYOffset))
+                mTextDeltaYLoc = CInt(mTextRect.Y - mStartRow.DisplayRowCenter - mProject.mChartStartYOffset)
             End If
         End If
     End Sub
@@ -1618,10 +1618,10 @@ Imports System.Runtime.Serialization
         mStartRow = pTask.ChartRow
         If pUpDateDelta Then
             If mStartDay IsNot Nothing Then
-                mTextDeltaXLoc = CInt(CSng(mTextRect.X - mStartDay.XCenterDisplayPixels(CInt(mProject.mChartStartXOffset))))
+                mTextDeltaXLoc = CInt(mTextRect.X - mStartDay.XCenterDisplayPixels(CInt(mProject.mChartStartXOffset)))
             End If
             If mStartRow IsNot Nothing Then
-                mTextDeltaYLoc = CInt(CSng(mTextRect.Y - mStartRow.DisplayRowCenter - mProject.mChartStartYOffset))
+                mTextDeltaYLoc = CInt(mTextRect.Y - mStartRow.DisplayRowCenter - mProject.mChartStartYOffset)
             End If
         End If
     End Sub
@@ -1642,10 +1642,10 @@ Imports System.Runtime.Serialization
         If mStartRow Is Nothing Then mStartRow = mProject.ChartRows.Item(1) ' Default for marker lines is row 1.
         pMarkerLine.MarkerLineNote = Me
         If mStartDay IsNot Nothing Then
-            mTextDeltaXLoc = CInt(CSng(mTextRect.X - mStartDay.XCenterDisplayPixels(CInt(mProject.mChartStartXOffset)) + mPropertiesTextBox.NameOffsetXPixels))
+            mTextDeltaXLoc = CInt(mTextRect.X - mStartDay.XCenterDisplayPixels(CInt(mProject.mChartStartXOffset)) + mPropertiesTextBox.NameOffsetXPixels)
         End If
         If mStartRow IsNot Nothing Then
-            mTextDeltaYLoc = CInt(CSng(mTextRect.Y - mStartRow.DisplayRowCenter + mPropertiesTextBox.NameOffsetYPixels - mProject.mChartStartYOffset))
+            mTextDeltaYLoc = CInt(mTextRect.Y - mStartRow.DisplayRowCenter + mPropertiesTextBox.NameOffsetYPixels - mProject.mChartStartYOffset)
         End If
     End Sub
 #End Region
