@@ -170,7 +170,7 @@ Public Class cUndoList
             End While
 
             ' set the last move id so new moves don't get added to this module
-            mLastMoveID = CLng(LastUndoMoveID() + 1)
+            mLastMoveID = LastUndoMoveID() + 1
 
         Catch ex As Exception
             Debug.Print("Error Redo: {0}", ex.Message)
