@@ -40,7 +40,7 @@
                 .Write(mLocation.X)
                 .Write(mLocation.Y)
                 .Write(mIsVisible)
-                .Write(CInt(1040)) ' Arbitrary Number to Check for Load Errors
+                .Write(1040) ' Arbitrary Number to Check for Load Errors
             End With
 
             Save = True
@@ -197,10 +197,10 @@ End Class
                     End If
                 Next lToolBar
             Else
-                pBF.Write(CInt(0))   ' No ToolBars
+                pBF.Write(0)   ' No ToolBars
             End If
 
-            pBF.Write(CInt(1042)) ' Arbitrary Number to Check for Load Errors
+            pBF.Write(1042) ' Arbitrary Number to Check for Load Errors
             Save = True
         Catch lEx As Exception
             MsgBox("Error Saving ToolBar Settings:" & vbCrLf & lEx.Message, MsgBoxStyle.Critical)
