@@ -130,7 +130,7 @@
         Dim lFile As IO.FileStream = Nothing
         Try
             If pFileName = "" Then
-                Dim lPath As String = CStr(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\" & My.Settings.DalreliaProjectDefaultDirectory)
+                Dim lPath As String = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\" & My.Settings.DalreliaProjectDefaultDirectory
                 CheckFilePathCheckError(lPath)
                 pFileName = lPath & "\SearchCodes.chf"
             End If
@@ -161,8 +161,8 @@
         Dim lFile As IO.FileStream = Nothing
         Try
             If pFileName = "" Then
-                lFileName = CStr(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) _
-                              & "\" & My.Settings.DalreliaProjectDefaultDirectory & "\SearchCodes.chf")
+                lFileName = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) _
+                              & "\" & My.Settings.DalreliaProjectDefaultDirectory & "\SearchCodes.chf"
 
                 If Not System.IO.File.Exists(lFileName) Then
                     'Get directory for program
