@@ -274,7 +274,7 @@ End Class
             Else
                 ' The count is always written as an Int32 so that Load's ReadInt32 stays aligned
                 ' even when there are no zones.
-                pBF.Write(CInt(0))
+                pBF.Write(0)
             End If
 
             pBF.Write(1044)
