@@ -164,9 +164,9 @@ Public Class colResourceAssignments
                     End If
                 Next
             Else
-                pBF.Write(CInt(0))
+                pBF.Write(0)
             End If
-            pBF.Write(CInt(1080))
+            pBF.Write(1080)
             Save = True
         Catch ex As Exception
             ' Exceptions are reported to the user and returned as False, not rethrown.
