@@ -92,7 +92,7 @@ Imports System.Xml.Serialization
             Else
                 ' An empty collection writes only a zero count and no mMaxID. Load skips the
                 ' mMaxID read for a count of 0 or less.
-                pBF.Write(CInt(0))
+                pBF.Write(0)
             End If
 
             ' Load checks this trailer to confirm the record ended where expected. It is written
