@@ -82,14 +82,14 @@
     Public ReadOnly Property FirstDay() As cResourcesAssignedDay
         Get
             If mDays.Count = 0 Then Return Nothing
-            Return CType(mDayList.Item(0), cResourcesAssignedDay)
+            Return mDayList.Item(0)
 
         End Get
     End Property
     Public ReadOnly Property LastDay() As cResourcesAssignedDay
         Get
             If mDays.Count = 0 Then Return Nothing
-            Return CType(mDayList.Item(mDays.Count - 1), cResourcesAssignedDay)
+            Return mDayList.Item(mDays.Count - 1)
 
         End Get
     End Property
