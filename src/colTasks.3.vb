@@ -54,7 +54,7 @@ Partial Public Class colTasks
         'Add Copied Links for where both pred and succ are in Pasted Tasks
         If Not pCopiedLinks Is Nothing Then
             For Each lnk As cCopiedLink In pCopiedLinks.LinkList
-                With CType(lnk, cCopiedLink)
+                With lnk
                     Try
                         ' SortedList.Item throws when a key is absent, so a link whose predecessor
                         ' or successor was not among the copied tasks is dropped by the empty
@@ -89,7 +89,7 @@ Partial Public Class colTasks
     Public Function AddRelationshipsCheckLinkIntegrity(pLinksToAdd As cCopiedLinksList) As colRelationships
         Dim lAddedRelationships As New colRelationships(mProject)
         For Each lnk As cCopiedLink In pLinksToAdd.LinkList
-            With CType(lnk, cCopiedLink)
+            With lnk
                 Try
                     If mTasks.ContainsKey(.PredID) Then
                         If mTasks.ContainsKey(.SuccID) Then
@@ -128,7 +128,7 @@ Partial Public Class colTasks
     Public Sub AddRelationships(pLinksToAdd As cCopiedLinksList)
 
         For Each lnk As cCopiedLink In pLinksToAdd.LinkList
-            With CType(lnk, cCopiedLink)
+            With lnk
                 Try
                     Dim newPred As cTask = mTasks.Item(.PredID)
                     Dim newSucc As cTask = mTasks.Item(.SuccID)
