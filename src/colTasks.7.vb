@@ -57,7 +57,7 @@ Partial Public Class colTasks
             For Each pTask In pTasksWS_AS_LS_Scheduled.TaskList
                 ' The successor-side minimum is computed against this task, so the lags on the
                 ' links into each successor apply.
-                pMinLSLF = CDate(pTask.Successors.CriticalMinLsMinusFsLagOrLfMinusFfLag(pTask))
+                pMinLSLF = pTask.Successors.CriticalMinLsMinusFsLagOrLfMinusFfLag(pTask)
                 pTask.CriticalSetLsLfFromLFpOrSucc(pMinLSLF)
             Next pTask
 
@@ -113,7 +113,7 @@ Partial Public Class colTasks
             For Each pTask In pTasksWS_AS_LS_Scheduled.TaskList
                 ' Each task's late dates come from the earliest successor constraint, taken as the
                 ' late start minus the FS lag or the late finish minus the FF lag.
-                pMinLSLF = CDate(pTask.Successors.MinLsMinusFsLagOrLfMinusFfLag(pTask))
+                pMinLSLF = pTask.Successors.MinLsMinusFsLagOrLfMinusFfLag(pTask)
                 pTask.SetLsLfFromLFpOrSucc(pMinLSLF)
                 If DebugCriticalPath Then
                     CriticalPathLogMessage(CriticalPathLogFileName, "-----SetEsEfFromESpOrSucc for Task:" + pTask.ID.ToString() + "   ES:" + pTask.EarlyStart.ToShortDateString() + "   EF:" + pTask.EarlyFinish.ToShortDateString())
@@ -179,7 +179,7 @@ Partial Public Class colTasks
 
 
             For Each pTask In pTasksWS_AS_LS_Scheduled.TaskList
-                pMinLSLF = CDate(pTask.Successors.MinLsMinusFsLagOrLfMinusFfLag(pTask))
+                pMinLSLF = pTask.Successors.MinLsMinusFsLagOrLfMinusFfLag(pTask)
 
                 pTask.SetLsLfFromLFpOrSucc(pMinLSLF)
 
@@ -272,7 +272,7 @@ Partial Public Class colTasks
             ' The cumulative float is reset before the path float is measured from the
             ' predecessors back to the update date.
             TaskWithLatestEarlyFinish.CriticalPathCumlativeFloat = 0.0F
-            pFloat = CSng(TaskWithLatestEarlyFinish.Predecessors.GetMinEfEsPathFloat(pUpdateDate, Me.TaskWithLatestEarlyFinish))
+            pFloat = TaskWithLatestEarlyFinish.Predecessors.GetMinEfEsPathFloat(pUpdateDate, Me.TaskWithLatestEarlyFinish)
             TaskWithLatestEarlyFinish.CriticalPathTotalFloat = pFloat
 
             If pFloat < pMinCriticalPathFLoat Then
@@ -320,7 +320,7 @@ Partial Public Class colTasks
                 ' Or evaluates both sides, so ActualFinish is read even for tasks with no
                 ' predecessors. A task completed on or before the update day is anchored at the
                 ' update day as if it had no predecessors.
-                If (.Predecessors.Count = 0) Or (.Completed And CDate(.ActualFinish.Date) <= ProjStartDay.DayDate) Then
+                If (.Predecessors.Count = 0) Or (.Completed And .ActualFinish.Date <= ProjStartDay.DayDate) Then
                     .EsEfSet(ProjStartDay)
                 End If
 
@@ -340,7 +340,7 @@ Partial Public Class colTasks
                 ' A task is anchored at the update day when it has no predecessors, was completed
                 ' by the update day, has no relevant SS/FS predecessors, or all of those
                 ' predecessors are completed. Any other task is left for the forward pass.
-                If (.Predecessors.Count = 0) Or (.Completed And CDate(.ActualFinish.Date) <= ProjStartDay.DayDate) Then
+                If (.Predecessors.Count = 0) Or (.Completed And .ActualFinish.Date <= ProjStartDay.DayDate) Then
                     .EsEfSet(ProjStartDay)
                 Else
                     pSS_FS_NoPredsColTasks = .Predecessors.Predecessors_Any_SS_FS(.ID, .TaskRelationships)
