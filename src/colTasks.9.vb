@@ -201,7 +201,7 @@ Partial Public Class colTasks
             If d1 > 0 Then
                 ' This is a fraction, not a percentage: 5 completed days out of 20 gives 0.25.
                 ' With no duration it is 0, which avoids division by zero.
-                FunctionReturnValue = CType(d2 / d1, Double)
+                FunctionReturnValue = d2 / d1
             End If
 
             Return FunctionReturnValue
