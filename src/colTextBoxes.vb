@@ -99,7 +99,7 @@ Public Class colTextBoxes
                     .Write(0)
                 End If
                 ' End token that Load checks for files from build 126 on.
-                .Write(CInt(1019))
+                .Write(1019)
             End With
             Return True
         Catch ex As Exception
