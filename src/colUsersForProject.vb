@@ -61,7 +61,7 @@ Public Class colUsersForProject
                 ' Load.
                 pBF.Write(0)
             End If
-            pBF.Write(CInt(1060))
+            pBF.Write(1060)
 
             Return True
         Catch ex As Exception
