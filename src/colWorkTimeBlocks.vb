@@ -65,7 +65,7 @@ Imports System.Runtime.Serialization
             Else
                 ' CInt keeps the empty count at the same four bytes as a non-empty Count, so
                 ' Load's ReadInt32 stays aligned.
-                pBF.Write(CInt(0))
+                pBF.Write(0)
             End If
 
             pBF.Write(RecordType.ColCalendarsEnd)
@@ -427,7 +427,7 @@ End Class
                         If Not lItem.Save(pBF) Then Return False
                     Next
                 Else
-                    .Write(CInt(0))
+                    .Write(0)
                 End If
 
                 .Write(RecordType.colWorkTimeBlocksEnd)
