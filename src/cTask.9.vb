@@ -14,16 +14,16 @@ Partial Public Class cTask
 
     Public ReadOnly Property WorkDurationWorkWeeks() As Single
         Get
-            Dim lWorkWeeklicalDaysPerWeek As Integer
+            Dim lWorkDaysPerWeek As Integer
             Dim lResult As Single
 
             lResult = 0
 
             ' A calendar with no work days per week gives 0 instead of dividing by zero. Example:
             ' 10 duration days over 5 work days per week gives 2.
-            lWorkWeeklicalDaysPerWeek = mTaskCalendar.WorkDaysPerWeek
-            If lWorkWeeklicalDaysPerWeek > 0 Then
-                lResult = DurationDays / lWorkWeeklicalDaysPerWeek
+            lWorkDaysPerWeek = mTaskCalendar.WorkDaysPerWeek
+            If lWorkDaysPerWeek > 0 Then
+                lResult = DurationDays / lWorkDaysPerWeek
             End If
             Return (lResult)
 
