@@ -60,9 +60,9 @@ Imports System.IO
                     ' Files from before build 126 carry no trailing marker, so the check is
                     ' skipped for them.
                     If pProject.sLoadFileVersion.Build >= 126 Then
-                        Dim aInt32 As Int32 = .ReadInt32
+                        Dim lEndRecord As Int32 = .ReadInt32
                         ' Only 1055 is accepted as the closing value.
-                        If aInt32 = 1055 Then Return True
+                        If lEndRecord = 1055 Then Return True
                         MsgBox("Error Reading Resource Assigned Day Record")
                         Return False
                     Else
