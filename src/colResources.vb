@@ -159,9 +159,9 @@ Imports System.Xml.Serialization
 
                 If bLoadIDCounter = True Then
 
-                    Dim iTestID As Integer = pBF.ReadInt32
+                    Dim iEndRecord As Integer = pBF.ReadInt32
 
-                    If iTestID = 1049 Then
+                    If iEndRecord = 1049 Then
                         Return True
                     Else
                         MsgBox("Error Reading Resource Collection Record")
