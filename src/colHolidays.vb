@@ -60,8 +60,8 @@ Imports System.Runtime.Serialization
     Public Function Load(pProject As cDalreliaProject, pBF As IO.BinaryReader) As Boolean
         With pBF
             Try
-                Dim lJunk As Byte = .ReadByte
-                If lJunk = RecordTypes.Holidays Then
+                Dim lRecordType As Byte = .ReadByte
+                If lRecordType = RecordTypes.Holidays Then
                     mID = .ReadInt64
                     ' With no project, as for a standalone holiday file, the version is always
                     ' present. Within a project file it is present only from build 132 on, and
