@@ -76,8 +76,8 @@ Imports System.Runtime.Serialization
         mWorkDaysPerWeek = 0
 
         With pBF
-            Dim lJunk As Byte = .ReadByte
-            If lJunk = RecordTypes.NoWorkDays Then
+            Dim lRecordType As Byte = .ReadByte
+            If lRecordType = RecordTypes.NoWorkDays Then
                 Dim lNoWorkDayCount As Integer = .ReadInt32
                 If lNoWorkDayCount > 0 Then
                     For i As Integer = 1 To lNoWorkDayCount
