@@ -855,11 +855,11 @@ Partial Public Class cRelationship
         Get
             Select Case pUnits
                 Case DalreliaGeneral.eDurationUnits.Seconds
-                    Return mRelationshipLag * 60     'Convert Lag minutes to seconds
+                    Return mRelationshipLag * conSecondsPerMinute     'Convert Lag minutes to seconds
                 Case DalreliaGeneral.eDurationUnits.Minutes
                     Return mRelationshipLag           'Convert Lag minutes to minutes
                 Case DalreliaGeneral.eDurationUnits.Hours
-                    Return mRelationshipLag / 60     'Convert Lag minutes to hours
+                    Return mRelationshipLag / conMinutesPerHour     'Convert Lag minutes to hours
                 Case DalreliaGeneral.eDurationUnits.Days
                     Return mRelationshipLag / conWorkMinutesPerDay     'Convert Lag minutes to days
                 Case DalreliaGeneral.eDurationUnits.Weeks5d
@@ -905,22 +905,22 @@ Partial Public Class cRelationship
     End Property
     Public ReadOnly Property FreeSlackSeconds() As Double
         Get
-            Return FreeSlackMinutes * 60
+            Return FreeSlackMinutes * conSecondsPerMinute
         End Get
     End Property
     Public ReadOnly Property FreeSlackHours() As Double
         Get
-            Return FreeSlackMinutes / 60
+            Return FreeSlackMinutes / conMinutesPerHour
         End Get
     End Property
     Public ReadOnly Property FreeSlackWeeks5d() As Double
         Get
-            Return FreeSlackDays / 5
+            Return FreeSlackDays / conDaysPerWorkWeek
         End Get
     End Property
     Public ReadOnly Property FreeSlackWeeks7d() As Double
         Get
-            Return FreeSlackDays / 7
+            Return FreeSlackDays / conDaysPerWeek
         End Get
     End Property
     Public ReadOnly Property FreeSlackMonths() As Double
@@ -1043,7 +1043,7 @@ Partial Public Class cRelationship
             If mPredecessor.Properties.P3Project Then
                 Return RelationshipLag
             Else
-                Return CLng(RelationshipLag * mPredecessor.Properties.WorkHoursPerDay * 60)
+                Return CLng(RelationshipLag * mPredecessor.Properties.WorkHoursPerDay * conMinutesPerHour)
             End If
         End Get
     End Property
