@@ -663,7 +663,7 @@ Public Class cResourceAssignment
             Case DalreliaGeneral.eFixedWorkAmountUnits.Minutes
                 Return pAmount
             Case DalreliaGeneral.eFixedWorkAmountUnits.Hours
-                Return pAmount * 60
+                Return pAmount * MainModule.conMinutesPerHour
             Case DalreliaGeneral.eFixedWorkAmountUnits.Days
                 Return pAmount * MainModule.conWorkMinutesPerDay
             Case DalreliaGeneral.eFixedWorkAmountUnits.Weeks
