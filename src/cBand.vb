@@ -2229,7 +2229,7 @@ Imports System.Runtime.Serialization
     ''' </summary>
     Public ReadOnly Property SpanDurationHours() As Single
         Get
-            Return SpanDays * 24
+            Return SpanDays * conHoursPerDay
         End Get
     End Property
     ''' <summary>
