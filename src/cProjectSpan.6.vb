@@ -172,7 +172,7 @@ ErrorHandler:
       If Not StartDay Is Nothing And Not EndDay Is Nothing Then
         ' In VB, / is floating-point division, so partial weeks are kept. For example, 12 / 5 =
         ' 2.4.
-        Return ((EndDay.WorkDays(pCalID) - StartDay.WorkDays(pCalID)) + 1) / 5
+        Return ((EndDay.WorkDays(pCalID) - StartDay.WorkDays(pCalID)) + 1) / conDaysPerWorkWeek
       End If
 
       Exit Property
@@ -199,7 +199,7 @@ ErrorEscape:
       EndDay = mDays.Item(pDay2.Date)
 
       If Not StartDay Is Nothing And Not EndDay Is Nothing Then
-        Return ((EndDay.WorkDays(pCalID) - StartDay.WorkDays(pCalID)) + 1) / 7
+        Return ((EndDay.WorkDays(pCalID) - StartDay.WorkDays(pCalID)) + 1) / conDaysPerWeek
       End If
 
       Exit Property
