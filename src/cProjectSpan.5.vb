@@ -226,23 +226,23 @@ L0:
                     If .Workday(lCalZID) Then
                         ' Hours and days are added to the calendar's existing totals, not reset
                         ' here. Call this once per calendar after resetting them.
-                        pCalendar.TotalWorkHours += (.WorkTimes.MinutesWorking / 60)
+                        pCalendar.TotalWorkHours += (.WorkTimes.MinutesWorking / conMinutesPerHour)
                     End If
                 Else
                     If StandardWorkDay(.DayDate, pCalendar) Then
                         If .WorkDayOverride(lCalZID) Then
                             If .Workday(lCalZID) Then
                                 .WorkDayOverride(lCalZID) = False  'Didn't change from overidden setting
-                                pCalendar.TotalWorkHours += (.WorkTimes.MinutesWorking / 60)
+                                pCalendar.TotalWorkHours += (.WorkTimes.MinutesWorking / conMinutesPerHour)
                             End If
                         Else
                             .Workday(lCalZID) = True
-                            pCalendar.TotalWorkHours += (.WorkTimes.MinutesWorking / 60)
+                            pCalendar.TotalWorkHours += (.WorkTimes.MinutesWorking / conMinutesPerHour)
                         End If
                     Else
                         If .WorkDayOverride(lCalZID) Then
                             If .Workday(lCalZID) Then
-                                pCalendar.TotalWorkHours += (.WorkTimes.MinutesWorking / 60)
+                                pCalendar.TotalWorkHours += (.WorkTimes.MinutesWorking / conMinutesPerHour)
                             Else
                                 .WorkDayOverride(lCalZID) = False
                             End If
@@ -271,23 +271,23 @@ L0:
                 lCalZID = lCalendar.CalZIndex
                 If StandardHoliday(pDay, lCalendar) Then
                     If .Workday(lCalZID) Then
-                        lCalendar.TotalWorkHours += (.WorkTimes.MinutesWorking / 60)
+                        lCalendar.TotalWorkHours += (.WorkTimes.MinutesWorking / conMinutesPerHour)
                     End If
                 Else
                     If StandardWorkDay(.DayDate, lCalendar) Then
                         If .WorkDayOverride(lCalZID) Then
                             If .Workday(lCalZID) Then
                                 .WorkDayOverride(lCalZID) = False  'Didn't change from overidden setting
-                                lCalendar.TotalWorkHours += (.WorkTimes.MinutesWorking / 60)
+                                lCalendar.TotalWorkHours += (.WorkTimes.MinutesWorking / conMinutesPerHour)
                             End If
                         Else
                             .Workday(lCalZID) = True
-                            lCalendar.TotalWorkHours += (.WorkTimes.MinutesWorking / 60)
+                            lCalendar.TotalWorkHours += (.WorkTimes.MinutesWorking / conMinutesPerHour)
                         End If
                     Else
                         If .WorkDayOverride(lCalZID) Then
                             If .Workday(lCalZID) Then
-                                lCalendar.TotalWorkHours += (.WorkTimes.MinutesWorking / 60)
+                                lCalendar.TotalWorkHours += (.WorkTimes.MinutesWorking / conMinutesPerHour)
                             Else
                                 .WorkDayOverride(lCalZID) = False
                             End If
@@ -514,7 +514,7 @@ L0:
             If lDayData.Holiday(lCalZID) Or StandardHoliday(pDay, lCalendar) Then
                 If lDayData.Workday(lCalZID) Then
                     lCalendar.TotalWorkDays += 1
-                    lCalendar.TotalWorkHours += (lDayData.WorkTimes.MinutesWorking / 60)
+                    lCalendar.TotalWorkHours += (lDayData.WorkTimes.MinutesWorking / conMinutesPerHour)
                     lCalendar.TimeWorking += lDayData.TimeWorking(lCalZID)
                 End If
             Else
@@ -525,20 +525,20 @@ L0:
                         If lDayData.Workday(lCalZID) Then
                             lDayData.WorkDayOverride(lCalZID) = False
                             lCalendar.TotalWorkDays += 1
-                            lCalendar.TotalWorkHours += (lDayData.WorkTimes.MinutesWorking / 60)
+                            lCalendar.TotalWorkHours += (lDayData.WorkTimes.MinutesWorking / conMinutesPerHour)
                             lCalendar.TimeWorking += lDayData.TimeWorking(lCalZID)
                         End If
                     Else
                         lDayData.Workday(lCalZID) = True
                         lCalendar.TotalWorkDays += 1
-                        lCalendar.TotalWorkHours += (lDayData.WorkTimes.MinutesWorking / 60)
+                        lCalendar.TotalWorkHours += (lDayData.WorkTimes.MinutesWorking / conMinutesPerHour)
                         lCalendar.TimeWorking += lDayData.TimeWorking(lCalZID)
                     End If
                 Else
                     If lDayData.WorkDayOverride(lCalZID) Then
                         If lDayData.Workday(lCalZID) Then
                             lCalendar.TotalWorkDays += 1
-                            lCalendar.TotalWorkHours += (lDayData.WorkTimes.MinutesWorking / 60)
+                            lCalendar.TotalWorkHours += (lDayData.WorkTimes.MinutesWorking / conMinutesPerHour)
                             lCalendar.TimeWorking += lDayData.TimeWorking(lCalZID)
                         Else
                             lDayData.WorkDayOverride(lCalZID) = False
