@@ -1008,7 +1008,7 @@ Module MainModule
     End Function
 
     Public Sub SavePrinterSettings(pBF As IO.BinaryWriter, pPS As Drawing.Printing.PrinterSettings)
-        pBF.Write(CByte(47))
+        pBF.Write(CByte(eRecordType.recPrinterSettings))
         If pPS Is Nothing Then
             pBF.Write(False)
         Else
@@ -1051,7 +1051,7 @@ Module MainModule
         Try
             With pBF
                 tVersion = .ReadByte
-                If tVersion = 47 Then
+                If tVersion = eRecordType.recPrinterSettings Then
                     tOK = .ReadBoolean()
                     If tOK Then
                         Dim tMargin As New Margins()
@@ -1179,7 +1179,7 @@ Module MainModule
     End Function
 
     Public Sub SavePrinterPageSettings(pBF As IO.BinaryWriter, pPS As PageSettings)
-        pBF.Write(CByte(48))
+        pBF.Write(CByte(eRecordType.recPrinterPageSettings))
         If pPS Is Nothing Then
             pBF.Write(False)
         Else
@@ -1219,7 +1219,7 @@ Module MainModule
         Try
             With pBF
                 tVersion = .ReadByte
-                If tVersion = 48 Then
+                If tVersion = eRecordType.recPrinterPageSettings Then
                     tOK = .ReadBoolean()
                     If tOK Then
                         Dim tMargin As New Margins()
@@ -1586,7 +1586,7 @@ Module MainModule
     Private Function SaveDialogSettings(pWinDialogForm As Form, pBF As IO.BinaryWriter) As Boolean
         Try
             With pBF
-                .Write(CByte(76))
+                .Write(CByte(eRecordType.recDialogSettings))
                 .Write(My.Application.Info.Version.Build)
                 .Write(CInt(pWinDialogForm.WindowState))
                 .Write(pWinDialogForm.Location.X)
@@ -1599,7 +1599,7 @@ Module MainModule
                     Return False
                 End If
 
-                .Write(1075)
+                .Write(CInt(eEndRecordType.recDialogSettings))
             End With
             Return True
         Catch ex As Exception
@@ -1692,7 +1692,7 @@ Module MainModule
     End Sub
 
     Private Function LoadDialogSettings(pWinDialogForm As Form, pBF As IO.BinaryReader, pResetWindowLocation As Boolean, pResetDataGridViewLayout As Boolean, pResetWindowSize As Boolean) As Boolean
-        Const tCheckKey As Integer = 1075
+        Const tCheckKey As Integer = eEndRecordType.recDialogSettings
         Dim tKey As Integer, tBuildNumber As Integer
         Dim tX As Integer, tY As Integer, tWidth As Integer, tHeight As Integer
         Dim tTopMost As Boolean = False
@@ -1702,7 +1702,7 @@ Module MainModule
             Dim tWindowState As System.Windows.Forms.FormWindowState
             With pBF
                 tBuildNumber = pBF.ReadByte
-                If tBuildNumber = 76 Then
+                If tBuildNumber = eRecordType.recDialogSettings Then
                     tBuildNumber = .ReadInt32
                     If tBuildNumber < My.Application.Info.Version.Build Then
                     End If
@@ -1821,9 +1821,9 @@ Module MainModule
         End If
         Try
             With pBF
-                .Write(CByte(79))
+                .Write(CByte(eRecordType.recSplitContainerSettings))
                 .Write(pSplitContainer.SplitterDistance)
-                .Write(CInt(1078))
+                .Write(CInt(eEndRecordType.recSplitContainerSettings))
             End With
             Return True
         Catch ex As Exception
@@ -1883,10 +1883,10 @@ Module MainModule
                                                    pBF As IO.BinaryWriter) As Boolean
         Try
             With pBF
-                .Write(CByte(75))
+                .Write(CByte(eRecordType.recDataGridViewSettings))
                 SaveIntegerArray(pBF, pColWidths)
                 SaveIntegerArray(pBF, pColDisplayIndexes)
-                .Write(CInt(1074))
+                .Write(CInt(eEndRecordType.recDataGridViewSettings))
             End With
             Return True
         Catch ex As Exception
@@ -1899,14 +1899,14 @@ Module MainModule
         Dim tKey As Integer
         Try
             Dim tBuildNumber As Byte = pBF.ReadByte
-            If tBuildNumber = 79 Then
+            If tBuildNumber = eRecordType.recSplitContainerSettings Then
                 Dim tSplitterDistance As Integer
 
                 With pBF
                     tSplitterDistance = .ReadInt32
                     tKey = .ReadInt32
                 End With
-                If tKey = 1078 Then
+                If tKey = eEndRecordType.recSplitContainerSettings Then
                     If pResetDataGridViewLayout Then
                         pSplitContainers.Add(pSplitContainer)
                         pSplitterDistances.Add(tSplitterDistance)
@@ -1929,7 +1929,7 @@ Module MainModule
 
         Try
             Dim tBuildNumber As Byte = pBF.ReadByte
-            If tBuildNumber = 75 Then
+            If tBuildNumber = eRecordType.recDataGridViewSettings Then
                 Dim tColWidths() As Integer
                 Dim tColDisplayIndexes() As Integer
                 Dim tKey As Integer
@@ -1938,7 +1938,7 @@ Module MainModule
                     tColDisplayIndexes = LoadIntegerArray(pBF)
                     tKey = .ReadInt32
                 End With
-                If tKey = 1074 Then
+                If tKey = eEndRecordType.recDataGridViewSettings Then
                     If pResetDataGridViewLayout Then
                         With pDataGridView
                             ' need to change the widths and the display indexes
