@@ -2095,7 +2095,7 @@ Module MainModule
             If Not pBands.SaveSearchSelection(tBf) Then
                 MsgBox("Error Saving Search Selection", MsgBoxStyle.Critical)
             Else
-                tBf.Write(CInt(0)) ' not used..  reserved
+                tBf.Write(0) ' not used..  reserved
             End If
             If Not tFileStream Is Nothing Then
                 tFileStream.Close()
@@ -2154,7 +2154,7 @@ Module MainModule
             If Not pTasks.SaveSearchSelection(tBf) Then
                 MsgBox("Error Saving Search Selection", MsgBoxStyle.Critical)
             Else
-                tBf.Write(CInt(0)) ' not used..  reserved
+                tBf.Write(0) ' not used..  reserved
             End If
             If Not tFileStream Is Nothing Then
                 tFileStream.Close()
