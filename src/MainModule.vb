@@ -1046,12 +1046,12 @@ Module MainModule
     End Sub
 
     Public Function LoadPrinterSettings(pBF As IO.BinaryReader) As Drawing.Printing.PrinterSettings
-        Dim tVersion As Byte
+        Dim tRecordType As Byte
         Dim tOK As Boolean
         Try
             With pBF
-                tVersion = .ReadByte
-                If tVersion = eRecordType.recPrinterSettings Then
+                tRecordType = .ReadByte
+                If tRecordType = eRecordType.recPrinterSettings Then
                     tOK = .ReadBoolean()
                     If tOK Then
                         Dim tMargin As New Margins()
@@ -1214,12 +1214,12 @@ Module MainModule
     End Sub
 
     Public Function LoadPrinterPageSettings(pBF As IO.BinaryReader) As PageSettings
-        Dim tVersion As Byte
+        Dim tRecordType As Byte
         Dim tOK As Boolean
         Try
             With pBF
-                tVersion = .ReadByte
-                If tVersion = eRecordType.recPrinterPageSettings Then
+                tRecordType = .ReadByte
+                If tRecordType = eRecordType.recPrinterPageSettings Then
                     tOK = .ReadBoolean()
                     If tOK Then
                         Dim tMargin As New Margins()
@@ -1898,8 +1898,8 @@ Module MainModule
                                                     pBF As IO.BinaryReader, pResetDataGridViewLayout As Boolean) As Boolean
         Dim tKey As Integer
         Try
-            Dim tBuildNumber As Byte = pBF.ReadByte
-            If tBuildNumber = eRecordType.recSplitContainerSettings Then
+            Dim tRecordType As Byte = pBF.ReadByte
+            If tRecordType = eRecordType.recSplitContainerSettings Then
                 Dim tSplitterDistance As Integer
 
                 With pBF
@@ -1928,8 +1928,8 @@ Module MainModule
     Private Function ReadDataGridViewLayoutRecord(pDataGridView As DataGridView, pBF As IO.BinaryReader, pResetDataGridViewLayout As Boolean) As Boolean
 
         Try
-            Dim tBuildNumber As Byte = pBF.ReadByte
-            If tBuildNumber = eRecordType.recDataGridViewSettings Then
+            Dim tRecordType As Byte = pBF.ReadByte
+            If tRecordType = eRecordType.recDataGridViewSettings Then
                 Dim tColWidths() As Integer
                 Dim tColDisplayIndexes() As Integer
                 Dim tKey As Integer
