@@ -43,7 +43,7 @@ Public Class cResourceCategory
 
         Dim lBF As System.IO.BinaryWriter = pBF
         Try
-            lBF.Write(CByte(51))
+            lBF.Write(CByte(eRecordType.recResourceCategory))
             SaveVersionNumber(pBF, Nothing)
 
             lBF.Write(mID)
@@ -71,7 +71,7 @@ Public Class cResourceCategory
 
             'this should be the categories
             If Not mCategories.Save(pBF) Then Return False
-            lBF.Write(1050)
+            lBF.Write(CInt(eEndRecordType.recResourceCategory))
             Return True
 
 
@@ -96,7 +96,7 @@ Public Class cResourceCategory
         Dim lEnd As Integer
         Try
             lByte = lBF.ReadByte
-            If lByte <> 51 Then
+            If lByte <> eRecordType.recResourceCategory Then
                 If DebugLevel1 > 2 Then LogMessage(LogFileName, "Load Resource Category - Invalid Record")
                 Return False
             End If
@@ -122,7 +122,7 @@ Public Class cResourceCategory
 
             If mDalreliaVersionNumber.Build >= 126 Then
                 lEnd = lBF.ReadInt32
-                If lEnd <> 1050 Then
+                If lEnd <> eEndRecordType.recResourceCategory Then
                     MsgBox("Error Reading Resource Category Record")
                     Return False
                 End If
