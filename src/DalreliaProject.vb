@@ -587,7 +587,7 @@ End Class
                 ' Record layout, which Load must read in the same order: tag byte 35, two Int64
                 ' IDs, the name, six Int32 time parts, then the Int32 end marker 1034. The derived
                 ' TimeSpans are not written; Load rebuilds them.
-                .Write(CByte(35))
+                .Write(CByte(eRecordType.recWorkTimeBlock))
                 .Write(mID)
                 .Write(mClonedFromID)
                 SaveString(pBF, mName)
@@ -597,9 +597,9 @@ End Class
                 .Write(mEndHour)
                 .Write(mEndMinute)
                 .Write(mEndSecond)
-                ' The literal is an Integer, so this writes a 4-byte value that Load reads with
+                ' Written as an Integer, so this writes a 4-byte value that Load reads with
                 ' ReadInt32.
-                .Write(1034)
+                .Write(CInt(eEndRecordType.recWorkTimeBlock))
             End With
             Return True
         Catch ex As Exception
@@ -616,7 +616,7 @@ End Class
             lrecType = .ReadByte
             ' A wrong tag returns False after consuming only the tag byte. A stream that ends
             ' mid-record raises EndOfStreamException to the caller, since nothing here catches it.
-            If lrecType = 35 Then
+            If lrecType = eRecordType.recWorkTimeBlock Then
                 mID = .ReadInt64
                 mClonedFromID = .ReadInt64
                 mName = LoadString(pBF)
@@ -636,7 +636,7 @@ End Class
                 ' files.
                 If pProject.sLoadFileVersion.Build >= 126 Then
                     lEndRecord = .ReadInt32
-                    If lEndRecord = 1034 Then
+                    If lEndRecord = eEndRecordType.recWorkTimeBlock Then
                         Return True
                     Else
                         MsgBox("Error Reading WorkTimeBlock Record")
