@@ -138,8 +138,8 @@ Public Class cSearchActCodeCriteria
 
             With pBF
                 ' Leading record marker. Load rejects the record unless it reads back 87 as an
-                ' Int32, so this literal must stay an Integer and match Load.
-                .Write(87)
+                ' Int32, so it must be written as an Integer and match Load.
+                .Write(CInt(eRecordType.recSearchActCodeCriteria))
                 .Write(mID)
                 ' Written and read back as an Int32. On load, the value from the file replaces the
                 ' one from the field initializer.
@@ -182,7 +182,7 @@ Public Class cSearchActCodeCriteria
                 .Write(mSourceActivitiesToSearch)
                 ' Trailing marker. Load compares it with 1086 to confirm every field in between
                 ' was read in step.
-                .Write(1086)
+                .Write(CInt(eEndRecordType.recSearchActCodeCriteria))
             End With
 
             Save = True
@@ -207,7 +207,7 @@ Public Class cSearchActCodeCriteria
                 ' A single shift misaligns every later read, and the trailing 1086 check exists to
                 ' catch that.
                 lDBVersion = .ReadInt32
-                If lDBVersion = 87 Then
+                If lDBVersion = eRecordType.recSearchActCodeCriteria Then
                     mID = .ReadInt32
                     mSearchType = .ReadInt32
                     ' PeekChar looks at the next character without consuming it, so the slot can
@@ -258,7 +258,7 @@ Public Class cSearchActCodeCriteria
                     ' assigned above keep the values already read, so on False this object is
                     ' partly overwritten.
                     lTemp = .ReadInt32
-                    If lTemp = 1086 Then
+                    If lTemp = eEndRecordType.recSearchActCodeCriteria Then
                         Load = True
                     Else
                         MsgBox("Error Reading Search Activity Code Criteria Record")
@@ -375,7 +375,7 @@ Public Class cSearchActIdCriteria
             With pBF
                 ' Leading marker 86 must match the value Load checks. Each criteria class has its
                 ' own pair, so a record of another kind is rejected instead of misread.
-                .Write(86)
+                .Write(CInt(eRecordType.recSearchActIDCriteria))
                 .Write(mID)
                 .Write(mSearchType)
                 ' SaveString must pair with LoadString in the same position in Load, or every
@@ -384,7 +384,7 @@ Public Class cSearchActIdCriteria
                 .Write(mSearchIgnoreCase)
                 .Write(mOutputSelectActivities)
                 .Write(mSourceActivitiesToSearch)
-                .Write(1085)
+                .Write(CInt(eEndRecordType.recSearchActIDCriteria))
             End With
 
             Save = True
@@ -404,7 +404,7 @@ Public Class cSearchActIdCriteria
                 lDBVersion = .ReadInt32
                 ' Only an 86 record is accepted here. Any other leading value returns False
                 ' without reading further.
-                If lDBVersion = 86 Then
+                If lDBVersion = eRecordType.recSearchActIDCriteria Then
                     mID = .ReadInt32
                     mSearchType = .ReadInt32
                     mSearchActivityIdContaining = LoadString(pBF)
@@ -415,7 +415,7 @@ Public Class cSearchActIdCriteria
 
                     lTemp = .ReadInt32
                     ' A value other than 1085 means the fields above were read out of step.
-                    If lTemp = 1085 Then
+                    If lTemp = eEndRecordType.recSearchActIDCriteria Then
                         Load = True
                     Else
                         MsgBox("Error Reading Search Activity ID Criteria Record")
@@ -567,7 +567,7 @@ Public Class cSearchActNameCriteria
             With pBF
                 ' Marker 84 pairs with end marker 1083. Load expects three strings followed by
                 ' three one-byte Booleans, in this order.
-                .Write(84)
+                .Write(CInt(eRecordType.recSearchActNameCriteria))
                 .Write(mID)
                 .Write(mSearchType)
                 SaveString(pBF, mSearchName1)
@@ -577,7 +577,7 @@ Public Class cSearchActNameCriteria
                 .Write(mSearchMethodAND)
                 .Write(mOutputSelectActivities)
                 .Write(mSourceActivitiesToSearch)
-                .Write(1083)
+                .Write(CInt(eEndRecordType.recSearchActNameCriteria))
             End With
 
             Save = True
@@ -596,7 +596,7 @@ Public Class cSearchActNameCriteria
             Try
 
                 lDBVersion = .ReadInt32
-                If lDBVersion = 84 Then
+                If lDBVersion = eRecordType.recSearchActNameCriteria Then
                     mID = .ReadInt32
                     mSearchType = .ReadInt32
                     mSearchName1 = LoadString(pBF)
@@ -612,7 +612,7 @@ Public Class cSearchActNameCriteria
                     lTemp = .ReadInt32
                     ' A value other than 1083 means the reads drifted, for example if a string was
                     ' written and read by mismatched helpers.
-                    If lTemp = 1083 Then
+                    If lTemp = eEndRecordType.recSearchActNameCriteria Then
                         Load = True
                     Else
                         MsgBox("Error Reading Search Activity Name Criteria Record")
@@ -741,7 +741,7 @@ Public Class cSearchActNumberCriteria
             With pBF
                 ' Marker 83 pairs with end marker 1082. This record has no ignore-case flag, so
                 ' its layout is shorter than the other criteria.
-                .Write(83)
+                .Write(CInt(eRecordType.recSearchActNumberCriteria))
                 .Write(mID)
                 .Write(mSearchType)
                 SaveString(pBF, mSearchNumberContaining)
@@ -749,7 +749,7 @@ Public Class cSearchActNumberCriteria
                 SaveString(pBF, mSearchEndNumber)
                 .Write(mOutputSelectActivities)
                 .Write(mSourceActivitiesToSearch)
-                .Write(1082)
+                .Write(CInt(eEndRecordType.recSearchActNumberCriteria))
             End With
 
             Save = True
@@ -770,7 +770,7 @@ Public Class cSearchActNumberCriteria
                 lDBVersion = .ReadInt32
                 ' Only an 83 record is accepted. The reads that follow mirror Save: three strings,
                 ' one Boolean, then an Int32.
-                If lDBVersion = 83 Then
+                If lDBVersion = eRecordType.recSearchActNumberCriteria Then
                     mID = .ReadInt32
                     mSearchType = .ReadInt32
                     mSearchNumberContaining = LoadString(pBF)
@@ -782,7 +782,7 @@ Public Class cSearchActNumberCriteria
                     lTemp = .ReadInt32
                     ' A value other than 1082 means the fields above were read out of step with
                     ' Save.
-                    If lTemp = 1082 Then
+                    If lTemp = eEndRecordType.recSearchActNumberCriteria Then
                         Load = True
                     Else
                         MsgBox("Error Reading Search Activity Number Criteria Record")
@@ -932,7 +932,7 @@ Public Class cSearchBandNameCriteria
 
             With pBF
                 ' Marker 88 pairs with end marker 1087 and must match the check in Load.
-                .Write(88)
+                .Write(CInt(eRecordType.recSearchBandNameCriteria))
                 .Write(mID)
                 .Write(mSearchType)
                 SaveString(pBF, mSearchName1)
@@ -942,7 +942,7 @@ Public Class cSearchBandNameCriteria
                 .Write(mSearchMethodAND)
                 .Write(mOutputSelectActivities)
                 .Write(mSourceActivitiesToSearch)
-                .Write(1087)
+                .Write(CInt(eEndRecordType.recSearchBandNameCriteria))
             End With
 
             Save = True
@@ -963,7 +963,7 @@ Public Class cSearchBandNameCriteria
                 lDBVersion = .ReadInt32
                 ' Only an 88 record is accepted. A name-criteria record with marker 84 at this
                 ' position returns False.
-                If lDBVersion = 88 Then
+                If lDBVersion = eRecordType.recSearchBandNameCriteria Then
                     mID = .ReadInt32
                     mSearchType = .ReadInt32
                     mSearchName1 = LoadString(pBF)
@@ -977,7 +977,7 @@ Public Class cSearchBandNameCriteria
                     lTemp = .ReadInt32
                     ' A value other than 1087 means the reads drifted. Fields already read stay
                     ' assigned.
-                    If lTemp = 1087 Then
+                    If lTemp = eEndRecordType.recSearchBandNameCriteria Then
                         Load = True
                     Else
                         MsgBox("Error Reading Search Band Name Criteria Record")
