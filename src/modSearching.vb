@@ -133,7 +133,7 @@ Public Class cSearchResourceNameCriteria
             With pBF
                 ' Start marker 89 tells Load this is a resource name record. It must differ
                 ' from the WBS marker 90 so the two record types can be told apart.
-                .Write(89)
+                .Write(CInt(eRecordType.recSearchResourceNameCriteria))
                 .Write(mID)
                 ' Fields must be written in exactly the order Load reads them. Adding,
                 ' removing or reordering a field breaks every file already saved.
@@ -147,7 +147,7 @@ Public Class cSearchResourceNameCriteria
                 .Write(mSourceActivitiesToSearch)
                 ' End marker 1088 lets Load detect a record whose middle fields were read out
                 ' of step.
-                .Write(1088)
+                .Write(CInt(eEndRecordType.recSearchResourceNameCriteria))
             End With
             Return True
 
@@ -165,7 +165,7 @@ Public Class cSearchResourceNameCriteria
                 ' The four marker bytes are already consumed when this test fails, so the
                 ' caller cannot retry another record type at the same position without seeking
                 ' back.
-                If lFlag = 89 Then
+                If lFlag = eRecordType.recSearchResourceNameCriteria Then
                     mID = .ReadInt32
                     ' The stored type replaces the field's initial ResourceName value, so a
                     ' record carrying another type value loads without complaint.
@@ -180,7 +180,7 @@ Public Class cSearchResourceNameCriteria
                     lFlag = .ReadInt32
                     ' A wrong end marker is shown to the user, while a wrong start marker is
                     ' only logged when DebugLevel1 is above 2.
-                    If lFlag = 1088 Then
+                    If lFlag = eEndRecordType.recSearchResourceNameCriteria Then
                         Return True
                     Else
                         MsgBox("Error Reading Search Resource Name Criteria Record")
@@ -333,7 +333,7 @@ Public Class cSearchWbsNameCriteria
         Try
             With pBF
                 ' Start marker 90 must stay distinct from the resource name marker 89.
-                .Write(90)
+                .Write(CInt(eRecordType.recSearchWBSCriteria))
                 .Write(mID)
                 ' Same field order as the resource name record, with the WBS names in place of
                 ' the search names. Load must read them back in this order.
@@ -346,7 +346,7 @@ Public Class cSearchWbsNameCriteria
                 .Write(mOutputSelectActivities)
                 .Write(mSourceActivitiesToSearch)
                 ' End marker 1089 differs from the resource name end marker 1088.
-                .Write(1089)
+                .Write(CInt(eEndRecordType.recSearchWBSCriteria))
             End With
             Return True
 
@@ -364,7 +364,7 @@ Public Class cSearchWbsNameCriteria
                 ' lFlag is a Byte here, so a start value above 255 cannot be held and ends in
                 ' the Catch, which also returns False.
                 lFlag = .ReadInt32
-                If lFlag = 90 Then
+                If lFlag = eRecordType.recSearchWBSCriteria Then
                     mID = .ReadInt32
                     mSearchType = .ReadInt32
                     mWBSName1 = LoadString(pBF)
@@ -377,7 +377,7 @@ Public Class cSearchWbsNameCriteria
                     ' A separate Integer holds the end marker because lFlag is a Byte and
                     ' cannot hold 1089.
                     lEndFlag = .ReadInt32
-                    If lEndFlag = 1089 Then
+                    If lEndFlag = eEndRecordType.recSearchWBSCriteria Then
                         Return True
                     Else
                         MsgBox("Error Reading Search WBS Criteria Record")
