@@ -196,7 +196,7 @@ Public Class cSearchActCodeCriteria
     End Function
     Public Function Load(ByVal pProject As cDalreliaProject, ByVal pBF As BinaryReader) As Boolean
 
-        Dim lDBVersion As Integer
+        Dim lRecordType As Integer
         Dim lTemp As Integer
         Dim lType As Integer
 
@@ -206,8 +206,8 @@ Public Class cSearchActCodeCriteria
                 ' The fields below must be read in exactly the order and widths Save writes them.
                 ' A single shift misaligns every later read, and the trailing 1086 check exists to
                 ' catch that.
-                lDBVersion = .ReadInt32
-                If lDBVersion = eRecordType.recSearchActCodeCriteria Then
+                lRecordType = .ReadInt32
+                If lRecordType = eRecordType.recSearchActCodeCriteria Then
                     mID = .ReadInt32
                     mSearchType = .ReadInt32
                     ' PeekChar looks at the next character without consuming it, so the slot can
@@ -396,15 +396,15 @@ Public Class cSearchActIdCriteria
     End Function
     Public Function Load(ByVal pProject As cDalreliaProject, ByVal pBF As BinaryReader) As Boolean
 
-        Dim lDBVersion As Integer
+        Dim lRecordType As Integer
         Dim lTemp As Integer
         With pBF
             Try
 
-                lDBVersion = .ReadInt32
+                lRecordType = .ReadInt32
                 ' Only an 86 record is accepted here. Any other leading value returns False
                 ' without reading further.
-                If lDBVersion = eRecordType.recSearchActIDCriteria Then
+                If lRecordType = eRecordType.recSearchActIDCriteria Then
                     mID = .ReadInt32
                     mSearchType = .ReadInt32
                     mSearchActivityIdContaining = LoadString(pBF)
@@ -589,14 +589,14 @@ Public Class cSearchActNameCriteria
     End Function
     Public Function Load(ByVal pProject As cDalreliaProject, ByVal pBF As BinaryReader) As Boolean
 
-        Dim lDBVersion As Integer
+        Dim lRecordType As Integer
         Dim lTemp As Integer
 
         With pBF
             Try
 
-                lDBVersion = .ReadInt32
-                If lDBVersion = eRecordType.recSearchActNameCriteria Then
+                lRecordType = .ReadInt32
+                If lRecordType = eRecordType.recSearchActNameCriteria Then
                     mID = .ReadInt32
                     mSearchType = .ReadInt32
                     mSearchName1 = LoadString(pBF)
@@ -761,16 +761,16 @@ Public Class cSearchActNumberCriteria
     End Function
     Public Function Load(ByVal pProject As cDalreliaProject, ByVal pBF As BinaryReader) As Boolean
 
-        Dim lDBVersion As Integer
+        Dim lRecordType As Integer
         Dim lTemp As Integer
 
         With pBF
             Try
 
-                lDBVersion = .ReadInt32
+                lRecordType = .ReadInt32
                 ' Only an 83 record is accepted. The reads that follow mirror Save: three strings,
                 ' one Boolean, then an Int32.
-                If lDBVersion = eRecordType.recSearchActNumberCriteria Then
+                If lRecordType = eRecordType.recSearchActNumberCriteria Then
                     mID = .ReadInt32
                     mSearchType = .ReadInt32
                     mSearchNumberContaining = LoadString(pBF)
@@ -954,16 +954,16 @@ Public Class cSearchBandNameCriteria
     End Function
     Public Function Load(ByVal pProject As cDalreliaProject, ByVal pBF As BinaryReader) As Boolean
 
-        Dim lDBVersion As Integer
+        Dim lRecordType As Integer
         Dim lTemp As Integer
 
         With pBF
             Try
 
-                lDBVersion = .ReadInt32
+                lRecordType = .ReadInt32
                 ' Only an 88 record is accepted. A name-criteria record with marker 84 at this
                 ' position returns False.
-                If lDBVersion = eRecordType.recSearchBandNameCriteria Then
+                If lRecordType = eRecordType.recSearchBandNameCriteria Then
                     mID = .ReadInt32
                     mSearchType = .ReadInt32
                     mSearchName1 = LoadString(pBF)
