@@ -197,7 +197,7 @@ Public Class cSearchActCodeCriteria
     Public Function Load(ByVal pProject As cDalreliaProject, ByVal pBF As BinaryReader) As Boolean
 
         Dim lRecordType As Integer
-        Dim lTemp As Integer
+        Dim lEndRecord As Integer
         Dim lType As Integer
 
         With pBF
@@ -257,8 +257,8 @@ Public Class cSearchActCodeCriteria
                     ' A mismatch here means the reads drifted from what Save wrote. Fields
                     ' assigned above keep the values already read, so on False this object is
                     ' partly overwritten.
-                    lTemp = .ReadInt32
-                    If lTemp = eEndRecordType.recSearchActCodeCriteria Then
+                    lEndRecord = .ReadInt32
+                    If lEndRecord = eEndRecordType.recSearchActCodeCriteria Then
                         Load = True
                     Else
                         MsgBox("Error Reading Search Activity Code Criteria Record")
@@ -397,7 +397,7 @@ Public Class cSearchActIdCriteria
     Public Function Load(ByVal pProject As cDalreliaProject, ByVal pBF As BinaryReader) As Boolean
 
         Dim lRecordType As Integer
-        Dim lTemp As Integer
+        Dim lEndRecord As Integer
         With pBF
             Try
 
@@ -413,9 +413,9 @@ Public Class cSearchActIdCriteria
                     ' Read as Int32 into the enum field, matching the four-byte write in Save.
                     mSourceActivitiesToSearch = .ReadInt32
 
-                    lTemp = .ReadInt32
+                    lEndRecord = .ReadInt32
                     ' A value other than 1085 means the fields above were read out of step.
-                    If lTemp = eEndRecordType.recSearchActIDCriteria Then
+                    If lEndRecord = eEndRecordType.recSearchActIDCriteria Then
                         Load = True
                     Else
                         MsgBox("Error Reading Search Activity ID Criteria Record")
@@ -590,7 +590,7 @@ Public Class cSearchActNameCriteria
     Public Function Load(ByVal pProject As cDalreliaProject, ByVal pBF As BinaryReader) As Boolean
 
         Dim lRecordType As Integer
-        Dim lTemp As Integer
+        Dim lEndRecord As Integer
 
         With pBF
             Try
@@ -609,10 +609,10 @@ Public Class cSearchActNameCriteria
                     mOutputSelectActivities = .ReadBoolean
                     mSourceActivitiesToSearch = .ReadInt32
 
-                    lTemp = .ReadInt32
+                    lEndRecord = .ReadInt32
                     ' A value other than 1083 means the reads drifted, for example if a string was
                     ' written and read by mismatched helpers.
-                    If lTemp = eEndRecordType.recSearchActNameCriteria Then
+                    If lEndRecord = eEndRecordType.recSearchActNameCriteria Then
                         Load = True
                     Else
                         MsgBox("Error Reading Search Activity Name Criteria Record")
@@ -762,7 +762,7 @@ Public Class cSearchActNumberCriteria
     Public Function Load(ByVal pProject As cDalreliaProject, ByVal pBF As BinaryReader) As Boolean
 
         Dim lRecordType As Integer
-        Dim lTemp As Integer
+        Dim lEndRecord As Integer
 
         With pBF
             Try
@@ -779,10 +779,10 @@ Public Class cSearchActNumberCriteria
                     mOutputSelectActivities = .ReadBoolean
                     mSourceActivitiesToSearch = .ReadInt32
 
-                    lTemp = .ReadInt32
+                    lEndRecord = .ReadInt32
                     ' A value other than 1082 means the fields above were read out of step with
                     ' Save.
-                    If lTemp = eEndRecordType.recSearchActNumberCriteria Then
+                    If lEndRecord = eEndRecordType.recSearchActNumberCriteria Then
                         Load = True
                     Else
                         MsgBox("Error Reading Search Activity Number Criteria Record")
@@ -955,7 +955,7 @@ Public Class cSearchBandNameCriteria
     Public Function Load(ByVal pProject As cDalreliaProject, ByVal pBF As BinaryReader) As Boolean
 
         Dim lRecordType As Integer
-        Dim lTemp As Integer
+        Dim lEndRecord As Integer
 
         With pBF
             Try
@@ -974,10 +974,10 @@ Public Class cSearchBandNameCriteria
                     mOutputSelectActivities = .ReadBoolean
                     mSourceActivitiesToSearch = .ReadInt32
 
-                    lTemp = .ReadInt32
+                    lEndRecord = .ReadInt32
                     ' A value other than 1087 means the reads drifted. Fields already read stay
                     ' assigned.
-                    If lTemp = eEndRecordType.recSearchBandNameCriteria Then
+                    If lEndRecord = eEndRecordType.recSearchBandNameCriteria Then
                         Load = True
                     Else
                         MsgBox("Error Reading Search Band Name Criteria Record")
