@@ -1032,7 +1032,7 @@ Module moduleMSProject2007
                                                     DalreliaGeneral.eMSP07DurationUnits.HoursEstimated
                                                     ' Hours use a fixed 60 minutes, so 12 hours become
                                                     ' 720 minutes.
-                                                    Dim lDuration As Long = .RemainingDuration * 60
+                                                    Dim lDuration As Long = .RemainingDuration * conMinutesPerHour
                                                     If lDuration <> oNewTask.Duration Then
                                                         oNewTask.DurationRemainingMinutes = lDuration
                                                     End If
@@ -1230,7 +1230,7 @@ Module moduleMSProject2007
                                                     DalreliaGeneral.eMSP07DurationUnits.HoursEstimated
                                                     ' Hours use a fixed 60 minutes, so 12 hours become
                                                     ' 720 minutes.
-                                                    Dim lDuration As Long = .RemainingDuration * 60
+                                                    Dim lDuration As Long = .RemainingDuration * conMinutesPerHour
                                                     If lDuration <> oNewTask.Duration Then
                                                         oNewTask.DurationRemainingMinutes = lDuration
                                                     End If
