@@ -154,7 +154,7 @@ Module moduleP3Xml
                                 Case DalreliaGeneral.eActivityDurationUnits.Days
                                     tTaskNew.DurationRemainingMinutes = CLng(.RemainingDuration * conWorkMinutesPerDay)
                                 Case DalreliaGeneral.eActivityDurationUnits.Hours
-                                    tTaskNew.DurationRemainingMinutes = CLng(.RemainingDuration * 60)
+                                    tTaskNew.DurationRemainingMinutes = CLng(.RemainingDuration * conMinutesPerHour)
                                 Case DalreliaGeneral.eActivityDurationUnits.Minutes
                                     tTaskNew.DurationRemainingMinutes = CLng(.RemainingDuration)
                             End Select
