@@ -1977,7 +1977,7 @@ Module moduleP6
                     Case DalreliaGeneral.eLinkLagDurationUnits.Days
                         tLinkLag = CLng(tLinkLag * conWorkMinutesPerDay)
                     Case DalreliaGeneral.eLinkLagDurationUnits.Hours
-                        tLinkLag = CLng(tLinkLag * 60)
+                        tLinkLag = CLng(tLinkLag * conMinutesPerHour)
                 End Select
             Else
                 tP6LinkLag = ""
@@ -2099,7 +2099,7 @@ Module moduleP6
                     Case DalreliaGeneral.eLinkLagDurationUnits.Days
                         tLinkLag = CInt(tLinkLag * conWorkMinutesPerDay)
                     Case DalreliaGeneral.eLinkLagDurationUnits.Hours
-                        tLinkLag = CInt(tLinkLag * 60)
+                        tLinkLag = CInt(tLinkLag * conMinutesPerHour)
                 End Select
             Else
                 tP6LinkLag = ""
@@ -2313,7 +2313,7 @@ Module moduleP6
                                         End If
                                     Case DalreliaGeneral.eActivityDurationUnits.Hours
                                         'Remaining Duration was being saved incorrectly in one XML file by adding half-days to hours, done in Option files
-                                        Dim tTestHours As Long = CLng(.RemainingDuration * 60)
+                                        Dim tTestHours As Long = CLng(.RemainingDuration * conMinutesPerHour)
                                         If tTestHours <> tTaskNew.Duration Then
                                             tTaskNew.DurationRemainingMinutes = tTestHours
                                         End If
@@ -2482,7 +2482,7 @@ Module moduleP6
                                         End If
                                     Case DalreliaGeneral.eActivityDurationUnits.Hours
                                         'Remaining Duration was being saved incorrectly in one XML file by adding half-days to hours, done in Option files
-                                        Dim tTestHours As Long = CLng(.RemainingDuration * 60)
+                                        Dim tTestHours As Long = CLng(.RemainingDuration * conMinutesPerHour)
                                         If tTestHours <> tTaskNew.Duration Then
                                             tTaskNew.DurationRemainingMinutes = tTestHours
                                         End If
