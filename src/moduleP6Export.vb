@@ -226,7 +226,7 @@ Module moduleP6Export
             Case DalreliaGeneral.eActivityDurationUnits.Days
                 Return (pMinutes / conWorkMinutesPerDay).ToString(Globalization.CultureInfo.InvariantCulture)
             Case DalreliaGeneral.eActivityDurationUnits.Hours
-                Return (pMinutes / 60).ToString(Globalization.CultureInfo.InvariantCulture)
+                Return (pMinutes / conMinutesPerHour).ToString(Globalization.CultureInfo.InvariantCulture)
             Case Else
                 Return pMinutes.ToString
         End Select
@@ -240,7 +240,7 @@ Module moduleP6Export
             Case DalreliaGeneral.eLinkLagDurationUnits.Days
                 Return (pMinutes / conWorkMinutesPerDay).ToString(Globalization.CultureInfo.InvariantCulture)
             Case DalreliaGeneral.eLinkLagDurationUnits.Hours
-                Return (pMinutes / 60).ToString(Globalization.CultureInfo.InvariantCulture)
+                Return (pMinutes / conMinutesPerHour).ToString(Globalization.CultureInfo.InvariantCulture)
             Case Else
                 Return pMinutes.ToString
         End Select
