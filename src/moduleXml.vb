@@ -333,7 +333,7 @@ Module moduleXML
                                     ' hours, so 1500 minutes becomes 1 day 1 hour, which is
                                     ' written as "PT25H0M0S". CInt rounds half to even.
                                     Dim vTimeSpan As New TimeSpan(0, CInt(_TasksEnumerator.Current.Duration), 0)
-                                    Dim vWorkHours As Integer = vTimeSpan.Days * 24 + vTimeSpan.Hours
+                                    Dim vWorkHours As Integer = vTimeSpan.Days * conHoursPerDay + vTimeSpan.Hours
                                     Dim vWork As String = "PT" & vWorkHours.ToString("0H") & vTimeSpan.Minutes.ToString("0M") & vTimeSpan.Seconds.ToString("0S")
                                     WriteXmlStringElement(pXmlTextWriter, "RegularWork", vWork)
                                     ' Assignment times are fixed at 08:00 for the start and 17:00
@@ -408,7 +408,7 @@ Module moduleXML
                         ' The span is counted as conWorkHoursPerDay hours per work day and then
                         ' flattened to hours. For example, 3 work days at 8 hours gives "PT24H0M0S".
                         vDurationTimeSpan = (New TimeSpan(CInt(.SpanWorkDays * conWorkHoursPerDay), 0, 0))
-                        vWorkHours = vDurationTimeSpan.Days * 24 + vDurationTimeSpan.Hours
+                        vWorkHours = vDurationTimeSpan.Days * conHoursPerDay + vDurationTimeSpan.Hours
                         vDuration = "PT" & vWorkHours.ToString("0H") & vDurationTimeSpan.Minutes.ToString("0M") & vDurationTimeSpan.Seconds.ToString("0S")
                         WriteXmlStringElement(pXmlTextWriter, "Duration", vDuration)
                         WriteXmlStringElement(pXmlTextWriter, "Milestone", "0")
@@ -503,7 +503,7 @@ Module moduleXML
                 WriteXmlStringElement(pXmlTextWriter, "Finish", Format(.Finish, "yyyy-MM-ddT17:00:00"))
 
                 Dim vDurationTimeSpan As New TimeSpan(0, CInt(.Duration), 0)
-                Dim vWorkHours As Integer = vDurationTimeSpan.Days * 24 + vDurationTimeSpan.Hours
+                Dim vWorkHours As Integer = vDurationTimeSpan.Days * conHoursPerDay + vDurationTimeSpan.Hours
                 Dim vDuration As String = "PT" & vWorkHours.ToString("0H") & vDurationTimeSpan.Minutes.ToString("0M") & vDurationTimeSpan.Seconds.ToString("0S")
                 WriteXmlStringElement(pXmlTextWriter, "Duration", vDuration)
                 WriteXmlStringElement(pXmlTextWriter, "DurationFormat", "7")
@@ -529,7 +529,7 @@ Module moduleXML
                 WriteXmlStringElement(pXmlTextWriter, "RegularWork", vDuration)
                 ' The remaining duration in minutes, the same way as Duration above.
                 vDurationTimeSpan = New TimeSpan(0, CInt(.DurationRemainingMinutes), 0)
-                vWorkHours = vDurationTimeSpan.Days * 24 + vDurationTimeSpan.Hours
+                vWorkHours = vDurationTimeSpan.Days * conHoursPerDay + vDurationTimeSpan.Hours
                 vDuration = "PT" & vWorkHours.ToString("0H") & vDurationTimeSpan.Minutes.ToString("0M") & vDurationTimeSpan.Seconds.ToString("0S")
                 WriteXmlStringElement(pXmlTextWriter, "RemainingDuration", vDuration)
 
