@@ -2313,9 +2313,9 @@ Module moduleP6
                                         End If
                                     Case DalreliaGeneral.eActivityDurationUnits.Hours
                                         'Remaining Duration was being saved incorrectly in one XML file by adding half-days to hours, done in Option files
-                                        Dim tTestHours As Long = CLng(.RemainingDuration * conMinutesPerHour)
-                                        If tTestHours <> tTaskNew.Duration Then
-                                            tTaskNew.DurationRemainingMinutes = tTestHours
+                                        Dim tRemainingMinutes As Long = CLng(.RemainingDuration * conMinutesPerHour)
+                                        If tRemainingMinutes <> tTaskNew.Duration Then
+                                            tTaskNew.DurationRemainingMinutes = tRemainingMinutes
                                         End If
                                     Case DalreliaGeneral.eActivityDurationUnits.Minutes
                                         '+++dalrelia default is one hour
@@ -2482,9 +2482,9 @@ Module moduleP6
                                         End If
                                     Case DalreliaGeneral.eActivityDurationUnits.Hours
                                         'Remaining Duration was being saved incorrectly in one XML file by adding half-days to hours, done in Option files
-                                        Dim tTestHours As Long = CLng(.RemainingDuration * conMinutesPerHour)
-                                        If tTestHours <> tTaskNew.Duration Then
-                                            tTaskNew.DurationRemainingMinutes = tTestHours
+                                        Dim tRemainingMinutes As Long = CLng(.RemainingDuration * conMinutesPerHour)
+                                        If tRemainingMinutes <> tTaskNew.Duration Then
+                                            tTaskNew.DurationRemainingMinutes = tRemainingMinutes
                                         End If
                                     Case DalreliaGeneral.eActivityDurationUnits.Minutes
                                         '+++dalrelia default is one hour
