@@ -153,7 +153,7 @@ Module moduleP3Dbf
       Dim bSuccess As Boolean = False
       Dim bHasWbsField As Boolean = False
 
-      Dim dTaskStartTest As Date
+      Dim dTaskStart As Date
       Dim dTaskFinish As Date
 
       Dim oTask As cTask
@@ -391,15 +391,15 @@ Module moduleP3Dbf
             vValue = oDataRow("ES")
             ' Date.MaxValue marks a missing start; the milestone test below looks for it.
             If TypeOf vValue Is DBNull Then
-               dTaskStartTest = Date.MaxValue
+               dTaskStart = Date.MaxValue
 
             ElseIf TypeOf vValue Is Date Then
 
-               dTaskStartTest = CType(vValue, Date)
+               dTaskStart = CType(vValue, Date)
             ElseIf TypeOf vValue Is String Then
-               dTaskStartTest = P3StringToDate(CType(vValue, String))
+               dTaskStart = P3StringToDate(CType(vValue, String))
             Else
-               dTaskStartTest = Date.MaxValue
+               dTaskStart = Date.MaxValue
 
             End If
 
@@ -509,7 +509,7 @@ Module moduleP3Dbf
 
                ' A row with zero original duration and no start is imported as a milestone. The
                ' test uses the duration before it is raised to at least one day below.
-               If nDurationTotalField = 0 And dTaskStartTest = Date.MaxValue Then
+               If nDurationTotalField = 0 And dTaskStart = Date.MaxValue Then
                   bEmptyMilestoneForBaseline = True
                End If
 
@@ -534,25 +534,25 @@ Module moduleP3Dbf
                '*  the milestone will be at the activity finish date
                '*  by assigning the finish date to the start date
                If bEmptyMilestoneForBaseline Then
-                  If dTaskStartTest = Date.MaxValue Then
-                     dTaskStartTest = dTaskFinish
+                  If dTaskStart = Date.MaxValue Then
+                     dTaskStart = dTaskFinish
                   End If
                End If
 
                ' A start before the project span is moved to the span's first day.
-               If dTaskStartTest < dProjectStart Then
-                  dTaskStartTest = dProjectStart
+               If dTaskStart < dProjectStart Then
+                  dTaskStart = dProjectStart
                End If
 
                ' A start after the span's last day is moved to the span's first day as well, not
                ' to its last.
-               If dTaskStartTest > dProjectEnd Then
-                  dTaskStartTest = dProjectStart
+               If dTaskStart > dProjectEnd Then
+                  dTaskStart = dProjectStart
                End If
 
                ' Days returns Nothing for a date it does not hold, and the span's first day is
                ' used then.
-               oCalendarDay = oProjectSpan.Days(dTaskStartTest)
+               oCalendarDay = oProjectSpan.Days(dTaskStart)
                If oCalendarDay Is Nothing Then
                   oCalendarDay = oProjectSpan.FirstDay
                End If
@@ -561,7 +561,7 @@ Module moduleP3Dbf
                ' date follows it.
                If oCalendarDay.Workday(0) = False Then
                   oCalendarDay = oProjectSpan.NextWorkDayFromDay(0, oCalendarDay)
-                  dTaskStartTest = oCalendarDay.DayDate
+                  dTaskStart = oCalendarDay.DayDate
                End If
 
                nDurationCompleteIntegerValue = nDurationTotalField
@@ -576,16 +576,16 @@ Module moduleP3Dbf
                ' one working days later. On a Monday-to-Friday calendar, OD 5 starting on a Monday
                ' ends on Friday.
                If nDurationTotalField = 1 Then
-                  dTaskFinish = dTaskStartTest
+                  dTaskFinish = dTaskStart
                Else
-                  dTaskFinish = oProjectSpan.WorkDaysFromDate(pProject, 0, dTaskStartTest, nDurationTotalField - 1)
+                  dTaskFinish = oProjectSpan.WorkDaysFromDate(pProject, 0, dTaskStart, nDurationTotalField - 1)
                End If
 
                '* Create an instance of a task object.
                If bEmptyMilestoneForBaseline Then
-                  oTask = New cTask(pProject, pProject.Properties, 0, sTaskName, dTaskStartTest, dTaskFinish, True)
+                  oTask = New cTask(pProject, pProject.Properties, 0, sTaskName, dTaskStart, dTaskFinish, True)
                Else
-                  oTask = New cTask(pProject, 0, sTaskName, dTaskStartTest, dTaskFinish, pProject.Properties)
+                  oTask = New cTask(pProject, 0, sTaskName, dTaskStart, dTaskFinish, pProject.Properties)
                End If
 
                '*
