@@ -126,13 +126,13 @@ Imports System.Drawing.Imaging
         For Each hType In [Enum].GetValues(GetType(HatchStyle))
             ' Every sample is built with the current colours, so colours set before showing appear
             ' in all samples.
-            hBrush = New HatchBrush(CType(hType, HatchStyle), Me.mForeColor, Me.mBackColor)
+            hBrush = New HatchBrush(hType, Me.mForeColor, Me.mBackColor)
             shape = New RectangleShape()
 
             shape.Size = New Size(40, 20)
             shape.HatchPatternBrush = hBrush
             shape.Location = New Point(x, y)
-            shape.Name = CType(hType, HatchStyle).ToString()
+            shape.Name = hType.ToString()
             shape.OutlinePen = myPen
             If hType = mHatchStyle Then
                 If currentShape IsNot Nothing Then currentShape.Selected = False
