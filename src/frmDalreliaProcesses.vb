@@ -81,7 +81,7 @@ Public Class frmDalreliaProcesses
             Return ""
         End Try
     End Function
-    Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGetProcesses.Click
+    Private Sub btnGetProcesses_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGetProcesses.Click
 
         ' Retrieve the text entered into txtProcessName and txtMachineName
         mDalreliaProcessName = Me.txtProcessName.Text
@@ -91,24 +91,24 @@ Public Class frmDalreliaProcesses
 
     End Sub
 
-    Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
+    Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
         Me.DialogResult = Windows.Forms.DialogResult.Cancel
         Me.Close()
     End Sub
 
-    Private Sub frmPrinterError_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmDalreliaProcesses_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' This centres the form over ofMain, e.g. Top 100, Height 600 and this Height 423 give 100
         ' + 300 - 211.5 = 188.5, which CInt rounds to 188.
         Me.Top = CInt(ofMain.Top + ofMain.Height / 2 - Me.Height / 2)
         Me.Left = CInt(ofMain.Left + ofMain.Width / 2 - Me.Width / 2)
     End Sub
 
-    Private Sub frmPrinterChangeBatchPrinter_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+    Private Sub frmDalreliaProcesses_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         lvwProcesses.Width = Me.Width - 22
         lvwProcesses.Height = Me.Height - 154
     End Sub
 
-    Private Sub lvwPrintzones_MouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lvwProcesses.MouseClick
+    Private Sub lvwProcesses_MouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lvwProcesses.MouseClick
 
     End Sub
 
