@@ -144,7 +144,7 @@ Public Class frmImportMSP07MapResources
         SaveDialogSettingsToFile(Me)
     End Sub
 
-    Private Sub frmImportMSP07MapCalendars_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmImportMSP07MapResources_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' This centres the dialog on ofMain, e.g. top 100, height 600, dialog height 400 gives 100
         ' + 300 - 200 = 200.
         Me.Top = ofMain.Top + (ofMain.Height / 2) - (Me.Height / 2)
@@ -210,7 +210,7 @@ Public Class frmImportMSP07MapResources
 
     End Sub
 
-    Private Sub rbnCalendarsSeparate_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbnResourcesSeparate.CheckedChanged, rbnResourcesEmbedded.CheckedChanged
+    Private Sub rbnResourcesSeparate_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbnResourcesSeparate.CheckedChanged, rbnResourcesEmbedded.CheckedChanged
         ' Both radios share this handler, so it runs twice per switch; reading only the Separate
         ' state gives the same result both times.
         If bFormLoaded = False Then Exit Sub
