@@ -124,7 +124,7 @@ Public Class frmImportP3MapActivityCodes
         ' The dialog settings are saved on every close, including a cancel.
         SaveDialogSettingsToFile(Me)
     End Sub
-    Private Sub frmImportP3MapSuccessors_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmImportP3MapActivityCodes_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' The dialog is centred over ofMain before the saved settings are applied.
         Me.Top = ofMain.Top + (ofMain.Height / 2) - (Me.Height / 2)
@@ -184,7 +184,7 @@ Public Class frmImportP3MapActivityCodes
     ''' The flag is False while LoadDefaultSettings sets the buttons, so the load-time changes are
     ''' skipped here.
     ''' </summary>
-    Private Sub rbnSuccessorsSeparate_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbnCodesSeparate.CheckedChanged, rbnCodesSeparate.CheckedChanged
+    Private Sub rbnCodesSeparate_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbnCodesSeparate.CheckedChanged, rbnCodesSeparate.CheckedChanged
         If bFormLoaded = False Then
             Exit Sub
         End If
