@@ -267,7 +267,7 @@ Public Class frmImportP6MapActivityCodes
     ''' Centres on ofMain. For example, Top 100 and Height 600 with a form height of 350 give 100 +
     ''' 300 - 175 = 225.
     ''' </summary>
-    Private Sub frmImportP6MapSuccessors_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmImportP6MapActivityCodes_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Center form on Parent
         Me.Top = ofMain.Top + ofMain.Height / 2 - Me.Height / 2
         Me.Left = ofMain.Left + ofMain.Width / 2 - Me.Width / 2
