@@ -61,7 +61,7 @@ Public Class frmMSRVActivityReportSeq
     Private bFormLoaded As Boolean
 
 
-    Private Sub frmMSRVActivityReport_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmMSRVActivityReportSeq_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' Centre on the main window before loading saved settings, which may override it. Example:
         ' Top 100, Height 600, form Height 514 gives 100 + 300 - 257 = 143.
