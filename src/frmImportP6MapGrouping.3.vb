@@ -405,18 +405,18 @@ Partial Public Class frmImportP6MapGrouping
         End If
         ' A code outside 0 to 11 matches no case. No option is checked, and level 2 stays enabled.
         Select Case lLevel
-            Case 1 : rbnSub1ActivityIDLevel1.Checked = True
-            Case 2 : rbnSub2ActivityIDLevel1.Checked = True
-            Case 3 : rbnSub3ActivityIDLevel1.Checked = True
-            Case 4 : rbnSub4ActivityIDLevel1.Checked = True
-            Case 6 : rbnCode1Level1.Checked = True
-            Case 7 : rbnCode2Level1.Checked = True
-            Case 8 : rbnCode3Level1.Checked = True
-            Case 9 : rbnCode4Level1.Checked = True
-            Case 10 : rbnCode5Level1.Checked = True
-            Case 11 : rbnCode6Level1.Checked = True
-            Case 5 : rbnNameLevel1.Checked = True
-            Case 0 'none
+            Case eP6GroupItem.ActivityIDSubField1 : rbnSub1ActivityIDLevel1.Checked = True
+            Case eP6GroupItem.ActivityIDSubField2 : rbnSub2ActivityIDLevel1.Checked = True
+            Case eP6GroupItem.ActivityIDSubField3 : rbnSub3ActivityIDLevel1.Checked = True
+            Case eP6GroupItem.ActivityIDSubField4 : rbnSub4ActivityIDLevel1.Checked = True
+            Case eP6GroupItem.Code1 : rbnCode1Level1.Checked = True
+            Case eP6GroupItem.Code2 : rbnCode2Level1.Checked = True
+            Case eP6GroupItem.Code3 : rbnCode3Level1.Checked = True
+            Case eP6GroupItem.Code4 : rbnCode4Level1.Checked = True
+            Case eP6GroupItem.Code5 : rbnCode5Level1.Checked = True
+            Case eP6GroupItem.Code6 : rbnCode6Level1.Checked = True
+            Case eP6GroupItem.Description : rbnNameLevel1.Checked = True
+            Case eP6GroupItem.None 'none
                 rbnNoLevel1.Checked = True
                 gbxLevel2.Enabled = False 'this makes since because an "unchecked" level requires the level to be remained unchecked
         End Select
@@ -438,17 +438,17 @@ Partial Public Class frmImportP6MapGrouping
         End If
         ' Codes outside 0 to 11 check nothing and leave level 3 enabled.
         Select Case lLevel
-            Case 1 : rbnSub1ActivityIDLevel2.Checked = True
-            Case 2 : rbnSub2ActivityIDLevel2.Checked = True
-            Case 3 : rbnSub3ActivityIDLevel2.Checked = True
-            Case 4 : rbnSub4ActivityIDLevel2.Checked = True
-            Case 6 : rbnCode1Level2.Checked = True
-            Case 7 : rbnCode2Level2.Checked = True
-            Case 8 : rbnCode3Level2.Checked = True
-            Case 9 : rbnCode4Level2.Checked = True
-            Case 10 : rbnCode5Level2.Checked = True
-            Case 11 : rbnCode6Level2.Checked = True
-            Case 5 : rbnNameLevel2.Checked = True
+            Case eP6GroupItem.ActivityIDSubField1 : rbnSub1ActivityIDLevel2.Checked = True
+            Case eP6GroupItem.ActivityIDSubField2 : rbnSub2ActivityIDLevel2.Checked = True
+            Case eP6GroupItem.ActivityIDSubField3 : rbnSub3ActivityIDLevel2.Checked = True
+            Case eP6GroupItem.ActivityIDSubField4 : rbnSub4ActivityIDLevel2.Checked = True
+            Case eP6GroupItem.Code1 : rbnCode1Level2.Checked = True
+            Case eP6GroupItem.Code2 : rbnCode2Level2.Checked = True
+            Case eP6GroupItem.Code3 : rbnCode3Level2.Checked = True
+            Case eP6GroupItem.Code4 : rbnCode4Level2.Checked = True
+            Case eP6GroupItem.Code5 : rbnCode5Level2.Checked = True
+            Case eP6GroupItem.Code6 : rbnCode6Level2.Checked = True
+            Case eP6GroupItem.Description : rbnNameLevel2.Checked = True
             Case 0
                 rbnNoLevel2.Checked = True
                 gbxLevel3.Enabled = False
@@ -470,17 +470,17 @@ Partial Public Class frmImportP6MapGrouping
         End If
         ' Codes outside 0 to 11 check nothing and leave level 4 enabled.
         Select Case lLevel
-            Case 1 : rbnSub1ActivityIDLevel3.Checked = True
-            Case 2 : rbnSub2ActivityIDLevel3.Checked = True
-            Case 3 : rbnSub3ActivityIDLevel3.Checked = True
-            Case 4 : rbnSub4ActivityIDLevel3.Checked = True
-            Case 6 : rbnCode1Level3.Checked = True
-            Case 7 : rbnCode2Level3.Checked = True
-            Case 8 : rbnCode3Level3.Checked = True
-            Case 9 : rbnCode4Level3.Checked = True
-            Case 10 : rbnCode5Level3.Checked = True
-            Case 11 : rbnCode6Level3.Checked = True
-            Case 5 : rbnNameLevel3.Checked = True
+            Case eP6GroupItem.ActivityIDSubField1 : rbnSub1ActivityIDLevel3.Checked = True
+            Case eP6GroupItem.ActivityIDSubField2 : rbnSub2ActivityIDLevel3.Checked = True
+            Case eP6GroupItem.ActivityIDSubField3 : rbnSub3ActivityIDLevel3.Checked = True
+            Case eP6GroupItem.ActivityIDSubField4 : rbnSub4ActivityIDLevel3.Checked = True
+            Case eP6GroupItem.Code1 : rbnCode1Level3.Checked = True
+            Case eP6GroupItem.Code2 : rbnCode2Level3.Checked = True
+            Case eP6GroupItem.Code3 : rbnCode3Level3.Checked = True
+            Case eP6GroupItem.Code4 : rbnCode4Level3.Checked = True
+            Case eP6GroupItem.Code5 : rbnCode5Level3.Checked = True
+            Case eP6GroupItem.Code6 : rbnCode6Level3.Checked = True
+            Case eP6GroupItem.Description : rbnNameLevel3.Checked = True
             Case 0
                 rbnNoLevel3.Checked = True
                 gbxLevel4.Enabled = False
@@ -503,17 +503,17 @@ Partial Public Class frmImportP6MapGrouping
 
         ' Codes outside 0 to 11 check nothing and leave level 5 enabled.
         Select Case lLevel
-            Case 1 : rbnSub1ActivityIDLevel4.Checked = True
-            Case 2 : rbnSub2ActivityIDLevel4.Checked = True
-            Case 3 : rbnSub3ActivityIDLevel4.Checked = True
-            Case 4 : rbnSub4ActivityIDLevel4.Checked = True
-            Case 6 : rbnCode1Level4.Checked = True
-            Case 7 : rbnCode2Level4.Checked = True
-            Case 8 : rbnCode3Level4.Checked = True
-            Case 9 : rbnCode4Level4.Checked = True
-            Case 10 : rbnCode5Level4.Checked = True
-            Case 11 : rbnCode6Level4.Checked = True
-            Case 5 : rbnNameLevel4.Checked = True
+            Case eP6GroupItem.ActivityIDSubField1 : rbnSub1ActivityIDLevel4.Checked = True
+            Case eP6GroupItem.ActivityIDSubField2 : rbnSub2ActivityIDLevel4.Checked = True
+            Case eP6GroupItem.ActivityIDSubField3 : rbnSub3ActivityIDLevel4.Checked = True
+            Case eP6GroupItem.ActivityIDSubField4 : rbnSub4ActivityIDLevel4.Checked = True
+            Case eP6GroupItem.Code1 : rbnCode1Level4.Checked = True
+            Case eP6GroupItem.Code2 : rbnCode2Level4.Checked = True
+            Case eP6GroupItem.Code3 : rbnCode3Level4.Checked = True
+            Case eP6GroupItem.Code4 : rbnCode4Level4.Checked = True
+            Case eP6GroupItem.Code5 : rbnCode5Level4.Checked = True
+            Case eP6GroupItem.Code6 : rbnCode6Level4.Checked = True
+            Case eP6GroupItem.Description : rbnNameLevel4.Checked = True
             Case 0
                 rbnNoLevel4.Checked = True
                 gbxLevel5.Enabled = False
@@ -535,17 +535,17 @@ Partial Public Class frmImportP6MapGrouping
         End If
         ' Codes outside 0 to 11 check nothing and leave level 6 enabled.
         Select Case lLevel
-            Case 1 : rbnSub1ActivityIDLevel5.Checked = True
-            Case 2 : rbnSub2ActivityIDLevel5.Checked = True
-            Case 3 : rbnSub3ActivityIDLevel5.Checked = True
-            Case 4 : rbnSub4ActivityIDLevel5.Checked = True
-            Case 6 : rbnCode1Level5.Checked = True
-            Case 7 : rbnCode2Level5.Checked = True
-            Case 8 : rbnCode3Level5.Checked = True
-            Case 9 : rbnCode4Level5.Checked = True
-            Case 10 : rbnCode5Level5.Checked = True
-            Case 11 : rbnCode6Level5.Checked = True
-            Case 5 : rbnNameLevel5.Checked = True
+            Case eP6GroupItem.ActivityIDSubField1 : rbnSub1ActivityIDLevel5.Checked = True
+            Case eP6GroupItem.ActivityIDSubField2 : rbnSub2ActivityIDLevel5.Checked = True
+            Case eP6GroupItem.ActivityIDSubField3 : rbnSub3ActivityIDLevel5.Checked = True
+            Case eP6GroupItem.ActivityIDSubField4 : rbnSub4ActivityIDLevel5.Checked = True
+            Case eP6GroupItem.Code1 : rbnCode1Level5.Checked = True
+            Case eP6GroupItem.Code2 : rbnCode2Level5.Checked = True
+            Case eP6GroupItem.Code3 : rbnCode3Level5.Checked = True
+            Case eP6GroupItem.Code4 : rbnCode4Level5.Checked = True
+            Case eP6GroupItem.Code5 : rbnCode5Level5.Checked = True
+            Case eP6GroupItem.Code6 : rbnCode6Level5.Checked = True
+            Case eP6GroupItem.Description : rbnNameLevel5.Checked = True
             Case 0
                 rbnNoLevel5.Checked = True
                 gbxLevel6.Enabled = False
@@ -564,18 +564,18 @@ Partial Public Class frmImportP6MapGrouping
         End If
         ' Codes outside 0 to 11 check nothing at this level.
         Select Case lLevel
-            Case 1 : rbnSub1ActivityIDLevel6.Checked = True
-            Case 2 : rbnSub2ActivityIDLevel6.Checked = True
-            Case 3 : rbnSub3ActivityIDLevel6.Checked = True
-            Case 4 : rbnSub4ActivityIDLevel6.Checked = True
-            Case 6 : rbnCode1Level6.Checked = True
-            Case 7 : rbnCode2Level6.Checked = True
-            Case 8 : rbnCode3Level6.Checked = True
-            Case 9 : rbnCode4Level6.Checked = True
-            Case 10 : rbnCode5Level6.Checked = True
-            Case 11 : rbnCode6Level6.Checked = True
-            Case 5 : rbnNameLevel6.Checked = True
-            Case 0 : rbnNoLevel6.Checked = True
+            Case eP6GroupItem.ActivityIDSubField1 : rbnSub1ActivityIDLevel6.Checked = True
+            Case eP6GroupItem.ActivityIDSubField2 : rbnSub2ActivityIDLevel6.Checked = True
+            Case eP6GroupItem.ActivityIDSubField3 : rbnSub3ActivityIDLevel6.Checked = True
+            Case eP6GroupItem.ActivityIDSubField4 : rbnSub4ActivityIDLevel6.Checked = True
+            Case eP6GroupItem.Code1 : rbnCode1Level6.Checked = True
+            Case eP6GroupItem.Code2 : rbnCode2Level6.Checked = True
+            Case eP6GroupItem.Code3 : rbnCode3Level6.Checked = True
+            Case eP6GroupItem.Code4 : rbnCode4Level6.Checked = True
+            Case eP6GroupItem.Code5 : rbnCode5Level6.Checked = True
+            Case eP6GroupItem.Code6 : rbnCode6Level6.Checked = True
+            Case eP6GroupItem.Description : rbnNameLevel6.Checked = True
+            Case eP6GroupItem.None : rbnNoLevel6.Checked = True
         End Select
     End Sub
     Private Sub LoadMapFile(ByVal pMapFile As String)
