@@ -85,19 +85,19 @@ Public Class frmImportP3MapGrouping
         gbxLevel2.Enabled = True
         With My.Settings
             Select Case .P3GroupLevel1
-                Case 6
+                Case eP3GroupItem.Code1
                     rbnCode1Level1.Checked = True
-                Case 7
+                Case eP3GroupItem.Code2
                     rbnCode2Level1.Checked = True
-                Case 8
+                Case eP3GroupItem.Code3
                     rbnCode3Level1.Checked = True
-                Case 9
+                Case eP3GroupItem.Code4
                     rbnCode4Level1.Checked = True
-                Case 10
+                Case eP3GroupItem.Code5
                     rbnCode5Level1.Checked = True
-                Case 11
+                Case eP3GroupItem.Code6
                     rbnCode6Level1.Checked = True
-                Case 0
+                Case eP3GroupItem.None
                     rbnNoLevel1.Checked = True
                     gbxLevel2.Enabled = False
             End Select
@@ -107,19 +107,19 @@ Public Class frmImportP3MapGrouping
         gbxLevel3.Enabled = True
         With My.Settings
             Select Case .P3GroupLevel2
-                Case 6
+                Case eP3GroupItem.Code1
                     rbnCode1Level2.Checked = True
-                Case 7
+                Case eP3GroupItem.Code2
                     rbnCode2Level2.Checked = True
-                Case 8
+                Case eP3GroupItem.Code3
                     rbnCode3Level2.Checked = True
-                Case 9
+                Case eP3GroupItem.Code4
                     rbnCode4Level2.Checked = True
-                Case 10
+                Case eP3GroupItem.Code5
                     rbnCode5Level2.Checked = True
-                Case 11
+                Case eP3GroupItem.Code6
                     rbnCode6Level2.Checked = True
-                Case 0
+                Case eP3GroupItem.None
                     rbnNoLevel2.Checked = True
                     gbxLevel3.Enabled = False
             End Select
@@ -129,19 +129,19 @@ Public Class frmImportP3MapGrouping
         gbxLevel4.Enabled = True
         With My.Settings
             Select Case .P3GroupLevel3
-                Case 6
+                Case eP3GroupItem.Code1
                     rbnCode1Level3.Checked = True
-                Case 7
+                Case eP3GroupItem.Code2
                     rbnCode2Level3.Checked = True
-                Case 8
+                Case eP3GroupItem.Code3
                     rbnCode3Level3.Checked = True
-                Case 9
+                Case eP3GroupItem.Code4
                     rbnCode4Level3.Checked = True
-                Case 10
+                Case eP3GroupItem.Code5
                     rbnCode5Level3.Checked = True
-                Case 11
+                Case eP3GroupItem.Code6
                     rbnCode6Level3.Checked = True
-                Case 0
+                Case eP3GroupItem.None
                     rbnNoLevel3.Checked = True
                     gbxLevel4.Enabled = False
             End Select
@@ -151,19 +151,19 @@ Public Class frmImportP3MapGrouping
         gbxLevel5.Enabled = True
         With My.Settings
             Select Case .P3GroupLevel4
-                Case 6
+                Case eP3GroupItem.Code1
                     rbnCode1Level4.Checked = True
-                Case 7
+                Case eP3GroupItem.Code2
                     rbnCode2Level4.Checked = True
-                Case 8
+                Case eP3GroupItem.Code3
                     rbnCode3Level4.Checked = True
-                Case 9
+                Case eP3GroupItem.Code4
                     rbnCode4Level4.Checked = True
-                Case 10
+                Case eP3GroupItem.Code5
                     rbnCode5Level4.Checked = True
-                Case 11
+                Case eP3GroupItem.Code6
                     rbnCode6Level4.Checked = True
-                Case 0
+                Case eP3GroupItem.None
                     rbnNoLevel4.Checked = True
                     gbxLevel5.Enabled = False
             End Select
@@ -173,19 +173,19 @@ Public Class frmImportP3MapGrouping
         gbxLevel6.Enabled = True
         With My.Settings
             Select Case .P3GroupLevel5
-                Case 6
+                Case eP3GroupItem.Code1
                     rbnCode1Level5.Checked = True
-                Case 7
+                Case eP3GroupItem.Code2
                     rbnCode2Level5.Checked = True
-                Case 8
+                Case eP3GroupItem.Code3
                     rbnCode3Level5.Checked = True
-                Case 9
+                Case eP3GroupItem.Code4
                     rbnCode4Level5.Checked = True
-                Case 10
+                Case eP3GroupItem.Code5
                     rbnCode5Level5.Checked = True
-                Case 11
+                Case eP3GroupItem.Code6
                     rbnCode6Level5.Checked = True
-                Case 0
+                Case eP3GroupItem.None
                     rbnNoLevel5.Checked = True
                     gbxLevel6.Enabled = False
             End Select
@@ -197,19 +197,19 @@ Public Class frmImportP3MapGrouping
     Private Sub LoadGroupByLevel6()
         With My.Settings
             Select Case .P3GroupLevel6
-                Case 6
+                Case eP3GroupItem.Code1
                     rbnCode1Level6.Checked = True
-                Case 7
+                Case eP3GroupItem.Code2
                     rbnCode2Level6.Checked = True
-                Case 8
+                Case eP3GroupItem.Code3
                     rbnCode3Level6.Checked = True
-                Case 9
+                Case eP3GroupItem.Code4
                     rbnCode4Level6.Checked = True
-                Case 10
+                Case eP3GroupItem.Code5
                     rbnCode5Level6.Checked = True
-                Case 11
+                Case eP3GroupItem.Code6
                     rbnCode6Level6.Checked = True
-                Case 0
+                Case eP3GroupItem.None
                     rbnNoLevel6.Checked = True
             End Select
         End With
@@ -387,12 +387,12 @@ Public Class frmImportP3MapGrouping
     Private Sub GroupLevelSettingsClear()
         'make sure every group level setting is cleared before saving new option
         With My.Settings
-            .P3GroupLevel1 = 0
-            .P3GroupLevel2 = 0
-            .P3GroupLevel3 = 0
-            .P3GroupLevel4 = 0
-            .P3GroupLevel5 = 0
-            .P3GroupLevel6 = 0
+            .P3GroupLevel1 = eP3GroupItem.None
+            .P3GroupLevel2 = eP3GroupItem.None
+            .P3GroupLevel3 = eP3GroupItem.None
+            .P3GroupLevel4 = eP3GroupItem.None
+            .P3GroupLevel5 = eP3GroupItem.None
+            .P3GroupLevel6 = eP3GroupItem.None
         End With
     End Sub
     Private Sub SaveCodeNames()
@@ -412,114 +412,114 @@ Public Class frmImportP3MapGrouping
     Private Sub SaveGroupLevel1ByCode()
         With My.Settings
             If rbnCode1Level1.Checked = True Then
-                .P3GroupLevel1 = 6
+                .P3GroupLevel1 = eP3GroupItem.Code1
             ElseIf rbnCode2Level1.Checked = True Then
-                .P3GroupLevel1 = 7
+                .P3GroupLevel1 = eP3GroupItem.Code2
             ElseIf rbnCode3Level1.Checked = True Then
-                .P3GroupLevel1 = 8
+                .P3GroupLevel1 = eP3GroupItem.Code3
             ElseIf rbnCode4Level1.Checked = True Then
-                .P3GroupLevel1 = 9
+                .P3GroupLevel1 = eP3GroupItem.Code4
             ElseIf rbnCode5Level1.Checked = True Then
-                .P3GroupLevel1 = 10
+                .P3GroupLevel1 = eP3GroupItem.Code5
             ElseIf rbnCode6Level1.Checked = True Then
-                .P3GroupLevel1 = 11
+                .P3GroupLevel1 = eP3GroupItem.Code6
             Else
-                .P3GroupLevel1 = 0
+                .P3GroupLevel1 = eP3GroupItem.None
             End If
         End With
     End Sub
     Private Sub SaveGroupLevel2ByCode()
         With My.Settings
             If rbnCode1Level2.Checked = True Then
-                .P3GroupLevel2 = 6
+                .P3GroupLevel2 = eP3GroupItem.Code1
             ElseIf rbnCode2Level2.Checked = True Then
-                .P3GroupLevel2 = 7
+                .P3GroupLevel2 = eP3GroupItem.Code2
             ElseIf rbnCode3Level2.Checked = True Then
-                .P3GroupLevel2 = 8
+                .P3GroupLevel2 = eP3GroupItem.Code3
             ElseIf rbnCode4Level2.Checked = True Then
-                .P3GroupLevel2 = 9
+                .P3GroupLevel2 = eP3GroupItem.Code4
             ElseIf rbnCode5Level2.Checked = True Then
-                .P3GroupLevel2 = 10
+                .P3GroupLevel2 = eP3GroupItem.Code5
             ElseIf rbnCode6Level2.Checked = True Then
-                .P3GroupLevel2 = 11
+                .P3GroupLevel2 = eP3GroupItem.Code6
             Else
-                .P3GroupLevel2 = 0
+                .P3GroupLevel2 = eP3GroupItem.None
             End If
         End With
     End Sub
     Private Sub SaveGroupLevel3ByCode()
         With My.Settings
             If rbnCode1Level3.Checked = True Then
-                .P3GroupLevel3 = 6
+                .P3GroupLevel3 = eP3GroupItem.Code1
             ElseIf rbnCode2Level3.Checked = True Then
-                .P3GroupLevel3 = 7
+                .P3GroupLevel3 = eP3GroupItem.Code2
             ElseIf rbnCode3Level3.Checked = True Then
-                .P3GroupLevel3 = 8
+                .P3GroupLevel3 = eP3GroupItem.Code3
             ElseIf rbnCode4Level3.Checked = True Then
-                .P3GroupLevel3 = 9
+                .P3GroupLevel3 = eP3GroupItem.Code4
             ElseIf rbnCode5Level3.Checked = True Then
-                .P3GroupLevel3 = 10
+                .P3GroupLevel3 = eP3GroupItem.Code5
             ElseIf rbnCode6Level3.Checked = True Then
-                .P3GroupLevel3 = 11
+                .P3GroupLevel3 = eP3GroupItem.Code6
             Else
-                .P3GroupLevel3 = 0
+                .P3GroupLevel3 = eP3GroupItem.None
             End If
         End With
     End Sub
     Private Sub SaveGroupLevel4ByCode()
         With My.Settings
             If rbnCode1Level4.Checked = True Then
-                .P3GroupLevel4 = 6
+                .P3GroupLevel4 = eP3GroupItem.Code1
             ElseIf rbnCode2Level4.Checked = True Then
-                .P3GroupLevel4 = 7
+                .P3GroupLevel4 = eP3GroupItem.Code2
             ElseIf rbnCode3Level4.Checked = True Then
-                .P3GroupLevel4 = 8
+                .P3GroupLevel4 = eP3GroupItem.Code3
             ElseIf rbnCode4Level4.Checked = True Then
-                .P3GroupLevel4 = 9
+                .P3GroupLevel4 = eP3GroupItem.Code4
             ElseIf rbnCode5Level4.Checked = True Then
-                .P3GroupLevel4 = 10
+                .P3GroupLevel4 = eP3GroupItem.Code5
             ElseIf rbnCode6Level4.Checked = True Then
-                .P3GroupLevel4 = 11
+                .P3GroupLevel4 = eP3GroupItem.Code6
             Else
-                .P3GroupLevel4 = 0
+                .P3GroupLevel4 = eP3GroupItem.None
             End If
         End With
     End Sub
     Private Sub SaveGroupLevel5ByCode()
         With My.Settings
             If rbnCode1Level5.Checked = True Then
-                .P3GroupLevel5 = 6
+                .P3GroupLevel5 = eP3GroupItem.Code1
             ElseIf rbnCode2Level5.Checked = True Then
-                .P3GroupLevel5 = 7
+                .P3GroupLevel5 = eP3GroupItem.Code2
             ElseIf rbnCode3Level5.Checked = True Then
-                .P3GroupLevel5 = 8
+                .P3GroupLevel5 = eP3GroupItem.Code3
             ElseIf rbnCode4Level5.Checked = True Then
-                .P3GroupLevel5 = 9
+                .P3GroupLevel5 = eP3GroupItem.Code4
             ElseIf rbnCode5Level5.Checked = True Then
-                .P3GroupLevel5 = 10
+                .P3GroupLevel5 = eP3GroupItem.Code5
             ElseIf rbnCode6Level5.Checked = True Then
-                .P3GroupLevel5 = 11
+                .P3GroupLevel5 = eP3GroupItem.Code6
             Else
-                .P3GroupLevel5 = 0
+                .P3GroupLevel5 = eP3GroupItem.None
             End If
         End With
     End Sub
     Private Sub SaveGroupLevel6ByCode()
         With My.Settings
             If rbnCode1Level6.Checked = True Then
-                .P3GroupLevel6 = 6
+                .P3GroupLevel6 = eP3GroupItem.Code1
             ElseIf rbnCode2Level6.Checked = True Then
-                .P3GroupLevel6 = 7
+                .P3GroupLevel6 = eP3GroupItem.Code2
             ElseIf rbnCode3Level6.Checked = True Then
-                .P3GroupLevel6 = 8
+                .P3GroupLevel6 = eP3GroupItem.Code3
             ElseIf rbnCode4Level6.Checked = True Then
-                .P3GroupLevel6 = 9
+                .P3GroupLevel6 = eP3GroupItem.Code4
             ElseIf rbnCode5Level6.Checked = True Then
-                .P3GroupLevel6 = 10
+                .P3GroupLevel6 = eP3GroupItem.Code5
             ElseIf rbnCode6Level6.Checked = True Then
-                .P3GroupLevel6 = 11
+                .P3GroupLevel6 = eP3GroupItem.Code6
             Else
-                .P3GroupLevel6 = 0
+                .P3GroupLevel6 = eP3GroupItem.None
             End If
         End With
     End Sub
