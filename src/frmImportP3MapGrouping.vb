@@ -42,11 +42,11 @@ Public Class frmImportP3MapGrouping
         ' Values 0 and 2 leave the box unchecked, while 1 and any other value check it. SaveP3Map
         ' only ever writes 1 or 2.
         Select Case My.Settings.P3BandGroupMethod
-            Case 0
+            Case eP3ImportBandGroupMethod.None
                 chkUseP3SearchCodes.Checked = False
-            Case 1
+            Case eP3ImportBandGroupMethod.P3SearchCodes
                 chkUseP3SearchCodes.Checked = True
-            Case 2
+            Case eP3ImportBandGroupMethod.P3WbsCodes
                 chkUseP3SearchCodes.Checked = False
             Case Else
                 chkUseP3SearchCodes.Checked = True
@@ -366,9 +366,9 @@ Public Class frmImportP3MapGrouping
     Private Sub SaveP3Map()
         With My.Settings
             If chkUseP3SearchCodes.Checked = True Then
-                .P3BandGroupMethod = 1
+                .P3BandGroupMethod = eP3ImportBandGroupMethod.P3SearchCodes
             Else
-                .P3BandGroupMethod = 2
+                .P3BandGroupMethod = eP3ImportBandGroupMethod.P3WbsCodes
             End If
             SaveCodeNames()
             ' Every level is reset to 0 first, so a level with no code button checked is stored as
