@@ -255,7 +255,7 @@ Public Class frmImportP3MapGrouping
     ''' <summary>
     ''' Same rule as level 1, one level down.
     ''' </summary>
-    Private Sub rbnSub1ActivityIDLevel2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) _
+    Private Sub rbnGroupLevel2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) _
     Handles rbnCode1Level2.Click, rbnCode2Level2.Click, rbnCode3Level2.Click, rbnCode4Level2.Click, _
         rbnCode5Level2.Click, rbnCode6Level2.Click, rbnNoLevel2.Click
         If bFormLoaded = False Then Exit Sub
@@ -307,7 +307,7 @@ Public Class frmImportP3MapGrouping
     ''' <summary>
     ''' Same rule as level 1, covering levels 5 and 6.
     ''' </summary>
-    Private Sub rbnSub1ActivityIDLevel4_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) _
+    Private Sub rbnGroupLevel4_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) _
     Handles rbnCode1Level4.Click, rbnCode2Level4.Click, rbnCode3Level4.Click, rbnCode4Level4.Click, _
      rbnCode5Level4.Click, rbnCode6Level4.Click, rbnNoLevel4.Click
         If bFormLoaded = False Then Exit Sub
@@ -330,7 +330,7 @@ Public Class frmImportP3MapGrouping
     ''' <summary>
     ''' Level 6 is the last level, so only its panel is toggled here.
     ''' </summary>
-    Private Sub rbnSub1ActivityIDLevel5_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) _
+    Private Sub rbnGroupLevel5_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) _
     Handles rbnCode1Level5.Click, rbnCode2Level5.Click, rbnCode3Level5.Click, rbnCode4Level5.Click, _
         rbnCode5Level5.Click, rbnCode6Level5.Click, rbnNoLevel5.Click
         If bFormLoaded = False Then Exit Sub
