@@ -49,7 +49,7 @@ Partial Class frmImportP6MapGrouping
     Private Sub frm_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Call SaveDialogSettingsToFile(Me)
     End Sub
-    Private Sub frmImportP6Map_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmImportP6MapGrouping_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The division is floating point and the sum is rounded to the nearest integer on
         ' assignment; a main window at Top 100 with Height 600 and a dialog of Height 200 gives
         ' 100 + 300 - 100 = 300.
