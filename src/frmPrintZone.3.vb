@@ -553,7 +553,7 @@ Partial Public Class frmPrintZone
                 End Select
             End If
         Else ' non-numeric entry
-            tValidationError = "Invalid " & tText.Name & " Scale: " & CStr(tText.Text)
+            tValidationError = "Invalid " & tText.Name & " Scale: " & tText.Text
             e.Cancel = True
             errProvider.SetError(CType(sender, Control), tValidationError)
             Exit Sub
@@ -680,7 +680,7 @@ Partial Public Class frmPrintZone
                 End Select
             End If
         Else ' non-numeric entry
-            tValidationError = "Invalid " & tText.Name & " Margin: " & CStr(tText.Text)
+            tValidationError = "Invalid " & tText.Name & " Margin: " & tText.Text
             e.Cancel = True
             errProvider.SetError(CType(sender, Control), tValidationError)
             Exit Sub
