@@ -28,7 +28,7 @@ Public Class frmPrinterChangeBatchPrinter
             mPrintProject = New System.Drawing.Printing.PrintDocument()
             ' Works on a copy of the document's default page settings, because the printer combo
             ' rewrites its PrinterName.
-            mPageDefaults = CType(mPrintProject.DefaultPageSettings, PageSettings).Clone
+            mPageDefaults = mPrintProject.DefaultPageSettings.Clone
             mCustomPageSizes = New SortedList(Of String, PaperSize)
             ' Values is a live view of the sorted list, so LoadPrintSizes sees every later Clear
             ' and Add made in LoadPrinterListView.
@@ -41,7 +41,7 @@ Public Class frmPrinterChangeBatchPrinter
             ' points mPageDefaults at the first installed printer and loads its sizes. The next
             ' line then loads the same printer's sizes again.
             Call LoadPrinterComboBox()
-            Me.LoadPrintSizes(CType(mPageDefaults.PrinterSettings.PaperSizes, System.Drawing.Printing.PrinterSettings.PaperSizeCollection), CStr(mPageDefaults.PaperSize.PaperName))
+            Me.LoadPrintSizes(mPageDefaults.PrinterSettings.PaperSizes, CStr(mPageDefaults.PaperSize.PaperName))
         End If
         ' Add any initialization after the InitializeComponent() call.
 
@@ -247,7 +247,7 @@ Public Class frmPrinterChangeBatchPrinter
             Dim lngPaperName As String = mPageDefaults.PaperSize.PaperName
             If cboPageSize.SelectedItem IsNot Nothing Then lngPaperName = CStr(cboPageSize.SelectedItem)
 
-            Me.LoadPrintSizes(CType(mPageDefaults.PrinterSettings.PaperSizes, System.Drawing.Printing.PrinterSettings.PaperSizeCollection), lngPaperName)
+            Me.LoadPrintSizes(mPageDefaults.PrinterSettings.PaperSizes, lngPaperName)
         Catch ex As Exception
             MsgBox("Error:  Invalid Printer Information" & vbNewLine & ex.Message, MsgBoxStyle.Critical)
         End Try
@@ -272,7 +272,7 @@ Public Class frmPrinterChangeBatchPrinter
             For Each pPaperSize As PaperSize In pPaperSizes
                 ' When a driver reports two sizes with the same name, only the first is kept.
                 If Not mPageSizes.ContainsKey(pPaperSize.PaperName) Then
-                    mPageSizes.Add(pPaperSize.PaperName, CType(pPaperSize, PaperSize))
+                    mPageSizes.Add(pPaperSize.PaperName, pPaperSize)
                 End If
             Next
             Dim localPaperSizes As PrinterSettings.PaperSizeCollection = mPageDefaults.PrinterSettings.PaperSizes
@@ -295,7 +295,7 @@ Public Class frmPrinterChangeBatchPrinter
                 ' A custom size whose name matches a standard size is skipped, so the standard
                 ' size wins.
                 If Not mPageSizes.ContainsKey(CustomPageSize.PaperName) Then
-                    mPageSizes.Add(CustomPageSize.PaperName, CType(CustomPageSize, PaperSize))
+                    mPageSizes.Add(CustomPageSize.PaperName, CustomPageSize)
                 End If
             Next
 
