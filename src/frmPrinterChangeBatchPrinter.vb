@@ -244,10 +244,10 @@ Public Class frmPrinterChangeBatchPrinter
             mPageDefaults.PrinterSettings.PrinterName = NewPrinterName
             ' The selected paper name is passed on so the same-named size is selected again for the
             ' new printer.
-            Dim lngPaperName As String = mPageDefaults.PaperSize.PaperName
-            If cboPageSize.SelectedItem IsNot Nothing Then lngPaperName = CStr(cboPageSize.SelectedItem)
+            Dim strPaperName As String = mPageDefaults.PaperSize.PaperName
+            If cboPageSize.SelectedItem IsNot Nothing Then strPaperName = CStr(cboPageSize.SelectedItem)
 
-            Me.LoadPrintSizes(mPageDefaults.PrinterSettings.PaperSizes, lngPaperName)
+            Me.LoadPrintSizes(mPageDefaults.PrinterSettings.PaperSizes, strPaperName)
         Catch ex As Exception
             MsgBox("Error:  Invalid Printer Information" & vbNewLine & ex.Message, MsgBoxStyle.Critical)
         End Try
