@@ -299,12 +299,12 @@ Public Class frmPrinterChangeBatchPrinter
                 End If
             Next
 
-            For Each lngPaperSize As PaperSize In mPageSizeList
-                cboPageSize.Items.Add(lngPaperSize.PaperName)
-                If strDefaultPageName = lngPaperSize.PaperName Then
+            For Each objPaperSize As PaperSize In mPageSizeList
+                cboPageSize.Items.Add(objPaperSize.PaperName)
+                If strDefaultPageName = objPaperSize.PaperName Then
                     lngItemIndex = cboPageSize.Items.Count - 1
                 End If
-            Next lngPaperSize
+            Next objPaperSize
 
             ' When no entry matches the default name, index 0 (the first name alphabetically) is
             ' selected.
