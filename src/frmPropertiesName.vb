@@ -654,7 +654,7 @@ Public Class frmPropertiesName
         Else
             Exit Sub
         End If
-        Dim pFont As Font = CType(pPropertiesName.TextFont, Font)
+        Dim pFont As Font = pPropertiesName.TextFont
         ' The dialog gets a clone so that cancelling leaves the stored font untouched.
         Dim pClonedFont As Font = CType(pFont.Clone, Font)
         Dim Font As New FontDialog
