@@ -657,13 +657,12 @@ Public Class frmPropertiesName
         Dim pFont As Font = pPropertiesName.TextFont
         ' The dialog gets a clone so that cancelling leaves the stored font untouched.
         Dim pClonedFont As Font = CType(pFont.Clone, Font)
-        Dim Font As New FontDialog
-        Font.Font = pClonedFont
-        Dim pDialogResult As DialogResult = Font.ShowDialog
+        Dim lFontDialog As New FontDialog
+        lFontDialog.Font = pClonedFont
+        Dim pDialogResult As DialogResult = lFontDialog.ShowDialog
 
         If pDialogResult = Windows.Forms.DialogResult.OK Then
-            ' Font here is the local FontDialog, not the type.
-            pPropertiesName.TextFont = Font.Font
+            pPropertiesName.TextFont = lFontDialog.Font
             bNeedToSaveChanges = True
             btnApply.Enabled = True
             obj.Refresh()
