@@ -608,20 +608,20 @@ Partial Public Class frmPropertiesTask
 
     Private Sub txtTaskNameFont_Click(ByVal sender As Object, ByVal e As EventArgs)
         If bFormLoaded = False Then Exit Sub
-        Dim frontFontD2 As Font
+        Dim lClonedFont As Font
         Dim txtBox As TextBox = sender
         Dim fontP As Font = txtBox.Tag
 
         ' The dialog gets a clone, so the Font kept in the Tag is not the one handed to the
         ' dialog. On OK both Tag and Font take the dialog's font.
-        frontFontD2 = fontP.Clone
-        Dim frontFontD As FontDialog = New FontDialog()
-        frontFontD.Font = frontFontD2
+        lClonedFont = fontP.Clone
+        Dim lFontDialog As FontDialog = New FontDialog()
+        lFontDialog.Font = lClonedFont
         'To set the Default we place what we want as Default Font in the Dialog
-        Dim result As DialogResult = frontFontD.ShowDialog
+        Dim result As DialogResult = lFontDialog.ShowDialog
         If result = DialogResult.OK Then
-            txtBox.Tag = frontFontD.Font
-            txtBox.Font = frontFontD.Font
+            txtBox.Tag = lFontDialog.Font
+            txtBox.Font = lFontDialog.Font
         End If
         bNeedToSaveChanges = True
         btnApply.Focus()
