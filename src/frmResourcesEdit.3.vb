@@ -45,8 +45,8 @@ Partial Public Class frmResourcesEdit
     End Sub
 
     ''' <summary>
-    ''' The handlers in the second piece of this form carry no Handles clause; they are joined to
-    ''' their controls here.
+    ''' The handlers of the assignment quantity, resource detail and display option controls carry
+    ''' no Handles clause; they are joined to their controls here.
     ''' </summary>
     Private Sub WireHandlers()
         AddHandler nudDurationAssignQuantity.ValueChanged, AddressOf nudAssignQuantity_ValueChanged
