@@ -76,8 +76,8 @@ Public Class frmP3ExportFromDalreliaSettings
             tP3ActivityExportFile = My.Settings.P3ExportDirectory & "\P3ACT.DBF"
             ' Only P3ACT.DBF is checked, but the prompt and the delete cover all three files.
             If File.Exists(tP3ActivityExportFile) Then
-                Dim slk As String = "Export Files already Exists:" & vbNewLine & "(P3ACT.DBF, P3SUC.DBF, P3RES.DBF)" & vbNewLine & vbNewLine & "OK to Overwrite existing files?"
-                Dim result As DialogResult = MsgBox(slk, vbOKCancel + vbQuestion)
+                Dim tMessage As String = "Export Files already Exists:" & vbNewLine & "(P3ACT.DBF, P3SUC.DBF, P3RES.DBF)" & vbNewLine & vbNewLine & "OK to Overwrite existing files?"
+                Dim result As DialogResult = MsgBox(tMessage, vbOKCancel + vbQuestion)
                 If result = vbOK Then
                     ' If the old files cannot be deleted, the export stops and the dialog stays
                     ' open. The cursor is reset here because Exit Sub skips the reset at the end.
