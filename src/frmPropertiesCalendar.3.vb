@@ -506,14 +506,14 @@ Partial Public Class frmPropertiesCalendar
     Private Sub btnCalendarSpanStart_Click(sender As Object, e As EventArgs) Handles btnCalendarSpanStart.Click
         ' The text box must hold a date that CDate can parse, or this throws before the picker
         ' opens.
-        Dim ox As New frmSelectDate(CDate(txtProjSpanStart.Text))
-        Dim result As DialogResult = ox.ShowDialog
+        Dim ofSelectDate As New frmSelectDate(CDate(txtProjSpanStart.Text))
+        Dim result As DialogResult = ofSelectDate.ShowDialog
         If result = Windows.Forms.DialogResult.OK Then
-            txtProjSpanStart.Text = ox.mvwCal.SelectionStart.Date
+            txtProjSpanStart.Text = ofSelectDate.mvwCal.SelectionStart.Date
         End If
-        ox.Close()
-        ox.Dispose()
-        ox = Nothing
+        ofSelectDate.Close()
+        ofSelectDate.Dispose()
+        ofSelectDate = Nothing
         ' Marked as changed even when the date picker is cancelled.
         bNeedToSaveChanges = True
         bNeedToUpdateCalendarSpan = True
@@ -521,14 +521,14 @@ Partial Public Class frmPropertiesCalendar
 
     End Sub
     Private Sub btnCalendarSpanEnd_Click(sender As Object, e As EventArgs) Handles btnCalendarSpanEnd.Click
-        Dim ox As New frmSelectDate(CDate(txtProjSpanEnd.Text))
-        Dim result As DialogResult = ox.ShowDialog
+        Dim ofSelectDate As New frmSelectDate(CDate(txtProjSpanEnd.Text))
+        Dim result As DialogResult = ofSelectDate.ShowDialog
         If result = Windows.Forms.DialogResult.OK Then
-            txtProjSpanEnd.Text = ox.mvwCal.SelectionStart.Date
+            txtProjSpanEnd.Text = ofSelectDate.mvwCal.SelectionStart.Date
         End If
-        ox.Close()
-        ox.Dispose()
-        ox = Nothing
+        ofSelectDate.Close()
+        ofSelectDate.Dispose()
+        ofSelectDate = Nothing
         bNeedToSaveChanges = True
         bNeedToUpdateCalendarSpan = True
         Call SetButtonsEnabled()
