@@ -235,44 +235,44 @@ Partial Public Class frmSearchAll
         For Each lSavedSearch As Object In Me.mSearchCriteria
 
             If TypeOf lSavedSearch Is cSearchActNumberCriteria Then
-                Dim lsavedLevelingPriorityParameters As cSearchActNumberCriteria = CType(lSavedSearch, cSearchActNumberCriteria)
-                Dim lItem As System.Windows.Forms.ListViewItem = Me.lvwSearchCriteria.Items.Add(lsavedLevelingPriorityParameters.ToString)
-                lItem.Tag = lsavedLevelingPriorityParameters
+                Dim lCriteria As cSearchActNumberCriteria = CType(lSavedSearch, cSearchActNumberCriteria)
+                Dim lItem As System.Windows.Forms.ListViewItem = Me.lvwSearchCriteria.Items.Add(lCriteria.ToString)
+                lItem.Tag = lCriteria
                 Me.LoadListItemWithSearchCriteria(lItem)
             ElseIf TypeOf lSavedSearch Is cSearchActNameCriteria Then
-                Dim lsavedLevelingPriorityParameters As cSearchActNameCriteria = CType(lSavedSearch, cSearchActNameCriteria)
-                Dim lItem As System.Windows.Forms.ListViewItem = Me.lvwSearchCriteria.Items.Add(lsavedLevelingPriorityParameters.ToString)
-                lItem.Tag = lsavedLevelingPriorityParameters
+                Dim lCriteria As cSearchActNameCriteria = CType(lSavedSearch, cSearchActNameCriteria)
+                Dim lItem As System.Windows.Forms.ListViewItem = Me.lvwSearchCriteria.Items.Add(lCriteria.ToString)
+                lItem.Tag = lCriteria
                 Me.LoadListItemWithSearchCriteria(lItem)
             ElseIf TypeOf lSavedSearch Is cSearchActClassCriteria Then
-                Dim lsavedLevelingPriorityParameters As cSearchActClassCriteria = CType(lSavedSearch, cSearchActClassCriteria)
-                Dim lItem As System.Windows.Forms.ListViewItem = Me.lvwSearchCriteria.Items.Add(lsavedLevelingPriorityParameters.ToString)
-                lItem.Tag = lsavedLevelingPriorityParameters
+                Dim lCriteria As cSearchActClassCriteria = CType(lSavedSearch, cSearchActClassCriteria)
+                Dim lItem As System.Windows.Forms.ListViewItem = Me.lvwSearchCriteria.Items.Add(lCriteria.ToString)
+                lItem.Tag = lCriteria
                 Me.LoadListItemWithSearchCriteria(lItem)
             ElseIf TypeOf lSavedSearch Is cSearchActIdCriteria Then
-                Dim lsavedLevelingPriorityParameters As cSearchActIdCriteria = CType(lSavedSearch, cSearchActIdCriteria)
-                Dim lItem As System.Windows.Forms.ListViewItem = Me.lvwSearchCriteria.Items.Add(lsavedLevelingPriorityParameters.ToString)
-                lItem.Tag = lsavedLevelingPriorityParameters
+                Dim lCriteria As cSearchActIdCriteria = CType(lSavedSearch, cSearchActIdCriteria)
+                Dim lItem As System.Windows.Forms.ListViewItem = Me.lvwSearchCriteria.Items.Add(lCriteria.ToString)
+                lItem.Tag = lCriteria
                 Me.LoadListItemWithSearchCriteria(lItem)
             ElseIf TypeOf lSavedSearch Is cSearchActCodeCriteria Then
-                Dim lsavedLevelingPriorityParameters As cSearchActCodeCriteria = CType(lSavedSearch, cSearchActCodeCriteria)
-                Dim lItem As System.Windows.Forms.ListViewItem = Me.lvwSearchCriteria.Items.Add(lsavedLevelingPriorityParameters.ToString)
-                lItem.Tag = lsavedLevelingPriorityParameters
+                Dim lCriteria As cSearchActCodeCriteria = CType(lSavedSearch, cSearchActCodeCriteria)
+                Dim lItem As System.Windows.Forms.ListViewItem = Me.lvwSearchCriteria.Items.Add(lCriteria.ToString)
+                lItem.Tag = lCriteria
                 Me.LoadListItemWithSearchCriteria(lItem)
             ElseIf TypeOf lSavedSearch Is cSearchBandNameCriteria Then
-                Dim lsavedLevelingPriorityParameters As cSearchBandNameCriteria = CType(lSavedSearch, cSearchBandNameCriteria)
-                Dim lItem As System.Windows.Forms.ListViewItem = Me.lvwSearchCriteria.Items.Add(lsavedLevelingPriorityParameters.ToString)
-                lItem.Tag = lsavedLevelingPriorityParameters
+                Dim lCriteria As cSearchBandNameCriteria = CType(lSavedSearch, cSearchBandNameCriteria)
+                Dim lItem As System.Windows.Forms.ListViewItem = Me.lvwSearchCriteria.Items.Add(lCriteria.ToString)
+                lItem.Tag = lCriteria
                 Me.LoadListItemWithSearchCriteria(lItem)
             ElseIf TypeOf lSavedSearch Is cSearchResourceNameCriteria Then
-                Dim lsavedLevelingPriorityParameters As cSearchResourceNameCriteria = CType(lSavedSearch, cSearchResourceNameCriteria)
-                Dim lItem As System.Windows.Forms.ListViewItem = Me.lvwSearchCriteria.Items.Add(lsavedLevelingPriorityParameters.ToString)
-                lItem.Tag = lsavedLevelingPriorityParameters
+                Dim lCriteria As cSearchResourceNameCriteria = CType(lSavedSearch, cSearchResourceNameCriteria)
+                Dim lItem As System.Windows.Forms.ListViewItem = Me.lvwSearchCriteria.Items.Add(lCriteria.ToString)
+                lItem.Tag = lCriteria
                 Me.LoadListItemWithSearchCriteria(lItem)
             ElseIf TypeOf lSavedSearch Is cSearchWbsNameCriteria Then
-                Dim lsavedLevelingPriorityParameters As cSearchWbsNameCriteria = CType(lSavedSearch, cSearchWbsNameCriteria)
-                Dim lItem As System.Windows.Forms.ListViewItem = Me.lvwSearchCriteria.Items.Add(lsavedLevelingPriorityParameters.ToString)
-                lItem.Tag = lsavedLevelingPriorityParameters
+                Dim lCriteria As cSearchWbsNameCriteria = CType(lSavedSearch, cSearchWbsNameCriteria)
+                Dim lItem As System.Windows.Forms.ListViewItem = Me.lvwSearchCriteria.Items.Add(lCriteria.ToString)
+                lItem.Tag = lCriteria
                 Me.LoadListItemWithSearchCriteria(lItem)
 
             End If
