@@ -447,7 +447,7 @@ Public Class frmTaskList
     Public Sub WriteTasks(ByVal pTasks As colTasks, ByVal pStream As System.IO.StreamWriter)
         Dim i As Integer = 1
         For Each lTask As cTask In pTasks.TaskList
-            With CType(lTask, cTask)
+            With lTask
                 ' The name is quoted so a comma inside it does not split the field. Number is a
                 ' 1-based line counter that does not depend on the task ID.
                 pStream.Write(CStr(i) & "," & CStr(.ID) & ",""" & .Name & """,")
@@ -486,7 +486,7 @@ Public Class frmTaskList
                 If .TotalSlack = Single.MaxValue Then
                     pStream.Write("0.0" & ",")
                 Else
-                    pStream.Write(Format(CSng(.TotalSlack), "0.0") & ",")
+                    pStream.Write(Format(.TotalSlack, "0.0") & ",")
                 End If
                 If .Constrained = True Then
                     pStream.Write("Yes,")
