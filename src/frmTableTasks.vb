@@ -399,7 +399,7 @@ Public Class frmTableTasks
                 If .TotalSlack = Single.MaxValue Then
                     pStream.Write("0.0" & ","c)
                 Else
-                    pStream.Write(Format(CSng(.TotalSlack), "0.0") & ","c)
+                    pStream.Write(Format(.TotalSlack, "0.0") & ","c)
                 End If
 
                 If .Constrained = True Then
