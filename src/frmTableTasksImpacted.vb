@@ -485,7 +485,7 @@ Public Class frmTableTasksImpacted
                 If .TotalSlack = Single.MaxValue Then
                     pStream.Write("0.0,")
                 Else
-                    pStream.Write(Format$(CSng(.TotalSlack), "0.0") & ",")
+                    pStream.Write(Format$(.TotalSlack, "0.0") & ",")
                 End If
 
                 If .Constrained = True Then
