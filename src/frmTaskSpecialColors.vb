@@ -331,7 +331,7 @@ Public Class frmTaskSpecialColors
                 lblSelected.Text = Format(tSelectedTaskTransparency / 255, "##0%")
                 ' Only alpha changes here. RGB is kept from the current temp color, so dragging
                 ' never loses the picked hue.
-                tSelectedTask = Color.FromArgb(255 - tSelectedTaskTransparency, CType(tSelectedTask, Color).R, tSelectedTask.G, tSelectedTask.B)
+                tSelectedTask = Color.FromArgb(255 - tSelectedTaskTransparency, tSelectedTask.R, tSelectedTask.G, tSelectedTask.B)
                 pbxSelectedTask.BackColor = tSelectedTask
                 ' Refresh repaints the swatch at once, so it follows the slider while dragging.
                 pbxSelectedTask.Refresh()
