@@ -315,19 +315,19 @@ Partial Public Class frmTask3
         Dim wDuration As Long
         Dim wDurComplete As Long
         Dim wRemainingDuration As Long
-        Dim wHoursPerDay As Integer
+        Dim wMinutesPerDay As Integer
 
         If mDisplayedTask.DurationType = eDurationType.WorkTime Then
             rbnDurationTypeWork.Checked = True
             rbnDurationTypeSpan.Checked = False
-            ' wHoursPerDay holds conWorkMinutesPerDay or conMinutesPerDay. Day, week, month and
+            ' wMinutesPerDay holds conWorkMinutesPerDay or conMinutesPerDay. Day, week, month and
             ' year units therefore divide minutes by the per-day count of the task's duration
             ' type.
-            wHoursPerDay = conWorkMinutesPerDay
+            wMinutesPerDay = conWorkMinutesPerDay
         Else
             rbnDurationTypeWork.Checked = False
             rbnDurationTypeSpan.Checked = True
-            wHoursPerDay = conMinutesPerDay
+            wMinutesPerDay = conMinutesPerDay
         End If
         wDuration = mDisplayedTask.Duration
         wDurComplete = mDisplayedTask.DurationComplete
@@ -350,27 +350,27 @@ Partial Public Class frmTask3
                 Me.txtDurationComplete.Text = Format(wDurComplete / 60, "00.0")
                 Me.txtDurationRemaining.Text = Format(wRemainingDuration / 60, "00.0")
             Case eUnitsTime.Days, eUnitsTime.WorkDays
-                Me.txtDurationScheduled.Text = Format(wDuration / wHoursPerDay, "0.0")
-                Me.txtDurationComplete.Text = Format(wDurComplete / wHoursPerDay, "00.0")
-                Me.txtDurationRemaining.Text = Format(wRemainingDuration / wHoursPerDay, "00.0")
+                Me.txtDurationScheduled.Text = Format(wDuration / wMinutesPerDay, "0.0")
+                Me.txtDurationComplete.Text = Format(wDurComplete / wMinutesPerDay, "00.0")
+                Me.txtDurationRemaining.Text = Format(wRemainingDuration / wMinutesPerDay, "00.0")
             Case eUnitsTime.Weeks5d
                 ' Weeks5d divides by five days of the per-day count and Weeks7d by seven. Months
                 ' and Years use 30 and 365 days and show two decimals.
-                Me.txtDurationScheduled.Text = Format(wDuration / (wHoursPerDay * 5), "00.0")
-                Me.txtDurationComplete.Text = Format(wDurComplete / (wHoursPerDay * 5), "00.0")
-                Me.txtDurationRemaining.Text = Format(wRemainingDuration / (wHoursPerDay * 5), "00.0")
+                Me.txtDurationScheduled.Text = Format(wDuration / (wMinutesPerDay * 5), "00.0")
+                Me.txtDurationComplete.Text = Format(wDurComplete / (wMinutesPerDay * 5), "00.0")
+                Me.txtDurationRemaining.Text = Format(wRemainingDuration / (wMinutesPerDay * 5), "00.0")
             Case eUnitsTime.Weeks7d
-                Me.txtDurationScheduled.Text = Format(wDuration / (wHoursPerDay * 7), "00.0")
-                Me.txtDurationComplete.Text = Format(wDurComplete / (wHoursPerDay * 7), "00.0")
-                Me.txtDurationRemaining.Text = Format(wRemainingDuration / (wHoursPerDay * 7), "00.0")
+                Me.txtDurationScheduled.Text = Format(wDuration / (wMinutesPerDay * 7), "00.0")
+                Me.txtDurationComplete.Text = Format(wDurComplete / (wMinutesPerDay * 7), "00.0")
+                Me.txtDurationRemaining.Text = Format(wRemainingDuration / (wMinutesPerDay * 7), "00.0")
             Case eUnitsTime.Months
-                Me.txtDurationScheduled.Text = Format(wDuration / (wHoursPerDay * 30), "00.00")
-                Me.txtDurationComplete.Text = Format(wDurComplete / (wHoursPerDay * 30), "00.00")
-                Me.txtDurationRemaining.Text = Format(wRemainingDuration / (wHoursPerDay * 30), "00.00")
+                Me.txtDurationScheduled.Text = Format(wDuration / (wMinutesPerDay * 30), "00.00")
+                Me.txtDurationComplete.Text = Format(wDurComplete / (wMinutesPerDay * 30), "00.00")
+                Me.txtDurationRemaining.Text = Format(wRemainingDuration / (wMinutesPerDay * 30), "00.00")
             Case eUnitsTime.Years
-                Me.txtDurationScheduled.Text = Format(wDuration / (wHoursPerDay * 365), "00.00")
-                Me.txtDurationComplete.Text = Format(wDurComplete / (wHoursPerDay * 365), "00.00")
-                Me.txtDurationRemaining.Text = Format(wRemainingDuration / (wHoursPerDay * 365), "00.00")
+                Me.txtDurationScheduled.Text = Format(wDuration / (wMinutesPerDay * 365), "00.00")
+                Me.txtDurationComplete.Text = Format(wDurComplete / (wMinutesPerDay * 365), "00.00")
+                Me.txtDurationRemaining.Text = Format(wRemainingDuration / (wMinutesPerDay * 365), "00.00")
             Case Else
                 'duration is stored in minutes, so no conversion
                 Me.txtDurationScheduled.Text = wDuration
