@@ -336,9 +336,9 @@ Partial Public Class frmTask3
         Select Case pUnits
             Case eUnitsTime.Seconds, eUnitsTime.WorkSeconds
                 ' Durations are kept in minutes, so 3 minutes shows as 180 seconds.
-                Me.txtDurationScheduled.Text = wDuration * 60
-                Me.txtDurationComplete.Text = wDurComplete * 60
-                Me.txtDurationRemaining.Text = wRemainingDuration * 60
+                Me.txtDurationScheduled.Text = wDuration * conSecondsPerMinute
+                Me.txtDurationComplete.Text = wDurComplete * conSecondsPerMinute
+                Me.txtDurationRemaining.Text = wRemainingDuration * conSecondsPerMinute
             Case eUnitsTime.Minutes, eUnitsTime.WorkMinutes
                 'duration is stored in minutes, so no conversion
                 Me.txtDurationScheduled.Text = wDuration
@@ -346,9 +346,9 @@ Partial Public Class frmTask3
                 Me.txtDurationRemaining.Text = wRemainingDuration
             Case eUnitsTime.Hours, eUnitsTime.WorkHours
                 ' For example, 90 minutes shows as "01.5" hours.
-                Me.txtDurationScheduled.Text = Format(wDuration / 60, "00.0")
-                Me.txtDurationComplete.Text = Format(wDurComplete / 60, "00.0")
-                Me.txtDurationRemaining.Text = Format(wRemainingDuration / 60, "00.0")
+                Me.txtDurationScheduled.Text = Format(wDuration / conMinutesPerHour, "00.0")
+                Me.txtDurationComplete.Text = Format(wDurComplete / conMinutesPerHour, "00.0")
+                Me.txtDurationRemaining.Text = Format(wRemainingDuration / conMinutesPerHour, "00.0")
             Case eUnitsTime.Days, eUnitsTime.WorkDays
                 Me.txtDurationScheduled.Text = Format(wDuration / wMinutesPerDay, "0.0")
                 Me.txtDurationComplete.Text = Format(wDurComplete / wMinutesPerDay, "00.0")
@@ -356,13 +356,13 @@ Partial Public Class frmTask3
             Case eUnitsTime.Weeks5d
                 ' Weeks5d divides by five days of the per-day count and Weeks7d by seven. Months
                 ' and Years use 30 and 365 days and show two decimals.
-                Me.txtDurationScheduled.Text = Format(wDuration / (wMinutesPerDay * 5), "00.0")
-                Me.txtDurationComplete.Text = Format(wDurComplete / (wMinutesPerDay * 5), "00.0")
-                Me.txtDurationRemaining.Text = Format(wRemainingDuration / (wMinutesPerDay * 5), "00.0")
+                Me.txtDurationScheduled.Text = Format(wDuration / (wMinutesPerDay * conDaysPerWorkWeek), "00.0")
+                Me.txtDurationComplete.Text = Format(wDurComplete / (wMinutesPerDay * conDaysPerWorkWeek), "00.0")
+                Me.txtDurationRemaining.Text = Format(wRemainingDuration / (wMinutesPerDay * conDaysPerWorkWeek), "00.0")
             Case eUnitsTime.Weeks7d
-                Me.txtDurationScheduled.Text = Format(wDuration / (wMinutesPerDay * 7), "00.0")
-                Me.txtDurationComplete.Text = Format(wDurComplete / (wMinutesPerDay * 7), "00.0")
-                Me.txtDurationRemaining.Text = Format(wRemainingDuration / (wMinutesPerDay * 7), "00.0")
+                Me.txtDurationScheduled.Text = Format(wDuration / (wMinutesPerDay * conDaysPerWeek), "00.0")
+                Me.txtDurationComplete.Text = Format(wDurComplete / (wMinutesPerDay * conDaysPerWeek), "00.0")
+                Me.txtDurationRemaining.Text = Format(wRemainingDuration / (wMinutesPerDay * conDaysPerWeek), "00.0")
             Case eUnitsTime.Months
                 Me.txtDurationScheduled.Text = Format(wDuration / (wMinutesPerDay * 30), "00.00")
                 Me.txtDurationComplete.Text = Format(wDurComplete / (wMinutesPerDay * 30), "00.00")
