@@ -113,7 +113,7 @@ Public Class frmWorkTimeBlock2
         If MouseStartHour > mScaleEndHour - 1 Then MouseStartHour = mScaleEndHour - 1
         ' Assigning a Single to an Integer rounds rather than truncates, so the minute can come
         ' out as 60. The clamps below keep it in 0-59.
-        MouseStartMinute = (ExactHour - MouseStartHour) * 60
+        MouseStartMinute = (ExactHour - MouseStartHour) * conMinutesPerHour
         If MouseStartMinute < 0 Then MouseStartMinute = 0
         If MouseStartMinute > 59 Then MouseStartMinute = 59
 
@@ -160,11 +160,11 @@ Public Class frmWorkTimeBlock2
         MouseAtHour = Int(PixelsFromLeftMargin / mPixelsPerHour) + mScaleStartHour
         If MouseAtHour < mScaleStartHour Then MouseAtHour = mScaleStartHour
         If MouseAtHour > mScaleEndHour - 1 Then MouseAtHour = mScaleEndHour - 1
-        MouseAtMinute = (ExactHour - MouseAtHour) * 60
+        MouseAtMinute = (ExactHour - MouseAtHour) * conMinutesPerHour
         If MouseAtMinute < 0 Then MouseAtMinute = 0
         If MouseAtMinute > 59 Then MouseAtMinute = 59
 
-        MouseDeltaMinutes = (MouseAtHour * 60 + MouseAtMinute) - (MouseStartHour * 60 + MouseStartMinute)
+        MouseDeltaMinutes = (MouseAtHour * conMinutesPerHour + MouseAtMinute) - (MouseStartHour * conMinutesPerHour + MouseStartMinute)
 
         ' Dragging uses the handle flags set by the hover branch before the press. While the
         ' button is down the hover branch does not run, so the grabbed part stays fixed for the
@@ -181,7 +181,7 @@ Public Class frmWorkTimeBlock2
                         ' as early morning. Example: 22:00-23:50 moved +20 gives an end of 0:10,
                         ' which is below the start, so the move is dropped. This keeps a block
                         ' from crossing midnight.
-                        If newEnd.Hours * 60 + newEnd.Minutes > newStart.Hours * 60 + newStart.Minutes Then
+                        If newEnd.Hours * conMinutesPerHour + newEnd.Minutes > newStart.Hours * conMinutesPerHour + newStart.Minutes Then
                             .EndHour = newEnd.Hours
                             .EndMinute = newEnd.Minutes
                             .StartHour = newStart.Hours
@@ -219,7 +219,7 @@ Public Class frmWorkTimeBlock2
                 ElseIf mMouseOverStart Then
                     ' The start handle must stay at least two minutes before the end. With an end
                     ' of 10:00, the latest accepted start is 9:58.
-                    If MouseAtHour * 60 + MouseAtMinute < .EndTimeSpan.TotalMinutes - 1 Then
+                    If MouseAtHour * conMinutesPerHour + MouseAtMinute < .EndTimeSpan.TotalMinutes - 1 Then
                         .StartHour = MouseAtHour
                         .StartMinute = MouseAtMinute
                         .SetStartTimeSpan()
@@ -228,7 +228,7 @@ Public Class frmWorkTimeBlock2
 
                 ElseIf mMouseOverEnd Then
                     ' The end handle must stay at least two minutes after the start.
-                    If MouseAtHour * 60 + MouseAtMinute > .StartTimeSpan.TotalMinutes + 1 Then
+                    If MouseAtHour * conMinutesPerHour + MouseAtMinute > .StartTimeSpan.TotalMinutes + 1 Then
                         .EndHour = MouseAtHour
                         .EndMinute = MouseAtMinute
                         .SetEndTimeSpan()
@@ -546,7 +546,7 @@ Public Class frmWorkTimeBlock2
             With mSelectedTimeBlock
                 ' A start hour that would reach or pass the end is reverted. The flag is off
                 ' during the revert so this handler does not run on it.
-                If nudWtbStartHr.Value * 60 + .StartMinute >= .EndTimeSpan.TotalMinutes Then
+                If nudWtbStartHr.Value * conMinutesPerHour + .StartMinute >= .EndTimeSpan.TotalMinutes Then
                     bFormLoaded = False
                     nudWtbStartHr.Value = .StartHour
                     bFormLoaded = True
@@ -572,7 +572,7 @@ Public Class frmWorkTimeBlock2
         If Not bFormLoaded Then Exit Sub
         If Not mSelectedTimeBlock Is Nothing Then
             With mSelectedTimeBlock
-                If .StartHour * 60 + nudWtbStartMin.Value >= .EndTimeSpan.TotalMinutes Then
+                If .StartHour * conMinutesPerHour + nudWtbStartMin.Value >= .EndTimeSpan.TotalMinutes Then
                     bFormLoaded = False
                     nudWtbStartMin.Value = .StartMinute
                     bFormLoaded = True
@@ -582,7 +582,7 @@ Public Class frmWorkTimeBlock2
                 ' the start hour is below 22.
                 ElseIf .StartMinute = 59 And nudWtbStartMin.Value = 59 Then
                     bFormLoaded = False
-                    If .StartHour < 22 And (.StartHour + 1) * 60 < .EndTimeSpan.TotalMinutes Then
+                    If .StartHour < 22 And (.StartHour + 1) * conMinutesPerHour < .EndTimeSpan.TotalMinutes Then
 
                         .StartHour = .StartHour + 1
                         .StartMinute = 0
@@ -633,7 +633,7 @@ Public Class frmWorkTimeBlock2
         If Not mSelectedTimeBlock Is Nothing Then
             With mSelectedTimeBlock
                 ' An end hour that would reach or pass the start is reverted in the same way.
-                If .StartTimeSpan.TotalMinutes >= nudWtbEndHr.Value * 60 + .EndMinute Then
+                If .StartTimeSpan.TotalMinutes >= nudWtbEndHr.Value * conMinutesPerHour + .EndMinute Then
                     bFormLoaded = False
                     nudWtbEndHr.Value = .EndHour
                     bFormLoaded = True
@@ -652,7 +652,7 @@ Public Class frmWorkTimeBlock2
         If Not bFormLoaded Then Exit Sub
         If Not mSelectedTimeBlock Is Nothing Then
             With mSelectedTimeBlock
-                If .StartTimeSpan.TotalMinutes >= .EndHour * 60 + nudWtbEndMin.Value Then
+                If .StartTimeSpan.TotalMinutes >= .EndHour * conMinutesPerHour + nudWtbEndMin.Value Then
                     bFormLoaded = False
                     nudWtbEndMin.Value = .EndMinute
                     bFormLoaded = True
@@ -675,7 +675,7 @@ Public Class frmWorkTimeBlock2
                 ' 17:00 plus down gives 16:59, only while the end hour is above 0.
                 ElseIf .EndMinute = 0 And nudWtbEndMin.Value = 0 Then
                     bFormLoaded = False
-                    If .EndHour > 0 And (.EndHour - 1) * 60 + 59 > .StartTimeSpan.TotalMinutes Then
+                    If .EndHour > 0 And (.EndHour - 1) * conMinutesPerHour + 59 > .StartTimeSpan.TotalMinutes Then
 
                         .EndHour = .EndHour - 1
                         .EndMinute = 59
