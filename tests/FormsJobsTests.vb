@@ -858,7 +858,7 @@ Public Class FormsJobsTests
                 lChart.mnuEditProjectProperties.PerformClick()
             End Using
 
-            Assert.Equal(60 * 1000, lChart.tmrAutoSave.Interval)
+            Assert.Equal(MainModule.conSecondsPerMinute * 1000, lChart.tmrAutoSave.Interval)
             Assert.True(lChart.tmrAutoSave.Enabled)
         Finally
             lChart.tmrAutoSave.Stop()
