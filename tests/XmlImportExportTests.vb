@@ -155,8 +155,7 @@ Public Class XmlImportExportTests
     ''' </summary>
     Private Shared Function MessageText(pForm As Form) As String
         Dim lText As String = pForm.Text
-        Dim lType As Type = pForm.GetType()
-        For Each lField As Reflection.FieldInfo In lType.GetFields(Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+        For Each lField As Reflection.FieldInfo In pForm.GetType().GetFields(Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
             If lField.FieldType Is GetType(String) Then
                 Dim lValue As String = CStr(lField.GetValue(pForm))
                 If lValue IsNot Nothing AndAlso lValue.Length > lText.Length Then lText = lValue
