@@ -1,4 +1,0 @@
-Partial Public Class frmChart
-    Inherits System.Windows.Forms.Form
-
-End Class
