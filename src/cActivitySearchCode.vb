@@ -107,13 +107,13 @@
         '**************************************************************************************
         Try
             With pBF
-                .Write(CByte(68))
+                .Write(CByte(eRecordType.recActivitySearchCode))
                 .Write(mID)
                 SaveString(pBF, mName)
                 SaveString(pBF, mValue)
                 SaveString(pBF, mDescription)
                 .Write(mDisplayIndex)
-                .Write(1067) ' end marker
+                .Write(CInt(eEndRecordType.recActivitySearchCode)) ' end marker
             End With
             Return True
         Catch ex As Exception
@@ -127,7 +127,7 @@
             With pBF
                 mProject = pProject
                 Dim lByte As Byte = .ReadByte ' Record Start marker
-                If lByte = 68 Then
+                If lByte = eRecordType.recActivitySearchCode Then
                     mID = .ReadInt64
                     mName = LoadString(pBF)
                     mValue = LoadString(pBF)
@@ -136,7 +136,7 @@
                     ' A code file read without a project (SearchCodes.chf) is always a current one.
                     If pProject Is Nothing OrElse pProject.sLoadFileVersion.Build >= 126 Then
                         Dim lReturn As Integer = .ReadInt32 ' End marker
-                        If lReturn = 1067 Then
+                        If lReturn = eEndRecordType.recActivitySearchCode Then
                             Return True
                         Else
                             MsgBox("Error Reading Activity Search Code Record")
