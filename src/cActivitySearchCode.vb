@@ -135,8 +135,8 @@
                     mDisplayIndex = .ReadInt32
                     ' A code file read without a project (SearchCodes.chf) is always a current one.
                     If pProject Is Nothing OrElse pProject.sLoadFileVersion.Build >= 126 Then
-                        Dim lReturn As Integer = .ReadInt32 ' End marker
-                        If lReturn = eEndRecordType.recActivitySearchCode Then
+                        Dim lEndRecord As Integer = .ReadInt32 ' End marker
+                        If lEndRecord = eEndRecordType.recActivitySearchCode Then
                             Return True
                         Else
                             MsgBox("Error Reading Activity Search Code Record")
