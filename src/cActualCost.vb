@@ -282,7 +282,7 @@
         '**************************************************************************************
         Dim mBF As IO.BinaryWriter = pBF
         Try
-            mBF.Write(CByte(74))
+            mBF.Write(CByte(eRecordType.recActualCostCollection))
             ' An empty collection writes only a zero count, with no total and no records, and Load
             ' relies on that.
             If mActualCosts.Count > 0 Then
@@ -298,7 +298,7 @@
             End If
             mBF.Write(mMaxID)
 
-            mBF.Write(1073)
+            mBF.Write(CInt(eEndRecordType.recActualCostCollection))
 
             Return True
         Catch ex As Exception
@@ -326,7 +326,7 @@
         ' The leading byte must be 74. Any other value returns False, with that byte already
         ' consumed.
         Dim F As Byte = pBF.ReadByte
-        If F = 74 Then
+        If F = eRecordType.recActualCostCollection Then
             ' Load Actual Costs collection
             n = pBF.ReadInt32
             If n > 0 Then
@@ -350,7 +350,7 @@
             ' Files from builds before 126 carry no end marker, so nothing more is read for them.
             If pProject.sLoadFileVersion.Build >= 126 Then
                 Dim V As Integer = pBF.ReadInt32
-                If V = 1073 Then
+                If V = eEndRecordType.recActualCostCollection Then
                     Return True
                 Else
                     MsgBox("Error Reading Actual Cost Collection Record")
@@ -630,7 +630,7 @@ End Class
         '**************************************************************************************
         Dim mBF As IO.BinaryWriter = pBF
         Try
-            mBF.Write(CByte(78))
+            mBF.Write(CByte(eRecordType.recPlannedValueCollection))
             ' Keep in step with Load, which reads the total only for a non-zero count.
             If mPlannedValues.Count > 0 Then
                 mBF.Write(mPlannedValues.Count)
@@ -643,7 +643,7 @@ End Class
             End If
             mBF.Write(mMaxID)
 
-            mBF.Write(1077)
+            mBF.Write(CInt(eEndRecordType.recPlannedValueCollection))
             Return True
         Catch ex As Exception
             MsgBox("Error Saving Planned Value Collection:" & vbCrLf & ex.Message, MsgBoxStyle.Critical)
@@ -663,7 +663,7 @@ End Class
         mProject = pProject ' For efficiency when adding items to the collection
         Dim n As Integer
         Dim V As Byte = pBF.ReadByte
-        If V = 78 Then
+        If V = eRecordType.recPlannedValueCollection Then
             'Load Planned Value Collection
             n = pBF.ReadInt32
             If n > 0 Then
@@ -685,7 +685,7 @@ End Class
             ' Files from builds before 126 have no end marker.
             If pProject.sLoadFileVersion.Build >= 126 Then
                 Dim Y As Integer = pBF.ReadInt32
-                If Y = 1077 Then
+                If Y = eEndRecordType.recPlannedValueCollection Then
                     Return True
                 Else
                     MsgBox("Error Reading Planned Value Collection Record")
@@ -815,7 +815,7 @@ End Class
         '**************************************************************************************
         Try
             With pBF
-                .Write(CByte(77))
+                .Write(CByte(eRecordType.recPlannedValue))
                 .Write(mID)
                 SaveString(pBF, mInvoiceNumber)
                 SaveString(pBF, mAccountNumber)
@@ -826,7 +826,7 @@ End Class
                 .Write(mPlannedValueDate.ToBinary)
                 .Write(mEditDate.ToBinary)
                 SaveString(pBF, mEditedBy)
-                .Write(1076) ' end marker
+                .Write(CInt(eEndRecordType.recPlannedValue)) ' end marker
             End With
             Return True
         Catch ex As Exception
@@ -843,7 +843,7 @@ End Class
                 mProject = pProject
                 ' Any byte other than 77 means the reader is not at a planned value record.
                 Dim F As Byte = .ReadByte ' Record Start marker
-                If F = 77 Then
+                If F = eRecordType.recPlannedValue Then
                     mID = .ReadInt32
                     mInvoiceNumber = LoadString(pBF)
                     ' Files before build 164 have no account number field, so it is set to empty
@@ -857,7 +857,7 @@ End Class
                     ' Files before build 126 have no end marker, so the record ends at Edited By.
                     If pProject.sLoadFileVersion.Build >= 126 Then
                         Dim V As Integer = .ReadInt32 ' End marker
-                        If V = 1076 Then
+                        If V = eEndRecordType.recPlannedValue Then
                             Return True
                         Else
                             MsgBox("Error Reading Planned Value Record")
@@ -992,7 +992,7 @@ End Class
         '**************************************************************************************
         Try
             With pBF
-                .Write(CByte(73))
+                .Write(CByte(eRecordType.recActualCost))
                 .Write(mID)
                 SaveString(pBF, mInvoiceNumber)
                 SaveString(pBF, mAccountNumber)
@@ -1001,7 +1001,7 @@ End Class
                 .Write(mCostDate.ToBinary)
                 .Write(mEditDate.ToBinary)
                 SaveString(pBF, mEditedBy)
-                .Write(1072) ' end marker
+                .Write(CInt(eEndRecordType.recActualCost)) ' end marker
             End With
             Return True
         Catch ex As Exception
@@ -1017,7 +1017,7 @@ End Class
             With pBF
                 mProject = pProject
                 Dim F As Byte = .ReadByte ' Record Start marker
-                If F = 73 Then
+                If F = eRecordType.recActualCost Then
                     mID = .ReadInt32
                     mInvoiceNumber = LoadString(pBF)
                     If pProject.sLoadFileVersion.Build >= 164 Then mAccountNumber = LoadString(pBF) Else mAccountNumber = ""
@@ -1028,7 +1028,7 @@ End Class
                     mEditedBy = LoadString(pBF)
                     If pProject.sLoadFileVersion.Build >= 126 Then
                         Dim V As Integer = .ReadInt32 ' End marker
-                        If V = 1072 Then
+                        If V = eEndRecordType.recActualCost Then
                             Return True
                         Else
                             MsgBox("Error Reading Actual Cost Record")
