@@ -377,7 +377,7 @@ Imports System.Runtime.Serialization
             With pBF
                 ' Write Version Number
 
-                pBF.Write(CByte(6))
+                pBF.Write(CByte(eRecordType.recBand))
 
                 ' increment .Write Version Number before Writing New Data
                 ' increment .Read Version Number before Reading New Data
@@ -540,7 +540,7 @@ Imports System.Runtime.Serialization
                 SaveDateArrayList(pBF, mTrendCompleteDates)
 
                 ' increment .Write Version Number before Writing New Data
-                pBF.Write(1005)
+                pBF.Write(CInt(eEndRecordType.recBand))
 
             End With
 
@@ -571,7 +571,7 @@ Imports System.Runtime.Serialization
                 mProject = pProject
 
                 lByte = .ReadByte
-                If lByte <> 6 Then
+                If lByte <> eRecordType.recBand Then
                     If DebugLevel1 > 2 Then LogMessage(LogFileName, "Load Band - Invalid Record")
                     Return False
                 End If
@@ -691,7 +691,7 @@ Imports System.Runtime.Serialization
                 If mTrendCompleteDates Is Nothing Then mTrendCompleteDates = New ArrayList
 
                 If pProject.sLoadFileVersion.Build >= 126 Then
-                    If .ReadInt32 <> 1005 Then
+                    If .ReadInt32 <> eEndRecordType.recBand Then
                         MsgBox("Error Reading Band Record")
                         Return False
                     End If
