@@ -232,7 +232,7 @@ Imports System.IO
         Try
             With pBF
                 'marker for calendar record
-                .Write(CByte(64)) 'decimal 64=40 Hex
+                .Write(CByte(eRecordType.recCalendar)) 'decimal 64=40 Hex
 
                 SaveVersionNumber(pBF, Nothing)
                 SaveString(pBF, mName)
@@ -268,7 +268,7 @@ Imports System.IO
                 .Write(mCalendarSeqYear)
                 .Write(mCalendarSeqFirstDayOfWeek)
                 ' A fixed trailing value closes the record after the last field.
-                .Write(&H427)
+                .Write(CInt(eEndRecordType.recCalendar))
             End With
 
             Return True
@@ -291,7 +291,7 @@ Imports System.IO
         Try
             With pBF
                 lByte = .ReadByte
-                If lByte <> 64 Then
+                If lByte <> eRecordType.recCalendar Then
                     If DebugLevel1 > 2 Then LogMessage(LogFileName, "Load Calendar - Invalid Record")
                     Return False
                 End If
@@ -335,7 +335,7 @@ Imports System.IO
 
                 If mDalreliaVersionNumber.Build >= 126 Then
                     lEnd = .ReadInt32
-                    If lEnd <> &H427 Then
+                    If lEnd <> eEndRecordType.recCalendar Then
                         MsgBox("Error Reading Calendar Record")
                         Return False
                     End If
