@@ -236,7 +236,7 @@ Imports System.Math
             With pBF
                 ' Record type byte that Load checks first. Any other byte makes Load return False
                 ' without reading further.
-                .Write(CByte(26)) 'RecType CalendarDay
+                .Write(CByte(eRecordType.recCalendarDay)) 'RecType CalendarDay
                 .Write(mID) '(Long)   mID
                 .Write(mClonedFromID) '(Long)
                 SaveString(pBF, mName) '(String) mName:      Name of the calendar DAY
@@ -284,7 +284,7 @@ Imports System.Math
                 .Write(mHidden)
                 ' End-of-record marker written as a 32-bit integer. Load reads it back with
                 ' ReadInt32 and rejects the record if it differs, for files from build 126 on.
-                .Write(1025)
+                .Write(CInt(eEndRecordType.recCalendarDay))
             End With
             Save = True
         Catch ex As Exception
@@ -303,7 +303,7 @@ Imports System.Math
             Dim recType As Byte
             With pBF
                 recType = .ReadByte
-                If recType = 26 Then
+                If recType = eRecordType.recCalendarDay Then
                     mID = .ReadInt64
 
                     mClonedFromID = .ReadInt64
@@ -372,7 +372,7 @@ Imports System.Math
                     ' Files before build 126 have no end marker.
                     If pProject.sLoadFileVersion.Build >= 126 Then
                         Dim lEndRecord As Integer = .ReadInt32
-                        If lEndRecord <> 1025 Then
+                        If lEndRecord <> eEndRecordType.recCalendarDay Then
                             MsgBox("Error Reading Calendar Day Record")
                             Return False
                         End If
