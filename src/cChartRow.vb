@@ -219,7 +219,7 @@ Imports System.Runtime.Serialization
     Public Function Save(ByVal pBF As BinaryWriter) As Boolean
         Try
             With pBF
-                .Write(CByte(3))
+                .Write(CByte(eRecordType.recRow))
                 .Write(mID)
                 ' The ID arrays are refreshed from the live collections so the record reflects the
                 ' current bands and tasks, not those of the last load.
@@ -242,7 +242,7 @@ Imports System.Runtime.Serialization
                 .Write(mIsExpanded)
                 .Write(mActivitiesHidden)
                 .Write(mBandLineColor.ToArgb)
-                .Write(1002)
+                .Write(CInt(eEndRecordType.recRow))
             End With
             Return True
         Catch ex As Exception
@@ -260,7 +260,7 @@ Imports System.Runtime.Serialization
         With pBF
             Try
                 Dim recNum As Byte = .ReadByte
-                If recNum <> 3 Then
+                If recNum <> eRecordType.recRow Then
                     If DebugLevel1 > 2 Then LogMessage(LogFileName, "Load ChartRow - Invalid Record")
                     Return False
                 Else
@@ -296,7 +296,7 @@ Imports System.Runtime.Serialization
                     ' record's bytes.
                     If pProject.sLoadFileVersion.Build >= 126 Then
                         Dim ver As Integer = .ReadInt32
-                        If ver <> 1002 Then
+                        If ver <> eEndRecordType.recRow Then
                             MsgBox("Error Reading Row Record")
                             Return False
                         Else
