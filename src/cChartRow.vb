@@ -295,8 +295,8 @@ Imports System.Runtime.Serialization
                     ' record after the colour, so reading an Int32 there would consume the next
                     ' record's bytes.
                     If pProject.sLoadFileVersion.Build >= 126 Then
-                        Dim ver As Integer = .ReadInt32
-                        If ver <> eEndRecordType.recRow Then
+                        Dim lEndRecord As Integer = .ReadInt32
+                        If lEndRecord <> eEndRecordType.recRow Then
                             MsgBox("Error Reading Row Record")
                             Return False
                         Else
