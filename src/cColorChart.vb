@@ -137,7 +137,7 @@ Public Class cColorChart
     Public Function Save(ByVal pBF As BinaryWriter) As Boolean
         Try
             With pBF
-                .Write(CByte(54))
+                .Write(CByte(eRecordType.recChartColor))
                 .Write(mBandSummary.ToArgb())
                 .Write(mBandSummaryTransparency)
                 .Write(mBandSummaryEnd.ToArgb())
@@ -174,7 +174,7 @@ Public Class cColorChart
                 .Write(mTaskNoteFontColor.ToArgb())
                 .Write(mTaskNoteBackColor.ToArgb())
                 .Write(mTaskNoteBorderColor.ToArgb())
-                .Write(1053)
+                .Write(CInt(eEndRecordType.recChartColor))
             End With
             Save = True
         Catch ex As Exception
@@ -197,7 +197,7 @@ Public Class cColorChart
                 tRecordId = .ReadByte
                 ' When the id does not match, only this one byte has been consumed and nothing
                 ' more is read.
-                If tRecordId = 54 Then
+                If tRecordId = eRecordType.recChartColor Then
                     'Band Details
                     If pProject.sLoadFileVersion.Build < 138 Then
                         tBandLineBackground = LoadColor(pBF)
@@ -344,7 +344,7 @@ Public Class cColorChart
                     If pProject.sLoadFileVersion.Build >= 126 Then
                         Dim tTestEndCode As Integer
                         tTestEndCode = .ReadInt32
-                        If tTestEndCode = 1053 Then
+                        If tTestEndCode = eEndRecordType.recChartColor Then
                             Load = True
                         Else
                             MsgBox("Error Reading Chart Color Record")
