@@ -107,7 +107,7 @@ Option Explicit On
                 ' This byte is consumed even when it is not 55, so on a False return the reader is
                 ' already one byte past the record start.
                 mID = .ReadByte
-                If mID <> 55 Then
+                If mID <> eRecordType.recPrintColor Then
                     If DebugLevel1 > 2 Then LogMessage(LogFileName, "Load Colors - Invalid Record")
                     Return False
                 End If
@@ -219,7 +219,7 @@ Option Explicit On
                 ' 1054. Older files stop after the last task note colour.
                 If pProject.sLoadFileVersion.Build >= 126 Then
                     mEndID = .ReadInt32
-                    If mEndID = 1054 Then
+                    If mEndID = eEndRecordType.recPrintColor Then
                         Return True
                     Else
                         ' A bad end marker is shown to the user. A bad start marker or an
