@@ -100,14 +100,14 @@ Option Explicit On
 
         With pBF
             Try
-                Dim mID As Byte
+                Dim lRecordType As Byte
                 Dim mMsg As String
-                Dim mEndID As Integer
+                Dim lEndRecord As Integer
 
                 ' This byte is consumed even when it is not 55, so on a False return the reader is
                 ' already one byte past the record start.
-                mID = .ReadByte
-                If mID <> eRecordType.recPrintColor Then
+                lRecordType = .ReadByte
+                If lRecordType <> eRecordType.recPrintColor Then
                     If DebugLevel1 > 2 Then LogMessage(LogFileName, "Load Colors - Invalid Record")
                     Return False
                 End If
@@ -218,8 +218,8 @@ Option Explicit On
                 ' Only files whose load version build is 126 or higher end with the Int32 marker
                 ' 1054. Older files stop after the last task note colour.
                 If pProject.sLoadFileVersion.Build >= 126 Then
-                    mEndID = .ReadInt32
-                    If mEndID = eEndRecordType.recPrintColor Then
+                    lEndRecord = .ReadInt32
+                    If lEndRecord = eEndRecordType.recPrintColor Then
                         Return True
                     Else
                         ' A bad end marker is shown to the user. A bad start marker or an
