@@ -21,10 +21,10 @@ Imports System.Drawing.Drawing2D
     ''' </summary>
     Public Function Save(ByVal pBF As IO.BinaryWriter) As Boolean
         With pBF
-            .Write(CByte(53))
+            .Write(CByte(eRecordType.recDimensionTime))
             .Write(mDimensionValue)
             .Write(CInt(mDimensionUnits))
-            .Write(1052) 'end marker
+            .Write(CInt(eEndRecordType.recDimensionTime)) 'end marker
         End With
         Return True
     End Function
@@ -36,7 +36,7 @@ Imports System.Drawing.Drawing2D
                 ' Any first byte other than 53 returns False. That byte has already been consumed
                 ' from the stream.
                 lRecType = .ReadByte
-                If lRecType = 53 Then
+                If lRecType = eRecordType.recDimensionTime Then
                     mDimensionValue = .ReadDouble
                     mDimensionUnits = CType(.ReadInt32, DalreliaGeneral.eUnitsTime)
                     If DebugLevel1 > 6 Then
@@ -48,7 +48,7 @@ Imports System.Drawing.Drawing2D
                     ' them would consume the first bytes of the next record.
                     If pProject.sLoadFileVersion.Build >= 126 Then 'End Marker
                         lID = .ReadInt32()
-                        If lID = 1052 Then
+                        If lID = eEndRecordType.recDimensionTime Then
                             Return True
                         Else
                             MsgBox("Error Reading Time Dimension Record")
