@@ -29,7 +29,7 @@ Imports System.Drawing.Drawing2D
         Return True
     End Function
     Public Function Load(ByVal pProject As cDalreliaProject, ByVal pBF As IO.BinaryReader) As Boolean
-        Dim lID As Integer
+        Dim lEndRecord As Integer
         Dim lRecType As Byte = CByte(0)
         With pBF
             Try
@@ -47,8 +47,8 @@ Imports System.Drawing.Drawing2D
                     ' Files saved by builds before 126 carry no end marker. Reading an Int32 from
                     ' them would consume the first bytes of the next record.
                     If pProject.sLoadFileVersion.Build >= 126 Then 'End Marker
-                        lID = .ReadInt32()
-                        If lID = eEndRecordType.recDimensionTime Then
+                        lEndRecord = .ReadInt32()
+                        If lEndRecord = eEndRecordType.recDimensionTime Then
                             Return True
                         Else
                             MsgBox("Error Reading Time Dimension Record")
