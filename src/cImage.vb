@@ -584,7 +584,7 @@ Imports System.Drawing.Text
         'data only, collections, Calendar Days handled in parent object
         With pBF
             Try
-                .Write(CByte(66)) 'start marker
+                .Write(CByte(eRecordType.recImage)) 'start marker
                 .Write(mID)
                 .Write(mGUID.ToByteArray)
                 SaveString(pBF, mImageFile)
@@ -613,7 +613,7 @@ Imports System.Drawing.Text
                 .Write(CInt(mBorderStyle))
                 SaveLineStyle(pBF, mBorderLineStyle)
                 .Write(mHide)
-                .Write(1065)
+                .Write(CInt(eEndRecordType.recImage))
             Catch _err As Exception
                 MsgBox("Error Saving Image:" & vbCrLf & _err.Message, MsgBoxStyle.Critical)
                 Return False
@@ -633,7 +633,7 @@ Imports System.Drawing.Text
             Try
                 mProject = pProject
                 lByte = .ReadByte
-                If lByte <> CByte(66) Then
+                If lByte <> eRecordType.recImage Then
                     If DebugLevel1 > 2 Then LogMessage(LogFileName, "Load Image - Invalid Record")
                     Return False
                 End If
@@ -663,7 +663,7 @@ Imports System.Drawing.Text
                 mBorderLineStyle = LoadLineStyle(pProject, pBF)
                 mHide = .ReadBoolean
                 If pProject.sLoadFileVersion.Build >= 126 Then
-                    If .ReadInt32 <> 1065 Then
+                    If .ReadInt32 <> eEndRecordType.recImage Then
                         MsgBox("Error Reading Image Record")
                         Return False
                     End If
