@@ -81,7 +81,7 @@ Public Class cLineStyle
             With pBF
                 ' Record marker. Load rejects the record unless this byte is 25, and the field
                 ' order below must match Load exactly.
-                .Write(CByte(25))
+                .Write(CByte(eRecordType.recLineStyle))
                 .Write(mDotLen)
                 .Write(mDotSpaceLen)
                 .Write(mDashLen)
@@ -94,7 +94,7 @@ Public Class cLineStyle
                 .Write(mPixelsXPerInch)
                 .Write(mPixelsYPerInch)
                 ' End marker. Load reads it only for project files of build 126 or later.
-                .Write(1024) 'Const 1024
+                .Write(CInt(eEndRecordType.recLineStyle)) 'Const 1024
             End With
             Save = True
 
@@ -112,7 +112,7 @@ Public Class cLineStyle
                 ' when False is returned.
                 RecType = .ReadByte()
 
-                If RecType = 25 Then
+                If RecType = eRecordType.recLineStyle Then
                     mDotLen = .ReadSingle
                     mDotSpaceLen = .ReadSingle
                     mDashLen = .ReadSingle
@@ -138,7 +138,7 @@ Public Class cLineStyle
                     If pProject.sLoadFileVersion.Build >= 126 Then
                         'Default Const to make sure we loaded correctly. 
                         Dim Const1024 As Int32 = .ReadInt32         '===========================  NOTE CONST 1024 (assume all lines FIXED)
-                        If Const1024 = 1024 Then
+                        If Const1024 = eEndRecordType.recLineStyle Then
                             Return True
                         Else
                             MsgBox("Error Reading Line Style Record")
