@@ -137,8 +137,8 @@ Public Class cLineStyle
                     ' would eat the next record's first bytes.
                     If pProject.sLoadFileVersion.Build >= 126 Then
                         'Default Const to make sure we loaded correctly. 
-                        Dim Const1024 As Int32 = .ReadInt32         '===========================  NOTE CONST 1024 (assume all lines FIXED)
-                        If Const1024 = eEndRecordType.recLineStyle Then
+                        Dim lEndRecord As Int32 = .ReadInt32         '===========================  NOTE CONST 1024 (assume all lines FIXED)
+                        If lEndRecord = eEndRecordType.recLineStyle Then
                             Return True
                         Else
                             MsgBox("Error Reading Line Style Record")
