@@ -138,7 +138,7 @@
                 ' properties, note numbers, rectangle, line date, six flags, then trailer 1015.
                 ' Load reads the fields in this same order, so any change must be made in both
                 ' methods.
-                .Write(CByte(16))
+                .Write(CByte(eRecordType.recMarkerLine))
                 .Write(mID)
                 SaveString(pBF, mName)
                 If Not mProperties Is Nothing Then
@@ -171,7 +171,7 @@
                 .Write(mProjectUpdateLine)
                 ' This trailer lets Load confirm the whole record was read before trusting the
                 ' next one.
-                .Write(1015)
+                .Write(CInt(eEndRecordType.recMarkerLine))
 
             End With
             Return True
@@ -190,7 +190,7 @@
 
                 mProject = pProject
                 bType = .ReadByte()
-                If bType = 16 Then
+                If bType = eRecordType.recMarkerLine Then
 
                     mID = .ReadInt64()
                     mName = LoadString(pBF)
@@ -238,7 +238,7 @@
                     ' files are accepted without it.
                     If pProject.sLoadFileVersion.Build >= 126 Then
                         Dim lEOF As Int32 = .ReadInt32()
-                        If lEOF = 1015 Then
+                        If lEOF = eEndRecordType.recMarkerLine Then
                             Return True
                         Else
                             MsgBox("Error Reading Marker Line Record")
