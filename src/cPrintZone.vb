@@ -251,7 +251,7 @@ Imports System.Drawing.Drawing2D
 
         Try
             With pBF
-                .Write(CByte(44))
+                .Write(CByte(eRecordType.recPrintZone))
                 .Write(mID)
                 .Write(mClonedFromID)
                 SaveString(pBF, mName)
@@ -345,13 +345,13 @@ Imports System.Drawing.Drawing2D
                 If mHeader Is Nothing = False Then
                     mHeader.Save(pBF)
                 Else
-                    .Write(CByte(46))
+                    .Write(CByte(eRecordType.recHeaderFooter))
                     .Write(False)
                 End If
                 If mFooter Is Nothing = False Then
                     mFooter.Save(pBF)
                 Else
-                    .Write(CByte(46))
+                    .Write(CByte(eRecordType.recHeaderFooter))
                     .Write(False)
                 End If
 
@@ -384,7 +384,7 @@ Imports System.Drawing.Drawing2D
 
                 'Print Settings saved
                 '--------------------------------------------------------------------------------
-                .Write(1043)
+                .Write(CInt(eEndRecordType.recPrintZone))
 
             End With
 
@@ -412,7 +412,7 @@ Imports System.Drawing.Drawing2D
                 Dim iVersion As Int32
                 Dim bytA As Byte
                 bytA = .ReadByte
-                If bytA = CByte(44) Then
+                If bytA = eRecordType.recPrintZone Then
                     mID = .ReadInt64
                     mClonedFromID = .ReadInt64
                     mName = LoadString(pBF)
@@ -511,7 +511,7 @@ Imports System.Drawing.Drawing2D
                     '--------------------------------------------------------------------------------
                     If pProject.sLoadFileVersion.Build >= 126 Then
                         iVersion = .ReadInt32
-                        If iVersion = 1043 Then
+                        If iVersion = eEndRecordType.recPrintZone Then
                             Return True
                         Else
                             MsgBox("Error Reading Print Zone Record")
