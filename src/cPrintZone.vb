@@ -409,7 +409,7 @@ Imports System.Drawing.Drawing2D
 
         With pBF
             Try
-                Dim iVersion As Int32
+                Dim lEndRecord As Int32
                 Dim bytA As Byte
                 bytA = .ReadByte
                 If bytA = eRecordType.recPrintZone Then
@@ -510,8 +510,8 @@ Imports System.Drawing.Drawing2D
                     'Older versions will crash the program
                     '--------------------------------------------------------------------------------
                     If pProject.sLoadFileVersion.Build >= 126 Then
-                        iVersion = .ReadInt32
-                        If iVersion = eEndRecordType.recPrintZone Then
+                        lEndRecord = .ReadInt32
+                        If lEndRecord = eEndRecordType.recPrintZone Then
                             Return True
                         Else
                             MsgBox("Error Reading Print Zone Record")
