@@ -139,7 +139,7 @@ Imports System.Runtime.Serialization.Formatters.Binary
     Public Function Save(ByVal pBF As BinaryWriter) As Boolean
         Try
             With pBF
-                .Write(CByte(28))
+                .Write(CByte(eRecordType.recProjectSpan))
                 .Write(mID)
                 .Write(mClonedFromID)
                 SaveString(pBF, mName)
@@ -222,7 +222,7 @@ Imports System.Runtime.Serialization.Formatters.Binary
                     Return False
                 End If
 
-                .Write(1027)
+                .Write(CInt(eEndRecordType.recProjectSpan))
 
             End With
             Return True
@@ -234,7 +234,7 @@ Imports System.Runtime.Serialization.Formatters.Binary
     End Function
     Public Function SaveSpanSettingsToFile(ByVal pBF As BinaryWriter) As Boolean
         With pBF
-            .Write(CByte(71))
+            .Write(CByte(eRecordType.recProjectSpanSettings))
             .Write(mFirstDayOfWeek)
             .Write(mIsDefaultCalendar)
             .Write(mCalendarHeightInches)
@@ -272,7 +272,7 @@ Imports System.Runtime.Serialization.Formatters.Binary
                 Return False
             End If
 
-            .Write(1070)
+            .Write(CInt(eEndRecordType.recProjectSpanSettings))
         End With
         Return True
     End Function
@@ -282,7 +282,7 @@ Imports System.Runtime.Serialization.Formatters.Binary
             Try
                 mProject = pProject
                 Dim vFileMarker As Byte = .ReadByte
-                If vFileMarker = 71 Then
+                If vFileMarker = eRecordType.recProjectSpanSettings Then
                     mFirstDayOfWeek = .ReadInt32
                     mIsDefaultCalendar = .ReadBoolean
                     CalendarHeightInches = .ReadSingle
@@ -324,7 +324,7 @@ Imports System.Runtime.Serialization.Formatters.Binary
                     End If
 
                     Dim vEOPRecord As Integer = .ReadInt32()
-                    If vEOPRecord = 1070 Then Return True
+                    If vEOPRecord = eEndRecordType.recProjectSpanSettings Then Return True
                     MsgBox("Error Reading Calendar Properties Record")
                     Return False
                 Else
@@ -344,7 +344,7 @@ Imports System.Runtime.Serialization.Formatters.Binary
             Try
                 mProject = pProject
                 Dim vFileMarker As Byte = .ReadByte
-                If vFileMarker = 28 Then
+                If vFileMarker = eRecordType.recProjectSpan Then
                     mID = .ReadInt64
                     mClonedFromID = .ReadInt64
                     mName = LoadString(pBF)
@@ -472,7 +472,7 @@ Imports System.Runtime.Serialization.Formatters.Binary
 
                     If pProject.sLoadFileVersion.Build >= 126 Then
                         Dim vEOPRecord As Integer = .ReadInt32()
-                        If vEOPRecord = 1027 Then Return True
+                        If vEOPRecord = eEndRecordType.recProjectSpan Then Return True
                         MsgBox("Error Reading Project Span Record")
                         Return False
                     End If
