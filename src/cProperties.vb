@@ -625,7 +625,7 @@ Partial Public Class cProperties 'Dalrelia-e Properties
             With myBW
                 ' This single byte opens the record, ahead of the version number, and readers
                 ' expect it first.
-                .Write(CByte(2))
+                .Write(CByte(eRecordType.recProperties))
                 SaveVersionNumber(pBF, Nothing)
                 SaveString(pBF, Me.mName)
 
@@ -722,8 +722,8 @@ Partial Public Class cProperties 'Dalrelia-e Properties
                 .Write(Me.mUnitsRelationshipTime)
                 .Write(Me.mUnitsDurationTime)
                 .Write(Me.mTaskFillEndHandle)
-                ' This Integer literal is always the last 4 bytes of a complete record.
-                .Write(1001)
+                ' This Integer end code is always the last 4 bytes of a complete record.
+                .Write(CInt(eEndRecordType.recProperties))
             End With
 
             Return True
@@ -751,7 +751,7 @@ Partial Public Class cProperties 'Dalrelia-e Properties
             myBR = pBF
             With myBR
                 myByte = .ReadByte
-                If myByte <> 2 Then
+                If myByte <> eRecordType.recProperties Then
                     If DebugLevel1 > 2 Then LogMessage(LogFileName, "Load Properties - Invalid Record")
                     Return False
                 End If
@@ -860,7 +860,7 @@ Partial Public Class cProperties 'Dalrelia-e Properties
                 Me.mUnitsDurationTime = .ReadInt32
                 Me.mTaskFillEndHandle = .ReadBoolean
                 If Me.mDalreliaVersionNumber.Build >= 126 Then
-                    If .ReadInt32 <> 1001 Then
+                    If .ReadInt32 <> eEndRecordType.recProperties Then
                         MsgBox("Error Reading Class Properties Record")
                         Return False
                     End If
