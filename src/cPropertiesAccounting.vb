@@ -486,7 +486,7 @@ Public Class cPropertiesAccounting
     Public Function Save(ByVal pBF As System.IO.BinaryWriter) As Boolean
         Try
             With pBF
-                .Write(CByte(72))
+                .Write(CByte(eRecordType.recPropertiesAccounting))
 
                 SaveLineStyle(pBF, mPlannedLineStyle)
                 SaveLineStyle(pBF, mEarnedLineStyle)
@@ -512,7 +512,7 @@ Public Class cPropertiesAccounting
                 .Write(mDrawChartAccountingActual)
 
                 ' The record terminator, which Load checks to detect a misaligned read.
-                .Write(1071)
+                .Write(CInt(eEndRecordType.recPropertiesAccounting))
             End With
 
             Return True
@@ -538,7 +538,7 @@ Public Class cPropertiesAccounting
                 lRecordType = .ReadByte
                 ' Any other type byte means the stream is not at this record. Nothing is read past
                 ' the type byte.
-                If lRecordType = 72 Then
+                If lRecordType = eRecordType.recPropertiesAccounting Then
                     mPlannedLineStyle = LoadLineStyle(pProject, pBF)
 
                     mEarnedLineStyle = LoadLineStyle(pProject, pBF)
@@ -580,7 +580,7 @@ Public Class cPropertiesAccounting
                 ' after the draw flags, so reading it there would consume the next record's bytes.
                 If pProject.sLoadFileVersion.Build >= 126 Then
                     lRecordTerminator = .ReadInt32()
-                    If lRecordTerminator = 1071 Then
+                    If lRecordTerminator = eEndRecordType.recPropertiesAccounting Then
                         Return True
                     Else
                         MsgBox("Error Reading Accounting Properties Record")
