@@ -130,10 +130,10 @@ Imports System.IO
 
         Try
             With pBF
-                ' Load accepts only this version byte. Layout differences are keyed on the project
+                ' Load accepts only this type byte. Layout differences are keyed on the project
                 ' file build number in Load, not on this byte, so a new field has to be appended
                 ' here and guarded by build there.
-                Const lVersion As Byte = 29
+                Const lVersion As Byte = eRecordType.recPropertiesCalendar
                 .Write(lVersion)
 
                 SaveString(pBF, mName)
@@ -177,7 +177,7 @@ Imports System.IO
                 .Write(mCalendarFillTransparency)
                 ' Load checks for this same end-of-record value, so changing it makes every
                 ' existing file fail to load.
-                Const lRecordEnd As Integer = 1028
+                Const lRecordEnd As Integer = eEndRecordType.recPropertiesCalendar
                 .Write(lRecordEnd)
             End With
 
@@ -190,7 +190,7 @@ Imports System.IO
     End Function
 
     ''' <summary>
-    ''' Reads one record written by Save. Returns False for an unknown version byte, a failed
+    ''' Reads one record written by Save. Returns False for an unknown type byte, a failed
     ''' no-work-days list, a bad end marker or any exception. Only the end-marker case shows a
     ''' message; the others log only when DebugLevel1 exceeds 2. Fields read before a failure stay
     ''' assigned, so a failed load can leave this instance partly updated.
@@ -202,7 +202,7 @@ Imports System.IO
             Try
 
                 lVersion = .ReadByte
-                If lVersion = 29 Then
+                If lVersion = eRecordType.recPropertiesCalendar Then
 
                     mName = LoadString(pBF)
 
@@ -314,7 +314,7 @@ Imports System.IO
                 ' accepted without it. A mismatch means the fields above were read out of step.
                 If pProject.sLoadFileVersion.Build >= 126 Then
                     lRecordEnd = .ReadInt32
-                    If lRecordEnd = 1028 Then
+                    If lRecordEnd = eEndRecordType.recPropertiesCalendar Then
                         Load = True
                     Else
                         MsgBox("Error Reading Calendar Properties Record")
