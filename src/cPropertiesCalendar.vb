@@ -133,8 +133,8 @@ Imports System.IO
                 ' Load accepts only this type byte. Layout differences are keyed on the project
                 ' file build number in Load, not on this byte, so a new field has to be appended
                 ' here and guarded by build there.
-                Const lVersion As Byte = eRecordType.recPropertiesCalendar
-                .Write(lVersion)
+                Const lRecordType As Byte = eRecordType.recPropertiesCalendar
+                .Write(lRecordType)
 
                 SaveString(pBF, mName)
                 .Write(mID)
@@ -196,13 +196,13 @@ Imports System.IO
     ''' assigned, so a failed load can leave this instance partly updated.
     ''' </summary>
     Public Function Load(ByVal pProject As cDalreliaProject, ByVal pBF As System.IO.BinaryReader) As Boolean
-        Dim lVersion As Byte
+        Dim lRecordType As Byte
         Dim lRecordEnd As Integer
         With pBF
             Try
 
-                lVersion = .ReadByte
-                If lVersion = eRecordType.recPropertiesCalendar Then
+                lRecordType = .ReadByte
+                If lRecordType = eRecordType.recPropertiesCalendar Then
 
                     mName = LoadString(pBF)
 
