@@ -331,7 +331,7 @@ Public Class cPropertiesChart
 
         Try
             With pBF
-                .Write(CByte(23)) 'so can confirm
+                .Write(CByte(eRecordType.recPropertiesChart)) 'so can confirm
                 SaveString(pBF, mName)
                 SaveIntegerArray(pBF, mCustomColors)
                 ' Colours are written as 32-bit ARGB integers, so alpha is stored along with RGB.
@@ -449,7 +449,7 @@ Public Class cPropertiesChart
                 SavePrinterSettings(pBF, mPrintSettings)
                 .Write(mDisplayTaskHiddenWorkDays)
                 ' Must stay the last write. Load compares it with 1022 for builds 126 and later.
-                .Write(1022) 'to confirm
+                .Write(CInt(eEndRecordType.recPropertiesChart)) 'to confirm
             End With
 
             Return True
@@ -478,7 +478,7 @@ Public Class cPropertiesChart
                 tByte = .ReadByte 'to confirm
                     ' The record must begin with the byte 23 written by Save. Any other byte means
                     ' the reader is not at a chart properties record, and nothing more is read.
-                    If tByte = 23 Then
+                    If tByte = eRecordType.recPropertiesChart Then
                         mName = LoadString(pBF)
                         mCustomColors = LoadIntegerArray(pBF)
                         mHolidayColor = LoadColor(pBF)
@@ -733,7 +733,7 @@ Public Class cPropertiesChart
                 If pProject.sLoadFileVersion.Build >= 126 Then
                     Dim tRecordVerification As Integer
                     tRecordVerification = .ReadInt32
-                    If tRecordVerification = 1022 Then
+                    If tRecordVerification = eEndRecordType.recPropertiesChart Then
                         Return True
                     Else
                         MsgBox("Error Reading Chart Properties Record") '20101117 - might not exit program
