@@ -50,7 +50,7 @@ Imports System.Runtime.Serialization
             With pBF
                 ' Record header byte. Load rejects the record unless this byte is 18, so both
                 ' must stay in step.
-                .Write(CByte(18))
+                .Write(CByte(eRecordType.recPropertiesMarkerLine))
                 .Write(mStartOfDay)
                 .Write(mEndOfDay)
                 .Write(mProjectStartLine)
@@ -68,7 +68,7 @@ Imports System.Runtime.Serialization
                 .Write(mFillWidthInches) 'Width of border symbol in inches. Used for resizing.
                 .Write(mFillColorTransparency)
                 '        Transparency - 0 is transparent/invisible, 
-                .Write(1017)
+                .Write(CInt(eEndRecordType.recPropertiesMarkerLine))
             End With 'BF
             Return True
         Catch ex As Exception
@@ -87,7 +87,7 @@ Imports System.Runtime.Serialization
         Try
             With pBF
                 lRecordHeader = .ReadByte
-                If lRecordHeader = 18 Then
+                If lRecordHeader = eRecordType.recPropertiesMarkerLine Then
                     ' Files older than build 128 have a lock flag before the display fields
                     ' and a block of print settings after them. Both must be read, or every
                     ' later read is misaligned.
@@ -133,7 +133,7 @@ Imports System.Runtime.Serialization
                 ' next record's first bytes.
                 If pProject.sLoadFileVersion.Build >= 126 Then
                     lEndOfRecord = .ReadInt32
-                    If lEndOfRecord <> 1017 Then
+                    If lEndOfRecord <> eEndRecordType.recPropertiesMarkerLine Then
                         MsgBox("Error Reading Marker Line Properties Record")
                         Return False
                     Else
