@@ -58,7 +58,7 @@ Imports Dalrelia.DalreliaGeneral
           ' Record layout is marker byte 12, then the fields in exactly the order Load reads them,
           ' then 1011. Save always writes the newest layout, so any change here needs a matching
           ' version check in Load.
-          .Write(CByte(12))
+          .Write(CByte(eRecordType.recPropertiesMileStone))
           SaveString(pBF, mClassName)
           .Write(mChangesNotSaved)
           .Write(mDayLocation)
@@ -73,7 +73,7 @@ Imports Dalrelia.DalreliaGeneral
           .Write(mFillColorTransparency)
           .Write(mCompleteColor.ToArgb)
           SaveLineStyle(pBF, mBorderStyle)
-          .Write(1011)
+          .Write(CInt(eEndRecordType.recPropertiesMileStone))
         End With
         Return True
       Catch ex As Exception
@@ -88,7 +88,7 @@ Imports Dalrelia.DalreliaGeneral
         With pBF
           Dim tByte As Byte = .ReadByte
           ' Any other first byte returns False after consuming that one byte.
-          If tByte = 12 Then
+          If tByte = eRecordType.recPropertiesMileStone Then
             mClassName = LoadString(pBF)
             ' Files from builds before 128 hold a lock flag here that newer saves no longer write.
             ' Reading it keeps the fields that follow aligned.
@@ -138,7 +138,7 @@ Imports Dalrelia.DalreliaGeneral
             ' above has already been replaced.
             If pProject.sLoadFileVersion.Build >= 126 Then
               Dim tRecEnd As Int32 = .ReadInt32
-              If tRecEnd = 1011 Then
+              If tRecEnd = eEndRecordType.recPropertiesMileStone Then
                 Return True
               Else
                 MsgBox("Error Reading Milestone Properties Record")
