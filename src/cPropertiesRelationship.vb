@@ -135,10 +135,9 @@ Public Class cPropertiesRelationship
   Public Function Save(pBF As BinaryWriter) As Boolean
     Try
       With pBF
-        ' This byte is the format level. Load accepts only 15 and rejects anything else before
-        ' reading further, so a layout change needs a new level here and a matching branch in
-        ' Load.
-        .Write(CByte(15))
+        ' This byte is the record type. Load accepts only 15 and rejects anything else before
+        ' reading further.
+        .Write(CByte(eRecordType.recPropertiesLink))
         ' Field order below is the file layout. Load reads the same values in the same order with
         ' no field tags, so inserting or swapping a field here shifts every later value.
         SaveLineStyle(pBF, mLinkLineStyle)
@@ -177,7 +176,7 @@ Public Class cPropertiesRelationship
         .Write(mPrintLinkLineHandleSizePixels)
         ' Trailing record separator. Load checks it only for files whose load version build is 126
         ' or later, so it must stay the last value written.
-        .Write(1014)
+        .Write(CInt(eEndRecordType.recPropertiesLink))
       End With
     Catch ex As Exception
       ' A write failure is shown to the user and returns False. Bytes already written stay in the
@@ -189,7 +188,7 @@ Public Class cPropertiesRelationship
   End Function
 
   ''' <summary>
-  ''' Returns False without raising on an unknown level, a separator mismatch or any read error.
+  ''' Returns False without raising on an unknown type byte, a separator mismatch or any read error.
   ''' Errors are logged only when the debug level is above 2.
   ''' </summary>
   Public Function Load(pProject As cDalreliaProject, pBF As BinaryReader) As Boolean
@@ -200,7 +199,7 @@ Public Class cPropertiesRelationship
 
         ' Fields are assigned as they are read. A failure partway leaves this instance holding a
         ' mix of loaded and previous values while Load returns False.
-        If FileControlLevel = 15 Then
+        If FileControlLevel = eRecordType.recPropertiesLink Then
           mLinkLineStyle = LoadLineStyle(pProject, pBF)
           mLinkOffsetFromTaskTopInches = .ReadSingle
           mLinkOffsetFromTaskTopPixels = .ReadSingle
@@ -246,7 +245,7 @@ Public Class cPropertiesRelationship
             Dim RecordSeparator As Integer = .ReadInt32
             ' A mismatch means the number of fields read above differs from what was written, so
             ' every record after this one would be misread.
-            If RecordSeparator <> 1014 Then
+            If RecordSeparator <> eEndRecordType.recPropertiesLink Then
               MsgBox("Error Reading Relationship Properties Record")
               Return False
             End If
@@ -254,7 +253,7 @@ Public Class cPropertiesRelationship
           Return True
         End If
 
-        ' Only the level byte has been consumed at this point, and the rest of the record is left
+        ' Only the type byte has been consumed at this point, and the rest of the record is left
         ' unread in the stream.
         If DebugLevel1 > 2 Then LogMessage(LogFileName, "Load PropertiesRelationship - Invalid Record")
         Return False
