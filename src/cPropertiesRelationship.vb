@@ -195,11 +195,11 @@ Public Class cPropertiesRelationship
     With pBF
       Try
 
-        Dim FileControlLevel As Byte = .ReadByte
+        Dim lRecordType As Byte = .ReadByte
 
         ' Fields are assigned as they are read. A failure partway leaves this instance holding a
         ' mix of loaded and previous values while Load returns False.
-        If FileControlLevel = eRecordType.recPropertiesLink Then
+        If lRecordType = eRecordType.recPropertiesLink Then
           mLinkLineStyle = LoadLineStyle(pProject, pBF)
           mLinkOffsetFromTaskTopInches = .ReadSingle
           mLinkOffsetFromTaskTopPixels = .ReadSingle
