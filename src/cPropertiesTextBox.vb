@@ -64,7 +64,7 @@ Public Class cPropertiesTextBox
         Try
             With pBF
                 ' use this to tell differences between objects when loading
-                .Write(CByte(21)) 'version of cPropertiesTextBox
+                .Write(CByte(eRecordType.recPropertiesTextBox)) 'record type of cPropertiesTextBox
                 SaveVersionNumber(pBF, Nothing)
                 .Write(mGUID.ToByteArray)
                 SaveString(pBF, mClassName)
@@ -90,9 +90,9 @@ Public Class cPropertiesTextBox
                 .Write(mNameOffsetYInches) 'Save offset in inches
                 .Write(mTextMinWidthInches) 'Save minimum textbox width in inches
                 SaveLineStyle(pBF, mBorderLineStyle)
-                ' The literal is an Integer, so the end marker takes 4 bytes. The reader checks
+                ' Written as an Integer, the end marker takes 4 bytes. The reader checks
                 ' for the same value.
-                .Write(1020) 'eof marker
+                .Write(CInt(eEndRecordType.recPropertiesTextBox)) 'eof marker
 
             End With
             Return True
@@ -113,7 +113,7 @@ Public Class cPropertiesTextBox
         Try
             With pBF
                 lByte = .ReadByte
-                If lByte <> 21 Then
+                If lByte <> eRecordType.recPropertiesTextBox Then
                     If DebugLevel1 > 2 Then LogMessage(LogFileName, "Load Textbox Properties - Invalid Record")
                     Return False
                 End If
@@ -144,7 +144,7 @@ Public Class cPropertiesTextBox
                 mTextMinWidthInches = .ReadSingle
                 mBorderLineStyle = LoadLineStyle(pProject, pBF)
                 If mDalreliaVersionNumber.Build >= 126 Then
-                    If .ReadInt32 <> 1020 Then
+                    If .ReadInt32 <> eEndRecordType.recPropertiesTextBox Then
                         MsgBox("Error Reading Textbox Properties Record")
                         Return False
                     End If
