@@ -207,7 +207,7 @@ Partial Public Class cRelationship
             With vBF
                 ' The leading byte and the closing Int32 frame the record. A reader can check both
                 ' to confirm it stayed aligned with the stream.
-                .Write(CByte(13))
+                .Write(CByte(eRecordType.recLink))
                 .Write(mID) 'string
                 .Write(mPredecessorID)
                 .Write(mSuccessorID)
@@ -238,7 +238,7 @@ Partial Public Class cRelationship
                 .Write(vGUIDarray)
                 vGUIDarray = mSuccessorGUID.ToByteArray
                 .Write(vGUIDarray)
-                .Write(1012)
+                .Write(CInt(eEndRecordType.recLink))
                 vResults = True
             End With
         Catch ex As Exception
@@ -262,7 +262,7 @@ Partial Public Class cRelationship
             mProject = pProject
             With vBF
                 vByte = .ReadByte
-                If vByte <> 13 Then
+                If vByte <> eRecordType.recLink Then
                     If DebugLevel1 > 2 Then LogMessage(LogFileName, "Load Relationship - Invalid Record")
                     Return False
                 End If
@@ -290,7 +290,7 @@ Partial Public Class cRelationship
                 mSuccessorGUID = New Guid(.ReadBytes(16))
                 vResults = True
                 If pProject.sLoadFileVersion.Build >= 126 Then
-                    If .ReadInt32 <> 1012 Then
+                    If .ReadInt32 <> eEndRecordType.recLink Then
                         MsgBox("Error Reading Relationship Record")
                         vResults = False
                     End If
