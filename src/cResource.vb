@@ -139,7 +139,7 @@ Imports System.Runtime.Serialization
             With pBF
                 ' The field order from here to the end is the file format. Any change must be
                 ' mirrored in the reader in the same order.
-                .Write(CByte(49))
+                .Write(CByte(eRecordType.recResource))
                 SaveVersionNumber(pBF, Nothing)
                 .Write(mID)
                 SaveString(pBF, mName)
@@ -183,7 +183,7 @@ Imports System.Runtime.Serialization
                 .Write(mFillColor.ToArgb)
                 .Write(mViewResource)
                 ' Written after every field and must stay the final value of the record.
-                .Write(1048)
+                .Write(CInt(eEndRecordType.recResource))
             End With
             Return True
         Catch ex As Exception
@@ -206,7 +206,7 @@ Imports System.Runtime.Serialization
         Try
             With pBF
                 lByte = .ReadByte
-                If lByte <> 49 Then
+                If lByte <> eRecordType.recResource Then
                     If DebugLevel1 > 2 Then LogMessage(LogFileName, "Load Resource - Invalid Record")
                     Return False
                 End If
@@ -253,7 +253,7 @@ Imports System.Runtime.Serialization
 
                 If mDalreliaVersionNumber.Build >= 126 Then
                     lEnd = .ReadInt32
-                    If lEnd <> 1048 Then
+                    If lEnd <> eEndRecordType.recResource Then
                         MsgBox("Error Reading Resource Record")
                         Return False
                     End If
