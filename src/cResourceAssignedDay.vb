@@ -20,7 +20,7 @@ Imports System.IO
     Public Function Save(ByVal pBF As BinaryWriter) As Boolean
         Try
             With pBF
-                .Write(CByte(56)) 'cResourceAssignedDay
+                .Write(CByte(eRecordType.recResourceAssignedDay)) 'cResourceAssignedDay
                 ' mDay must be set. A Nothing mDay throws here, which is reported through the
                 ' message box, and Save returns False.
                 .Write(mDay.DayDate.ToBinary)
@@ -32,7 +32,7 @@ Imports System.IO
                 End If
                 .Write(mResourceID)
                 .Write(mAssignedQuantity)
-                .Write(1055)
+                .Write(CInt(eEndRecordType.recResourceAssignedDay))
             End With
             Return True
         Catch ex As Exception
@@ -47,7 +47,7 @@ Imports System.IO
         With pBF
             Try
                 Dim aByte As Byte = .ReadByte
-                If aByte = 56 Then 'cResourceAssignmentDay
+                If aByte = eRecordType.recResourceAssignedDay Then 'cResourceAssignmentDay
                     ' Load sets only mDate. mDay and mResource stay Nothing until
                     ' ResetCollectionsAfterLoad runs, so DayDate and ID cannot be read before
                     ' then.
@@ -62,7 +62,7 @@ Imports System.IO
                     If pProject.sLoadFileVersion.Build >= 126 Then
                         Dim lEndRecord As Int32 = .ReadInt32
                         ' Only 1055 is accepted as the closing value.
-                        If lEndRecord = 1055 Then Return True
+                        If lEndRecord = eEndRecordType.recResourceAssignedDay Then Return True
                         MsgBox("Error Reading Resource Assigned Day Record")
                         Return False
                     Else
