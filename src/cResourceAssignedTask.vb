@@ -11,12 +11,12 @@ Option Explicit On
             With pBF
                 ' Field order and widths must match Load: marker byte 58, task ID, quantity, then
                 ' the end marker.
-                .Write(CByte(58))
+                .Write(CByte(eRecordType.recResourceAssignedTask))
                 .Write(mTask.ID)
                 .Write(mResourceQuantity)
-                ' The literal is an Integer, so four bytes are written, matching ReadInt32 in
+                ' Written as an Integer, so four bytes are written, matching ReadInt32 in
                 ' Load.
-                .Write(1057)
+                .Write(CInt(eEndRecordType.recResourceAssignedTask))
             End With
             Save = True
         Catch ex As Exception
@@ -35,7 +35,7 @@ Option Explicit On
                 mybytetype = .ReadByte
                 ' A wrong marker returns False without reading further, leaving the stream just
                 ' past that byte.
-                If mybytetype = 58 Then
+                If mybytetype = eRecordType.recResourceAssignedTask Then
                     mTaskID = .ReadInt64
                     mResourceQuantity = .ReadInt32
                     If DebugLevel1 > 2 Then
@@ -47,7 +47,7 @@ Option Explicit On
                     ' ends after the quantity.
                     If pProject.sLoadFileVersion.Build >= 126 Then
                         OFFv = .ReadInt32
-                        If OFFv = 1057 Then
+                        If OFFv = eEndRecordType.recResourceAssignedTask Then
                             Load = True
                         Else
                             MsgBox("Error Reading Resource Assigned Task Record")
