@@ -30,7 +30,7 @@ Option Explicit On
         Try
             Dim mybytetype As Byte
             Dim msg As String
-            Dim OFFv As Integer
+            Dim lEndRecord As Integer
             With pBF
                 mybytetype = .ReadByte
                 ' A wrong marker returns False without reading further, leaving the stream just
@@ -46,8 +46,8 @@ Option Explicit On
                     ' Files written before build 126 have no end marker, so for them the record
                     ' ends after the quantity.
                     If pProject.sLoadFileVersion.Build >= 126 Then
-                        OFFv = .ReadInt32
-                        If OFFv = eEndRecordType.recResourceAssignedTask Then
+                        lEndRecord = .ReadInt32
+                        If lEndRecord = eEndRecordType.recResourceAssignedTask Then
                             Load = True
                         Else
                             MsgBox("Error Reading Resource Assigned Task Record")
