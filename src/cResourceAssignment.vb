@@ -781,7 +781,7 @@ Public Class cResourceAssignment
             With pBF
                 ' A fixed leading byte; the record also ends with a fixed Int32, so a reader
                 ' can check both ends of the record.
-                .Write(CByte(80))
+                .Write(CByte(eRecordType.recResourceAssignment))
                 .Write(mID)
                 .Write(mGUID.ToByteArray)
                 .Write(CInt(mAssignmentType))
@@ -821,7 +821,7 @@ Public Class cResourceAssignment
                 .Write(CInt(mWorkAmountUnits))
                 SaveString(pBF, mAccountNumber)
 
-                pBF.Write(1079)
+                pBF.Write(CInt(eEndRecordType.recResourceAssignment))
 
             End With
 
@@ -851,7 +851,7 @@ Public Class cResourceAssignment
         Try
             With pBF
                 lByte = .ReadByte
-                If lByte <> 80 Then
+                If lByte <> eRecordType.recResourceAssignment Then
                     If DebugLevel1 > 2 Then LogMessage(LogFileName, "Load Resource Assignment - Invalid Record")
                     Return False
                 End If
@@ -878,7 +878,7 @@ Public Class cResourceAssignment
                 mAccountNumber = LoadString(pBF)
 
                 lEnd = .ReadInt32
-                If lEnd <> 1079 Then
+                If lEnd <> eEndRecordType.recResourceAssignment Then
                     MsgBox("Error Reading Resource Assignment Record")
                     Return False
                 End If
