@@ -89,9 +89,9 @@ Public Class cSearchActClassCriteria
     Public Function Save(ByVal pBF As IO.BinaryWriter) As Boolean
         Try
             With pBF
-                ' The literal is an Integer, so four bytes are written. Load reads it with
+                ' Written as an Integer, so four bytes are written. Load reads it with
                 ' ReadInt32, unlike the byte marker of colActivityCodes.
-                .Write(85)
+                .Write(CInt(eRecordType.recSearchActClassCriteria))
                 .Write(mID)
                 .Write(CInt(mSearchType))
                 'Write Class Codes for Search
@@ -105,7 +105,7 @@ Public Class cSearchActClassCriteria
                 .Write(mOutputSelectActivities)
                 .Write(CInt(mSourceActivitiesToSearch))
 
-                .Write(1084)
+                .Write(CInt(eEndRecordType.recSearchActClassCriteria))
             End With
             Return True
         Catch ex As Exception
@@ -119,7 +119,7 @@ Public Class cSearchActClassCriteria
         With pBF
             Try
                 Dim lbyte As Integer = .ReadInt32 'Should be 85
-                If lbyte <> 85 Then
+                If lbyte <> eRecordType.recSearchActClassCriteria Then
                     If DebugLevel1 > 2 Then LogMessage(LogFileName, "Load Search Activity Class Criteria - Invalid Record")
                     Return False
                 End If
@@ -142,7 +142,7 @@ Public Class cSearchActClassCriteria
                 Me.mSourceActivitiesToSearch = .ReadInt32
 
                 Dim lReturn As Integer = .ReadInt32
-                If lReturn <> 1084 Then
+                If lReturn <> eEndRecordType.recSearchActClassCriteria Then
                     MsgBox("Error Reading Search Activity Class Criteria Record")
                     Return False
                 Else
