@@ -118,8 +118,8 @@ Public Class cSearchActClassCriteria
     Public Function Load(ByVal pProject As cDalreliaProject, ByVal pBF As System.IO.BinaryReader) As Boolean
         With pBF
             Try
-                Dim lbyte As Integer = .ReadInt32 'Should be 85
-                If lbyte <> eRecordType.recSearchActClassCriteria Then
+                Dim lRecordType As Integer = .ReadInt32 'Should be 85
+                If lRecordType <> eRecordType.recSearchActClassCriteria Then
                     If DebugLevel1 > 2 Then LogMessage(LogFileName, "Load Search Activity Class Criteria - Invalid Record")
                     Return False
                 End If
@@ -141,8 +141,8 @@ Public Class cSearchActClassCriteria
 
                 Me.mSourceActivitiesToSearch = .ReadInt32
 
-                Dim lReturn As Integer = .ReadInt32
-                If lReturn <> eEndRecordType.recSearchActClassCriteria Then
+                Dim lEndRecord As Integer = .ReadInt32
+                If lEndRecord <> eEndRecordType.recSearchActClassCriteria Then
                     MsgBox("Error Reading Search Activity Class Criteria Record")
                     Return False
                 Else
