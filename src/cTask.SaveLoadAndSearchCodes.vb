@@ -155,7 +155,7 @@ Partial Public Class cTask
                 ' with this single leading byte before mID. A reader must consume the fields in
                 ' exactly this order, so adding, removing or moving a Write here changes the file
                 ' layout.
-                .Write(CByte(9))
+                .Write(CByte(eRecordType.recTask))
                 .Write(mID)
                 SaveString(pBF, mActivityID)
                 .Write(mClonedFromID)
@@ -385,9 +385,9 @@ Partial Public Class cTask
 
                 .Write(mImportCalendarID)
 
-                ' The literal 1008 is an Integer, so this marker takes four bytes. A reader can
+                ' Written as an Integer, this marker takes four bytes. A reader can
                 ' check it to confirm the record was consumed field for field.
-                .Write(1008) 'end of activity record marker
+                .Write(CInt(eEndRecordType.recTask)) 'end of activity record marker
 
             End With
             ' The modified flag is cleared only after the whole record, including the end marker,
@@ -418,7 +418,7 @@ Partial Public Class cTask
             With pBF
                 mProject = pProject
                 lByte = .ReadByte
-                If lByte <> 9 Then
+                If lByte <> eRecordType.recTask Then
                     If DebugLevel1 > 2 Then LogMessage(LogFileName, "Load Activity - Invalid Record")
                     Return False
                 End If
@@ -588,7 +588,7 @@ Partial Public Class cTask
                 mImportCalendarID = .ReadInt32
 
                 If pProject.sLoadFileVersion.Build >= 126 Then
-                    If .ReadInt32 <> 1008 Then
+                    If .ReadInt32 <> eEndRecordType.recTask Then
                         MsgBox("Error Reading Activity Record:" + mID.ToString)
                         Return False
                     End If
