@@ -1014,7 +1014,7 @@ Imports System.Runtime.Serialization
                 ' at the end. The fields in between go out in a fixed order that defines the
                 ' record layout, so adding, removing or reordering any write changes what a reader
                 ' of this record must expect.
-                .Write(CByte(19))
+                .Write(CByte(eRecordType.recTextBox))
                 .Write(mID)
                 .Write(mGUID.ToByteArray)
                 ' The note type is narrowed to one Byte, so every eNoteType value stored here must
@@ -1124,8 +1124,8 @@ Imports System.Runtime.Serialization
                 ' into a failure.
                 mPropertiesTextBox.Save(pBF)
 
-                ' The literal 1018 is an Integer, so this writes four bytes, not one.
-                .Write(1018)
+                ' Written as an Integer, so this writes four bytes, not one.
+                .Write(CInt(eEndRecordType.recTextBox))
             End With
             Return True
         Catch ex As Exception
@@ -1147,7 +1147,7 @@ Imports System.Runtime.Serialization
             With pBF
                 mProject = pProject
                 lByte = .ReadByte
-                If lByte <> 19 Then
+                If lByte <> eRecordType.recTextBox Then
                     If DebugLevel1 > 2 Then LogMessage(LogFileName, "Load Textbox - Invalid Record")
                     Return False
                 End If
@@ -1227,7 +1227,7 @@ Imports System.Runtime.Serialization
                 End If
 
                 If pProject.sLoadFileVersion.Build >= 126 Then
-                    If .ReadInt32 <> 1018 Then
+                    If .ReadInt32 <> eEndRecordType.recTextBox Then
                         MsgBox("Error Reading Textbox Record")
                         Return False
                     End If
