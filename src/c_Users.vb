@@ -27,7 +27,7 @@ Imports System.IO
     Public Function Save(ByVal pBF As BinaryWriter) As Boolean
         Try
 
-            pBF.Write(CByte(63))
+            pBF.Write(CByte(eRecordType.recUserOfBandCollection))
             Dim lSaveCount As Integer = 0
             For Each iUser As cUserOfBand In mUserList
                 If iUser.ProjectUser IsNot Nothing Then lSaveCount += 1
@@ -42,7 +42,7 @@ Imports System.IO
             Else
                 pBF.Write(0)
             End If
-            pBF.Write(1062)
+            pBF.Write(CInt(eEndRecordType.recUserOfBandCollection))
             Return True
         Catch ex As Exception
             MsgBox("Error Saving Users of Band:" & vbCrLf & ex.Message, MsgBoxStyle.Critical)
@@ -59,7 +59,7 @@ Imports System.IO
         Try
             lByte = pBF.ReadByte
 
-            If lByte = 63 Then
+            If lByte = eRecordType.recUserOfBandCollection Then
                 lCount = pBF.ReadInt32
                 If lCount > 0 Then
                     For lItem = 1 To lCount
@@ -75,7 +75,7 @@ Imports System.IO
                 If pProject.sLoadFileVersion.Build >= 126 Then
                     Dim lEnd As Integer
                     lEnd = pBF.ReadInt32
-                    If lEnd = 1062 Then
+                    If lEnd = eEndRecordType.recUserOfBandCollection Then
                         Return True
                     Else
                         MsgBox("Error Reading User of Band Collection Record")
@@ -442,13 +442,13 @@ End Class
 
     Protected Function SaveBase(ByVal pBF As BinaryWriter) As Boolean
         With pBF
-            .Write(CByte(60))
+            .Write(CByte(eRecordType.recUserForProject))
             .Write(mGUID.ToByteArray)
             SaveString(pBF, mName)
             SaveString(pBF, mPassword)
             .Write(mUsesPassword)
             .Write(CByte(mDefaultUserRole))
-            .Write(1059)
+            .Write(CInt(eEndRecordType.recUserForProject))
             Return True
         End With
     End Function
@@ -462,7 +462,7 @@ End Class
         Try
             With pBF
                 lByte = .ReadByte
-                If lByte <> 60 Then
+                If lByte <> eRecordType.recUserForProject Then
                     If DebugLevel1 > 2 Then LogMessage(LogFileName, "Load User - Invalid Record")
                     Return False
                 End If
@@ -472,7 +472,7 @@ End Class
                 mUsesPassword = .ReadBoolean
                 mDefaultUserRole = CType(.ReadByte, eUserRoles)
                 If pProject Is Nothing OrElse pProject.sLoadFileVersion.Build >= 126 Then
-                    If .ReadInt32 <> 1059 Then
+                    If .ReadInt32 <> eEndRecordType.recUserForProject Then
                         MsgBox("Error Reading User Record")
                         Return False
                     End If
@@ -642,11 +642,11 @@ End Class
                 Return True
             End If
             With pBF
-                .Write(CByte(62))
+                .Write(CByte(eRecordType.recUserOfBand))
                 .Write(ProjectUser.gID.ToByteArray)
                 .Write(CInt(BandEditRole))
                 .Write(HasBandCheckedOut)
-                .Write(1061)
+                .Write(CInt(eEndRecordType.recUserOfBand))
             End With
             Return True
         Catch ex As Exception
@@ -663,7 +663,7 @@ End Class
         Try
             With pBF
                 lByte = .ReadByte
-                If lByte <> 62 Then
+                If lByte <> eRecordType.recUserOfBand Then
                     If DebugLevel1 > 2 Then LogMessage(LogFileName, "Load User of Band - Invalid Record")
                     Return False
                 End If
@@ -671,7 +671,7 @@ End Class
                 BandEditRole = CType(.ReadInt32, eUserRoles)
                 HasBandCheckedOut = .ReadBoolean
                 If pProject.sLoadFileVersion.Build >= 126 Then
-                    If .ReadInt32 <> 1061 Then
+                    If .ReadInt32 <> eEndRecordType.recUserOfBand Then
                         MsgBox("Error Reading User of Band Record")
                         Return False
                     End If
