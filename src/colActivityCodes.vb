@@ -21,7 +21,7 @@
 
             With pBF
                 ' Record marker; Load rejects the record if this byte is not 69.
-                .Write(CByte(69))
+                .Write(CByte(eRecordType.recActivitySearchCodes))
                 'write version number
                 Call SaveVersionNumber(pBF, My.Application.Info.Version)
 
@@ -36,7 +36,7 @@
                     .Write(0)
                 End If
                 ' Trailer; Load checks it only for files whose version Build is 126 or higher.
-                .Write(1068)
+                .Write(CInt(eEndRecordType.recActivitySearchCodes))
             End With
 
             Return True
@@ -56,12 +56,12 @@
         Dim lByte As Byte, lCount As Integer
         Dim i As Integer
         Dim lCode As cActivitySearchCode
-        Dim lReturn As Integer
+        Dim lEndRecord As Integer
         Dim lStr As String
         With pBF
             Try
                 lByte = .ReadByte
-                If lByte <> 69 Then
+                If lByte <> eRecordType.recActivitySearchCodes Then
                     If DebugLevel1 > 2 Then LogMessage(LogFileName, "Load SearchCodes - Invalid Record")
                     Return False
                 End If
@@ -103,8 +103,8 @@
                 ' Older files end without the 1068 trailer, so reading it there would consume the
                 ' next record.
                 If mDalreliaVersionNumber.Build >= 126 Then
-                    lReturn = .ReadInt32
-                    If lReturn <> 1068 Then
+                    lEndRecord = .ReadInt32
+                    If lEndRecord <> eEndRecordType.recActivitySearchCodes Then
                         MsgBox("Error Reading SearchCode Collection Record")
                         Return False
                     Else
