@@ -54,7 +54,7 @@
     Public Function Save(ByVal pBF As System.IO.BinaryWriter) As Boolean
         Try
             With pBF
-                .Write(CByte(7))
+                .Write(CByte(eRecordType.recBandCollection))
                 .Write(mID)
                 .Write(mProjectBandCollection)
                 .Write(mMaxID)
@@ -88,7 +88,7 @@
                 End If
 
                 ' Load checks for this marker when the file's build is 126 or later.
-                .Write(1006) '1006 Record End
+                .Write(CInt(eEndRecordType.recBandCollection)) '1006 Record End
             End With
             Return True
         Catch ex As Exception
@@ -473,7 +473,7 @@
         With pBF
 
             lReadByte = .ReadByte
-            If lReadByte = 7 Then
+            If lReadByte = eRecordType.recBandCollection Then
                 'VERSION 1
                 mID = .ReadInt64
                 mProjectBandCollection = .ReadBoolean
@@ -508,7 +508,7 @@
                 ' the start of the next record.
                 If pProject.sLoadFileVersion.Build >= 126 Then
                     lReadInt32 = .ReadInt32 '1006 Record End
-                    If lReadInt32 = 1006 Then
+                    If lReadInt32 = eEndRecordType.recBandCollection Then
                         'Valid 1006 Record End
                         Return True
                     Else
