@@ -20,7 +20,7 @@ Imports System.IO
         ' calendar, then the end marker 1064. Load reads the same fields in this order, so both
         ' methods must change together.
         Try
-            pBF.Write(CByte(65))
+            pBF.Write(CByte(eRecordType.recCalendars))
             pBF.Write(mMaxID)
             'Write Number of Calendars
             If mCalendars.Count > 0 Then
@@ -35,7 +35,7 @@ Imports System.IO
             Else
                 pBF.Write(0)
             End If
-            pBF.Write(1064)
+            pBF.Write(CInt(eEndRecordType.recCalendars))
 
             Return True
         Catch ex As Exception
@@ -57,7 +57,7 @@ Imports System.IO
 
         'Purpose : Deserialize Calendar Data
         myByte = pBF.ReadByte
-        If myByte = 65 Then
+        If myByte = eRecordType.recCalendars Then
             ' Restoring the high-water mark keeps new IDs above any ID used before saving, even
             ' for calendars since removed.
             mMaxID = pBF.ReadInt32
@@ -79,7 +79,7 @@ Imports System.IO
             If pProject.sLoadFileVersion.Build >= 126 Then
                 ' In version 3.4.124.0 we started adding structure to the save file and are adding EndsAt
                 myEndsAt = pBF.ReadInt32
-                If myEndsAt = 1064 Then
+                If myEndsAt = eEndRecordType.recCalendars Then
                     Return True
                 Else
                     MsgBox("Error Reading Calendars Collection Record")
