@@ -161,7 +161,7 @@ Imports System.Runtime.Serialization
 
         Try
 
-            pBF.Write(CByte(4))
+            pBF.Write(CByte(eRecordType.recRowCollection))
             If mChartRows.Count > 0 Then
                 pBF.Write(mChartRows.Count)
 
@@ -172,7 +172,7 @@ Imports System.Runtime.Serialization
             Else
                 pBF.Write(0)
             End If
-            pBF.Write(1003)
+            pBF.Write(CInt(eEndRecordType.recRowCollection))
             Return True
 
         Catch ex As Exception
@@ -189,7 +189,7 @@ Imports System.Runtime.Serialization
 
         ' Any other header byte returns False before anything else is read.
         vHeadID = pBF.ReadByte ' Must Be 4
-        If vHeadID = 4 Then
+        If vHeadID = eRecordType.recRowCollection Then
             vNumberOfRowRecords = pBF.ReadInt32
 
             If vNumberOfRowRecords > 0 Then
@@ -209,7 +209,7 @@ Imports System.Runtime.Serialization
             If pProject.sLoadFileVersion.Build >= 126 Then
                 Dim vEndID As Integer
                 vEndID = pBF.ReadInt32
-                If vEndID = 1003 Then
+                If vEndID = eEndRecordType.recRowCollection Then
                     Return True
                 Else
                     MsgBox("Error Reading Chart Row Collection Record")
