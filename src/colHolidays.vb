@@ -44,7 +44,7 @@ Imports System.Runtime.Serialization
                 End If
 
                 ' Load expects this bookend whenever the record's version build is 126 or higher.
-                .Write(1033)
+                .Write(CInt(eEndRecordType.recHolidayCollection))
             End With
             Return True
         Catch ex As Exception
@@ -99,8 +99,8 @@ Imports System.Runtime.Serialization
                         LogMessage(LogFileName, lDebugMessage)
                     End If
                     If mDalreliaVersionNumber.Build >= 126 Then
-                        Dim lBookendPosition As Integer = pBF.ReadInt32
-                        If lBookendPosition = 1033 Then
+                        Dim lEndRecord As Integer = pBF.ReadInt32
+                        If lEndRecord = eEndRecordType.recHolidayCollection Then
                             Return True
                         Else
                             MsgBox("Error Reading Holiday Collection Record", MsgBoxStyle.OkOnly)
