@@ -60,7 +60,7 @@ Imports System.Runtime.Serialization
                     .Write(0)
                 End If
 
-                .Write(1039)
+                .Write(CInt(eEndRecordType.recNoWorkDayCollection))
 
             End With
             Return True
@@ -93,8 +93,8 @@ Imports System.Runtime.Serialization
                 ' The bookend rule follows the project's file version, so pProject must not be
                 ' Nothing here.
                 If pProject.sLoadFileVersion.Build >= 126 Then
-                    Dim lBookendPosition As Integer = pBF.ReadInt32
-                    If lBookendPosition = 1039 Then
+                    Dim lEndRecord As Integer = pBF.ReadInt32
+                    If lEndRecord = eEndRecordType.recNoWorkDayCollection Then
                         Return True
                     Else
                         MsgBox("Error Reading NoWork Day Collection Record", MsgBoxStyle.OkOnly)
