@@ -36,7 +36,7 @@ Public Class colImages
 
         Try
 
-            pBF.Write(CByte(67))
+            pBF.Write(CByte(eRecordType.recImages))
             ' The max ID is stored so that IDs of deleted images are not handed out again after a
             ' reload.
             pBF.Write(mMaxID)   '7-->8
@@ -52,7 +52,7 @@ Public Class colImages
                 pBF.Write(0)
             End If
 
-            pBF.Write(1066)
+            pBF.Write(CInt(eEndRecordType.recImages))
             Return True
         Catch ex As Exception
             MsgBox("Error Saving Images:" + vbNewLine + ex.Message, vbCritical)
@@ -75,7 +75,7 @@ Public Class colImages
 
         'Confirm Beginning of Structure
         lReadCode = pBF.ReadByte
-        If lReadCode <> CByte(67) Then
+        If lReadCode <> eRecordType.recImages Then
             If DebugLevel1 > 2 Then LogMessage(LogFileName, "Load colProjectImages - Invalid Record")
             Return False
         End If
@@ -100,7 +100,7 @@ Public Class colImages
         'Confirm End of Structure
         If pProject.sLoadFileVersion.Build >= 126 Then
             lEndCode = pBF.ReadInt32
-            If lEndCode <> 1066 Then
+            If lEndCode <> eEndRecordType.recImages Then
                 MsgBox("Error Reading Images Collection Record")
                 Return False
             End If
