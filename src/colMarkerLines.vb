@@ -73,7 +73,7 @@ Imports System.Runtime.Serialization
 
             ' Record layout is byte 17, Int64 properties ID, Int32 line count, each line's own
             ' record, then Int32 1016. Load rejects any other leading byte.
-            pBF.Write(CByte(17))    'marker line collection record
+            pBF.Write(CByte(eRecordType.recMarkerLineCollection))    'marker line collection record
             If mProperties Is Nothing Then
                 mPropertiesID = 0
             Else
@@ -94,8 +94,8 @@ Imports System.Runtime.Serialization
                 pBF.Write(0)
             End If
 
-            ' The Integer literal writes an Int32, matching the ReadInt32 in Load.
-            pBF.Write(1016)     'end of marker line collection record
+            ' CInt writes an Int32, matching the ReadInt32 in Load.
+            pBF.Write(CInt(eEndRecordType.recMarkerLineCollection))     'end of marker line collection record
             Return True
         Catch ex As Exception
             ' The error is shown to the user and False is returned. Bytes already written stay in
@@ -109,8 +109,8 @@ Imports System.Runtime.Serialization
         mProject = pProject
         With pProject
 
-            Dim lV As Byte = pBF.ReadByte
-            If lV = 17 Then
+            Dim lRecordType As Byte = pBF.ReadByte
+            If lRecordType = eRecordType.recMarkerLineCollection Then
 
                 mPropertiesID = pBF.ReadInt64
 
@@ -138,7 +138,7 @@ Imports System.Runtime.Serialization
                 ' next record's bytes.
                 If pProject.sLoadFileVersion.Build >= 126 Then
                     Dim lEND As Integer = pBF.ReadInt32
-                    If lEND = 1016 Then
+                    If lEND = eEndRecordType.recMarkerLineCollection Then
                         Return True
                     Else
                         MsgBox("Error Reading Marker Line Collection Record")
