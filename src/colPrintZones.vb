@@ -24,7 +24,7 @@ Imports System.Runtime.Serialization
     Public Function Save(ByVal pBF As System.IO.BinaryWriter) As Boolean
         Try
             With pBF
-                .Write(CByte(46))
+                .Write(CByte(eRecordType.recHeaderFooter))
                 .Write(True)
 
                 SaveString(pBF, mLeftText)
@@ -37,7 +37,7 @@ Imports System.Runtime.Serialization
                 SaveFont(pBF, mRightFont)
 
                 .Write(mHeight)
-                .Write(1045)
+                .Write(CInt(eEndRecordType.recHeaderFooter))
             End With
             Return True
         Catch ex As Exception
@@ -51,7 +51,7 @@ Imports System.Runtime.Serialization
             With pBF
                 Dim bType As Byte = .ReadByte
 
-                If bType = 46 Then
+                If bType = eRecordType.recHeaderFooter Then
                     Dim bValue As Boolean = .ReadBoolean
                     ' When the flag is False, the text, fonts and height keep their current
                     ' values, but the end marker is still expected below.
@@ -73,7 +73,7 @@ Imports System.Runtime.Serialization
 
                     If pProject.sLoadFileVersion.Build >= 126 Then
                         Dim iValue As Int32 = pBF.ReadInt32
-                        If iValue = 1045 Then
+                        If iValue = eEndRecordType.recHeaderFooter Then
                             Return True
                         Else
                             MsgBox("Error Reading Header/Footer Record")
@@ -260,7 +260,7 @@ End Class
     ''' </summary>
     Public Function Save(ByVal pBF As System.IO.BinaryWriter) As Boolean
         Try
-            pBF.Write(CByte(45))
+            pBF.Write(CByte(eRecordType.recPrintZoneCollection))
             pBF.Write(mID)
 
             If mPrintZones.Count > 0 Then
@@ -277,7 +277,7 @@ End Class
                 pBF.Write(0)
             End If
 
-            pBF.Write(1044)
+            pBF.Write(CInt(eEndRecordType.recPrintZoneCollection))
             Return True
         Catch ex As Exception
             MsgBox("Error Saving Print Zones:" & vbCrLf & ex.Message, MsgBoxStyle.Critical)
@@ -292,7 +292,7 @@ End Class
     Public Function Load(ByVal pProject As cDalreliaProject, ByVal pBF As System.IO.BinaryReader) As Boolean
         Dim bType As Byte = pBF.ReadByte
 
-        If bType = 45 Then
+        If bType = eRecordType.recPrintZoneCollection Then
             mID = pBF.ReadInt64
 
             Dim iCnt As Integer = pBF.ReadInt32
@@ -313,7 +313,7 @@ End Class
             ' would consume bytes that belong to the next record.
             If pProject.sLoadFileVersion.Build >= 126 Then
                 Dim iValue As Int32 = pBF.ReadInt32
-                If iValue = 1044 Then
+                If iValue = eEndRecordType.recPrintZoneCollection Then
                     Return True
                 Else
                     MsgBox("Error Reading Print Zone Collection Record")
