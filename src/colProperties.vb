@@ -129,7 +129,7 @@ Public Class colProperties
         Dim lClass As cProperties
         Try
             If mcolProperties.Count > 0 Then
-                pBF.Write(CByte(24)) ' ID Code for the beginning of a PropertiesCollection
+                pBF.Write(CByte(eRecordType.recPropertiesCollection)) ' ID Code for the beginning of a PropertiesCollection
                 pBF.Write(mcolProperties.Count)
                 For Each lClass In mPropertiesList
                     ' A set that fails to save is logged, and the collection save stops and returns False.
@@ -139,8 +139,8 @@ Public Class colProperties
                     End If
                 Next
                 If DebugLevel1 > 5 Then LogMessage(LogFileName, "Saved PropertyCollection")
-                ' 1023 is an Integer, so four bytes are written, matching ReadInt32 in Load.
-                pBF.Write(1023) 'end of file record
+                ' The end code is written as an Integer, so four bytes are written, matching ReadInt32 in Load.
+                pBF.Write(CInt(eEndRecordType.recPropertiesCollection)) 'end of file record
                 Save = True
 
             Else
@@ -158,14 +158,14 @@ Public Class colProperties
         Dim lClass As cProperties
         Dim lNumber As Integer
         Dim lCount As Integer
-        Dim lItem As Integer
+        Dim lEndRecord As Integer
         Try
             ' Set before any Add, because Add reads mProject.sMaxPropertyID.
             mProject = pProject
             lRecordType = pBF.ReadByte
             ' Any other record type returns False, and that byte has already been consumed from
             ' the stream.
-            If lRecordType = 24 Then
+            If lRecordType = eRecordType.recPropertiesCollection Then
                 lNumber = pBF.ReadInt32 'number of properties
                 If lNumber > 0 Then
                     For lCount = 1 To lNumber
@@ -186,8 +186,8 @@ Public Class colProperties
 
                 ' Files saved before build 126 have no end-of-record marker after the sets.
                 If pProject.sLoadFileVersion.Build >= 126 Then
-                    lItem = pBF.ReadInt32
-                    If lItem = 1023 Then
+                    lEndRecord = pBF.ReadInt32
+                    If lEndRecord = eEndRecordType.recPropertiesCollection Then
                         Return True
                     Else
                         MsgBox("Error Reading Properties Collection Record")
