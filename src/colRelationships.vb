@@ -73,7 +73,7 @@ Public Class colRelationships
         With pBF
             Try
                 ' Record marker. Load rejects the record unless it reads 14 first.
-                .Write(CByte(14))
+                .Write(CByte(eRecordType.recLinkCollection))
 
                 ' Field order must match the reads in Load.
                 .Write(mID) : .Write(mMaxID) : .Write(mClonedFromID)
@@ -89,7 +89,7 @@ Public Class colRelationships
                 End If
                 ' Trailer value. Load checks it only for files whose version build is 126 or
                 ' later.
-                .Write(1013) 'used for testing
+                .Write(CInt(eEndRecordType.recLinkCollection)) 'used for testing
                 Return True
             Catch ex As Exception
                 ' On failure the writer may already hold part of this record.
@@ -108,7 +108,7 @@ Public Class colRelationships
         With pBF
             mProject = pProject
             lRecordType = .ReadByte
-            If lRecordType = 14 Then 'valid rec
+            If lRecordType = eRecordType.recLinkCollection Then 'valid rec
                 ' mMaxID is restored, so keys assigned after a load continue from the saved
                 ' value.
                 mID = .ReadInt64 : mMaxID = .ReadInt64 : mClonedFromID = .ReadInt64
@@ -132,7 +132,7 @@ Public Class colRelationships
                 ' Older files end without the trailer, so nothing more is read for them.
                 If pProject.sLoadFileVersion.Build >= 126 Then
                     Dim lDelimiter As Integer = .ReadInt32 'used for testing
-                    If lDelimiter = 1013 Then
+                    If lDelimiter = eEndRecordType.recLinkCollection Then
                         Return True
                     Else
                         MsgBox("Error Reading Relationship Collection Record")
