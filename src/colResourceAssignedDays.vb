@@ -34,7 +34,7 @@ Imports System.IO
 
             ' Record layout: marker byte 57, Int32 day count, each day's record, then Int32
             ' trailer 1056. Load reads in the same order.
-            pBF.Write(CByte(57))
+            pBF.Write(CByte(eRecordType.recResourceAssignedDaysCollection))
 
             If mDays.Count > 0 Then
                 pBF.Write(mDays.Count)
@@ -46,7 +46,7 @@ Imports System.IO
                 pBF.Write(0)
             End If
 
-            pBF.Write(1056)
+            pBF.Write(CInt(eEndRecordType.recResourceAssignedDaysCollection))
 
             Return True
         Catch ex As Exception
@@ -63,7 +63,7 @@ Imports System.IO
 
         Try
             Dim myByte As Byte = pBF.ReadByte 'should be record
-            If myByte = 57 Then
+            If myByte = eRecordType.recResourceAssignedDaysCollection Then
                 Dim myDayCount = pBF.ReadInt32
                 If myDayCount > 0 Then
                     For i = 1 To myDayCount
@@ -83,8 +83,8 @@ Imports System.IO
                 ' Files saved by builds before 126 have no trailer, so it is read only for later
                 ' builds.
                 If pProject.sLoadFileVersion.Build >= 126 Then
-                    Dim myInteger = pBF.ReadInt32
-                    If myInteger <> 1056 Then
+                    Dim myEndRecord = pBF.ReadInt32
+                    If myEndRecord <> eEndRecordType.recResourceAssignedDaysCollection Then
                         MsgBox("Error Reading Resource Assigned Days Collection Record")
                         Return False
                     End If
