@@ -16,7 +16,7 @@
 
             ' Record marker 59 opens the block; Load rejects the block when the first byte
             ' differs.
-            pBF.Write(CByte(59))
+            pBF.Write(CByte(eRecordType.recResourceAssignedTaskCollection))
             If mTasks.Count > 0 Then
                 pBF.Write(mTasks.Count)
 
@@ -34,7 +34,7 @@
             End If
 
             ' Closing marker 1058, which Load checks only for files from build 126 on.
-            pBF.Write(1058)
+            pBF.Write(CInt(eEndRecordType.recResourceAssignedTaskCollection))
             Save = True
         Catch ex As Exception
             MsgBox("Error Saving Resources Assigned to Activities:" & vbCrLf & ex.Message, MsgBoxStyle.Critical)
@@ -44,7 +44,7 @@
     Public Function Load(ByVal pProject As cDalreliaProject, ByVal pBF As System.IO.BinaryReader) As Boolean
         Try
             Dim bt = pBF.ReadByte
-            If bt = 59 Then
+            If bt = eRecordType.recResourceAssignedTaskCollection Then
                 Dim iCount = pBF.ReadInt32()
 
                 If iCount > 0 Then
@@ -67,7 +67,7 @@
                 ' Files older than build 126 carry no closing marker, so nothing more is read.
                 If pProject.sLoadFileVersion.Build >= 126 Then
                     Dim iLoadRecordID = pBF.ReadInt32
-                    If iLoadRecordID = 1058 Then
+                    If iLoadRecordID = eEndRecordType.recResourceAssignedTaskCollection Then
                         Return True
                     Else
                         MsgBox("Error Reading Resource Assigned Task Collection Record")
