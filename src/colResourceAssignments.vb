@@ -124,7 +124,7 @@ Public Class colResourceAssignments
     Public Function Save(pBF As IO.BinaryWriter) As Boolean
         Try
             ' Marker 81 and trailer 1080 are checked by Load, so both must match it exactly.
-            pBF.Write(CByte(81))
+            pBF.Write(CByte(eRecordType.recResourceAssignmentCollection))
             pBF.Write(CInt(mResourceAssignmentCollectionType))
             If (mResourceAssignmentCollectionType = DalreliaGeneral.eResourceAssignmentCollectionType.ResourceAssignmentsForTask) Then
                 If (mTask Is Nothing) Then
@@ -166,7 +166,7 @@ Public Class colResourceAssignments
             Else
                 pBF.Write(0)
             End If
-            pBF.Write(1080)
+            pBF.Write(CInt(eEndRecordType.recResourceAssignmentCollection))
             Save = True
         Catch ex As Exception
             ' Exceptions are reported to the user and returned as False, not rethrown.
@@ -177,7 +177,7 @@ Public Class colResourceAssignments
     Public Function Load(pProject As cDalreliaProject, pBF As IO.BinaryReader) As Boolean
         Try
             Dim ObjectType As Byte
-            Dim RecordLength As Integer
+            Dim EndRecord As Integer
             Dim UnusedID As Long
             Dim i As Integer
             Dim Count As Integer
@@ -185,7 +185,7 @@ Public Class colResourceAssignments
             ' Record layout, read in this exact order: byte 81, Int32 collection type, Int64 owner
             ' ID, Int32 item count, that many item records, then the Int32 trailer 1080.
             ObjectType = pBF.ReadByte
-            If (ObjectType = 81) Then
+            If (ObjectType = eRecordType.recResourceAssignmentCollection) Then
                 mProject = pProject
                 mResourceAssignmentCollectionType = pBF.ReadInt32
                 If (mResourceAssignmentCollectionType = DalreliaGeneral.eResourceAssignmentCollectionType.ResourceAssignmentsForTask) Then
@@ -221,10 +221,10 @@ Public Class colResourceAssignments
                         End If
                     Next
                 End If
-                RecordLength = pBF.ReadInt32
+                EndRecord = pBF.ReadInt32
                 ' A trailer other than 1080 means the item records consumed a different number of
                 ' bytes than were written.
-                If (RecordLength = 1080) Then
+                If (EndRecord = eEndRecordType.recResourceAssignmentCollection) Then
                     Return True
                 Else
                     MsgBox("Error Reading Resource Assignments Collection Record")
