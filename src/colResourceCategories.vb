@@ -136,7 +136,7 @@ Imports System.Runtime.Serialization
         Dim mCategory As cResourceCategory
 
         Try
-            pBF.Write(CByte(52))
+            pBF.Write(CByte(eRecordType.recResourceCategoryCollection))
 
             If mCategories.Count > 0 Then
                 pBF.Write(mCategories.Count)
@@ -147,7 +147,7 @@ Imports System.Runtime.Serialization
                 pBF.Write(0)
             End If
 
-            pBF.Write(1051)
+            pBF.Write(CInt(eEndRecordType.recResourceCategoryCollection))
 
             Return True
         Catch ex As Exception
@@ -173,7 +173,7 @@ Imports System.Runtime.Serialization
 
         Try
             mByte = pBF.ReadByte
-            If mByte = 52 Then
+            If mByte = eRecordType.recResourceCategoryCollection Then
                 mProject = pProject
                 mCatCount = pBF.ReadInt32
                 If mCatCount > 0 Then
@@ -201,7 +201,7 @@ Imports System.Runtime.Serialization
 
                 If mResult Then
                     mEndMarker = pBF.ReadInt32
-                    If mEndMarker = 1051 Then
+                    If mEndMarker = eEndRecordType.recResourceCategoryCollection Then
                         Return True
                     Else
                         MsgBox("Error Reading Resource Category Collection Record", MsgBoxStyle.OkOnly)
@@ -239,7 +239,7 @@ Imports System.Runtime.Serialization
 
         Try
             mByte = pBF.ReadByte
-            If mByte = 52 Then
+            If mByte = eRecordType.recResourceCategoryCollection Then
                 mProject = pProject
                 mCatCount = pBF.ReadInt32
                 If mCatCount > 0 Then
@@ -270,7 +270,7 @@ Imports System.Runtime.Serialization
 
                 If mResult Then
                     mEndMarker = pBF.ReadInt32
-                    If mEndMarker = 1051 Then
+                    If mEndMarker = eEndRecordType.recResourceCategoryCollection Then
                         Return True
                     Else
                         MsgBox("Error Reading Resource Category Collection Record", MsgBoxStyle.OkOnly)
