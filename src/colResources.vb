@@ -63,7 +63,7 @@ Imports System.Xml.Serialization
     ''' </summary>
     Public Function Save(pBF As BinaryWriter) As Boolean
         Try
-            pBF.Write(CByte(50))                  ' Record = 50
+            pBF.Write(CByte(eRecordType.recResourceCollection))                  ' Record = 50
             ' The ID is refreshed from the linked task here, with 0 standing for no task.
             ' ResetCollectionsAfterLoad turns it back into an object.
             If mTask Is Nothing Then
@@ -97,7 +97,7 @@ Imports System.Xml.Serialization
 
             ' Load checks this trailer to confirm the record ended where expected. It is written
             ' as a 4-byte Integer.
-            pBF.Write(1049)
+            pBF.Write(CInt(eEndRecordType.recResourceCollection))
             Save = True
         Catch ex As Exception
             MsgBox("Error Saving Resources:" & vbCrLf & ex.Message, MsgBoxStyle.Critical)
@@ -113,7 +113,7 @@ Imports System.Xml.Serialization
     Public Function Load(pProject As cDalreliaProject, ByVal pBF As BinaryReader) As Boolean
         Try
             Dim iRecordType As Byte = pBF.ReadByte    ' RecordTypeByte = 50
-            If iRecordType = 50 Then
+            If iRecordType = eRecordType.recResourceCollection Then
                 ' Set before any resource is added, because Add reads the project's ID counter.
                 mProject = pProject
                 mTaskID = pBF.ReadInt64
@@ -161,7 +161,7 @@ Imports System.Xml.Serialization
 
                     Dim iEndRecord As Integer = pBF.ReadInt32
 
-                    If iEndRecord = 1049 Then
+                    If iEndRecord = eEndRecordType.recResourceCollection Then
                         Return True
                     Else
                         MsgBox("Error Reading Resource Collection Record")
