@@ -337,7 +337,7 @@ Partial Public Class colTasks
                 ' The field order here must match Load exactly: marker byte 10, mID, properties
                 ' ID, max ID, cloned-from ID, name, frozen flag, span start, span end, complete
                 ' flag, task count, each task, then marker 1009.
-                .Write(CByte(10))
+                .Write(CByte(eRecordType.recTaskCollection))
                 .Write(mID)
                 ' The properties ID is refreshed from the live object before writing. Zero stands
                 ' for no properties, and ResetCollectionsAfterLoad turns zero back into Nothing.
@@ -367,8 +367,8 @@ Partial Public Class colTasks
                     ' reads with ReadInt32.
                     .Write(0) 'Empty list
                 End If
-                ' 1009 is also an Integer literal, so it is written as four bytes.
-                .Write(1009) 'Write end of collection marker
+                ' The end code is also an Integer, so it is written as four bytes.
+                .Write(CInt(eEndRecordType.recTaskCollection)) 'Write end of collection marker
 
             End With
 
@@ -385,14 +385,14 @@ Partial Public Class colTasks
         '-----------------------------------------------------------
 
         Dim lClass As cTask
-        Dim [cByte] As Byte
+        Dim lRecordType As Byte
 
         With pBF
 
-            [cByte] = .ReadByte
+            lRecordType = .ReadByte
             ' A wrong marker byte makes Load return False straight away, before any further field
             ' is read.
-            If Not [cByte] = 10 Then
+            If Not lRecordType = eRecordType.recTaskCollection Then
                 Return False
             End If
 
@@ -433,8 +433,8 @@ Partial Public Class colTasks
             ' Only files from build 126 on end the collection with the 1009 marker. Older files go
             ' straight on to the next record.
             If pProject.sLoadFileVersion.Build >= 126 Then
-                Dim i As Integer = .ReadInt32
-                If i = 1009 Then
+                Dim lEndRecord As Integer = .ReadInt32
+                If lEndRecord = eEndRecordType.recTaskCollection Then
                 Else
                     MsgBox("Error Reading Task Collection Record")
                     Return False
