@@ -99,7 +99,7 @@ Public Class colTextBoxes
                     .Write(0)
                 End If
                 ' End token that Load checks for files from build 126 on.
-                .Write(1019)
+                .Write(CInt(eEndRecordType.recTextBoxCollection))
             End With
             Return True
         Catch ex As Exception
@@ -144,7 +144,7 @@ Public Class colTextBoxes
             ' Files older than build 126 have no end token, so reading stops after the last note.
             If pProject.sLoadFileVersion.Build >= 126 Then
                 lVerifyEndTok = pBF.ReadInt32
-                If lVerifyEndTok = 1019 Then
+                If lVerifyEndTok = eEndRecordType.recTextBoxCollection Then
                     Return True
                 Else
                     MsgBox("Error Reading Textbox Collection Record")
