@@ -43,7 +43,7 @@ Public Class colUsersForProject
 
         Try
             ' The marker byte, count and trailer 1060 must stay in step with the checks in Load.
-            pBF.Write(CByte(61))
+            pBF.Write(CByte(eRecordType.recUserForProjectCollection))
             SaveVersionNumber(pBF, My.Application.Info.Version)
 
             If mUsers.Count > 0 Then
@@ -61,7 +61,7 @@ Public Class colUsersForProject
                 ' Load.
                 pBF.Write(0)
             End If
-            pBF.Write(1060)
+            pBF.Write(CInt(eEndRecordType.recUserForProjectCollection))
 
             Return True
         Catch ex As Exception
@@ -77,8 +77,8 @@ Public Class colUsersForProject
             ' This must be set before Add, because a duplicate id makes Add call Remove, which
             ' reads mProject.
             mProject = pProject
-            Dim b As Byte = pBF.ReadByte 'should be 61
-            If b <> 61 Then
+            Dim lRecordType As Byte = pBF.ReadByte 'should be 61
+            If lRecordType <> eRecordType.recUserForProjectCollection Then
                 If DebugLevel1 > 2 Then LogMessage(LogFileName, "Load Users - Invalid Record")
                 Return False
             End If
@@ -116,8 +116,8 @@ Public Class colUsersForProject
             ' The 1060 trailer written by Save is present only from build 126 on. Older records
             ' end after the users.
             If mDalreliaVersionNumber.Build >= 126 Then
-                Dim l As Integer = pBF.ReadInt32
-                If l = 1060 Then Return True
+                Dim lEndRecord As Integer = pBF.ReadInt32
+                If lEndRecord = eEndRecordType.recUserForProjectCollection Then Return True
                 MsgBox("Error Reading User for Project Collection Record")
                 Return False
             End If
