@@ -30,7 +30,7 @@
     Public Function Save(ByVal pBF As System.IO.BinaryWriter) As Boolean
         Try
             With pBF
-                .Write(CByte(41))
+                .Write(CByte(eRecordType.recToolBar))
 
                 SaveString(pBF, mKey)
                 SaveString(pBF, mName)
@@ -40,7 +40,7 @@
                 .Write(mLocation.X)
                 .Write(mLocation.Y)
                 .Write(mIsVisible)
-                .Write(1040) ' Arbitrary Number to Check for Load Errors
+                .Write(CInt(eEndRecordType.recToolBar)) ' Arbitrary Number to Check for Load Errors
             End With
 
             Save = True
@@ -53,12 +53,12 @@
     Public Function Load(pProject As cDalreliaProject, ByVal pBF As System.IO.BinaryReader) As Boolean
         Dim lRecordID As Byte
         Dim lMsg As String
-        Dim lTest As Integer
+        Dim lEndRecord As Integer
 
         With pBF
             Try
                 lRecordID = .ReadByte
-                If lRecordID = 41 Then
+                If lRecordID = eRecordType.recToolBar Then
                     mKey = LoadString(pBF)
                     mName = LoadString(pBF)
                     mPanel = .ReadInt32
@@ -72,8 +72,8 @@
                         LogMessage(LogFileName, lMsg)
                     End If
                     If pProject.sLoadFileVersion.Build >= 126 Then
-                        lTest = .ReadInt32()
-                        If lTest = 1040 Then
+                        lEndRecord = .ReadInt32()
+                        If lEndRecord = eEndRecordType.recToolBar Then
                             Load = True
                         Else
                             MsgBox("Error Reading Toolbar Record")
@@ -188,7 +188,7 @@ End Class
         Dim lToolBar As cToolBar
 
         Try
-            pBF.Write(CByte(43))
+            pBF.Write(CByte(eRecordType.recToolBarCollection))
             If mToolBars.Count > 0 Then
                 pBF.Write(mToolBars.Count)
                 For Each lToolBar In mToolBarList
@@ -200,7 +200,7 @@ End Class
                 pBF.Write(0)   ' No ToolBars
             End If
 
-            pBF.Write(1042) ' Arbitrary Number to Check for Load Errors
+            pBF.Write(CInt(eEndRecordType.recToolBarCollection)) ' Arbitrary Number to Check for Load Errors
             Save = True
         Catch lEx As Exception
             MsgBox("Error Saving ToolBar Settings:" & vbCrLf & lEx.Message, MsgBoxStyle.Critical)
@@ -214,12 +214,12 @@ End Class
         Dim lCounter As Integer
         Dim lToolBar As cToolBar
         Dim lRecordID As Byte
-        Dim lTest As Integer
+        Dim lEndRecord As Integer
 
         With pBF
             Try
                 lRecordID = .ReadByte
-                If lRecordID = 43 Then
+                If lRecordID = eRecordType.recToolBarCollection Then
                     lCount = .ReadInt32
                     If lCount > 0 Then
                         For lCounter = 1 To lCount
@@ -236,8 +236,8 @@ End Class
                         Next
                     End If
                     If pProject.sLoadFileVersion.Build >= 126 Then
-                        lTest = .ReadInt32()
-                        If lTest = 1042 Then
+                        lEndRecord = .ReadInt32()
+                        If lEndRecord = eEndRecordType.recToolBarCollection Then
                             Load = True
                         Else
                             MsgBox("Error Reading Toolbar Collection Record")
