@@ -22,7 +22,7 @@ Public Class colWorkTimeBlocks
     Public Function Save(ByVal pBF As System.IO.BinaryWriter) As Boolean
         Try
             With pBF
-                .Write(CByte(36))
+                .Write(CByte(eRecordType.recWorkTimeBlockCollection))
                 .Write(mID)
                 .Write(mMaxID)
                 .Write(mClonedFromID)
@@ -35,7 +35,7 @@ Public Class colWorkTimeBlocks
                 Else
                     .Write(0&)
                 End If
-                .Write(1035)
+                .Write(CInt(eEndRecordType.recWorkTimeBlockCollection))
             End With
             Return True
         Catch ex As Exception
@@ -49,8 +49,8 @@ Public Class colWorkTimeBlocks
     ''' </summary>
     Public Function Load(ByVal pProject As cDalreliaProject, ByVal pBF As System.IO.BinaryReader) As Boolean
         With pBF
-            Dim DayReadCode As Byte = .ReadByte()
-            If DayReadCode = 36 Then
+            Dim lRecordType As Byte = .ReadByte()
+            If lRecordType = eRecordType.recWorkTimeBlockCollection Then
                 mID = .ReadInt64()
                 ' The stored counter is read only to keep the stream position and is then dropped.
                 ' From here Add raises mMaxID to the highest block ID it is given.
@@ -75,7 +75,7 @@ Public Class colWorkTimeBlocks
                     ' files end after the last block.
                     If pProject.sLoadFileVersion.Build >= 126 Then
                         Dim Chk As Integer = .ReadInt32
-                        If Chk = 1035 Then
+                        If Chk = eEndRecordType.recWorkTimeBlockCollection Then
                             Return True
                         Else
                             MsgBox("Error Reading WorkTimeBlock Collection Record")
@@ -88,7 +88,7 @@ Public Class colWorkTimeBlocks
                     If DebugLevel1 > 2 Then LogMessage(LogFileName, "Loaded colWorkDayTimes: No Time Blocks")
                     .ReadInt32()
                     If pProject.sLoadFileVersion.Build >= 126 Then
-                        If .ReadInt32 <> 1035 Then
+                        If .ReadInt32 <> eEndRecordType.recWorkTimeBlockCollection Then
                             MsgBox("Error Reading WorkTimeBlock Collection Record")
                             Return False
                         End If
