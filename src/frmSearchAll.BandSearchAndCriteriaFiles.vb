@@ -530,9 +530,9 @@ Partial Public Class frmSearchAll
 
         Try
             With pBF
-                ' The literal is an Integer, so this writes four little-endian bytes, matching
+                ' The code is an Integer, so this writes four little-endian bytes, matching
                 ' ReadInt32 on load.
-                .Write(82)                  ' Search Criteria Section
+                .Write(CInt(eRecordType.recSearchCriteriaCollection))     ' Search Criteria Section
 
                 If lvwSearchCriteria.Items.Count > 0 Then
 
@@ -583,7 +583,7 @@ Partial Public Class frmSearchAll
                 Else
                     .Write(0)             ' Number of Criteria
                 End If
-                .Write(1081)              ' End of Search Criteria Section
+                .Write(CInt(eEndRecordType.recSearchCriteriaCollection))  ' End of Search Criteria Section
             End With
             ' True means every row's Save succeeded. An exception shows its message and returns
             ' False, and the caller then shows its own error message as well.
@@ -623,7 +623,7 @@ Partial Public Class frmSearchAll
                 ' Only a file that starts with the Int32 section marker 82 is read. Any other
                 ' leading value is logged when DebugLevel1 is above 2 and returns False without
                 ' touching the list.
-                If tFileSection = 82 Then
+                If tFileSection = eRecordType.recSearchCriteriaCollection Then
                     tNumberOfCriteria = .ReadInt32
                     ' PeekChar reads the record type without moving past it, so each criteria
                     ' class's Load starts at its own type marker and must consume it. Any code
@@ -631,7 +631,7 @@ Partial Public Class frmSearchAll
                     For tIndex As Integer = 1 To tNumberOfCriteria
                         tRecordType = .PeekChar
                         Select Case tRecordType
-                            Case 83                             'S
+                            Case eRecordType.recSearchActNumberCriteria    'S
                                 tSearchActNumberCriteria = New cSearchActNumberCriteria
                                 ' A False from any record's Load ends the whole load. Rows added
                                 ' for earlier records stay in lvwSearchCriteria and in
@@ -646,7 +646,7 @@ Partial Public Class frmSearchAll
                                 tListViewItem = lvwSearchCriteria.Items.Add(tSearchActNumberCriteria.ToString)
                                 tListViewItem.Tag = tSearchActNumberCriteria
                                 LoadListItemWithSearchCriteria(tListViewItem)
-                            Case 84                             'T
+                            Case eRecordType.recSearchActNameCriteria      'T
                                 tSearchActNameCriteria = New cSearchActNameCriteria
                                 If Not tSearchActNameCriteria.Load(mProject, pBF) Then Return False
                                 mSearchCriteriaID = mSearchCriteriaID + 1
@@ -655,7 +655,7 @@ Partial Public Class frmSearchAll
                                 tListViewItem = lvwSearchCriteria.Items.Add(tSearchActNameCriteria.ToString)
                                 tListViewItem.Tag = tSearchActNameCriteria
                                 LoadListItemWithSearchCriteria(tListViewItem)
-                            Case 85                             'U
+                            Case eRecordType.recSearchActClassCriteria     'U
                                 tSearchActClassCriteria = New cSearchActClassCriteria
                                 If Not tSearchActClassCriteria.Load(mProject, pBF) Then Return False
                                 mSearchCriteriaID = mSearchCriteriaID + 1
@@ -664,7 +664,7 @@ Partial Public Class frmSearchAll
                                 tListViewItem = lvwSearchCriteria.Items.Add(tSearchActClassCriteria.ToString)
                                 tListViewItem.Tag = tSearchActClassCriteria
                                 LoadListItemWithSearchCriteria(tListViewItem)
-                            Case 86                             'V
+                            Case eRecordType.recSearchActIDCriteria        'V
                                 tSearchActIdCriteria = New cSearchActIdCriteria
                                 If Not tSearchActIdCriteria.Load(mProject, pBF) Then Return False
                                 mSearchCriteriaID = mSearchCriteriaID + 1
@@ -673,7 +673,7 @@ Partial Public Class frmSearchAll
                                 tListViewItem = lvwSearchCriteria.Items.Add(tSearchActIdCriteria.ToString)
                                 tListViewItem.Tag = tSearchActIdCriteria
                                 LoadListItemWithSearchCriteria(tListViewItem)
-                            Case 87                             'W
+                            Case eRecordType.recSearchActCodeCriteria      'W
                                 tSearchActCodeCriteria = New cSearchActCodeCriteria
                                 If Not tSearchActCodeCriteria.Load(mProject, pBF) Then Return False
                                 mSearchCriteriaID = mSearchCriteriaID + 1
@@ -682,7 +682,7 @@ Partial Public Class frmSearchAll
                                 tListViewItem = lvwSearchCriteria.Items.Add(tSearchActCodeCriteria.ToString)
                                 tListViewItem.Tag = tSearchActCodeCriteria
                                 LoadListItemWithSearchCriteria(tListViewItem)
-                            Case 88                             'X
+                            Case eRecordType.recSearchBandNameCriteria     'X
                                 tSearchBandNameCriteria = New cSearchBandNameCriteria
                                 If Not tSearchBandNameCriteria.Load(mProject, pBF) Then Return False
                                 mSearchCriteriaID = mSearchCriteriaID + 1
@@ -691,7 +691,7 @@ Partial Public Class frmSearchAll
                                 tListViewItem = lvwSearchCriteria.Items.Add(tSearchBandNameCriteria.ToString)
                                 tListViewItem.Tag = tSearchBandNameCriteria
                                 LoadListItemWithSearchCriteria(tListViewItem)
-                            Case 89                             'Y
+                            Case eRecordType.recSearchResourceNameCriteria 'Y
                                 tSearchResourceNameCriteria = New cSearchResourceNameCriteria
                                 If Not tSearchResourceNameCriteria.Load(mProject, pBF) Then Return False
                                 mSearchCriteriaID = mSearchCriteriaID + 1
@@ -700,7 +700,7 @@ Partial Public Class frmSearchAll
                                 tListViewItem = lvwSearchCriteria.Items.Add(tSearchResourceNameCriteria.ToString)
                                 tListViewItem.Tag = tSearchResourceNameCriteria
                                 LoadListItemWithSearchCriteria(tListViewItem)
-                            Case 90                             'Z
+                            Case eRecordType.recSearchWBSCriteria          'Z
                                 tSearchWbsNameCriteria = New cSearchWbsNameCriteria
                                 If Not tSearchWbsNameCriteria.Load(mProject, pBF) Then Return False
                                 mSearchCriteriaID = mSearchCriteriaID + 1
@@ -719,7 +719,7 @@ Partial Public Class frmSearchAll
                     ' shows an error and returns False, even though the records read so far are
                     ' already in the list.
                     tFileSection = .ReadInt32
-                    If tFileSection = 1081 Then
+                    If tFileSection = eEndRecordType.recSearchCriteriaCollection Then
                         Return True
                     End If
                     MsgBox("Error Reading Search Criteria File")
