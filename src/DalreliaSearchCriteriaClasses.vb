@@ -138,8 +138,8 @@ Public Class cSearchActCodeCriteria
 
             With pBF
                 ' Leading record marker. Load rejects the record unless it reads back 87 as an
-                ' Int32, so this literal must stay an Integer and match Load.
-                .Write(87)
+                ' Int32, so it must be written as an Integer and match Load.
+                .Write(CInt(eRecordType.recSearchActCodeCriteria))
                 .Write(mID)
                 ' Written and read back as an Int32. On load, the value from the file replaces the
                 ' one from the field initializer.
@@ -182,7 +182,7 @@ Public Class cSearchActCodeCriteria
                 .Write(mSourceActivitiesToSearch)
                 ' Trailing marker. Load compares it with 1086 to confirm every field in between
                 ' was read in step.
-                .Write(1086)
+                .Write(CInt(eEndRecordType.recSearchActCodeCriteria))
             End With
 
             Save = True
@@ -196,8 +196,8 @@ Public Class cSearchActCodeCriteria
     End Function
     Public Function Load(ByVal pProject As cDalreliaProject, ByVal pBF As BinaryReader) As Boolean
 
-        Dim lDBVersion As Integer
-        Dim lTemp As Integer
+        Dim lRecordType As Integer
+        Dim lEndRecord As Integer
         Dim lType As Integer
 
         With pBF
@@ -206,8 +206,8 @@ Public Class cSearchActCodeCriteria
                 ' The fields below must be read in exactly the order and widths Save writes them.
                 ' A single shift misaligns every later read, and the trailing 1086 check exists to
                 ' catch that.
-                lDBVersion = .ReadInt32
-                If lDBVersion = 87 Then
+                lRecordType = .ReadInt32
+                If lRecordType = eRecordType.recSearchActCodeCriteria Then
                     mID = .ReadInt32
                     mSearchType = .ReadInt32
                     ' PeekChar looks at the next character without consuming it, so the slot can
@@ -257,8 +257,8 @@ Public Class cSearchActCodeCriteria
                     ' A mismatch here means the reads drifted from what Save wrote. Fields
                     ' assigned above keep the values already read, so on False this object is
                     ' partly overwritten.
-                    lTemp = .ReadInt32
-                    If lTemp = 1086 Then
+                    lEndRecord = .ReadInt32
+                    If lEndRecord = eEndRecordType.recSearchActCodeCriteria Then
                         Load = True
                     Else
                         MsgBox("Error Reading Search Activity Code Criteria Record")
@@ -375,7 +375,7 @@ Public Class cSearchActIdCriteria
             With pBF
                 ' Leading marker 86 must match the value Load checks. Each criteria class has its
                 ' own pair, so a record of another kind is rejected instead of misread.
-                .Write(86)
+                .Write(CInt(eRecordType.recSearchActIDCriteria))
                 .Write(mID)
                 .Write(mSearchType)
                 ' SaveString must pair with LoadString in the same position in Load, or every
@@ -384,7 +384,7 @@ Public Class cSearchActIdCriteria
                 .Write(mSearchIgnoreCase)
                 .Write(mOutputSelectActivities)
                 .Write(mSourceActivitiesToSearch)
-                .Write(1085)
+                .Write(CInt(eEndRecordType.recSearchActIDCriteria))
             End With
 
             Save = True
@@ -396,15 +396,15 @@ Public Class cSearchActIdCriteria
     End Function
     Public Function Load(ByVal pProject As cDalreliaProject, ByVal pBF As BinaryReader) As Boolean
 
-        Dim lDBVersion As Integer
-        Dim lTemp As Integer
+        Dim lRecordType As Integer
+        Dim lEndRecord As Integer
         With pBF
             Try
 
-                lDBVersion = .ReadInt32
+                lRecordType = .ReadInt32
                 ' Only an 86 record is accepted here. Any other leading value returns False
                 ' without reading further.
-                If lDBVersion = 86 Then
+                If lRecordType = eRecordType.recSearchActIDCriteria Then
                     mID = .ReadInt32
                     mSearchType = .ReadInt32
                     mSearchActivityIdContaining = LoadString(pBF)
@@ -413,9 +413,9 @@ Public Class cSearchActIdCriteria
                     ' Read as Int32 into the enum field, matching the four-byte write in Save.
                     mSourceActivitiesToSearch = .ReadInt32
 
-                    lTemp = .ReadInt32
+                    lEndRecord = .ReadInt32
                     ' A value other than 1085 means the fields above were read out of step.
-                    If lTemp = 1085 Then
+                    If lEndRecord = eEndRecordType.recSearchActIDCriteria Then
                         Load = True
                     Else
                         MsgBox("Error Reading Search Activity ID Criteria Record")
@@ -567,7 +567,7 @@ Public Class cSearchActNameCriteria
             With pBF
                 ' Marker 84 pairs with end marker 1083. Load expects three strings followed by
                 ' three one-byte Booleans, in this order.
-                .Write(84)
+                .Write(CInt(eRecordType.recSearchActNameCriteria))
                 .Write(mID)
                 .Write(mSearchType)
                 SaveString(pBF, mSearchName1)
@@ -577,7 +577,7 @@ Public Class cSearchActNameCriteria
                 .Write(mSearchMethodAND)
                 .Write(mOutputSelectActivities)
                 .Write(mSourceActivitiesToSearch)
-                .Write(1083)
+                .Write(CInt(eEndRecordType.recSearchActNameCriteria))
             End With
 
             Save = True
@@ -589,14 +589,14 @@ Public Class cSearchActNameCriteria
     End Function
     Public Function Load(ByVal pProject As cDalreliaProject, ByVal pBF As BinaryReader) As Boolean
 
-        Dim lDBVersion As Integer
-        Dim lTemp As Integer
+        Dim lRecordType As Integer
+        Dim lEndRecord As Integer
 
         With pBF
             Try
 
-                lDBVersion = .ReadInt32
-                If lDBVersion = 84 Then
+                lRecordType = .ReadInt32
+                If lRecordType = eRecordType.recSearchActNameCriteria Then
                     mID = .ReadInt32
                     mSearchType = .ReadInt32
                     mSearchName1 = LoadString(pBF)
@@ -609,10 +609,10 @@ Public Class cSearchActNameCriteria
                     mOutputSelectActivities = .ReadBoolean
                     mSourceActivitiesToSearch = .ReadInt32
 
-                    lTemp = .ReadInt32
+                    lEndRecord = .ReadInt32
                     ' A value other than 1083 means the reads drifted, for example if a string was
                     ' written and read by mismatched helpers.
-                    If lTemp = 1083 Then
+                    If lEndRecord = eEndRecordType.recSearchActNameCriteria Then
                         Load = True
                     Else
                         MsgBox("Error Reading Search Activity Name Criteria Record")
@@ -741,7 +741,7 @@ Public Class cSearchActNumberCriteria
             With pBF
                 ' Marker 83 pairs with end marker 1082. This record has no ignore-case flag, so
                 ' its layout is shorter than the other criteria.
-                .Write(83)
+                .Write(CInt(eRecordType.recSearchActNumberCriteria))
                 .Write(mID)
                 .Write(mSearchType)
                 SaveString(pBF, mSearchNumberContaining)
@@ -749,7 +749,7 @@ Public Class cSearchActNumberCriteria
                 SaveString(pBF, mSearchEndNumber)
                 .Write(mOutputSelectActivities)
                 .Write(mSourceActivitiesToSearch)
-                .Write(1082)
+                .Write(CInt(eEndRecordType.recSearchActNumberCriteria))
             End With
 
             Save = True
@@ -761,16 +761,16 @@ Public Class cSearchActNumberCriteria
     End Function
     Public Function Load(ByVal pProject As cDalreliaProject, ByVal pBF As BinaryReader) As Boolean
 
-        Dim lDBVersion As Integer
-        Dim lTemp As Integer
+        Dim lRecordType As Integer
+        Dim lEndRecord As Integer
 
         With pBF
             Try
 
-                lDBVersion = .ReadInt32
+                lRecordType = .ReadInt32
                 ' Only an 83 record is accepted. The reads that follow mirror Save: three strings,
                 ' one Boolean, then an Int32.
-                If lDBVersion = 83 Then
+                If lRecordType = eRecordType.recSearchActNumberCriteria Then
                     mID = .ReadInt32
                     mSearchType = .ReadInt32
                     mSearchNumberContaining = LoadString(pBF)
@@ -779,10 +779,10 @@ Public Class cSearchActNumberCriteria
                     mOutputSelectActivities = .ReadBoolean
                     mSourceActivitiesToSearch = .ReadInt32
 
-                    lTemp = .ReadInt32
+                    lEndRecord = .ReadInt32
                     ' A value other than 1082 means the fields above were read out of step with
                     ' Save.
-                    If lTemp = 1082 Then
+                    If lEndRecord = eEndRecordType.recSearchActNumberCriteria Then
                         Load = True
                     Else
                         MsgBox("Error Reading Search Activity Number Criteria Record")
@@ -932,7 +932,7 @@ Public Class cSearchBandNameCriteria
 
             With pBF
                 ' Marker 88 pairs with end marker 1087 and must match the check in Load.
-                .Write(88)
+                .Write(CInt(eRecordType.recSearchBandNameCriteria))
                 .Write(mID)
                 .Write(mSearchType)
                 SaveString(pBF, mSearchName1)
@@ -942,7 +942,7 @@ Public Class cSearchBandNameCriteria
                 .Write(mSearchMethodAND)
                 .Write(mOutputSelectActivities)
                 .Write(mSourceActivitiesToSearch)
-                .Write(1087)
+                .Write(CInt(eEndRecordType.recSearchBandNameCriteria))
             End With
 
             Save = True
@@ -954,16 +954,16 @@ Public Class cSearchBandNameCriteria
     End Function
     Public Function Load(ByVal pProject As cDalreliaProject, ByVal pBF As BinaryReader) As Boolean
 
-        Dim lDBVersion As Integer
-        Dim lTemp As Integer
+        Dim lRecordType As Integer
+        Dim lEndRecord As Integer
 
         With pBF
             Try
 
-                lDBVersion = .ReadInt32
+                lRecordType = .ReadInt32
                 ' Only an 88 record is accepted. A name-criteria record with marker 84 at this
                 ' position returns False.
-                If lDBVersion = 88 Then
+                If lRecordType = eRecordType.recSearchBandNameCriteria Then
                     mID = .ReadInt32
                     mSearchType = .ReadInt32
                     mSearchName1 = LoadString(pBF)
@@ -974,10 +974,10 @@ Public Class cSearchBandNameCriteria
                     mOutputSelectActivities = .ReadBoolean
                     mSourceActivitiesToSearch = .ReadInt32
 
-                    lTemp = .ReadInt32
+                    lEndRecord = .ReadInt32
                     ' A value other than 1087 means the reads drifted. Fields already read stay
                     ' assigned.
-                    If lTemp = 1087 Then
+                    If lEndRecord = eEndRecordType.recSearchBandNameCriteria Then
                         Load = True
                     Else
                         MsgBox("Error Reading Search Band Name Criteria Record")

@@ -377,7 +377,7 @@ Imports System.Runtime.Serialization
             With pBF
                 ' Write Version Number
 
-                pBF.Write(CByte(6))
+                pBF.Write(CByte(eRecordType.recBand))
 
                 ' increment .Write Version Number before Writing New Data
                 ' increment .Read Version Number before Reading New Data
@@ -404,7 +404,7 @@ Imports System.Runtime.Serialization
                     SaveLongArray(pBF, mTaskNumbers)
                 Else
                     ' A zero count takes the place of the array, so the reader gets an empty list.
-                    pBF.Write(CInt(0)) 'no tasks
+                    pBF.Write(0) 'no tasks
                 End If
 
                 'now save note collection
@@ -425,7 +425,7 @@ Imports System.Runtime.Serialization
                     mSubBandNumbers = mSubBands.BandNumbers
                     SaveLongArray(pBF, mSubBandNumbers)
                 Else
-                    pBF.Write(CInt(0)) 'no Sub Bands
+                    pBF.Write(0) 'no Sub Bands
                 End If
 
                 ' The parent is stored by ID, and the loaders look it up again from mParentBandID.
@@ -506,7 +506,7 @@ Imports System.Runtime.Serialization
                         Return False
                     End If
                 Else
-                    pBF.Write(CInt(0))
+                    pBF.Write(0)
                 End If
                 If Not mPlannedValues Is Nothing Then
                     If mPlannedValues.Save(pBF) = False Then
@@ -514,7 +514,7 @@ Imports System.Runtime.Serialization
                         Return False
                     End If
                 Else
-                    pBF.Write(CInt(0))
+                    pBF.Write(0)
                 End If
                 SaveString(pBF, mAccountNumber)
 
@@ -540,7 +540,7 @@ Imports System.Runtime.Serialization
                 SaveDateArrayList(pBF, mTrendCompleteDates)
 
                 ' increment .Write Version Number before Writing New Data
-                pBF.Write(1005)
+                pBF.Write(CInt(eEndRecordType.recBand))
 
             End With
 
@@ -571,7 +571,7 @@ Imports System.Runtime.Serialization
                 mProject = pProject
 
                 lByte = .ReadByte
-                If lByte <> 6 Then
+                If lByte <> eRecordType.recBand Then
                     If DebugLevel1 > 2 Then LogMessage(LogFileName, "Load Band - Invalid Record")
                     Return False
                 End If
@@ -691,7 +691,7 @@ Imports System.Runtime.Serialization
                 If mTrendCompleteDates Is Nothing Then mTrendCompleteDates = New ArrayList
 
                 If pProject.sLoadFileVersion.Build >= 126 Then
-                    If .ReadInt32 <> 1005 Then
+                    If .ReadInt32 <> eEndRecordType.recBand Then
                         MsgBox("Error Reading Band Record")
                         Return False
                     End If
@@ -2229,7 +2229,7 @@ Imports System.Runtime.Serialization
     ''' </summary>
     Public ReadOnly Property SpanDurationHours() As Single
         Get
-            Return SpanDays * 24
+            Return SpanDays * conHoursPerDay
         End Get
     End Property
     ''' <summary>

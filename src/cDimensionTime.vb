@@ -21,22 +21,22 @@ Imports System.Drawing.Drawing2D
     ''' </summary>
     Public Function Save(ByVal pBF As IO.BinaryWriter) As Boolean
         With pBF
-            .Write(CByte(53))
+            .Write(CByte(eRecordType.recDimensionTime))
             .Write(mDimensionValue)
             .Write(CInt(mDimensionUnits))
-            .Write(1052) 'end marker
+            .Write(CInt(eEndRecordType.recDimensionTime)) 'end marker
         End With
         Return True
     End Function
     Public Function Load(ByVal pProject As cDalreliaProject, ByVal pBF As IO.BinaryReader) As Boolean
-        Dim lID As Integer
+        Dim lEndRecord As Integer
         Dim lRecType As Byte = CByte(0)
         With pBF
             Try
                 ' Any first byte other than 53 returns False. That byte has already been consumed
                 ' from the stream.
                 lRecType = .ReadByte
-                If lRecType = 53 Then
+                If lRecType = eRecordType.recDimensionTime Then
                     mDimensionValue = .ReadDouble
                     mDimensionUnits = CType(.ReadInt32, DalreliaGeneral.eUnitsTime)
                     If DebugLevel1 > 6 Then
@@ -47,8 +47,8 @@ Imports System.Drawing.Drawing2D
                     ' Files saved by builds before 126 carry no end marker. Reading an Int32 from
                     ' them would consume the first bytes of the next record.
                     If pProject.sLoadFileVersion.Build >= 126 Then 'End Marker
-                        lID = .ReadInt32()
-                        If lID = 1052 Then
+                        lEndRecord = .ReadInt32()
+                        If lEndRecord = eEndRecordType.recDimensionTime Then
                             Return True
                         Else
                             MsgBox("Error Reading Time Dimension Record")

@@ -11,12 +11,12 @@ Option Explicit On
             With pBF
                 ' Field order and widths must match Load: marker byte 58, task ID, quantity, then
                 ' the end marker.
-                .Write(CByte(58))
+                .Write(CByte(eRecordType.recResourceAssignedTask))
                 .Write(mTask.ID)
                 .Write(mResourceQuantity)
-                ' The literal is an Integer, so four bytes are written, matching ReadInt32 in
+                ' Written as an Integer, so four bytes are written, matching ReadInt32 in
                 ' Load.
-                .Write(1057)
+                .Write(CInt(eEndRecordType.recResourceAssignedTask))
             End With
             Save = True
         Catch ex As Exception
@@ -30,12 +30,12 @@ Option Explicit On
         Try
             Dim mybytetype As Byte
             Dim msg As String
-            Dim OFFv As Integer
+            Dim lEndRecord As Integer
             With pBF
                 mybytetype = .ReadByte
                 ' A wrong marker returns False without reading further, leaving the stream just
                 ' past that byte.
-                If mybytetype = 58 Then
+                If mybytetype = eRecordType.recResourceAssignedTask Then
                     mTaskID = .ReadInt64
                     mResourceQuantity = .ReadInt32
                     If DebugLevel1 > 2 Then
@@ -46,8 +46,8 @@ Option Explicit On
                     ' Files written before build 126 have no end marker, so for them the record
                     ' ends after the quantity.
                     If pProject.sLoadFileVersion.Build >= 126 Then
-                        OFFv = .ReadInt32
-                        If OFFv = 1057 Then
+                        lEndRecord = .ReadInt32
+                        If lEndRecord = eEndRecordType.recResourceAssignedTask Then
                             Load = True
                         Else
                             MsgBox("Error Reading Resource Assigned Task Record")

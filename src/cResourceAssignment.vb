@@ -418,7 +418,7 @@ Public Class cResourceAssignment
                     Return .CostRate
                 Case DalreliaGeneral.eResourceCostInterval.perEffortHour, _
                          DalreliaGeneral.eResourceCostInterval.perHour
-                    Return CSng(.CostRate * mTask.DurationHours * Me.mAssignedQuantity)
+                    Return .CostRate * mTask.DurationHours * Me.mAssignedQuantity
                 Case DalreliaGeneral.eResourceCostInterval.perEffortDay, _
                          DalreliaGeneral.eResourceCostInterval.perDay
                     Return CSng(.CostRate * mTask.DurationDays * Me.mAssignedQuantity)
@@ -431,7 +431,7 @@ Public Class cResourceAssignment
                 Case DalreliaGeneral.eResourceCostInterval.perSpanMonth
                     Return CSng(.CostRate * mTask.SpanDurationDays / 30.0 * Me.mAssignedQuantity)
                 Case DalreliaGeneral.eResourceCostInterval.perEffortWeek
-                    Return CSng(.CostRate * mTask.WorkDurationWorkWeeks * Me.mAssignedQuantity)
+                    Return .CostRate * mTask.WorkDurationWorkWeeks * Me.mAssignedQuantity
                 Case DalreliaGeneral.eResourceCostInterval.perEffortWorkWeekWFDR
                     Return CSng(.CostRate * mTask.DurationDays / 5.0 * Me.mAssignedQuantity)
                 Case DalreliaGeneral.eResourceCostInterval.perEffortWorkWeek6dWFDR
@@ -663,13 +663,13 @@ Public Class cResourceAssignment
             Case DalreliaGeneral.eFixedWorkAmountUnits.Minutes
                 Return pAmount
             Case DalreliaGeneral.eFixedWorkAmountUnits.Hours
-                Return CSng(pAmount * 60)
+                Return pAmount * MainModule.conMinutesPerHour
             Case DalreliaGeneral.eFixedWorkAmountUnits.Days
-                Return CSng(pAmount * MainModule.conWorkMinutesPerDay)
+                Return pAmount * MainModule.conWorkMinutesPerDay
             Case DalreliaGeneral.eFixedWorkAmountUnits.Weeks
-                Return CSng(pAmount * MainModule.conWorkMinutesPerWeek5d)
+                Return pAmount * MainModule.conWorkMinutesPerWeek5d
             Case DalreliaGeneral.eFixedWorkAmountUnits.Months
-                Return CSng(pAmount * MainModule.conWorkMinutesPerMonth)
+                Return pAmount * MainModule.conWorkMinutesPerMonth
             Case Else
                 Return pAmount
         End Select
@@ -781,7 +781,7 @@ Public Class cResourceAssignment
             With pBF
                 ' A fixed leading byte; the record also ends with a fixed Int32, so a reader
                 ' can check both ends of the record.
-                .Write(CByte(80))
+                .Write(CByte(eRecordType.recResourceAssignment))
                 .Write(mID)
                 .Write(mGUID.ToByteArray)
                 .Write(CInt(mAssignmentType))
@@ -821,7 +821,7 @@ Public Class cResourceAssignment
                 .Write(CInt(mWorkAmountUnits))
                 SaveString(pBF, mAccountNumber)
 
-                pBF.Write(1079)
+                pBF.Write(CInt(eEndRecordType.recResourceAssignment))
 
             End With
 
@@ -851,7 +851,7 @@ Public Class cResourceAssignment
         Try
             With pBF
                 lByte = .ReadByte
-                If lByte <> 80 Then
+                If lByte <> eRecordType.recResourceAssignment Then
                     If DebugLevel1 > 2 Then LogMessage(LogFileName, "Load Resource Assignment - Invalid Record")
                     Return False
                 End If
@@ -878,7 +878,7 @@ Public Class cResourceAssignment
                 mAccountNumber = LoadString(pBF)
 
                 lEnd = .ReadInt32
-                If lEnd <> 1079 Then
+                If lEnd <> eEndRecordType.recResourceAssignment Then
                     MsgBox("Error Reading Resource Assignment Record")
                     Return False
                 End If

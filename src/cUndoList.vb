@@ -120,8 +120,7 @@ Public Class cUndoList
                 ' the top entry stays on the stack.
                 Return Nothing
             Else
-                Dim lTask As cUndoTask = TryCast(mUndos.Peek(), cUndoTask)
-                Return lTask
+                Return TryCast(mUndos.Peek(), cUndoTask)
             End If
         End Get
     End Property
@@ -171,7 +170,7 @@ Public Class cUndoList
             End While
 
             ' set the last move id so new moves don't get added to this module
-            mLastMoveID = CLng(LastUndoMoveID() + 1)
+            mLastMoveID = LastUndoMoveID() + 1
 
         Catch ex As Exception
             Debug.Print("Error Redo: {0}", ex.Message)

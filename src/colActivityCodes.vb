@@ -21,7 +21,7 @@
 
             With pBF
                 ' Record marker; Load rejects the record if this byte is not 69.
-                .Write(CByte(69))
+                .Write(CByte(eRecordType.recActivitySearchCodes))
                 'write version number
                 Call SaveVersionNumber(pBF, My.Application.Info.Version)
 
@@ -36,7 +36,7 @@
                     .Write(0)
                 End If
                 ' Trailer; Load checks it only for files whose version Build is 126 or higher.
-                .Write(1068)
+                .Write(CInt(eEndRecordType.recActivitySearchCodes))
             End With
 
             Return True
@@ -56,12 +56,12 @@
         Dim lByte As Byte, lCount As Integer
         Dim i As Integer
         Dim lCode As cActivitySearchCode
-        Dim lReturn As Integer
+        Dim lEndRecord As Integer
         Dim lStr As String
         With pBF
             Try
                 lByte = .ReadByte
-                If lByte <> 69 Then
+                If lByte <> eRecordType.recActivitySearchCodes Then
                     If DebugLevel1 > 2 Then LogMessage(LogFileName, "Load SearchCodes - Invalid Record")
                     Return False
                 End If
@@ -103,8 +103,8 @@
                 ' Older files end without the 1068 trailer, so reading it there would consume the
                 ' next record.
                 If mDalreliaVersionNumber.Build >= 126 Then
-                    lReturn = .ReadInt32
-                    If lReturn <> 1068 Then
+                    lEndRecord = .ReadInt32
+                    If lEndRecord <> eEndRecordType.recActivitySearchCodes Then
                         MsgBox("Error Reading SearchCode Collection Record")
                         Return False
                     Else
@@ -130,7 +130,7 @@
         Dim lFile As IO.FileStream = Nothing
         Try
             If pFileName = "" Then
-                Dim lPath As String = CStr(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\" & My.Settings.DalreliaProjectDefaultDirectory)
+                Dim lPath As String = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\" & My.Settings.DalreliaProjectDefaultDirectory
                 CheckFilePathCheckError(lPath)
                 pFileName = lPath & "\SearchCodes.chf"
             End If
@@ -161,8 +161,8 @@
         Dim lFile As IO.FileStream = Nothing
         Try
             If pFileName = "" Then
-                lFileName = CStr(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) _
-                              & "\" & My.Settings.DalreliaProjectDefaultDirectory & "\SearchCodes.chf")
+                lFileName = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) _
+                              & "\" & My.Settings.DalreliaProjectDefaultDirectory & "\SearchCodes.chf"
 
                 If Not System.IO.File.Exists(lFileName) Then
                     'Get directory for program

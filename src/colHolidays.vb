@@ -44,7 +44,7 @@ Imports System.Runtime.Serialization
                 End If
 
                 ' Load expects this bookend whenever the record's version build is 126 or higher.
-                .Write(1033)
+                .Write(CInt(eEndRecordType.recHolidayCollection))
             End With
             Return True
         Catch ex As Exception
@@ -60,8 +60,8 @@ Imports System.Runtime.Serialization
     Public Function Load(pProject As cDalreliaProject, pBF As IO.BinaryReader) As Boolean
         With pBF
             Try
-                Dim lJunk As Byte = .ReadByte
-                If lJunk = RecordTypes.Holidays Then
+                Dim lRecordType As Byte = .ReadByte
+                If lRecordType = RecordTypes.Holidays Then
                     mID = .ReadInt64
                     ' With no project, as for a standalone holiday file, the version is always
                     ' present. Within a project file it is present only from build 132 on, and
@@ -99,8 +99,8 @@ Imports System.Runtime.Serialization
                         LogMessage(LogFileName, lDebugMessage)
                     End If
                     If mDalreliaVersionNumber.Build >= 126 Then
-                        Dim lBookendPosition As Integer = pBF.ReadInt32
-                        If lBookendPosition = 1033 Then
+                        Dim lEndRecord As Integer = pBF.ReadInt32
+                        If lEndRecord = eEndRecordType.recHolidayCollection Then
                             Return True
                         Else
                             MsgBox("Error Reading Holiday Collection Record", MsgBoxStyle.OkOnly)
@@ -346,8 +346,7 @@ Imports System.Runtime.Serialization
     Public ReadOnly Property ItemIndexOf(pIndex As Integer) As cHoliday
         Get
             Try
-                Dim lHoliday As cHoliday = mHolidayList.Item(pIndex - 1)
-                Return lHoliday
+                Return mHolidayList.Item(pIndex - 1)
             Catch ex As Exception
                 Debug.Print("colHolidays:ItemIndexOf: " & ex.Message)
                 Return Nothing

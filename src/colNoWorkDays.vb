@@ -60,7 +60,7 @@ Imports System.Runtime.Serialization
                     .Write(0)
                 End If
 
-                .Write(1039)
+                .Write(CInt(eEndRecordType.recNoWorkDayCollection))
 
             End With
             Return True
@@ -76,8 +76,8 @@ Imports System.Runtime.Serialization
         mWorkDaysPerWeek = 0
 
         With pBF
-            Dim lJunk As Byte = .ReadByte
-            If lJunk = RecordTypes.NoWorkDays Then
+            Dim lRecordType As Byte = .ReadByte
+            If lRecordType = RecordTypes.NoWorkDays Then
                 Dim lNoWorkDayCount As Integer = .ReadInt32
                 If lNoWorkDayCount > 0 Then
                     For i As Integer = 1 To lNoWorkDayCount
@@ -93,8 +93,8 @@ Imports System.Runtime.Serialization
                 ' The bookend rule follows the project's file version, so pProject must not be
                 ' Nothing here.
                 If pProject.sLoadFileVersion.Build >= 126 Then
-                    Dim lBookendPosition As Integer = pBF.ReadInt32
-                    If lBookendPosition = 1039 Then
+                    Dim lEndRecord As Integer = pBF.ReadInt32
+                    If lEndRecord = eEndRecordType.recNoWorkDayCollection Then
                         Return True
                     Else
                         MsgBox("Error Reading NoWork Day Collection Record", MsgBoxStyle.OkOnly)
@@ -230,8 +230,7 @@ Imports System.Runtime.Serialization
     Public ReadOnly Property ItemIndexOf(pIndex As Long) As cNoWorkDay
         Get
             Try
-                Dim lNoWorkDay As cNoWorkDay = mNoWorkDayList.Item(CInt(pIndex - 1))
-                Return lNoWorkDay
+                Return mNoWorkDayList.Item(CInt(pIndex - 1))
             Catch ex As Exception
                 Debug.Print("colProjectNoWorkDays:ItemIndexOf: " & ex.Message)
                 Return Nothing

@@ -63,7 +63,7 @@ Imports System.Xml.Serialization
     ''' </summary>
     Public Function Save(pBF As BinaryWriter) As Boolean
         Try
-            pBF.Write(CByte(50))                  ' Record = 50
+            pBF.Write(CByte(eRecordType.recResourceCollection))                  ' Record = 50
             ' The ID is refreshed from the linked task here, with 0 standing for no task.
             ' ResetCollectionsAfterLoad turns it back into an object.
             If mTask Is Nothing Then
@@ -92,12 +92,12 @@ Imports System.Xml.Serialization
             Else
                 ' An empty collection writes only a zero count and no mMaxID. Load skips the
                 ' mMaxID read for a count of 0 or less.
-                pBF.Write(CInt(0))
+                pBF.Write(0)
             End If
 
             ' Load checks this trailer to confirm the record ended where expected. It is written
             ' as a 4-byte Integer.
-            pBF.Write(1049)
+            pBF.Write(CInt(eEndRecordType.recResourceCollection))
             Save = True
         Catch ex As Exception
             MsgBox("Error Saving Resources:" & vbCrLf & ex.Message, MsgBoxStyle.Critical)
@@ -113,7 +113,7 @@ Imports System.Xml.Serialization
     Public Function Load(pProject As cDalreliaProject, ByVal pBF As BinaryReader) As Boolean
         Try
             Dim iRecordType As Byte = pBF.ReadByte    ' RecordTypeByte = 50
-            If iRecordType = 50 Then
+            If iRecordType = eRecordType.recResourceCollection Then
                 ' Set before any resource is added, because Add reads the project's ID counter.
                 mProject = pProject
                 mTaskID = pBF.ReadInt64
@@ -159,9 +159,9 @@ Imports System.Xml.Serialization
 
                 If bLoadIDCounter = True Then
 
-                    Dim iTestID As Integer = pBF.ReadInt32
+                    Dim iEndRecord As Integer = pBF.ReadInt32
 
-                    If iTestID = 1049 Then
+                    If iEndRecord = eEndRecordType.recResourceCollection Then
                         Return True
                     Else
                         MsgBox("Error Reading Resource Collection Record")

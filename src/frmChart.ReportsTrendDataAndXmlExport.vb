@@ -17,7 +17,7 @@ Partial Public Class frmChart
 
 #Region " Accounting Reports "
 
-    Private Sub mnuViewReportAccountingByQuarter_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuViewReportAccountingByQuarterGraph.Click
+    Private Sub mnuViewReportAccountingByQuarterGraph_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuViewReportAccountingByQuarterGraph.Click
         Me.Cursor = Cursors.WaitCursor
         ' Assignments are updated before accounting values are set, so the report uses the current
         ' resource assignments.
@@ -122,7 +122,7 @@ Partial Public Class frmChart
 #Region " Import "
 
 #Region " Import Primavera 3 Excel "
-    Private Sub P3ExcelToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFileImportPrimaveraP3Excel.Click
+    Private Sub mnuFileImportPrimaveraP3Excel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFileImportPrimaveraP3Excel.Click
 
         ' The grouping map dialog is shown before the file is chosen, so the mapping is set before
         ' the import reads the spreadsheet.
@@ -909,7 +909,7 @@ Partial Public Class frmChart
 
 #Region " Search "
 
-    Private Sub AllToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSearchCombined.Click
+    Private Sub mnuSearchCombined_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSearchCombined.Click
         ' displays combined search form - tasks, bands, trend data, etc.
         ResetSelections()
         Dim fsa As New frmSearchAll(mProject, mBands, mTasks, mSelectedTasks)
