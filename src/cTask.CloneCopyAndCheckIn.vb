@@ -640,10 +640,10 @@ Partial Public Class cTask
 
         With pCheckInTask
 
-            ' The class is looked up again only when its ID differs. If the GUID is not found
-            ' in the master, the first property set is used instead.
+            ' The class is looked up again only when its ID differs. If the class's GUID is not
+            ' found in the master, the first property set is used instead.
             If mPropertiesID <> .Properties.ID Then
-                mProperties = pMasterProject.PropertiesCollection.ItemGUIDof(.gID)
+                mProperties = pMasterProject.PropertiesCollection.ItemGUIDof(.Properties.gID)
                 If mProperties Is Nothing Then
                     mProperties = pMasterProject.PropertiesCollection.FirstPropertySet
                 End If
