@@ -692,6 +692,11 @@ Partial Public Class cTask
                                                       mDrawYStartPixels - mPropertiesMS.HalfHeightPixels,
                                                       mPropertiesMS.HeightPixels, mPropertiesMS.HeightPixels)
 
+        ' The lock mark sits at the top left of the drawn symbol, inset and sized as on a task bar.
+        HeightQtrRT = mMileStoneLocation.Width - mPropertiesMS.HalfHeightPixels + mProperties.TaskBarOffsetHalf
+        HeightQtr = mMileStoneLocation.Height - mPropertiesMS.HalfHeightPixels
+        HeightQtrSize = mProperties.TaskBarOffset
+
         For mIndex As Integer = 0 To mSymbol.Length - 1
             mSymbol(mIndex) = PointF.Add(mSymbol(mIndex), mMileStoneLocation)
         Next

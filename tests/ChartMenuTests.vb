@@ -661,6 +661,46 @@ Public Class ChartMenuTests
         Assert.Equal(#3/11/2026#, mTaskA.Start.Date)
     End Sub
 
+    ''' <summary>
+    ''' A locked milestone shows the lock mark on the milestone, and nowhere else on the chart.
+    ''' </summary>
+    <Fact>
+    Public Sub ALockedMilestoneShowsItsLockMarkOnTheMilestone()
+        Dim lMilestone As New cTask(mProject, mProject.DefaultTaskProperties, 0, "M", #3/18/2026#, #3/18/2026#, True)
+        mProject.Tasks.Add(lMilestone, False)
+        mBand.AddTaskToBandAndRow(lMilestone, mProject.ChartRows, True, 0, False)
+        Dim lOpen As Bitmap = ChartImage()
+        lMilestone.Frozen = True
+        Dim lLocked As Bitmap = ChartImage()
+
+        Dim lMark As Rectangle = lMilestone.TaskSelectionRectangle
+        lMark.Inflate(lMark.Width, lMark.Height)
+        lMark = New Rectangle(CInt(lMark.X * mChart.ZoomScale), CInt(lMark.Y * mChart.ZoomScale), CInt(lMark.Width * mChart.ZoomScale), CInt(lMark.Height * mChart.ZoomScale))
+        Dim lOnMilestone As Integer = 0
+        Dim lElsewhere As Integer = 0
+        For lX As Integer = 0 To lOpen.Width - 1
+            For lY As Integer = 0 To lOpen.Height - 1
+                If lOpen.GetPixel(lX, lY) <> lLocked.GetPixel(lX, lY) Then
+                    If lMark.Contains(lX, lY) Then lOnMilestone += 1 Else lElsewhere += 1
+                End If
+            Next
+        Next
+        Assert.True(lOnMilestone > 0)
+        Assert.Equal(0, lElsewhere)
+    End Sub
+
+    ''' <summary>
+    ''' The chart as its paint draws it.
+    ''' </summary>
+    Private Function ChartImage() As Bitmap
+        Dim lImage As New Bitmap(mPicture.Width, mPicture.Height)
+        Using lGraphics As Graphics = Graphics.FromImage(lImage)
+            Dim lMethod As MethodInfo = GetType(Control).GetMethod("OnPaint", BindingFlags.NonPublic Or BindingFlags.Instance)
+            lMethod.Invoke(mPicture, New Object() {New PaintEventArgs(lGraphics, mPicture.ClientRectangle)})
+        End Using
+        Return lImage
+    End Function
+
 #End Region
 
 #Region " Integrity "
