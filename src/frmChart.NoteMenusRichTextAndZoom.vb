@@ -184,6 +184,7 @@ Partial Public Class frmChart
       If mSelectedMarkerLine IsNot Nothing Then
          If mouseAtRow Is Nothing Then
             MsgBox("Must attach note at a valid row", MsgBoxStyle.Information)
+            Exit Sub
          End If
          mSelectedTextBox = New cTextBox(mProject, mSelectedMarkerLine, mouseAtRow)
          mSelectedTextBox.IsSelected = True

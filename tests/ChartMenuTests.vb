@@ -324,6 +324,29 @@ Public Class ChartMenuTests
         Assert.Equal("c", lNote.Text)
     End Sub
 
+    ''' <summary>
+    ''' Add Marker Line Note on a marker line below the last row says a note needs a row and adds
+    ''' none.
+    ''' </summary>
+    <Fact>
+    Public Sub AMarkerLineNoteIsNotAddedBelowTheLastRow()
+        RightClick(PixelAt(#3/18/2026#, mBand.ChartRow))
+        mChart.cmuChartCreateMarkerLine.PerformClick()
+        Dim lLine As cMarkerLine = mProject.MarkerLines.MarkerLineList.Single()
+        mProject.mChartStartRow = mProject.ChartRows.LastRow
+        mChart.RedrawChart()
+        Application.DoEvents()
+        Dim lNotes As Integer = mProject.ChartTextBoxes.Count
+
+        Dim lLineX As Single = lLine.LineDay.XStartPixels - mProject.mChartStartDay.XStartPixels
+        RightClick(New Point(CInt(lLineX * mChart.ZoomScale), mPicture.Height - 10))
+        Assert.Same(lLine, mChart.SelectedMarkerLine)
+        ClickAnswering(mChart.cmuAddMarkerLineNote, "OK")
+
+        Assert.Contains("valid row", mMessages.Single())
+        Assert.Equal(lNotes, mProject.ChartTextBoxes.Count)
+    End Sub
+
 #End Region
 
 #Region " Delete "
