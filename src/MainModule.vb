@@ -1,6 +1,7 @@
 Imports System.Drawing.Printing
 Imports System.Drawing.Drawing2D
 Imports System.Management
+Imports System.Security.Cryptography
 
 Module MainModule
 
@@ -1434,7 +1435,7 @@ Module MainModule
             With tBf
                 SaveVersionNumber(tBf)
                 SaveString(tBf, pLogin.Name)
-                SaveString(tBf, pLogin.Password)
+                SaveString(tBf, Convert.ToBase64String(ProtectedData.Protect(System.Text.Encoding.UTF8.GetBytes(pLogin.Password), Nothing, DataProtectionScope.CurrentUser)))
                 .Write(pLogin.RememberMe)
             End With
             tFileStream.Close()
@@ -1482,7 +1483,7 @@ Module MainModule
             With tBf
                 tVersion = LoadVersionNumber(tBf)
                 tUser.Name = LoadString(tBf)
-                tUser.Password = LoadString(tBf)
+                tUser.Password = System.Text.Encoding.UTF8.GetString(ProtectedData.Unprotect(Convert.FromBase64String(LoadString(tBf)), Nothing, DataProtectionScope.CurrentUser))
                 tUser.RememberMe = .ReadBoolean()
             End With
             tFileStream.Close()

@@ -84,4 +84,41 @@ Public Class SettingsTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' A login saved with the remember option logs the user in at the next start, and the file it
+    ''' is kept in does not hold the password as it was typed.
+    ''' </summary>
+    <Fact>
+    Public Sub ARememberedLoginLogsInAtTheNextStartAndItsFileDoesNotHoldThePassword()
+        Dim lUsersBefore As colUsersForProject = MainModule.sDalreliaUsers
+        Dim lUserBefore As cUserForProject = MainModule.sDalreliaUser
+        Dim lUser As New cUserForProject
+        lUser.Name = "Ann"
+        lUser.Password = "Secret42"
+        MainModule.sDalreliaUsers = New colUsersForProject
+        MainModule.sDalreliaUsers.Add(lUser)
+        Dim lLogin As UserLogin
+        lLogin.Name = "Ann"
+        lLogin.Password = "Secret42"
+        lLogin.RememberMe = True
+        Try
+            Dim lFile As String = SaveUserLogin(lLogin)
+            Assert.NotEqual("", lFile)
+            Assert.DoesNotContain("Secret42", File.ReadAllText(lFile))
+
+            MainModule.sDalreliaUser = Nothing
+            LoadUserLogin()
+            Assert.Same(lUser, MainModule.sDalreliaUser)
+            Assert.Equal("Secret42", MainModule.sDalreliaUserPassword)
+            Assert.True(MainModule.sDalreliaUserRememberMe)
+        Finally
+            DeleteUserLogin()
+            MainModule.sDalreliaUsers = lUsersBefore
+            MainModule.sDalreliaUser = lUserBefore
+            MainModule.sDalreliaUserName = ""
+            MainModule.sDalreliaUserPassword = ""
+            MainModule.sDalreliaUserRememberMe = False
+        End Try
+    End Sub
+
 End Class
