@@ -1,6 +1,5 @@
 Imports System.Drawing.Drawing2D
 Imports System.IO
-Imports System.Runtime.Serialization.Formatters.Binary
 
 <Serializable()> Partial Public Class cProjectSpan
 
@@ -666,11 +665,10 @@ Imports System.Runtime.Serialization.Formatters.Binary
             Exit Sub
         End Try
 
-        Dim formatter As New BinaryFormatter
+        Dim vHolidays As New colHolidays
 
         Try
-            SetDefaultHolidaysForCalendar _
-                (pCalID, CType(formatter.Deserialize(fs), colHolidays))
+            If vHolidays.Load(Nothing, New BinaryReader(fs)) Then SetDefaultHolidaysForCalendar(pCalID, vHolidays)
             fs.Close()
         Catch excep As Exception
             Debug.Print("frmHolidays:LoadDefaultHolidays-Deserialize: " & excep.Message)

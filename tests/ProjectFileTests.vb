@@ -275,4 +275,28 @@ Public Class ProjectFileTests
         Assert.Equal(0, lProject(Date.MinValue))
     End Sub
 
+    ''' <summary>
+    ''' The user's default holidays, as the holiday list saves them to Holidays.chf, are read into a
+    ''' calendar of the project.
+    ''' </summary>
+    <Fact>
+    Public Sub TheUsersDefaultHolidaysFileIsReadIntoACalendar()
+        Dim lDefaults As New colHolidays
+        lDefaults.Add(New cHoliday(#12/25/2026#))
+        Dim lFile As String = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\" &
+            Dalrelia.My.MySettingsProperty.Settings.DalreliaProjectDefaultDirectory & "\Holidays.chf"
+        Dim lKept As Byte() = If(File.Exists(lFile), File.ReadAllBytes(lFile), Nothing)
+        Try
+            Assert.Equal(lFile, lDefaults.SaveHolidaysToFile())
+            Dim lProject As cDalreliaProject = MakeProject()
+
+            lProject.ProjSpan.LoadUserDefaultHolidays(2)
+
+            Dim lSite As cCalendar = lProject.ProjSpan.Calendars.CalendarList.Single(Function(c) c.Name = "Site Calendar")
+            Assert.NotNull(lSite.Holidays(#12/25/2026#))
+        Finally
+            If lKept Is Nothing Then File.Delete(lFile) Else File.WriteAllBytes(lFile, lKept)
+        End Try
+    End Sub
+
 End Class
