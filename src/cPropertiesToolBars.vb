@@ -91,6 +91,7 @@
 
         lReader = System.IO.File.OpenRead(lFileName)
         lFormatter = New System.Runtime.Serialization.Formatters.Binary.BinaryFormatter()
+        lFormatter.Binder = New ToolBarsBinder
         Try
             lToolBars = lFormatter.Deserialize(lReader)
         Catch lError
@@ -102,6 +103,22 @@
 
         mToolBars = lToolBars
     End Sub
+    ''' <summary>
+    ''' Admits only the types SaveProperties writes: the toolbar collection, its toolbars and the
+    ''' framework types they hold. A file naming any other type is refused.
+    ''' </summary>
+    Private Class ToolBarsBinder
+        Inherits System.Runtime.Serialization.SerializationBinder
+
+        Private Shared ReadOnly mTypes() As Type = {GetType(colToolBars), GetType(cToolBar), GetType(DalreliaGeneral.eToolStripPanelLocation), GetType(System.Drawing.Point),
+            GetType(SortedList(Of String, cToolBar)), New SortedList(Of String, cToolBar)().Values.GetType(), Comparer(Of String).Default.GetType()}
+
+        Public Overrides Function BindToType(ByVal pAssemblyName As String, ByVal pTypeName As String) As Type
+            Dim lType As Type = Type.GetType(pTypeName & ", " & pAssemblyName)
+            If Array.IndexOf(mTypes, lType) < 0 Then Throw New System.Runtime.Serialization.SerializationException("Type not allowed in toolbar settings: " & pTypeName)
+            Return lType
+        End Function
+    End Class
 #End Region
 
 #Region "Generic ToolBars"

@@ -121,4 +121,32 @@ Public Class SettingsTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' The toolbar layout kept in a settings file (Save Settings of the toolbars dialog) is read
+    ''' back by Load Settings. A settings file naming a type the layout never holds, here its list
+    ''' ordered by another comparer, is refused with the program's message and the layout is kept.
+    ''' </summary>
+    <Fact>
+    Public Sub AToolbarSettingsFileIsReadBackAndOneNamingAnotherTypeIsRefused()
+        Dim lFile As String = Path.Combine(Path.GetTempPath(), "ToolStripSettings-" & Guid.NewGuid().ToString("N") & ".inf")
+        Dim lSaved As New cPropertiesToolBars
+        lSaved.ToolBars.Add(New cToolBar("tsPrint", New Point(3, 0), False))
+        Try
+            lSaved.SaveProperties(lFile)
+            Dim lRead As New cPropertiesToolBars
+            lRead.RestoreProperties(lFile)
+            Assert.Equal(New Point(3, 0), lRead.ToolBars.ItemByName("tsPrint").Location)
+            Assert.False(lRead.ToolBars.ItemByName("tsPrint").IsVisible)
+
+            Dim lList As Reflection.FieldInfo = GetType(colToolBars).GetField("mToolBars", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            lList.SetValue(lSaved.ToolBars, New SortedList(Of String, cToolBar)(StringComparer.Ordinal))
+            lSaved.SaveProperties(lFile)
+            Dim lMessages As List(Of String) = AnsweringMessageBoxes(Sub() lRead.RestoreProperties(lFile))
+            Assert.StartsWith("Unable to Open Property File:", Assert.Single(lMessages))
+            Assert.NotNull(lRead.ToolBars.ItemByName("tsPrint"))
+        Finally
+            File.Delete(lFile)
+        End Try
+    End Sub
+
 End Class
