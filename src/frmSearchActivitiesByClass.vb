@@ -162,7 +162,7 @@ Public Class frmSearchActivitiesByClass
     End Sub
 
     Private Sub lvwClasses_ColumnClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs) Handles lvwClasses.ColumnClick
-        Me.lvwClasses.ListViewItemSorter = New cSortWrapper(CType(sender, ListViewItem), e.Column)
+        Me.lvwClasses.ListViewItemSorter = Comparer(Of ListViewItem).Create(Function(x, y) x.SubItems(e.Column).Text.CompareTo(y.SubItems(e.Column).Text))
     End Sub
 
     Private Function GetActivitiesByClass() As colTasks

@@ -168,6 +168,30 @@ Public Class FormsJobsTests
         Assert.Equal(lStream.Length, lStream.Position)
     End Sub
 
+    ''' <summary>
+    ''' Search > Activities by Class: a click on a column heading sorts the class list by that column.
+    ''' </summary>
+    <Fact>
+    Public Sub AClickOnAColumnHeadingSortsTheClassListByThatColumn()
+        Dim lProject As cDalreliaProject = NewProject()
+        Dim lBeams As cProperties = lProject.Properties.Clone(lProject)
+        lBeams.Name = "Beams"
+        lProject.PropertiesCollection.Add(lBeams)
+
+        Dim lMainBefore As frmMain = MainModule.ofMain
+        If lMainBefore Is Nothing Then mForms.Add(New frmMain)
+
+        Dim lSearch As New frmSearchActivitiesByClass(lProject.Tasks, lProject.PropertiesCollection, New colTasks(lProject), lProject)
+        mForms.Add(lSearch)
+        lSearch.Show()
+        MainModule.ofMain = lMainBefore
+        Dim lClasses As ListView = lSearch.lvwClasses
+        Assert.Equal("Beams", lClasses.Items(1).SubItems(2).Text)
+
+        GetType(ListView).GetMethod("OnColumnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(lClasses, {New ColumnClickEventArgs(2)})
+        Assert.Equal({"Beams", lProject.Properties.Name}, lClasses.Items.Cast(Of ListViewItem)().Select(Function(i) i.SubItems(2).Text))
+    End Sub
+
 #End Region
 
 #Region " Users and restrictions "
