@@ -714,6 +714,7 @@ Public Class frmTableTasks
                 ' in SelectTaskFromRelation, SelectTaskInDataGridView and btnGotoActivity_Click.
                 lCell = lSelectedRow.Cells(0)
                 If TypeOf lCell.Value Is DBNull Then
+                    Me.bFormLoaded = True
                     Exit Sub
                 End If
                 lId = CInt(lCell.Value)
