@@ -238,7 +238,7 @@ ErrHandler:
 
     Private Sub ColumnClick(ByVal o As Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs) Handles lvwHolidays.ColumnClick
         ' Assigning a new sorter makes the ListView sort at once by the clicked column.
-        lvwHolidays.ListViewItemSorter = New cSortWrapper(o, e.Column)
+        lvwHolidays.ListViewItemSorter = Comparer(Of ListViewItem).Create(Function(x, y) x.SubItems(e.Column).Text.CompareTo(y.SubItems(e.Column).Text))
     End Sub
 
     Private Sub lvwHolidays_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles lvwHolidays.DoubleClick

@@ -192,6 +192,31 @@ Public Class FormsJobsTests
         Assert.Equal({"Beams", lProject.Properties.Name}, lClasses.Items.Cast(Of ListViewItem)().Select(Function(i) i.SubItems(2).Text))
     End Sub
 
+    ''' <summary>
+    ''' Edit Holidays: a click on the Name heading sorts the holiday list by name.
+    ''' </summary>
+    <Fact>
+    Public Sub AClickOnAColumnHeadingSortsTheHolidayListByThatColumn()
+        Dim lProject As cDalreliaProject = NewProject()
+        Dim lHolidays As New colHolidays
+        lHolidays.Add(New cHoliday(#1/1/2026#) With {.Name = "New Year"})
+        lHolidays.Add(New cHoliday(#5/25/2026#) With {.Name = "Memorial"})
+
+        Dim lMainBefore As frmMain = MainModule.ofMain
+        If lMainBefore Is Nothing Then
+            MainModule.ofMain = New frmMain
+            mForms.Add(MainModule.ofMain)
+        End If
+        Dim lForm As New frmHolidays(lProject, lHolidays)
+        mForms.Add(lForm)
+        lForm.Show()
+        MainModule.ofMain = lMainBefore
+        Dim lList As ListView = lForm.lvwHolidays
+
+        GetType(ListView).GetMethod("OnColumnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(lList, {New ColumnClickEventArgs(2)})
+        Assert.Equal({"Memorial", "New Year"}, lList.Items.Cast(Of ListViewItem)().Select(Function(i) i.SubItems(2).Text))
+    End Sub
+
 #End Region
 
 #Region " Users and restrictions "
