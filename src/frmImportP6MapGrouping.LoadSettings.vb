@@ -195,7 +195,7 @@ Partial Public Class frmImportP6MapGrouping
         ElseIf ImportVersion = 2 Then 'Primavera P6
             ' Same fill as the version 1 branch. Keep the two branches in step when changing
             ' either.
-            With mP6v2ImportMap
+            With mP6v7ImportMap
                 txtCode1.Text = .Code1Name
                 txtCode2.Text = .Code2Name
                 txtCode3.Text = .Code3Name

@@ -328,6 +328,25 @@ Public Class XmlImportExportTests
         Assert.NotNull(lImported.ProjSpan.Calendars.FirstCalendar.Holidays(#2/16/2026#))
     End Sub
 
+    ''' <summary>
+    ''' The grouping dialog of a P6 7 map shows that map's code names and description choice.
+    ''' </summary>
+    <Fact>
+    Public Sub TheP6v7GroupingDialogShowsTheCodeNamesOfItsOwnMap()
+        Dim lMap As New cP6v7ImportMap
+        lMap.Code1Name = "AREA"
+        lMap.GroupByDescription = True
+        Dim lForm As New frmImportP6MapGrouping(lMap)
+        Try
+            lForm.Show()
+            Application.DoEvents()
+            Assert.Equal("AREA", lForm.txtCode1.Text)
+            Assert.True(lForm.chkUseDescriptionField.Checked)
+        Finally
+            lForm.Dispose()
+        End Try
+    End Sub
+
     <Fact>
     Public Sub AP3XmlFileImportsIntoBandsByCodeWithItsLinks()
         Dim lFile As String = Path.Combine(mFolder, "P3.xml")
