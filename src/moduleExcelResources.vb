@@ -1431,6 +1431,7 @@ Module moduleExcelResources
 
                 If myCat IsNot Nothing Then
                     myResource.Category = myCat
+                    pResources.Add(myResource, 1, "")
                     myCat.Add(myResource)
                 Else
                     myResource = Nothing

@@ -235,6 +235,29 @@ Public Class ExcelP3Tests
         Assert.Same(lBricklayer, lAssignment.Resource)
     End Sub
 
+    ''' <summary>
+    ''' Assignment rows naming a resource the project does not have yet make one resource, in the
+    ''' project's resources and in the first category, that all those rows assign.
+    ''' </summary>
+    <Fact>
+    Public Sub AssignmentRowsNamingANewResourceMakeItOnce()
+        Dim lProject As cDalreliaProject = SampleProject(pWithLinks:=False)
+        Dim lFile As String = FileIn("Assignments.xlsx")
+        WriteResourceFormToExcel(lProject, lFile)
+        For Each lActivityID As String In {"A100", "A110", "A120"}
+            AddRow(lFile, "ActivityAssignments", "ActivityNumber, ResourceName, AssignedQuantity", CDbl(TaskWithActivityID(lProject, lActivityID).ID), "Scaffolder", 1.0)
+        Next
+
+        Answering(Sub() ReadExcelResourceDataSet(lProject, lFile))
+
+        Dim lScaffolder As cResource = lProject.Resources.ItemWithResourceName("Scaffolder")
+        Assert.NotNull(lScaffolder)
+        Assert.Equal(1, lProject.ResourceCategories.FirstCategory.Resources.ResourceList.Where(Function(r) r.Name = "Scaffolder").Count())
+        For Each lActivityID As String In {"A100", "A110", "A120"}
+            Assert.Same(lScaffolder, TaskWithActivityID(lProject, lActivityID).ResourceAssignments.ResourceAssignmentList.Single(Function(a) a.Resource.Name = "Scaffolder").Resource)
+        Next
+    End Sub
+
     <Fact>
     Public Sub PlannedValueFormFilledInAddsValuesAndAReimportUpdatesThemByInvoice()
         Dim lProject As cDalreliaProject = SampleProject(pWithLinks:=False)
