@@ -2966,8 +2966,8 @@ Module moduleP3Dbf
                Case "D", "DA", "DAY" : fResourceQuantityValue = iDaysAssigned
                Case "H", "HR", "HR.", "HRS", "HOUR" : fResourceQuantityValue = iTaskDays
                Case "E", "EA", "EACH", "ECH" : fResourceQuantityValue = 1
-               Case "W", "WK", "WKS", "WEEK" : fResourceQuantityValue = iDaysAssigned * conMinutesPerDay / conWorkMinutesPerWeek5d
-               Case "M", "MTH", "MONT", "MNTH", "MON" : fResourceQuantityValue = iDaysAssigned * conMinutesPerDay / conWorkMinutesPerMonth
+               Case "W", "WK", "WKS", "WEEK" : fResourceQuantityValue = iDaysAssigned * conWorkMinutesPerDay / conWorkMinutesPerWeek5d
+               Case "M", "MTH", "MONT", "MNTH", "MON" : fResourceQuantityValue = iDaysAssigned * conWorkMinutesPerDay / conWorkMinutesPerMonth
                Case "CLF", "LF", "F", "FT", "FEET" : fResourceQuantityValue = 1
                Case "SQFT", "SF" : fResourceQuantityValue = 1
                Case "CY", "YD", "YARD" : fResourceQuantityValue = 1

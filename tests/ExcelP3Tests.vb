@@ -349,6 +349,30 @@ Public Class ExcelP3Tests
         Assert.Equal(500.0F, TaskWithActivityID(lTarget, "A110").PlannedTaskValue)
     End Sub
 
+    ''' <summary>
+    ''' A resource counted in weeks exports its five-day assignment as one week of work days.
+    ''' </summary>
+    <Fact>
+    Public Sub P3DbfExportGivesAnAssignmentInWeeksItsWorkWeeks()
+        Dim lSource As cDalreliaProject = SampleProject()
+        lSource.Resources.ItemWithResourceName("CREW").QuantityUnits = "W"
+        ' The assignment counts its days, as the chart does after an edit.
+        lSource.Resources.UpdateAssignments()
+        For Each lName As String In New String() {"P3ExportDirectory", "P3ExportWbsMethod", "P3ExportWbsSeparator"}
+            SetSetting(lName, MySettingsProperty.Settings(lName))
+        Next
+        Dim lExport As New frmP3ExportFromDalreliaSettings(lSource)
+        lExport.Show()
+        lExport.txtExportDbfFileLocations.Text = mFolder
+        lExport.rbnNoWbsExported.Checked = True
+        Answering(Sub() lExport.btnExport.PerformClick())
+        lExport.Dispose()
+
+        Dim lP3Res As DataTable = Query("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & mFolder & ";Extended Properties=dBase III;", "SELECT * FROM P3RES.DBF")
+        Dim lCrew As DataRow = lP3Res.Rows.Cast(Of DataRow)().Single(Function(r) r("RES").ToString.Trim = "CREW")
+        Assert.Equal(1.0, CDbl(lCrew("BQ")))
+    End Sub
+
     <Fact>
     Public Sub P3ExcelImportGroupsActivitiesByWbsAndLinksThem()
         Dim lFile As String = FileIn("P3.xls")
