@@ -313,6 +313,10 @@ Module moduleP3Excel
 
             bTables = GetTables(table)
 
+            mActivityIDs.Clear()
+            mBandNames.Clear()
+            oBandLevel1 = Nothing : oBandLevel2 = Nothing : oBandLevel3 = Nothing : oBandLevel4 = Nothing : oBandLevel5 = Nothing : oBandLevel6 = Nothing
+
             'Get Bands
             Dim colRawBands As colBands = Nothing
             ' Bands come first so that activities and parent links can find them.

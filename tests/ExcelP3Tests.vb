@@ -443,6 +443,34 @@ Public Class ExcelP3Tests
     End Sub
 
     ''' <summary>
+    ''' The bands, activities and links reader takes a second workbook into the next project
+    ''' without the activity IDs of the first: no duplicate is reported and the links join the
+    ''' next project's own activities.
+    ''' </summary>
+    <Fact>
+    Public Sub P3ExcelBandsActivitiesLinksReadTwiceLinksEachProjectsOwnActivities()
+        Dim lFile As String = FileIn("P3All.xls")
+        Execute(lFile, "CREATE TABLE Activities (ACT TEXT(10), TITLE TEXT(48), ES DATETIME, EF DATETIME, OD INTEGER, RD INTEGER, PCT REAL, WBS TEXT(48))")
+        Execute(lFile, "CREATE TABLE Relationships (ACT TEXT(10), SUC TEXT(10), REL TEXT(2), LAG INTEGER)")
+        AddRow(lFile, "Activities", "ACT, TITLE, ES, EF, OD, RD, PCT, WBS", "1000", "Survey", #3/9/2026#, #3/13/2026#, 5.0, 5.0, 0.0, "Civil")
+        AddRow(lFile, "Activities", "ACT, TITLE, ES, EF, OD, RD, PCT, WBS", "1010", "Trench", #3/16/2026#, #3/20/2026#, 5.0, 5.0, 0.0, "Civil")
+        AddRow(lFile, "Relationships", "ACT, SUC, REL, LAG", "1000", "1010", "FS", 0.0)
+        SetSetting("P3BandGroupMethod", 2)
+        For lCode As Integer = 1 To 6
+            SetSetting("P3Code" & lCode & "Name", "")
+        Next
+        Dim lReader As MethodInfo = GetType(cDalreliaProject).Assembly.GetType("Dalrelia.moduleP3Excel").GetMethod("ReadExcelP3BandsTasksLinksDataSet", BindingFlags.NonPublic Or BindingFlags.Static)
+
+        For Each lProject As cDalreliaProject In {NewProject(), NewProject()}
+            Answering(Sub() lReader.Invoke(Nothing, New Object() {lProject, lFile, lProject.Bands, lProject.Tasks, lProject.Relationships, lProject.Properties, lProject.ChartRows}))
+            Dim lLink As cRelationship = lProject.Relationships.RelationsList.Single()
+            Assert.Same(TaskWithActivityID(lProject, "1000"), lProject.Tasks.Item(lLink.PredecessorID))
+            Assert.Same(TaskWithActivityID(lProject, "1010"), lProject.Tasks.Item(lLink.SuccessorID))
+        Next
+        Assert.DoesNotContain(mMessages, Function(m) m.Contains("Duplicate Activity ID"))
+    End Sub
+
+    ''' <summary>
     ''' The P3 imports group activities into bands by the code column AREA alone.
     ''' </summary>
     Private Sub GroupP3ByAreaCode()
