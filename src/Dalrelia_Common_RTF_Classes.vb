@@ -503,6 +503,8 @@ Public Class cRichTextLine
         lFont = lRtfBlock.Format.TextFont
         If lFont Is Nothing Then
             Debug.Print("cRichTextLine:Draw Error - Invalid Font")
+            ' A block without a font is drawn in the line's font, here the previous line's.
+            lFont = mLargestFont
         Else
             lCellAscentDesignUnits = lFont.FontFamily.GetCellAscent(lFont.Style)
             lCellEMHeightDesignUnits = lFont.FontFamily.GetEmHeight(lFont.Style)

@@ -397,4 +397,48 @@ Public Class ChartTests
 
 #End Region
 
+#Region " Rich note lines "
+
+    ''' <summary>
+    ''' A rich note line of one block whose font could not be made (its family lacks the style
+    ''' asked for) is drawn in the previous line's font.
+    ''' </summary>
+    <Fact>
+    Public Sub AOneBlockRichNoteLineWhoseFontCouldNotBeMadeIsDrawnInThePreviousLinesFont()
+        Dim lFirst As New cRichTextLine
+        lFirst.AddBlock(RichBlock("Pour", True))
+        Dim lSecond As New cRichTextLine
+        lSecond.AddBlock(RichBlock("slab", False))
+
+        Using lBitmap As New Bitmap(300, 80), lG As Graphics = Graphics.FromImage(lBitmap)
+            lG.Clear(Color.White)
+            Dim lArea As New Rectangle(0, 0, 300, 80)
+            lFirst.Draw(lG, 0, 0, lArea, Nothing)
+            lSecond.Draw(lG, 0, 40, lArea, lFirst)
+
+            Assert.True(HasInk(lBitmap, New Rectangle(0, 40, 300, 40)))
+        End Using
+    End Sub
+
+    Private Shared Function RichBlock(ByVal pText As String, ByVal pFontMade As Boolean) As DalreliaRTF.rtfBlock
+        Dim lBlock As New DalreliaRTF.rtfBlock
+        lBlock.Text = pText
+        lBlock.Format = New cRichTextFormat(0, "DejaVu Sans", 12)
+        ' As when the font cannot be made: the format keeps no font.
+        If Not pFontMade Then GetType(cRichTextFormat).GetField("mTextFont", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(lBlock.Format, Nothing)
+        lBlock.RtfColor = New cRichTextColor(0, 0, 0)
+        Return lBlock
+    End Function
+
+    Private Shared Function HasInk(ByVal pBitmap As Bitmap, ByVal pArea As Rectangle) As Boolean
+        For lX As Integer = pArea.Left To pArea.Right - 1
+            For lY As Integer = pArea.Top To pArea.Bottom - 1
+                If pBitmap.GetPixel(lX, lY).GetBrightness() < 0.5F Then Return True
+            Next
+        Next
+        Return False
+    End Function
+
+#End Region
+
 End Class
