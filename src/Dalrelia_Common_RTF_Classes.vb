@@ -603,6 +603,9 @@ Public Class cRichTextLine
             lFont = lBlock.Format.TextFont
             If lFont Is Nothing Then
                 Debug.Print("cRichTextLine:Draw Error - Invalid Font")
+                ' A block without a font is drawn in the line's largest font, on the line's ascent.
+                lFont = mLargestFont
+                lBlockAscentCorrectionFactorPixels = 0
             Else
                 lCellAscentDesignUnits = lFont.FontFamily.GetCellAscent(lFont.Style)
                 lCellEMHeightDesignUnits = lFont.FontFamily.GetEmHeight(lFont.Style)

@@ -420,6 +420,25 @@ Public Class ChartTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' A rich note block whose font could not be made is drawn after the blocks before it in the
+    ''' largest font of its line.
+    ''' </summary>
+    <Fact>
+    Public Sub ARichNoteBlockWhoseFontCouldNotBeMadeIsDrawnInTheLinesLargestFont()
+        Dim lLine As New cRichTextLine
+        lLine.AddBlock(RichBlock("then", True))
+        lLine.AddBlock(RichBlock("cure", False))
+
+        Using lBitmap As New Bitmap(300, 40), lG As Graphics = Graphics.FromImage(lBitmap)
+            lG.Clear(Color.White)
+            lLine.Draw(lG, 0, 0, New Rectangle(0, 0, 300, 40), Nothing)
+
+            Dim lThen As Integer = CInt(lG.MeasureString("then", CType(lLine.RtfBlocks.Peek, DalreliaRTF.rtfBlock).Format.TextFont).Width)
+            Assert.True(HasInk(lBitmap, New Rectangle(lThen + 2, 0, 300 - lThen - 2, 40)))
+        End Using
+    End Sub
+
     Private Shared Function RichBlock(ByVal pText As String, ByVal pFontMade As Boolean) As DalreliaRTF.rtfBlock
         Dim lBlock As New DalreliaRTF.rtfBlock
         lBlock.Text = pText
