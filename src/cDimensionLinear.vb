@@ -16,8 +16,8 @@ Public Class cDimensionLinear
     Private mDimensionType As DalreliaGeneral.eDimension
     Private mPixelsPerInch As Integer
     ''' <summary>
-    ''' All pixel conversions read this shared value, not mPixelsPerInch, so it must be non-zero
-    ''' before pixel units are used.
+    ''' Not read by the conversions: each instance converts pixels at mPixelsPerInch, the pixels
+    ''' per inch given to its constructor.
     ''' </summary>
     <NonSerializedAttribute()> Public Shared sPixelsPerInch As Integer
 
@@ -51,7 +51,7 @@ Public Class cDimensionLinear
                     ' 25.4 mm per inch: 50.8 mm stores 2.0 inches.
                     mDimensionDoubleInches = Value / 25.4
                 Case DalreliaGeneral.eUnitsLinear.Pixels
-                    mDimensionDoubleInches = Value / sPixelsPerInch
+                    mDimensionDoubleInches = Value / mPixelsPerInch
             End Select
             mDimensionSingleInches = CType(mDimensionDoubleInches, Single)
             ' Conversion rounds to nearest, halves to even: 2.5 stores 2, 2.6 stores 3.
@@ -88,7 +88,7 @@ Public Class cDimensionLinear
                 Case DalreliaGeneral.eUnitsLinear.Millimeters
                     mDimensionSingleInches = Value / 25.4F
                 Case DalreliaGeneral.eUnitsLinear.Pixels
-                    mDimensionSingleInches = Value / sPixelsPerInch
+                    mDimensionSingleInches = Value / mPixelsPerInch
             End Select
 
             mDimensionDoubleInches = mDimensionSingleInches
@@ -107,7 +107,7 @@ Public Class cDimensionLinear
                     ' 4.
                     mDimensionIntegerInches = Value / 25.4F
                 Case DalreliaGeneral.eUnitsLinear.Pixels
-                    mDimensionIntegerInches = Value / CSng(sPixelsPerInch)
+                    mDimensionIntegerInches = Value / CSng(mPixelsPerInch)
             End Select
             mDimensionDoubleInches = mDimensionIntegerInches
             mDimensionSingleInches = mDimensionIntegerInches
@@ -136,7 +136,7 @@ Public Class cDimensionLinear
                 Case DalreliaGeneral.eUnitsLinear.Millimeters
                     Return aValue * 25.4
                 Case DalreliaGeneral.eUnitsLinear.Pixels
-                    Return aValue * sPixelsPerInch
+                    Return aValue * mPixelsPerInch
             End Select
         End Get
     End Property
@@ -158,7 +158,7 @@ Public Class cDimensionLinear
                 Case DalreliaGeneral.eUnitsLinear.Millimeters
                     Return aValue * 25.4F
                 Case DalreliaGeneral.eUnitsLinear.Pixels
-                    Return aValue * sPixelsPerInch
+                    Return aValue * mPixelsPerInch
             End Select
         End Get
     End Property
@@ -183,7 +183,7 @@ Public Class cDimensionLinear
                 Case DalreliaGeneral.eUnitsLinear.Millimeters
                     Return aValue * 25.4F
                 Case DalreliaGeneral.eUnitsLinear.Pixels
-                    Return aValue * sPixelsPerInch
+                    Return aValue * mPixelsPerInch
             End Select
         End Get
     End Property

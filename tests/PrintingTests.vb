@@ -588,4 +588,20 @@ Public Class PrintingTests
         Assert.Equal(CStr(lDay.DayOfProject), CType(lDialog.Controls.Find("txtStartDay", True)(0), TextBox).Text)
     End Sub
 
+    ''' <summary>
+    ''' A length given in pixels is kept in inches at the pixels per inch it was made with: 96 per
+    ''' inch unless another is given.
+    ''' </summary>
+    <Fact>
+    Public Sub ALengthInPixelsIsConvertedAtThePixelsPerInchItWasMadeWith()
+        Dim lScreen As New cDimensionLinear(192.0, DalreliaGeneral.eUnitsLinear.pixels)
+        Assert.Equal(2.0, lScreen(DalreliaGeneral.eUnitsLinear.inches))
+        Assert.Equal(192.0, lScreen(DalreliaGeneral.eUnitsLinear.pixels))
+
+        Dim lPage As New cDimensionLinear(300.0F, DalreliaGeneral.eUnitsLinear.pixels, 150)
+        Assert.Equal(2.0F, lPage.ValueSingle(DalreliaGeneral.eUnitsLinear.inches))
+        Assert.Equal(50.8F, lPage.ValueSingle(DalreliaGeneral.eUnitsLinear.mm), 4)
+        Assert.Equal(300, lPage.ValueInteger(DalreliaGeneral.eUnitsLinear.pixels))
+    End Sub
+
 End Class
