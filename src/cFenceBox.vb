@@ -74,8 +74,7 @@ Public Class cFenceBox
         End Get
     End Property
     ''' <summary>
-    ''' Bottom is read from the stored rectangle. While Height is negative it is smaller than Top,
-    ''' until a Contains call normalizes the box.
+    ''' Bottom is read from the stored rectangle. While Height is negative it is smaller than Top.
     ''' </summary>
     Public ReadOnly Property Bottom() As Integer
         Get
@@ -95,27 +94,28 @@ Public Class cFenceBox
             Return False
         End If
 
-        ' Normalizes the stored box in place, so after a call FenceBox, X, Y, Width and Height
-        ' return the flipped values. For example, X = 100 and Width = -40 become X = 60 and Width
+        ' Normalizes a copy, so the stored box keeps its signed size and the corner the next
+        ' Update grows it from. For example, X = 100 and Width = -40 test as X = 60 and Width
         ' = 40. Rectangle.Contains treats a negative size as containing nothing.
-        If mFenceBox.Width < 0 Then
-            mFenceBox.X += mFenceBox.Width
-            mFenceBox.Width = -mFenceBox.Width
+        Dim lBox As Rectangle = mFenceBox
+        If lBox.Width < 0 Then
+            lBox.X += lBox.Width
+            lBox.Width = -lBox.Width
         End If
 
-        If mFenceBox.Height < 0 Then
-            mFenceBox.Y += mFenceBox.Height
-            mFenceBox.Height = -mFenceBox.Height
+        If lBox.Height < 0 Then
+            lBox.Y += lBox.Height
+            lBox.Height = -lBox.Height
         End If
 
         ' The right and bottom edges are outside the box: X = 60 and Width = 40 hit-test pX from
         ' 60 to 99.
-        Return mFenceBox.Contains(pX, pY)
+        Return lBox.Contains(pX, pY)
 
     End Function
 
     ''' <summary>
-    ''' Same rules as the integer overload, including the in-place normalization.
+    ''' Same rules as the integer overload, including the normalized copy.
     ''' </summary>
     Overloads Function Contains(ByVal pPt As Point) As Boolean
 
@@ -127,17 +127,18 @@ Public Class cFenceBox
             Return False
         End If
 
-        If mFenceBox.Width < 0 Then
-            mFenceBox.X += mFenceBox.Width
-            mFenceBox.Width = -mFenceBox.Width
+        Dim lBox As Rectangle = mFenceBox
+        If lBox.Width < 0 Then
+            lBox.X += lBox.Width
+            lBox.Width = -lBox.Width
         End If
 
-        If mFenceBox.Height < 0 Then
-            mFenceBox.Y += mFenceBox.Height
-            mFenceBox.Height = -mFenceBox.Height
+        If lBox.Height < 0 Then
+            lBox.Y += lBox.Height
+            lBox.Height = -lBox.Height
         End If
 
-        Return mFenceBox.Contains(pPt)
+        Return lBox.Contains(pPt)
 
     End Function
 
@@ -190,7 +191,7 @@ Public Class cFenceBox
 
     ''' <summary>
     ''' Draws nothing for a zero width or height. A negative size is flipped into a local copy, so
-    ''' unlike Contains, the stored box keeps its signed size.
+    ''' the stored box keeps its signed size.
     ''' </summary>
     Public Sub Draw(ByVal pG As Graphics, ByVal pPen As Pen)
 

@@ -460,4 +460,33 @@ Public Class ChartTests
 
 #End Region
 
+#Region " Fence "
+
+    ''' <summary>
+    ''' A fence drawn up and to the left stays anchored where the drag started when it is hit-tested
+    ''' during the drag, so the next mouse move still spans it from the start to the mouse.
+    ''' </summary>
+    <Fact>
+    Public Sub AFenceHitTestedDuringAnUpLeftDragStaysAnchoredWhereTheDragStarted()
+        Dim lRow As cChartRow = mTaskA.ChartRow
+        Dim lStart As Point = PixelAt(#3/20/2026#, RowBelow(lRow, 8))
+        Dim lMiddle As Point = PixelAt(#3/16/2026#, RowBelow(lRow, 5))
+        Dim lEnd As Point = PixelAt(#3/12/2026#, RowBelow(lRow, 3))
+        Dim lZoom As Single = mChart.ZoomScale
+        mChart.tsbFence.PerformClick()
+
+        Mouse("OnMouseDown", MouseButtons.Left, lStart)
+        Mouse("OnMouseMove", MouseButtons.Left, lMiddle)
+        Dim lFence As cFenceBox = CType(GetType(frmChart).GetField("mFenceBox", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(mChart), cFenceBox)
+        Assert.True(lFence.Contains(CInt((lStart.X + lMiddle.X) / 2 / lZoom), CInt((lStart.Y + lMiddle.Y) / 2 / lZoom)))
+        Mouse("OnMouseMove", MouseButtons.Left, lEnd)
+        Mouse("OnMouseUp", MouseButtons.Left, lEnd)
+
+        Dim lStartX As Integer = CInt(lStart.X / lZoom)
+        Dim lStartY As Integer = CInt(lStart.Y / lZoom)
+        Assert.Equal(New Rectangle(lStartX, lStartY, CInt(lEnd.X / lZoom) - lStartX, CInt(lEnd.Y / lZoom) - lStartY), lFence.FenceBox)
+    End Sub
+
+#End Region
+
 End Class
