@@ -522,13 +522,11 @@ Public Class cPropertiesTextBox
             mDisplayBorderLine = Value
         End Set
     End Property
-    Public Property BorderLineWidthInches() As Integer
+    Public Property BorderLineWidthInches() As Single
         Get
             Return mBorderLineStyle.LineWidthInches
         End Get
-        Set(ByVal Value As Integer)
-            ' The width is stored in inches but passes through an Integer here, so fractional
-            ' widths such as 0.01 read back as 0.
+        Set(ByVal Value As Single)
             mBorderLineStyle.SetLineWidthInches(Value, sPixelsXPerInch)
         End Set
     End Property

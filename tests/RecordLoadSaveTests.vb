@@ -484,4 +484,20 @@ Public Class RecordLoadSaveTests
         Assert.NotNull(lLoaded.ImageBorderLineStyle)
     End Sub
 
+    ''' <summary>
+    ''' A note border width set in inches through the note properties keeps its fraction of an
+    ''' inch, and the record saves and loads it as set.
+    ''' </summary>
+    <Fact>
+    Public Sub NoteBorderWidthSetInInchesIsSavedAndLoadedAsSet()
+        Dim lProject As cDalreliaProject = NewProject()
+        Dim lStyle As cPropertiesTextBox = lProject.Properties.NotesDefaultChart
+        lStyle.BorderLineWidthInches = 0.02F
+        Assert.Equal(0.02F, lStyle.BorderLineWidthInches)
+
+        Dim lLoadedStyle As New cPropertiesTextBox()
+        LoadAllOf(SaveToBytes(AddressOf lStyle.Save), Function(r) lLoadedStyle.Load(lProject, r))
+        Assert.Equal(0.02F, lLoadedStyle.BorderLineStyle.LineWidthInches)
+    End Sub
+
 End Class
