@@ -4107,7 +4107,7 @@ Imports System.Runtime.Serialization
             mID = .ID
 
             'Now assigns all properties of the band including the property set
-            mProperties = pMasterProject.PropertiesCollection.ItemGUIDof(.gID)
+            mProperties = pMasterProject.PropertiesCollection.ItemGUIDof(.Properties.gID)
 
             ' Falls back to the first property set when no set matches.
             If mProperties Is Nothing Then
@@ -5491,7 +5491,7 @@ Imports System.Runtime.Serialization
 
             If mProperties.globalID <> pCheckInBand.Properties.globalID Then
 
-                mProperties = pMasterProject.PropertiesCollection.ItemGUIDof(pCheckInBand.gID)
+                mProperties = pMasterProject.PropertiesCollection.ItemGUIDof(pCheckInBand.Properties.gID)
                 If mProperties Is Nothing = True Then
                     'If somehow the property set somehow got deleted then assign the default property set
                     mProperties = pMasterProject.PropertiesCollection.FirstPropertySet

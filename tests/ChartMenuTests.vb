@@ -917,6 +917,44 @@ Public Class ChartMenuTests
     End Sub
 
     ''' <summary>
+    ''' The checked-out band given another class, and a band made with that class in the
+    ''' checked-out copy, keep that class in the saved file after Checkin Band.
+    ''' </summary>
+    <Fact>
+    Public Sub CheckInSavesTheClassGivenToTheCheckedOutBandAndToABandMadeThere()
+        Dim lLastFileName As String = Dalrelia.My.MySettingsProperty.Settings.DalreLiaProjectLastFileName
+        Dim lFile As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".cdb")
+        sDalreliaUser = New cUserForProject(eUserRoles.EditAll)
+        Try
+            Dim lSiteClass As cProperties = mProject.Properties.Clone(mProject)
+            lSiteClass.Name = "Site Work"
+            mProject.PropertiesCollection.Add(lSiteClass)
+            mProject.sProjectRequireCheckoutCheckin = True
+            mProject.mOpenedFileName = lFile
+            MainModule.ofMain.SaveProject(mProject)
+            RightClick(PixelAt(#3/10/2026#, mBand.ChartRow))
+            ClickAnswering(mChart.cmuBandCheckout, "OK")
+
+            Dim lCheckedOut As cDalreliaProject = mChart.Project
+            lCheckedOut.Bands.Item(mBand.globalID).Properties = lCheckedOut.PropertiesCollection.ItemNameof("Site Work")
+            mChart.CreateBandOnRow(5)
+            Dim lMade As cBand = lCheckedOut.Bands.BandList.Single(Function(b) b.globalID <> mBand.globalID)
+            lMade.Properties = lCheckedOut.PropertiesCollection.ItemNameof("Site Work")
+            ClickAnswering(mChart.cmuBandCheckin, "OK")
+
+            Dim lSaved As New cDalreliaProject
+            Assert.True(lSaved.LoadProject(lFile, lSaved))
+            Assert.Equal("Site Work", lSaved.Bands.Item(mBand.globalID).Properties.Name)
+            Assert.Equal("Site Work", lSaved.Bands.Item(lMade.globalID).Properties.Name)
+            Assert.Empty(mMessages)
+        Finally
+            sDalreliaUser = Nothing
+            Dalrelia.My.MySettingsProperty.Settings.DalreLiaProjectLastFileName = lLastFileName
+            File.Delete(lFile)
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' The active band list takes every band, also two whose name and number run together into
     ''' the same text ("D1" numbered 1 and "D" numbered 11).
     ''' </summary>
