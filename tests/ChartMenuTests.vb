@@ -882,11 +882,11 @@ Public Class ChartMenuTests
     End Sub
 
     ''' <summary>
-    ''' An activity given another class in the checked-out band keeps that class in the saved file
-    ''' after Checkin Band.
+    ''' An activity and the band given another class in the checked-out band, and a band made with
+    ''' that class in the checked-out copy, keep that class in the saved file after Checkin Band.
     ''' </summary>
     <Fact>
-    Public Sub CheckInSavesTheClassGivenToAnActivityOfTheCheckedOutBand()
+    Public Sub CheckInSavesTheClassesGivenInTheCheckedOutBand()
         Dim lLastFileName As String = Dalrelia.My.MySettingsProperty.Settings.DalreLiaProjectLastFileName
         Dim lFile As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".cdb")
         sDalreliaUser = New cUserForProject(eUserRoles.EditAll)
@@ -902,40 +902,6 @@ Public Class ChartMenuTests
 
             Dim lCheckedOut As cDalreliaProject = mChart.Project
             lCheckedOut.Tasks.ItemGUID(mTaskA.globalID).Properties = lCheckedOut.PropertiesCollection.ItemNameof("Site Work")
-            ClickAnswering(mChart.cmuBandCheckin, "OK")
-
-            Dim lSaved As New cDalreliaProject
-            Assert.True(lSaved.LoadProject(lFile, lSaved))
-            Assert.Equal("Site Work", lSaved.Tasks.ItemGUID(mTaskA.globalID).Properties.Name)
-            Assert.Equal(mProject.Properties.Name, lSaved.Tasks.ItemGUID(mTaskB.globalID).Properties.Name)
-            Assert.Empty(mMessages)
-        Finally
-            sDalreliaUser = Nothing
-            Dalrelia.My.MySettingsProperty.Settings.DalreLiaProjectLastFileName = lLastFileName
-            File.Delete(lFile)
-        End Try
-    End Sub
-
-    ''' <summary>
-    ''' The checked-out band given another class, and a band made with that class in the
-    ''' checked-out copy, keep that class in the saved file after Checkin Band.
-    ''' </summary>
-    <Fact>
-    Public Sub CheckInSavesTheClassGivenToTheCheckedOutBandAndToABandMadeThere()
-        Dim lLastFileName As String = Dalrelia.My.MySettingsProperty.Settings.DalreLiaProjectLastFileName
-        Dim lFile As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".cdb")
-        sDalreliaUser = New cUserForProject(eUserRoles.EditAll)
-        Try
-            Dim lSiteClass As cProperties = mProject.Properties.Clone(mProject)
-            lSiteClass.Name = "Site Work"
-            mProject.PropertiesCollection.Add(lSiteClass)
-            mProject.sProjectRequireCheckoutCheckin = True
-            mProject.mOpenedFileName = lFile
-            MainModule.ofMain.SaveProject(mProject)
-            RightClick(PixelAt(#3/10/2026#, mBand.ChartRow))
-            ClickAnswering(mChart.cmuBandCheckout, "OK")
-
-            Dim lCheckedOut As cDalreliaProject = mChart.Project
             lCheckedOut.Bands.Item(mBand.globalID).Properties = lCheckedOut.PropertiesCollection.ItemNameof("Site Work")
             mChart.CreateBandOnRow(5)
             Dim lMade As cBand = lCheckedOut.Bands.BandList.Single(Function(b) b.globalID <> mBand.globalID)
@@ -944,6 +910,8 @@ Public Class ChartMenuTests
 
             Dim lSaved As New cDalreliaProject
             Assert.True(lSaved.LoadProject(lFile, lSaved))
+            Assert.Equal("Site Work", lSaved.Tasks.ItemGUID(mTaskA.globalID).Properties.Name)
+            Assert.Equal(mProject.Properties.Name, lSaved.Tasks.ItemGUID(mTaskB.globalID).Properties.Name)
             Assert.Equal("Site Work", lSaved.Bands.Item(mBand.globalID).Properties.Name)
             Assert.Equal("Site Work", lSaved.Bands.Item(lMade.globalID).Properties.Name)
             Assert.Empty(mMessages)
