@@ -324,6 +324,29 @@ Public Class ChartMenuTests
         Assert.Equal("c", lNote.Text)
     End Sub
 
+    ''' <summary>
+    ''' Add Marker Line Note on a marker line below the last row says a note needs a row and adds
+    ''' none.
+    ''' </summary>
+    <Fact>
+    Public Sub AMarkerLineNoteIsNotAddedBelowTheLastRow()
+        RightClick(PixelAt(#3/18/2026#, mBand.ChartRow))
+        mChart.cmuChartCreateMarkerLine.PerformClick()
+        Dim lLine As cMarkerLine = mProject.MarkerLines.MarkerLineList.Single()
+        mProject.mChartStartRow = mProject.ChartRows.LastRow
+        mChart.RedrawChart()
+        Application.DoEvents()
+        Dim lNotes As Integer = mProject.ChartTextBoxes.Count
+
+        Dim lLineX As Single = lLine.LineDay.XStartPixels - mProject.mChartStartDay.XStartPixels
+        RightClick(New Point(CInt(lLineX * mChart.ZoomScale), mPicture.Height - 10))
+        Assert.Same(lLine, mChart.SelectedMarkerLine)
+        ClickAnswering(mChart.cmuAddMarkerLineNote, "OK")
+
+        Assert.Contains("valid row", mMessages.Single())
+        Assert.Equal(lNotes, mProject.ChartTextBoxes.Count)
+    End Sub
+
 #End Region
 
 #Region " Delete "
@@ -661,6 +684,46 @@ Public Class ChartMenuTests
         Assert.Equal(#3/11/2026#, mTaskA.Start.Date)
     End Sub
 
+    ''' <summary>
+    ''' A locked milestone shows the lock mark on the milestone, and nowhere else on the chart.
+    ''' </summary>
+    <Fact>
+    Public Sub ALockedMilestoneShowsItsLockMarkOnTheMilestone()
+        Dim lMilestone As New cTask(mProject, mProject.DefaultTaskProperties, 0, "M", #3/18/2026#, #3/18/2026#, True)
+        mProject.Tasks.Add(lMilestone, False)
+        mBand.AddTaskToBandAndRow(lMilestone, mProject.ChartRows, True, 0, False)
+        Dim lOpen As Bitmap = ChartImage()
+        lMilestone.Frozen = True
+        Dim lLocked As Bitmap = ChartImage()
+
+        Dim lMark As Rectangle = lMilestone.TaskSelectionRectangle
+        lMark.Inflate(lMark.Width, lMark.Height)
+        lMark = New Rectangle(CInt(lMark.X * mChart.ZoomScale), CInt(lMark.Y * mChart.ZoomScale), CInt(lMark.Width * mChart.ZoomScale), CInt(lMark.Height * mChart.ZoomScale))
+        Dim lOnMilestone As Integer = 0
+        Dim lElsewhere As Integer = 0
+        For lX As Integer = 0 To lOpen.Width - 1
+            For lY As Integer = 0 To lOpen.Height - 1
+                If lOpen.GetPixel(lX, lY) <> lLocked.GetPixel(lX, lY) Then
+                    If lMark.Contains(lX, lY) Then lOnMilestone += 1 Else lElsewhere += 1
+                End If
+            Next
+        Next
+        Assert.True(lOnMilestone > 0)
+        Assert.Equal(0, lElsewhere)
+    End Sub
+
+    ''' <summary>
+    ''' The chart as its paint draws it.
+    ''' </summary>
+    Private Function ChartImage() As Bitmap
+        Dim lImage As New Bitmap(mPicture.Width, mPicture.Height)
+        Using lGraphics As Graphics = Graphics.FromImage(lImage)
+            Dim lMethod As MethodInfo = GetType(Control).GetMethod("OnPaint", BindingFlags.NonPublic Or BindingFlags.Instance)
+            lMethod.Invoke(mPicture, New Object() {New PaintEventArgs(lGraphics, mPicture.ClientRectangle)})
+        End Using
+        Return lImage
+    End Function
+
 #End Region
 
 #Region " Integrity "
@@ -810,6 +873,47 @@ Public Class ChartMenuTests
             Assert.True(lSaved.LoadProject(lFile, lSaved))
             Assert.Equal("Renamed", lSaved.Bands.FirstBand.Name)
             Assert.False(lSaved.Bands.FirstBand.CheckedOut)
+            Assert.Empty(mMessages)
+        Finally
+            sDalreliaUser = Nothing
+            Dalrelia.My.MySettingsProperty.Settings.DalreLiaProjectLastFileName = lLastFileName
+            File.Delete(lFile)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' An activity and the band given another class in the checked-out band, and a band made with
+    ''' that class in the checked-out copy, keep that class in the saved file after Checkin Band.
+    ''' </summary>
+    <Fact>
+    Public Sub CheckInSavesTheClassesGivenInTheCheckedOutBand()
+        Dim lLastFileName As String = Dalrelia.My.MySettingsProperty.Settings.DalreLiaProjectLastFileName
+        Dim lFile As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".cdb")
+        sDalreliaUser = New cUserForProject(eUserRoles.EditAll)
+        Try
+            Dim lSiteClass As cProperties = mProject.Properties.Clone(mProject)
+            lSiteClass.Name = "Site Work"
+            mProject.PropertiesCollection.Add(lSiteClass)
+            mProject.sProjectRequireCheckoutCheckin = True
+            mProject.mOpenedFileName = lFile
+            MainModule.ofMain.SaveProject(mProject)
+            RightClick(PixelAt(#3/10/2026#, mBand.ChartRow))
+            ClickAnswering(mChart.cmuBandCheckout, "OK")
+
+            Dim lCheckedOut As cDalreliaProject = mChart.Project
+            lCheckedOut.Tasks.ItemGUID(mTaskA.globalID).Properties = lCheckedOut.PropertiesCollection.ItemNameof("Site Work")
+            lCheckedOut.Bands.Item(mBand.globalID).Properties = lCheckedOut.PropertiesCollection.ItemNameof("Site Work")
+            mChart.CreateBandOnRow(5)
+            Dim lMade As cBand = lCheckedOut.Bands.BandList.Single(Function(b) b.globalID <> mBand.globalID)
+            lMade.Properties = lCheckedOut.PropertiesCollection.ItemNameof("Site Work")
+            ClickAnswering(mChart.cmuBandCheckin, "OK")
+
+            Dim lSaved As New cDalreliaProject
+            Assert.True(lSaved.LoadProject(lFile, lSaved))
+            Assert.Equal("Site Work", lSaved.Tasks.ItemGUID(mTaskA.globalID).Properties.Name)
+            Assert.Equal(mProject.Properties.Name, lSaved.Tasks.ItemGUID(mTaskB.globalID).Properties.Name)
+            Assert.Equal("Site Work", lSaved.Bands.Item(mBand.globalID).Properties.Name)
+            Assert.Equal("Site Work", lSaved.Bands.Item(lMade.globalID).Properties.Name)
             Assert.Empty(mMessages)
         Finally
             sDalreliaUser = Nothing

@@ -397,4 +397,96 @@ Public Class ChartTests
 
 #End Region
 
+#Region " Rich note lines "
+
+    ''' <summary>
+    ''' A rich note line of one block whose font could not be made (its family lacks the style
+    ''' asked for) is drawn in the previous line's font.
+    ''' </summary>
+    <Fact>
+    Public Sub AOneBlockRichNoteLineWhoseFontCouldNotBeMadeIsDrawnInThePreviousLinesFont()
+        Dim lFirst As New cRichTextLine
+        lFirst.AddBlock(RichBlock("Pour", True))
+        Dim lSecond As New cRichTextLine
+        lSecond.AddBlock(RichBlock("slab", False))
+
+        Using lBitmap As New Bitmap(300, 80), lG As Graphics = Graphics.FromImage(lBitmap)
+            lG.Clear(Color.White)
+            Dim lArea As New Rectangle(0, 0, 300, 80)
+            lFirst.Draw(lG, 0, 0, lArea, Nothing)
+            lSecond.Draw(lG, 0, 40, lArea, lFirst)
+
+            Assert.True(HasInk(lBitmap, New Rectangle(0, 40, 300, 40)))
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' A rich note block whose font could not be made is drawn after the blocks before it in the
+    ''' largest font of its line.
+    ''' </summary>
+    <Fact>
+    Public Sub ARichNoteBlockWhoseFontCouldNotBeMadeIsDrawnInTheLinesLargestFont()
+        Dim lLine As New cRichTextLine
+        lLine.AddBlock(RichBlock("then", True))
+        lLine.AddBlock(RichBlock("cure", False))
+
+        Using lBitmap As New Bitmap(300, 40), lG As Graphics = Graphics.FromImage(lBitmap)
+            lG.Clear(Color.White)
+            lLine.Draw(lG, 0, 0, New Rectangle(0, 0, 300, 40), Nothing)
+
+            Dim lThen As Integer = CInt(lG.MeasureString("then", CType(lLine.RtfBlocks.Peek, DalreliaRTF.rtfBlock).Format.TextFont).Width)
+            Assert.True(HasInk(lBitmap, New Rectangle(lThen + 2, 0, 300 - lThen - 2, 40)))
+        End Using
+    End Sub
+
+    Private Shared Function RichBlock(ByVal pText As String, ByVal pFontMade As Boolean) As DalreliaRTF.rtfBlock
+        Dim lBlock As New DalreliaRTF.rtfBlock
+        lBlock.Text = pText
+        lBlock.Format = New cRichTextFormat(0, "DejaVu Sans", 12)
+        ' As when the font cannot be made: the format keeps no font.
+        If Not pFontMade Then GetType(cRichTextFormat).GetField("mTextFont", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(lBlock.Format, Nothing)
+        lBlock.RtfColor = New cRichTextColor(0, 0, 0)
+        Return lBlock
+    End Function
+
+    Private Shared Function HasInk(ByVal pBitmap As Bitmap, ByVal pArea As Rectangle) As Boolean
+        For lX As Integer = pArea.Left To pArea.Right - 1
+            For lY As Integer = pArea.Top To pArea.Bottom - 1
+                If pBitmap.GetPixel(lX, lY).GetBrightness() < 0.5F Then Return True
+            Next
+        Next
+        Return False
+    End Function
+
+#End Region
+
+#Region " Fence "
+
+    ''' <summary>
+    ''' A fence drawn up and to the left stays anchored where the drag started when it is hit-tested
+    ''' during the drag, so the next mouse move still spans it from the start to the mouse.
+    ''' </summary>
+    <Fact>
+    Public Sub AFenceHitTestedDuringAnUpLeftDragStaysAnchoredWhereTheDragStarted()
+        Dim lRow As cChartRow = mTaskA.ChartRow
+        Dim lStart As Point = PixelAt(#3/20/2026#, RowBelow(lRow, 8))
+        Dim lMiddle As Point = PixelAt(#3/16/2026#, RowBelow(lRow, 5))
+        Dim lEnd As Point = PixelAt(#3/12/2026#, RowBelow(lRow, 3))
+        Dim lZoom As Single = mChart.ZoomScale
+        mChart.tsbFence.PerformClick()
+
+        Mouse("OnMouseDown", MouseButtons.Left, lStart)
+        Mouse("OnMouseMove", MouseButtons.Left, lMiddle)
+        Dim lFence As cFenceBox = CType(GetType(frmChart).GetField("mFenceBox", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(mChart), cFenceBox)
+        Assert.True(lFence.Contains(CInt((lStart.X + lMiddle.X) / 2 / lZoom), CInt((lStart.Y + lMiddle.Y) / 2 / lZoom)))
+        Mouse("OnMouseMove", MouseButtons.Left, lEnd)
+        Mouse("OnMouseUp", MouseButtons.Left, lEnd)
+
+        Dim lStartX As Integer = CInt(lStart.X / lZoom)
+        Dim lStartY As Integer = CInt(lStart.Y / lZoom)
+        Assert.Equal(New Rectangle(lStartX, lStartY, CInt(lEnd.X / lZoom) - lStartX, CInt(lEnd.Y / lZoom) - lStartY), lFence.FenceBox)
+    End Sub
+
+#End Region
+
 End Class

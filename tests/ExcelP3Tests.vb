@@ -235,6 +235,29 @@ Public Class ExcelP3Tests
         Assert.Same(lBricklayer, lAssignment.Resource)
     End Sub
 
+    ''' <summary>
+    ''' Assignment rows naming a resource the project does not have yet make one resource, in the
+    ''' project's resources and in the first category, that all those rows assign.
+    ''' </summary>
+    <Fact>
+    Public Sub AssignmentRowsNamingANewResourceMakeItOnce()
+        Dim lProject As cDalreliaProject = SampleProject(pWithLinks:=False)
+        Dim lFile As String = FileIn("Assignments.xlsx")
+        WriteResourceFormToExcel(lProject, lFile)
+        For Each lActivityID As String In {"A100", "A110", "A120"}
+            AddRow(lFile, "ActivityAssignments", "ActivityNumber, ResourceName, AssignedQuantity", CDbl(TaskWithActivityID(lProject, lActivityID).ID), "Scaffolder", 1.0)
+        Next
+
+        Answering(Sub() ReadExcelResourceDataSet(lProject, lFile))
+
+        Dim lScaffolder As cResource = lProject.Resources.ItemWithResourceName("Scaffolder")
+        Assert.NotNull(lScaffolder)
+        Assert.Equal(1, lProject.ResourceCategories.FirstCategory.Resources.ResourceList.Where(Function(r) r.Name = "Scaffolder").Count())
+        For Each lActivityID As String In {"A100", "A110", "A120"}
+            Assert.Same(lScaffolder, TaskWithActivityID(lProject, lActivityID).ResourceAssignments.ResourceAssignmentList.Single(Function(a) a.Resource.Name = "Scaffolder").Resource)
+        Next
+    End Sub
+
     <Fact>
     Public Sub PlannedValueFormFilledInAddsValuesAndAReimportUpdatesThemByInvoice()
         Dim lProject As cDalreliaProject = SampleProject(pWithLinks:=False)
@@ -326,6 +349,30 @@ Public Class ExcelP3Tests
         Assert.Equal(500.0F, TaskWithActivityID(lTarget, "A110").PlannedTaskValue)
     End Sub
 
+    ''' <summary>
+    ''' A resource counted in weeks exports its five-day assignment as one week of work days.
+    ''' </summary>
+    <Fact>
+    Public Sub P3DbfExportGivesAnAssignmentInWeeksItsWorkWeeks()
+        Dim lSource As cDalreliaProject = SampleProject()
+        lSource.Resources.ItemWithResourceName("CREW").QuantityUnits = "W"
+        ' The assignment counts its days, as the chart does after an edit.
+        lSource.Resources.UpdateAssignments()
+        For Each lName As String In New String() {"P3ExportDirectory", "P3ExportWbsMethod", "P3ExportWbsSeparator"}
+            SetSetting(lName, MySettingsProperty.Settings(lName))
+        Next
+        Dim lExport As New frmP3ExportFromDalreliaSettings(lSource)
+        lExport.Show()
+        lExport.txtExportDbfFileLocations.Text = mFolder
+        lExport.rbnNoWbsExported.Checked = True
+        Answering(Sub() lExport.btnExport.PerformClick())
+        lExport.Dispose()
+
+        Dim lP3Res As DataTable = Query("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & mFolder & ";Extended Properties=dBase III;", "SELECT * FROM P3RES.DBF")
+        Dim lCrew As DataRow = lP3Res.Rows.Cast(Of DataRow)().Single(Function(r) r("RES").ToString.Trim = "CREW")
+        Assert.Equal(1.0, CDbl(lCrew("BQ")))
+    End Sub
+
     <Fact>
     Public Sub P3ExcelImportGroupsActivitiesByWbsAndLinksThem()
         Dim lFile As String = FileIn("P3.xls")
@@ -393,6 +440,34 @@ Public Class ExcelP3Tests
             Assert.Equal("AREA-N", TaskWithActivityID(lProject, "1000").Band.Name)
             Assert.All(lProject.Tasks.TaskList, Sub(t) Assert.Contains(lProject.Bands.BandList, Function(b) b Is t.Band))
         Next
+    End Sub
+
+    ''' <summary>
+    ''' The bands, activities and links reader takes a second workbook into the next project
+    ''' without the activity IDs of the first: no duplicate is reported and the links join the
+    ''' next project's own activities.
+    ''' </summary>
+    <Fact>
+    Public Sub P3ExcelBandsActivitiesLinksReadTwiceLinksEachProjectsOwnActivities()
+        Dim lFile As String = FileIn("P3All.xls")
+        Execute(lFile, "CREATE TABLE Activities (ACT TEXT(10), TITLE TEXT(48), ES DATETIME, EF DATETIME, OD INTEGER, RD INTEGER, PCT REAL, WBS TEXT(48))")
+        Execute(lFile, "CREATE TABLE Relationships (ACT TEXT(10), SUC TEXT(10), REL TEXT(2), LAG INTEGER)")
+        AddRow(lFile, "Activities", "ACT, TITLE, ES, EF, OD, RD, PCT, WBS", "1000", "Survey", #3/9/2026#, #3/13/2026#, 5.0, 5.0, 0.0, "Civil")
+        AddRow(lFile, "Activities", "ACT, TITLE, ES, EF, OD, RD, PCT, WBS", "1010", "Trench", #3/16/2026#, #3/20/2026#, 5.0, 5.0, 0.0, "Civil")
+        AddRow(lFile, "Relationships", "ACT, SUC, REL, LAG", "1000", "1010", "FS", 0.0)
+        SetSetting("P3BandGroupMethod", 2)
+        For lCode As Integer = 1 To 6
+            SetSetting("P3Code" & lCode & "Name", "")
+        Next
+        Dim lReader As MethodInfo = GetType(cDalreliaProject).Assembly.GetType("Dalrelia.moduleP3Excel").GetMethod("ReadExcelP3BandsTasksLinksDataSet", BindingFlags.NonPublic Or BindingFlags.Static)
+
+        For Each lProject As cDalreliaProject In {NewProject(), NewProject()}
+            Answering(Sub() lReader.Invoke(Nothing, New Object() {lProject, lFile, lProject.Bands, lProject.Tasks, lProject.Relationships, lProject.Properties, lProject.ChartRows}))
+            Dim lLink As cRelationship = lProject.Relationships.RelationsList.Single()
+            Assert.Same(TaskWithActivityID(lProject, "1000"), lProject.Tasks.Item(lLink.PredecessorID))
+            Assert.Same(TaskWithActivityID(lProject, "1010"), lProject.Tasks.Item(lLink.SuccessorID))
+        Next
+        Assert.DoesNotContain(mMessages, Function(m) m.Contains("Duplicate Activity ID"))
     End Sub
 
     ''' <summary>

@@ -168,6 +168,55 @@ Public Class FormsJobsTests
         Assert.Equal(lStream.Length, lStream.Position)
     End Sub
 
+    ''' <summary>
+    ''' Search > Activities by Class: a click on a column heading sorts the class list by that column.
+    ''' </summary>
+    <Fact>
+    Public Sub AClickOnAColumnHeadingSortsTheClassListByThatColumn()
+        Dim lProject As cDalreliaProject = NewProject()
+        Dim lBeams As cProperties = lProject.Properties.Clone(lProject)
+        lBeams.Name = "Beams"
+        lProject.PropertiesCollection.Add(lBeams)
+
+        Dim lMainBefore As frmMain = MainModule.ofMain
+        If lMainBefore Is Nothing Then mForms.Add(New frmMain)
+
+        Dim lSearch As New frmSearchActivitiesByClass(lProject.Tasks, lProject.PropertiesCollection, New colTasks(lProject), lProject)
+        mForms.Add(lSearch)
+        lSearch.Show()
+        MainModule.ofMain = lMainBefore
+        Dim lClasses As ListView = lSearch.lvwClasses
+        Assert.Equal("Beams", lClasses.Items(1).SubItems(2).Text)
+
+        GetType(ListView).GetMethod("OnColumnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(lClasses, {New ColumnClickEventArgs(2)})
+        Assert.Equal({"Beams", lProject.Properties.Name}, lClasses.Items.Cast(Of ListViewItem)().Select(Function(i) i.SubItems(2).Text))
+    End Sub
+
+    ''' <summary>
+    ''' Edit Holidays: a click on the Name heading sorts the holiday list by name.
+    ''' </summary>
+    <Fact>
+    Public Sub AClickOnAColumnHeadingSortsTheHolidayListByThatColumn()
+        Dim lProject As cDalreliaProject = NewProject()
+        Dim lHolidays As New colHolidays
+        lHolidays.Add(New cHoliday(#1/1/2026#) With {.Name = "New Year"})
+        lHolidays.Add(New cHoliday(#5/25/2026#) With {.Name = "Memorial"})
+
+        Dim lMainBefore As frmMain = MainModule.ofMain
+        If lMainBefore Is Nothing Then
+            MainModule.ofMain = New frmMain
+            mForms.Add(MainModule.ofMain)
+        End If
+        Dim lForm As New frmHolidays(lProject, lHolidays)
+        mForms.Add(lForm)
+        lForm.Show()
+        MainModule.ofMain = lMainBefore
+        Dim lList As ListView = lForm.lvwHolidays
+
+        GetType(ListView).GetMethod("OnColumnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(lList, {New ColumnClickEventArgs(2)})
+        Assert.Equal({"Memorial", "New Year"}, lList.Items.Cast(Of ListViewItem)().Select(Function(i) i.SubItems(2).Text))
+    End Sub
+
 #End Region
 
 #Region " Users and restrictions "

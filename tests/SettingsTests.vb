@@ -84,4 +84,69 @@ Public Class SettingsTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' A login saved with the remember option logs the user in at the next start, and the file it
+    ''' is kept in does not hold the password as it was typed.
+    ''' </summary>
+    <Fact>
+    Public Sub ARememberedLoginLogsInAtTheNextStartAndItsFileDoesNotHoldThePassword()
+        Dim lUsersBefore As colUsersForProject = MainModule.sDalreliaUsers
+        Dim lUserBefore As cUserForProject = MainModule.sDalreliaUser
+        Dim lUser As New cUserForProject
+        lUser.Name = "Ann"
+        lUser.Password = "Secret42"
+        MainModule.sDalreliaUsers = New colUsersForProject
+        MainModule.sDalreliaUsers.Add(lUser)
+        Dim lLogin As UserLogin
+        lLogin.Name = "Ann"
+        lLogin.Password = "Secret42"
+        lLogin.RememberMe = True
+        Try
+            Dim lFile As String = SaveUserLogin(lLogin)
+            Assert.NotEqual("", lFile)
+            Assert.DoesNotContain("Secret42", File.ReadAllText(lFile))
+
+            MainModule.sDalreliaUser = Nothing
+            LoadUserLogin()
+            Assert.Same(lUser, MainModule.sDalreliaUser)
+            Assert.Equal("Secret42", MainModule.sDalreliaUserPassword)
+            Assert.True(MainModule.sDalreliaUserRememberMe)
+        Finally
+            DeleteUserLogin()
+            MainModule.sDalreliaUsers = lUsersBefore
+            MainModule.sDalreliaUser = lUserBefore
+            MainModule.sDalreliaUserName = ""
+            MainModule.sDalreliaUserPassword = ""
+            MainModule.sDalreliaUserRememberMe = False
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The toolbar layout kept in a settings file (Save Settings of the toolbars dialog) is read
+    ''' back by Load Settings. A settings file naming a type the layout never holds, here its list
+    ''' ordered by another comparer, is refused with the program's message and the layout is kept.
+    ''' </summary>
+    <Fact>
+    Public Sub AToolbarSettingsFileIsReadBackAndOneNamingAnotherTypeIsRefused()
+        Dim lFile As String = Path.Combine(Path.GetTempPath(), "ToolStripSettings-" & Guid.NewGuid().ToString("N") & ".inf")
+        Dim lSaved As New cPropertiesToolBars
+        lSaved.ToolBars.Add(New cToolBar("tsPrint", New Point(3, 0), False))
+        Try
+            lSaved.SaveProperties(lFile)
+            Dim lRead As New cPropertiesToolBars
+            lRead.RestoreProperties(lFile)
+            Assert.Equal(New Point(3, 0), lRead.ToolBars.ItemByName("tsPrint").Location)
+            Assert.False(lRead.ToolBars.ItemByName("tsPrint").IsVisible)
+
+            Dim lList As Reflection.FieldInfo = GetType(colToolBars).GetField("mToolBars", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            lList.SetValue(lSaved.ToolBars, New SortedList(Of String, cToolBar)(StringComparer.Ordinal))
+            lSaved.SaveProperties(lFile)
+            Dim lMessages As List(Of String) = AnsweringMessageBoxes(Sub() lRead.RestoreProperties(lFile))
+            Assert.StartsWith("Unable to Open Property File:", Assert.Single(lMessages))
+            Assert.NotNull(lRead.ToolBars.ItemByName("tsPrint"))
+        Finally
+            File.Delete(lFile)
+        End Try
+    End Sub
+
 End Class
