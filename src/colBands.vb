@@ -2128,26 +2128,28 @@
             Dim lOutline As cOutline = New cOutline
             lOutline.CreateOutlineFromNumberString = lLevel
             Dim loLevel As String() = lOutline.OutlineStringArray
-            lBand = mBands.Item(loLevel(0))
+            mBandsByOutline.TryGetValue(loLevel(0), lBand)
             If lBand Is Nothing Then
                 lBand = New cBand(mProject, mProperties)
                 Dim lBandLevel As String = lOutline.OutlineStringAtLevel(1)
                 lBand.Outline.CreateOutlineFromNumberString = lBandLevel
                 lBand.Name = "Band " & lBandLevel
                 Me.Add(lBand)
+                mBandsByOutline.Add(lBandLevel, lBand)
             End If
 
             Dim lSubBand As cBand
             Dim lSubBandLevel As String
             For llevelNbr = 2 To lOutline.Level
                 lSubBandLevel = lOutline.OutlineStringAtLevel(llevelNbr)
-                lSubBand = lBand.SubBands.BandsByOutline.Item(lSubBandLevel)
+                lBand.SubBands.BandsByOutline.TryGetValue(lSubBandLevel, lSubBand)
                 If lSubBand Is Nothing Then
                     lSubBand = New cBand(mProject, mProperties)
                     lSubBand.ParentBand = lBand
                     lBand.Outline.CreateOutlineFromNumberString = lSubBandLevel
                     lSubBand.Name = "Band " & lSubBandLevel
                     lBand.SubBandAdd(lSubBand)
+                    lBand.SubBands.BandsByOutline.Add(lSubBandLevel, lSubBand)
                 End If
                 lBand = lSubBand
             Next

@@ -276,6 +276,25 @@ Public Class ProjectFileTests
     End Sub
 
     ''' <summary>
+    ''' A band asked for by its outline number, as an outline import groups activities, is made
+    ''' once, under the band of the outline above it.
+    ''' </summary>
+    <Fact>
+    Public Sub ABandAskedForByOutlineIsMadeOnceUnderTheBandOfItsParentOutline()
+        Dim lProject As cDalreliaProject = MakeProject(pWithNotes:=False)
+
+        Dim lFirst As cBand = lProject.Bands.GetBandForOutlineLevel("4.1")
+        Dim lSecond As cBand = lProject.Bands.GetBandForOutlineLevel("4.2")
+
+        Assert.Same(lFirst, lProject.Bands.GetBandForOutlineLevel("4.1"))
+        Assert.Equal("Band 4.1", lFirst.Name)
+        Assert.Equal("Band 4", lFirst.ParentBand.Name)
+        Assert.Same(lFirst.ParentBand, lSecond.ParentBand)
+        Assert.Equal(2, lFirst.ParentBand.SubBands.Count)
+        Assert.Equal(3, lProject.Bands.Count)
+    End Sub
+
+    ''' <summary>
     ''' The user's default holidays, as the holiday list saves them to Holidays.chf, are read into a
     ''' calendar of the project.
     ''' </summary>
