@@ -2146,7 +2146,7 @@
                 If lSubBand Is Nothing Then
                     lSubBand = New cBand(mProject, mProperties)
                     lSubBand.ParentBand = lBand
-                    lBand.Outline.CreateOutlineFromNumberString = lSubBandLevel
+                    lSubBand.Outline.CreateOutlineFromNumberString = lSubBandLevel
                     lSubBand.Name = "Band " & lSubBandLevel
                     lBand.SubBandAdd(lSubBand)
                     lBand.SubBands.BandsByOutline.Add(lSubBandLevel, lSubBand)

@@ -277,7 +277,7 @@ Public Class ProjectFileTests
 
     ''' <summary>
     ''' A band asked for by its outline number, as an outline import groups activities, is made
-    ''' once, under the band of the outline above it.
+    ''' once, under the band of the outline above it, and each band keeps its own outline.
     ''' </summary>
     <Fact>
     Public Sub ABandAskedForByOutlineIsMadeOnceUnderTheBandOfItsParentOutline()
@@ -292,6 +292,9 @@ Public Class ProjectFileTests
         Assert.Same(lFirst.ParentBand, lSecond.ParentBand)
         Assert.Equal(2, lFirst.ParentBand.SubBands.Count)
         Assert.Equal(3, lProject.Bands.Count)
+        Assert.Equal("4.1", lFirst.Outline.OutlineNumberString)
+        Assert.Equal("4.2", lSecond.Outline.OutlineNumberString)
+        Assert.Equal("4", lFirst.ParentBand.Outline.OutlineNumberString)
     End Sub
 
     ''' <summary>
