@@ -22,7 +22,7 @@ Public Class cResourceCategory
             .ParentID = Me.ParentID
             .mGUID = Me.mGUID
             .mResourceNumbers = Me.mResources.ResourceNumbers
-            .mCategories = Me.mCategories
+            .mCategories = Me.mCategories.Clone(pProject)
             If pProject.globalID = mProject.globalID Then
                 .mResources = Me.mResources.Clone(pProject)
             End If

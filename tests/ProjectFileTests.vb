@@ -298,6 +298,28 @@ Public Class ProjectFileTests
     End Sub
 
     ''' <summary>
+    ''' A resource category copied into another project takes copies of its subcategories, so a
+    ''' subcategory added to the copy stays out of the original.
+    ''' </summary>
+    <Fact>
+    Public Sub ASubcategoryAddedToACopiedResourceCategoryStaysOutOfTheOriginal()
+        Dim lProject As cDalreliaProject = MakeProject(pWithNotes:=False)
+        Dim lTrades As New cResourceCategory(lProject)
+        lTrades.Name = "Trades"
+        lProject.ResourceCategories.Add(lTrades)
+        Dim lCarpentry As New cResourceCategory(lProject)
+        lCarpentry.Name = "Carpentry"
+        lTrades.Add(lCarpentry)
+        Dim lOther As cDalreliaProject = MakeProject(pWithNotes:=False)
+
+        Dim lCopy As cResourceCategory = lTrades.Clone(lOther)
+        lCopy.Add(New cResourceCategory(lOther))
+
+        Assert.Equal(2, lCopy.CategoryCount)
+        Assert.Equal(New String() {"Carpentry"}, lTrades.Categories.CategoryList.Select(Function(c) c.Name).ToArray())
+    End Sub
+
+    ''' <summary>
     ''' The user's default holidays, as the holiday list saves them to Holidays.chf, are read into a
     ''' calendar of the project.
     ''' </summary>
