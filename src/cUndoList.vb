@@ -237,9 +237,10 @@ Public Class cUndoList
     End Sub
 
     ''' <summary>
-    ''' Returns False when the entry belongs to another move, which ends the caller's loop. On a
-    ''' match, the band's present row goes onto the redo stack under the same ID before the band
-    ''' is moved back. A band missing from pBands is dropped but still counts as undone.
+    ''' Returns False when the entry belongs to another move or no band collection is given, which
+    ''' ends the caller's loop and keeps the entry. On a match, the band's present row goes onto the
+    ''' redo stack under the same ID before the band is moved back. A band missing from pBands is
+    ''' dropped but still counts as undone.
     ''' </summary>
     Public Function UndoBand(ByVal pUndoBand As cUndoBand, ByVal pMoveID As Long, ByVal pBands As colBands) As Boolean
 
@@ -249,7 +250,7 @@ Public Class cUndoList
         ' If the action wasn't part of this move - then return
         With pUndoBand
 
-            If pMoveID = .MoveID Then
+            If pMoveID = .MoveID AndAlso Not pBands Is Nothing Then
 
                 lBand = pBands.Item(.BandID)
                 ' Save the move for the redo list.
@@ -273,7 +274,7 @@ Public Class cUndoList
 
     ''' <summary>
     ''' Mirror of UndoBand: the band's present row goes onto the undo stack before it is moved
-    ''' to the saved row. A False result means another move.
+    ''' to the saved row. A False result means another move, or no band collection.
     ''' </summary>
     Public Function RedoBand(ByVal pRedoBand As cUndoBand, ByVal pMoveID As Long, ByVal pBands As colBands) As Boolean
 
@@ -283,7 +284,7 @@ Public Class cUndoList
         ' If the action wasn't part of this move - then return
         With pRedoBand
 
-            If pMoveID = .MoveID Then
+            If pMoveID = .MoveID AndAlso Not pBands Is Nothing Then
                 lBand = pBands.Item(.BandID)
                 ' Save the move for the redo list.
                 If Not (lBand Is Nothing) Then

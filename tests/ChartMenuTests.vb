@@ -685,6 +685,23 @@ Public Class ChartMenuTests
     End Sub
 
     ''' <summary>
+    ''' An undo given only the activities keeps a dragged band's move on the undo list, so Undo on
+    ''' the Edit menu still moves the band back.
+    ''' </summary>
+    <Fact>
+    Public Sub AnUndoGivenOnlyTheActivitiesKeepsABandMoveForUndoOnTheEditMenu()
+        Dim lRow As cChartRow = mBand.ChartRow
+        Drag(PixelAt(#3/10/2026#, lRow), PixelAt(#3/10/2026#, RowBelow(lRow, 3)))
+        Assert.Equal(lRow.ID + 3, mBand.ChartRow.ID)
+
+        mChart.mUndoList.Undo(mProject.Tasks, Nothing)
+        Assert.Equal(1, mChart.mUndoList.Count)
+
+        MainModule.ofMain.mnuEditUndo.PerformClick()
+        Assert.Same(lRow, mBand.ChartRow)
+    End Sub
+
+    ''' <summary>
     ''' A locked milestone shows the lock mark on the milestone, and nowhere else on the chart.
     ''' </summary>
     <Fact>
