@@ -968,10 +968,11 @@ Module moduleExcelResources
                 myResource = Nothing
                 ' Chart - Band - Activity - Resource
                 strText = ""
-                ' Reset for every row so a band number or activity ID from the previous row cannot
-                ' decide this row's band or ID.
+                ' Reset for every row so a band number, activity ID or activity name from the
+                ' previous row cannot decide this row's band, ID or name.
                 lBandNumber = 0 ' Use to Set Band
                 strTemp = ""
+                strActivityName = ""
 
                 ' Find Task Using Id, or add it
                 If bActivityNumber Then
@@ -983,8 +984,8 @@ Module moduleExcelResources
                         If bActivityName Then strActivityName = ReadExcelStringCell("ActivityName", myRow)
                         If bActivityId Then strText = ReadExcelStringCell("ActivityID", myRow)
                     Else
-                        ' With a blank or zero number the ID is tried first. A blank ID falls back
-                        ' to ActivityName.
+                        ' With a blank or zero number the ID is tried first. A blank ID, or no
+                        ' ActivityID column, falls back to ActivityName.
                         If bActivityId Then
                             strText = ReadExcelStringCell("ActivityID", myRow)
                             If strText = "" Then
@@ -1001,6 +1002,9 @@ Module moduleExcelResources
                                 End If
                                 If bActivityName Then strActivityName = ReadExcelStringCell("ActivityName", myRow)
                             End If
+                        ElseIf bActivityName Then
+                            strActivityName = ReadExcelStringCell("ActivityName", myRow)
+                            If strActivityName <> "" Then myTask = colTasks.ItemWithName(strActivityName) ' assume matrix
                         End If
                     End If
                 Else

@@ -258,6 +258,28 @@ Public Class ExcelP3Tests
         Next
     End Sub
 
+    ''' <summary>
+    ''' On the form, which has no ActivityID column, a row with a blank number finds its activity
+    ''' by ActivityName, and a row with neither makes no activity.
+    ''' </summary>
+    <Fact>
+    Public Sub AssignmentRowWithABlankNumberFindsItsActivityByName()
+        Dim lProject As cDalreliaProject = SampleProject(pWithLinks:=False)
+        ' The bands' spans, as the chart keeps them.
+        lProject.Bands.ResetRootBandsSpanStartEnd()
+        Dim lFile As String = FileIn("AssignmentsByName.xlsx")
+        WriteResourceFormToExcel(lProject, lFile)
+        Dim lColumns As String = "ActivityNumber, ActivityName, ResourceName, AssignedQuantity"
+        AddRow(lFile, "ActivityAssignments", lColumns, CDbl(TaskWithActivityID(lProject, "A110").ID), "Foundations", "Scaffolder", 1.0)
+        AddRow(lFile, "ActivityAssignments", lColumns, DBNull.Value, "Walls", "Scaffolder", 1.0)
+        AddRow(lFile, "ActivityAssignments", lColumns, DBNull.Value, DBNull.Value, "Scaffolder", 1.0)
+
+        Answering(Sub() ReadExcelResourceDataSet(lProject, lFile))
+
+        Assert.Equal(3, lProject.Tasks.TaskList.Count)
+        Assert.Equal("Scaffolder", TaskWithActivityID(lProject, "A120").ResourceAssignments.ResourceAssignmentList.Single().Resource.Name)
+    End Sub
+
     <Fact>
     Public Sub PlannedValueFormFilledInAddsValuesAndAReimportUpdatesThemByInvoice()
         Dim lProject As cDalreliaProject = SampleProject(pWithLinks:=False)
