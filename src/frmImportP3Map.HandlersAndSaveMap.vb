@@ -102,6 +102,7 @@ Partial Public Class frmImportP3Map
                 Me.nudActivityField2Start.Enabled = True
                 Me.nudActivityField2End.Enabled = True
                 ' With only two ranges, field 2 runs to the end of the ID.
+                Me.nudActivityField2End.Maximum = tMaxActivityIDChars
                 Me.nudActivityField2End.Value = tMaxActivityIDChars
                 Me.nudActivityField3Start.Enabled = False
                 Me.nudActivityField3End.Enabled = False

@@ -347,6 +347,32 @@ Public Class XmlImportExportTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' In the P3 map dialog, sub-fields ticked while three sub-fields are in use, then three
+    ''' sub-fields unticked and sub-fields ticked off and on again give field 2 the whole ID (10
+    ''' characters) again, and the dialog's boxes still answer.
+    ''' </summary>
+    <Fact>
+    Public Sub TheP3MapDialogGivesFieldTwoTheWholeIDAgainAfterThreeSubFieldsAreDropped()
+        Dim lForm As New frmImportP3Map(NewP3Map())
+        Try
+            lForm.Show()
+            Application.DoEvents()
+            lForm.chkUseActivitySubFields.Checked = True
+            lForm.chkBreakActivityIDInto3SubFields.Checked = True
+            lForm.chkUseActivitySubFields.Checked = False
+            lForm.chkUseActivitySubFields.Checked = True
+            lForm.chkBreakActivityIDInto3SubFields.Checked = False
+            lForm.chkUseActivitySubFields.Checked = False
+            lForm.chkUseActivitySubFields.Checked = True
+            Assert.Equal(10D, lForm.nudActivityField2End.Value)
+            lForm.chkUseActivitySubFields.Checked = False
+            Assert.False(lForm.nudActivityField1Start.Enabled)
+        Finally
+            lForm.Dispose()
+        End Try
+    End Sub
+
     <Fact>
     Public Sub AP3XmlFileImportsIntoBandsByCodeWithItsLinks()
         Dim lFile As String = Path.Combine(mFolder, "P3.xml")
