@@ -2874,7 +2874,7 @@ Module moduleP3Dbf
 
    ''' <summary>
    ''' Only rows whose AssignmentType is "Activity" are written; any other row returns True without
-   ''' writing. The task's own direct cost, if not 0, is written ahead of its assignment.
+   ''' writing. The task's own direct cost, if not 0, is written ahead of its first assignment.
    ''' </summary>
    Private Function WriteResourceRecordCommandForDataRow(ByVal pCn As DbConnection, _
                                                          ByVal pFilename As String, _
@@ -2912,7 +2912,7 @@ Module moduleP3Dbf
 
             Dim oTask As cTask = pTasks.Item(lTaskID)
             If Not oTask Is Nothing Then
-               If Not oTask.PlannedTaskValue = 0 Then
+               If Not oTask.PlannedTaskValue = 0 AndAlso pTable.Select("AssignmentType = 'Activity' AND TaskID = " & lTaskID)(0) Is pRow Then
                   WriteActivityDirectCostRecordCommandForDataRow(pCn, pFilename, oTask)
 
                End If

@@ -395,6 +395,45 @@ Public Class ExcelP3Tests
         Assert.Equal(1.0, CDbl(lCrew("BQ")))
     End Sub
 
+    ''' <summary>
+    ''' An activity with a direct cost and two resources has one direct-cost record in P3RES.
+    ''' </summary>
+    <Fact>
+    Public Sub P3DbfExportWritesADirectCostOnceForAnActivityWithTwoResources()
+        Dim lSource As cDalreliaProject = SampleProject()
+        Dim lFoundations As cTask = TaskWithActivityID(lSource, "A110")
+        Dim lHoist As New cResource(lSource)
+        lHoist.Name = "HOIST"
+        lHoist.Category = lSource.ResourceCategories.FirstCategory
+        lSource.Resources.Add(lHoist, 1, "")
+        For Each lResource As cResource In {lSource.Resources.ItemWithResourceName("CREW"), lHoist}
+            Dim lAssignment As New cResourceAssignment(lResource, lFoundations, eWorkType.WorkAmountFromDuration, 0, eFixedWorkAmountUnits.WorkAmountHours, 1)
+            lFoundations.ResourceAssignments.Add(lAssignment)
+            lResource.ResourceAssignments.Add(lAssignment)
+        Next
+        ExportP3Dbf(lSource)
+
+        Dim lP3Res As DataTable = Query("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & mFolder & ";Extended Properties=dBase III;", "SELECT * FROM P3RES.DBF")
+        Dim lA110 As DataRow() = lP3Res.Rows.Cast(Of DataRow)().Where(Function(r) r("ACT").ToString.Trim = "A110").ToArray()
+        Assert.Equal(3, lA110.Length)
+        Assert.Equal(500.0, CDbl(lA110.Single(Function(r) r("RES").ToString.Trim = "")("BC")))
+    End Sub
+
+    ''' <summary>
+    ''' Exports pSource to P3 DBF files in the test's folder through the export dialog.
+    ''' </summary>
+    Private Sub ExportP3Dbf(ByVal pSource As cDalreliaProject)
+        For Each lName As String In New String() {"P3ExportDirectory", "P3ExportWbsMethod", "P3ExportWbsSeparator"}
+            SetSetting(lName, MySettingsProperty.Settings(lName))
+        Next
+        Dim lExport As New frmP3ExportFromDalreliaSettings(pSource)
+        lExport.Show()
+        lExport.txtExportDbfFileLocations.Text = mFolder
+        lExport.rbnNoWbsExported.Checked = True
+        Answering(Sub() lExport.btnExport.PerformClick())
+        lExport.Dispose()
+    End Sub
+
     <Fact>
     Public Sub P3ExcelImportGroupsActivitiesByWbsAndLinksThem()
         Dim lFile As String = FileIn("P3.xls")
