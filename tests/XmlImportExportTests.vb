@@ -348,6 +348,27 @@ Public Class XmlImportExportTests
     End Sub
 
     ''' <summary>
+    ''' A grouping dialog opened on a map saved with four activity ID sub-fields shows the
+    ''' four-sub-field box ticked, as its enabled fourth range says.
+    ''' </summary>
+    <Fact>
+    Public Sub AMapSavedWithFourActivityIDSubFieldsOpensWithTheFourSubFieldBoxTicked()
+        Dim lP6v2 As New cP6v2ImportMap
+        lP6v2.UseActivityIDSubFields = True
+        lP6v2.GroupByActivityIDSubFields3 = True
+        lP6v2.GroupByActivityIDSubFields4 = True
+        Dim lForm As New frmImportP6MapGrouping(lP6v2)
+        Try
+            lForm.Show()
+            Application.DoEvents()
+            Assert.True(lForm.nudActivityField4End.Enabled)
+            Assert.True(lForm.chkBreakActivityIDInto4SubFields.Checked)
+        Finally
+            lForm.Dispose()
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' In the P3 map dialog, sub-fields ticked while three sub-fields are in use, then three
     ''' sub-fields unticked and sub-fields ticked off and on again give field 2 the whole ID (10
     ''' characters) again, and the dialog's boxes still answer.
