@@ -121,6 +121,7 @@
         'Retrieve the linked properties object
         If mPropertiesID > 0 Then
             mProperties = pProject.mShadowProject.PropertiesCollection.Item(mPropertiesID)
+            If mProperties Is Nothing Then mProperties = pProject.mShadowProject.PropertiesCollection.FirstPropertySet
         End If
 
         If Not mNoteNumbers Is Nothing Then

@@ -262,6 +262,27 @@ Public Class ProjectFileTests
         Assert.Null(lProject.mShadowProject)
     End Sub
 
+    ''' <summary>
+    ''' A marker line drawn in a class that was later deleted opens in the shadow project with
+    ''' the first class of the shadow, as it does when the file is opened as the project.
+    ''' </summary>
+    <Fact>
+    Public Sub AMarkerLineOfADeletedClassOpensInTheShadowProject()
+        Dim lFile As String = Path.Combine(mFolder, "Baseline.cdb")
+        Dim lProject As cDalreliaProject = MakeProject(pWithNotes:=False)
+        Dim lSiteClass As cProperties = lProject.DefaultTaskProperties
+        lProject.MarkerLines.Add(New cMarkerLine(lProject, lSiteClass, lProject.ProjSpan.Day(#3/2/2026#)))
+        lProject.DefaultTaskProperties = lProject.Properties
+        lProject.PropertiesCollection.Remove(lSiteClass)
+        Assert.True(lProject.SaveProject(lFile, False))
+
+        Assert.True(lProject.LoadShadowProject(lFile))
+
+        Dim lShadowLine As cMarkerLine = lProject.mShadowProject.MarkerLines.MarkerLineList.Single()
+        Assert.Same(lProject.mShadowProject.PropertiesCollection.FirstPropertySet, lShadowLine.Properties)
+        lProject.CloseShadowProject()
+    End Sub
+
     <Fact>
     Public Sub TheDayNumberOfADateCountsFromTheProjectStartWithoutADayZero()
         Dim lProject As cDalreliaProject = MakeProject()
