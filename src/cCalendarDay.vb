@@ -1258,7 +1258,7 @@ Imports System.Math
     ''' </summary>
     Public ReadOnly Property Visible(pCalZID As Integer, pCalendarHideNoWorkDays As Boolean, Optional pHiddenDays As cHiddenDays = Nothing) As Boolean
         Get
-            Return Not Hidden(pCalZID, pHiddenDays, pCalendarHideNoWorkDays)
+            Return Not Hidden(pCalZID, mProjectSpan.ChartHiddenDays, pCalendarHideNoWorkDays, pHiddenDays)
         End Get
     End Property
     ''' <summary>

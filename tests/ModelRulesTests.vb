@@ -377,4 +377,26 @@ Public Class ModelRulesTests
 
 #End Region
 
+#Region " Calendar days and no-work days "
+
+    ''' <summary>
+    ''' Stepping display days on a chart without naming a set of hidden days uses the chart's own
+    ''' set: with Saturdays and Sundays hidden, 3 days from Thursday 12 March 2026 is Tuesday.
+    ''' </summary>
+    <Fact>
+    Public Sub DayForDisplayDaysFromDate_WithoutHiddenDays_UsesTheChartsHiddenDays()
+        WithNewProject(
+        Sub(lProject As cDalreliaProject)
+            Dim lSpan As cProjectSpan = lProject.ProjSpan
+            lSpan.ChartHiddenDays.Saturday = True
+            lSpan.ChartHiddenDays.Sunday = True
+
+            Dim lDay As cCalendarDay = lSpan.DayForDisplayDaysFromDate(0, lSpan.Day(#3/12/2026#), 3)
+
+            Assert.Equal(#3/17/2026#, lDay.DayDate)
+        End Sub)
+    End Sub
+
+#End Region
+
 End Class
