@@ -306,7 +306,7 @@ Partial Public Class cProjectSpan
     Public Function AddWorkDay(ByRef Value As cCalendarDay) As Integer
 
         'If this key is already in the array, remove it
-        If mWorkDays.ContainsValue(Value) Then Remove(Value)
+        If mWorkDays.ContainsValue(Value) Then mWorkDays.Remove(Value.DayDate)
 
         Try
             mWorkDays.Add(Value.DayDate, Value)

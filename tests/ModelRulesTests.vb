@@ -397,6 +397,26 @@ Public Class ModelRulesTests
         End Sub)
     End Sub
 
+    ''' <summary>
+    ''' A day added to the work-day list a second time stays a day of the span.
+    ''' </summary>
+    <Fact>
+    Public Sub AddWorkDay_OfADayAlreadyListed_KeepsTheDayInTheSpan()
+        WithNewProject(
+        Sub(lProject As cDalreliaProject)
+            Dim lSpan As cProjectSpan = lProject.ProjSpan
+            Dim lDay As cCalendarDay = lSpan.Day(#3/12/2026#)
+            Dim lCount As Integer = lSpan.Count
+
+            lSpan.AddWorkDay(lDay)
+            lSpan.AddWorkDay(lDay)
+
+            Assert.Same(lDay, lSpan.Day(#3/12/2026#))
+            Assert.Equal(lCount, lSpan.Count)
+            Assert.Same(lDay, lSpan.WorkDays(#3/12/2026#))
+        End Sub)
+    End Sub
+
 #End Region
 
 End Class
