@@ -1625,9 +1625,9 @@ Module moduleP3Excel
         Dim oCopiedLinks As New cCopiedLinksList
 
         cmd = pFactory.CreateCommand
-        ' This reads the fixed sheet Links$, not the name GetTables found. It uses PredID, SuccID,
-        ' LinkType and LagDays headers, matching the template written by WriteLinksFormToP3Excel.
-        cmd.CommandText = "SELECT * FROM [Links$]"
+        ' This reads the sheet GetTables found. It uses PredID, SuccID, LinkType and LagDays
+        ' headers, matching the template written by WriteLinksFormToP3Excel.
+        cmd.CommandText = "SELECT * FROM [" & mDalreliaTableNames(2) & "]"
         cmd.Connection = pCn
 
         da = pFactory.CreateDataAdapter()
@@ -1796,8 +1796,8 @@ Module moduleP3Excel
 
     ''' <summary>
     ''' Finds the sheets by a case-insensitive substring of the sheet name. Slot 0 is bands, 1 is
-    ''' activities, 2 is relationships. It also fills mDalreliaTableNames, which the readers query,
-    ''' so it must run before them.
+    ''' activities, 2 is relationships or links. It also fills mDalreliaTableNames, which the readers
+    ''' query, so it must run before them.
     ''' </summary>
     Private Function GetTables(ByVal pSchemaTable As DataTable) As Boolean()
 
@@ -1822,7 +1822,7 @@ Module moduleP3Excel
                 oReturn(1) = True
                 bTablesFound = True
                 mDalreliaTableNames(1) = sTableName
-            ElseIf sLowerName.Contains("relationships") Then
+            ElseIf sLowerName.Contains("relationships") OrElse sLowerName.Contains("links") Then
                 oReturn(2) = True
                 bTablesFound = True
                 mDalreliaTableNames(2) = sTableName

@@ -532,6 +532,31 @@ Public Class ExcelP3Tests
     End Sub
 
     ''' <summary>
+    ''' The links reader takes the links form's Links sheet, and the same columns on a sheet named
+    ''' Relationships.
+    ''' </summary>
+    <Fact>
+    Public Sub P3ExcelLinksFormFilledInLinksTheActivities()
+        Dim lLinksForm As String = FileIn("LinksForm.xls")
+        Dim lRelationships As String = FileIn("Relationships.xls")
+        Dim lSource As cDalreliaProject = SampleProject(pWithLinks:=False)
+        WriteLinksFormToP3Excel(lSource, lLinksForm, lSource.Bands, lSource.Tasks)
+        Execute(lRelationships, "CREATE TABLE Relationships (PredID INTEGER, SuccID INTEGER, LinkType TEXT(2), LagDays INTEGER)")
+        Dim lReader As MethodInfo = GetType(cDalreliaProject).Assembly.GetType("Dalrelia.moduleP3Excel").GetMethod("ReadExcelP3LinksDataSet", BindingFlags.NonPublic Or BindingFlags.Static)
+
+        For Each lFile As String In {lLinksForm, lRelationships}
+            ' The same activities, made in the same order, have the same task IDs.
+            Dim lProject As cDalreliaProject = SampleProject(pWithLinks:=False)
+            Dim lSheet As String = If(lFile = lLinksForm, "Links", "Relationships")
+            AddRow(lFile, lSheet, "PredID, SuccID, LinkType, LagDays", CDbl(TaskWithActivityID(lProject, "A100").ID), CDbl(TaskWithActivityID(lProject, "A110").ID), "FS", 1.0)
+            Answering(Sub() lReader.Invoke(Nothing, New Object() {lProject, lFile, lProject.Bands, lProject.Tasks, lProject.Relationships, lProject.Properties, lProject.ChartRows}))
+            Dim lLink As cRelationship = lProject.Relationships.RelationsList.Single()
+            Assert.Same(TaskWithActivityID(lProject, "A100"), lProject.Tasks.Item(lLink.PredecessorID))
+            Assert.Same(TaskWithActivityID(lProject, "A110"), lProject.Tasks.Item(lLink.SuccessorID))
+        Next
+    End Sub
+
+    ''' <summary>
     ''' The P3 imports group activities into bands by the code column AREA alone.
     ''' </summary>
     Private Sub GroupP3ByAreaCode()
