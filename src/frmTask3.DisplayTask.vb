@@ -85,6 +85,8 @@ Partial Public Class frmTask3
             LoadCalendars(.TaskCalendar)
             LoadPropertiesCollection(.Properties)
             LoadConstraintTypes(.ConstraintID)
+            chkConstrained.Checked = .Constrained
+            txtConstraintDate.Text = DateToText(.ConstraintDate)
             LoadDurationUnits()
 
             ' This must run after mDisplayedTask is set, since the enabled state comes from that
@@ -194,6 +196,8 @@ Partial Public Class frmTask3
             LoadCalendars(.TaskCalendar)
             LoadPropertiesCollection(.Properties)
             LoadConstraintTypes(.ConstraintID)
+            chkConstrained.Checked = .Constrained
+            txtConstraintDate.Text = DateToText(.ConstraintDate)
             LoadDurationUnits()
 
             DisplayDurationData(mProject.PropertiesChart.ChartDefaultTaskDurationUnits)

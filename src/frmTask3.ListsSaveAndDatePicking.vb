@@ -198,10 +198,11 @@ Partial Public Class frmTask3
 
     Private Sub txtBox_Click(ByVal sender As Object, ByVal e As System.EventArgs) _
             Handles txtDurationScheduled.Click, txtDurationRemaining.Click, _
-            txtTaskName.Click, cboTaskCalendar.SelectedValueChanged
+            txtTaskName.Click, cboTaskCalendar.SelectedValueChanged, chkConstrained.CheckedChanged
         If bFormLoaded = False Then Exit Sub
         Dim wCalendar As cCalendar
-        ' Any click in the handled boxes marks the form dirty, even if nothing is typed.
+        ' Any click in the handled boxes, or a change of the constrained box, marks the form dirty,
+        ' even if nothing is typed.
         bNeedToSave = True
         If TypeOf sender Is ComboBox Then
             Dim wCombo As ComboBox = CType(sender, ComboBox)
@@ -261,6 +262,8 @@ Partial Public Class frmTask3
                 .Constrained = True
                 .ConstraintID = cboConstraintType.SelectedIndex
                 .ConstraintDate = TextToDate(txtConstraintDate.Text)
+            Else
+                .Constrained = False
             End If
 
             ' Skips the calendar when there is no selection (-1) or the index is past the
@@ -481,7 +484,7 @@ Partial Public Class frmTask3
         chkConstrained.Checked = True
     End Sub
 
-    Private Sub txtConstraintDate_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtConstraintDate_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtConstraintDate.TextChanged
         If bFormLoaded = False Then Exit Sub
         If txtConstraintDate.Text = "" Then
             chkConstrained.Checked = False

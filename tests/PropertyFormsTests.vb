@@ -444,6 +444,40 @@ Public Class PropertyFormsTests
         Assert.Equal(1500.0F, mTaskA.PlannedTaskValue)
     End Sub
 
+    <Fact>
+    Public Sub ActivityDetailsShowAConstraintAndRemoveItByItsBoxOrByClearingItsDate()
+        Dim lForm As frmTask3 = ShowActivityDetails(mTaskA)
+        Try
+            lForm.chkConstrained.Checked = True
+            lForm.txtConstraintDate.Text = "03/20/26"
+            lForm.btnSave.PerformClick()
+            Assert.True(mTaskA.Constrained)
+            Assert.Equal(#3/20/2026#, mTaskA.ConstraintDate)
+
+            ' Opened again, the window shows the constraint, and saving another edit keeps it.
+            Assert.Equal(0, ClickAnswering(lForm.btnCancel, "Yes"))
+            lForm = ShowActivityDetails(mTaskA)
+            Assert.True(lForm.chkConstrained.Checked)
+            Assert.Equal("03/20/26", lForm.txtConstraintDate.Text)
+            lForm.txtActivityID.Text = "X-1"
+            lForm.btnSave.PerformClick()
+            Assert.True(mTaskA.Constrained)
+
+            lForm.chkConstrained.Checked = False
+            lForm.btnSave.PerformClick()
+            Assert.False(mTaskA.Constrained)
+
+            lForm.chkConstrained.Checked = True
+            lForm.btnSave.PerformClick()
+            Assert.True(mTaskA.Constrained)
+            lForm.txtConstraintDate.Text = ""
+            lForm.btnSave.PerformClick()
+            Assert.False(mTaskA.Constrained)
+        Finally
+            lForm.Dispose()
+        End Try
+    End Sub
+
 #End Region
 
 #Region " Item properties opened from the chart "
