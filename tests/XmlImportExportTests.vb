@@ -348,8 +348,8 @@ Public Class XmlImportExportTests
     End Sub
 
     ''' <summary>
-    ''' A grouping dialog opened on a map saved with four activity ID sub-fields shows the
-    ''' four-sub-field box ticked, as its enabled fourth range says.
+    ''' The grouping dialog opened on a P6 6.2 or a P6 7 map saved with four activity ID sub-fields
+    ''' shows the four-sub-field box ticked, as its enabled fourth range says.
     ''' </summary>
     <Fact>
     Public Sub AMapSavedWithFourActivityIDSubFieldsOpensWithTheFourSubFieldBoxTicked()
@@ -357,15 +357,23 @@ Public Class XmlImportExportTests
         lP6v2.UseActivityIDSubFields = True
         lP6v2.GroupByActivityIDSubFields3 = True
         lP6v2.GroupByActivityIDSubFields4 = True
-        Dim lForm As New frmImportP6MapGrouping(lP6v2)
-        Try
-            lForm.Show()
-            Application.DoEvents()
-            Assert.True(lForm.nudActivityField4End.Enabled)
-            Assert.True(lForm.chkBreakActivityIDInto4SubFields.Checked)
-        Finally
-            lForm.Dispose()
-        End Try
+        Dim lP6v7 As New cP6v7ImportMap
+        lP6v7.UseActivityIDSubFields = True
+        lP6v7.GroupByActivityIDSubFields3 = True
+        lP6v7.GroupByActivityIDSubFields4 = True
+        Dim lCheck As Action(Of frmImportP6MapGrouping) =
+            Sub(pForm)
+                Try
+                    pForm.Show()
+                    Application.DoEvents()
+                    Assert.True(pForm.nudActivityField4End.Enabled)
+                    Assert.True(pForm.chkBreakActivityIDInto4SubFields.Checked)
+                Finally
+                    pForm.Dispose()
+                End Try
+            End Sub
+        lCheck(New frmImportP6MapGrouping(lP6v2))
+        lCheck(New frmImportP6MapGrouping(lP6v7))
     End Sub
 
     ''' <summary>
