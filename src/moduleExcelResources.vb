@@ -1295,6 +1295,7 @@ Module moduleExcelResources
 
         myAssign = New cResourceAssignment(pResource, pBand, pAssignedWorkType, _
             pAssignedWorkAmount, pAssignedWorkUnits, pAssignedQuantity)
+        myAssign.AccountNumber = strAcctNumber
 
         ' Both lists hold the same assignment object, so a change made through either side is seen
         ' from the other.
@@ -1341,6 +1342,7 @@ Module moduleExcelResources
 
         myAssign = New cResourceAssignment(pResource, pTask, pAssignedWorkType, _
             pAssignedWorkAmount, pAssignedWorkUnits, pAssignedQuantity)
+        myAssign.AccountNumber = strAcctNumber
 
         ' Both lists hold the same assignment object, so a change made through either side is seen
         ' from the other.

@@ -222,6 +222,7 @@ Public Class ExcelP3Tests
         AddRow(lFile, "Categories", "CategoryName, CategoryParent", "Masons", "Trades")
         AddRow(lFile, "Resources", "CategoryName, ResourceName, ResourceType, CostRate, CostInterval, AccountNumber", "Masons", "Bricklayer", "labor", 38.0, "perday", "6200")
         AddRow(lFile, "ActivityAssignments", "ActivityNumber, ResourceName, AssignedQuantity", CDbl(TaskWithActivityID(lProject, "A110").ID), "Bricklayer", 2.0)
+        AddRow(lFile, "BandAssignments", "BandName, ResourceName, AssignedQuantity", "Phase 2", "Bricklayer", 1.0)
 
         Answering(Sub() ReadExcelResourceDataSet(lProject, lFile))
 
@@ -233,6 +234,9 @@ Public Class ExcelP3Tests
         Assert.Equal("6200", lBricklayer.AccountNumber)
         Dim lAssignment As cResourceAssignment = TaskWithActivityID(lProject, "A110").ResourceAssignments.ResourceAssignmentList.Single()
         Assert.Same(lBricklayer, lAssignment.Resource)
+        ' Each assignment carries the resource's account.
+        Assert.Equal("6200", lAssignment.AccountNumber)
+        Assert.Equal("6200", lProject.Bands.ItemWithName("Phase 2").ResourceAssignments.ResourceAssignmentList.Single().AccountNumber)
     End Sub
 
     ''' <summary>
