@@ -331,16 +331,7 @@ Public Class ExcelP3Tests
         ' An activity drawn on the chart has no activity ID until one is typed: its task ID stands in.
         Dim lWalls As cTask = TaskWithActivityID(lSource, "A120")
         lWalls.ActivityID = Nothing
-        ' The export dialog stores its folder and WBS choice in the settings.
-        For Each lName As String In New String() {"P3ExportDirectory", "P3ExportWbsMethod", "P3ExportWbsSeparator"}
-            SetSetting(lName, MySettingsProperty.Settings(lName))
-        Next
-        Dim lExport As New frmP3ExportFromDalreliaSettings(lSource)
-        lExport.Show()
-        lExport.txtExportDbfFileLocations.Text = mFolder
-        lExport.rbnNoWbsExported.Checked = True
-        Answering(Sub() lExport.btnExport.PerformClick())
-        lExport.Dispose()
+        ExportP3Dbf(lSource)
         Assert.Contains(mMessages, Function(m) m.Contains("The following Files were Exported"))
         For Each lName As String In New String() {"P3ACT.DBF", "P3SUC.DBF", "P3RES.DBF"}
             AssertFileKind(Path.Combine(mFolder, lName), New Byte() {3})
@@ -384,15 +375,7 @@ Public Class ExcelP3Tests
         lSource.Resources.ItemWithResourceName("CREW").QuantityUnits = "W"
         ' The assignment counts its days, as the chart does after an edit.
         lSource.Resources.UpdateAssignments()
-        For Each lName As String In New String() {"P3ExportDirectory", "P3ExportWbsMethod", "P3ExportWbsSeparator"}
-            SetSetting(lName, MySettingsProperty.Settings(lName))
-        Next
-        Dim lExport As New frmP3ExportFromDalreliaSettings(lSource)
-        lExport.Show()
-        lExport.txtExportDbfFileLocations.Text = mFolder
-        lExport.rbnNoWbsExported.Checked = True
-        Answering(Sub() lExport.btnExport.PerformClick())
-        lExport.Dispose()
+        ExportP3Dbf(lSource)
 
         Dim lP3Res As DataTable = Query("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & mFolder & ";Extended Properties=dBase III;", "SELECT * FROM P3RES.DBF")
         Dim lCrew As DataRow = lP3Res.Rows.Cast(Of DataRow)().Single(Function(r) r("RES").ToString.Trim = "CREW")
@@ -427,6 +410,7 @@ Public Class ExcelP3Tests
     ''' Exports pSource to P3 DBF files in the test's folder through the export dialog.
     ''' </summary>
     Private Sub ExportP3Dbf(ByVal pSource As cDalreliaProject)
+        ' The export dialog stores its folder and WBS choice in the settings.
         For Each lName As String In New String() {"P3ExportDirectory", "P3ExportWbsMethod", "P3ExportWbsSeparator"}
             SetSetting(lName, MySettingsProperty.Settings(lName))
         Next
