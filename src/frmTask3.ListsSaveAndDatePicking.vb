@@ -657,7 +657,6 @@ Partial Public Class frmTask3
             MonthCal.Visible = False
             mMonthCalTextBox = Nothing
             e.Handled = True
-            bNeedToSave = False
         End If
     End Sub
 

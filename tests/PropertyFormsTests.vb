@@ -478,6 +478,21 @@ Public Class PropertyFormsTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub ActivityDetailsAskToSaveAnEditAfterTheDateCalendarIsLeftWithEscape()
+        Dim lForm As frmTask3 = ShowActivityDetails(mTaskA)
+        Try
+            lForm.txtActivityID.Text = "X-1"
+            Raise(lForm.txtScheduledStart, "OnClick")
+            Assert.True(lForm.MonthCal.Visible)
+            Raise(lForm.MonthCal, "OnKeyUp", New KeyEventArgs(Keys.Escape))
+            Assert.Equal(1, ClickAnswering(lForm.btnCancel, "Yes"))
+            Assert.Equal("X-1", mTaskA.ActivityID)
+        Finally
+            lForm.Dispose()
+        End Try
+    End Sub
+
 #End Region
 
 #Region " Item properties opened from the chart "
