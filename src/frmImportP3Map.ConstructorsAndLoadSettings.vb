@@ -179,6 +179,7 @@ Partial Public Class frmImportP3Map
                     Me.rbnSub3ActivityIDLevel6.Enabled = True
 
                     If .GroupByActivityIDSubFields4 = True Then
+                        chkBreakActivityIDInto4SubFields.Checked = True
                         nudActivityField4Start.Value = .ActivitySubField4.StartPos
                         nudActivityField4Start.Enabled = True
                         nudActivityField4End.Value = .ActivitySubField4.EndPos

@@ -348,8 +348,9 @@ Public Class XmlImportExportTests
     End Sub
 
     ''' <summary>
-    ''' The grouping dialog opened on a P6 6.2 or a P6 7 map saved with four activity ID sub-fields
-    ''' shows the four-sub-field box ticked, as its enabled fourth range says.
+    ''' The grouping dialog opened on a P6 6.2 or a P6 7 map saved with four activity ID sub-fields,
+    ''' and the P3 map dialog opened on such a P3 map, show the four-sub-field box ticked, as the
+    ''' enabled fourth range says.
     ''' </summary>
     <Fact>
     Public Sub AMapSavedWithFourActivityIDSubFieldsOpensWithTheFourSubFieldBoxTicked()
@@ -374,6 +375,20 @@ Public Class XmlImportExportTests
             End Sub
         lCheck(New frmImportP6MapGrouping(lP6v2))
         lCheck(New frmImportP6MapGrouping(lP6v7))
+
+        Dim lP3 As cP3ImportMap = NewP3Map()
+        lP3.UseActivityIDSubFields = True
+        lP3.GroupByActivityIDSubFields3 = True
+        lP3.GroupByActivityIDSubFields4 = True
+        Dim lP3Form As New frmImportP3Map(lP3)
+        Try
+            lP3Form.Show()
+            Application.DoEvents()
+            Assert.True(lP3Form.nudActivityField4End.Enabled)
+            Assert.True(lP3Form.chkBreakActivityIDInto4SubFields.Checked)
+        Finally
+            lP3Form.Dispose()
+        End Try
     End Sub
 
     ''' <summary>
