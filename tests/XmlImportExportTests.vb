@@ -392,6 +392,31 @@ Public Class XmlImportExportTests
     End Sub
 
     ''' <summary>
+    ''' In the P3 map dialog with sub-fields in use, grouping level 5 by sub-field 1 opens level 6,
+    ''' and grouping level 3 by it opens level 4 alone.
+    ''' </summary>
+    <Fact>
+    Public Sub TheP3MapDialogsSubFieldOneChoiceOpensOnlyTheNextGroupLevel()
+        Dim lMap As cP3ImportMap = NewP3Map()
+        lMap.UseActivityIDSubFields = True
+        Dim lForm As New frmImportP3Map(lMap)
+        Try
+            lForm.Show()
+            Application.DoEvents()
+            lForm.rbnCode1Level1.PerformClick()
+            lForm.rbnCode1Level2.PerformClick()
+            lForm.rbnSub1ActivityIDLevel3.PerformClick()
+            Assert.True(lForm.gbxLevel4.Enabled)
+            Assert.False(lForm.gbxLevel6.Enabled)
+            lForm.rbnCode1Level4.PerformClick()
+            lForm.rbnSub1ActivityIDLevel5.PerformClick()
+            Assert.True(lForm.gbxLevel6.Enabled)
+        Finally
+            lForm.Dispose()
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' In the P3 map dialog, sub-fields ticked while three sub-fields are in use, then three
     ''' sub-fields unticked and sub-fields ticked off and on again give field 2 the whole ID (10
     ''' characters) again, and the dialog's boxes still answer.
