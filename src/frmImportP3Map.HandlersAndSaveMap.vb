@@ -666,6 +666,10 @@ Partial Public Class frmImportP3Map
 
         With mP3ImportMap
 
+            ' The group level settings are cleared before the sub-field save and the six per-level
+            ' saves run, so those saves write onto a cleared state.
+            GroupLevelSettingsClear()
+
             ' Sub-field ranges are written only when sub-fields are on. When they are off, the
             ' stored ranges are not touched here, only the flag.
             If Me.chkUseActivitySubFields.Checked Then
@@ -677,9 +681,6 @@ Partial Public Class frmImportP3Map
 
             SaveXMLFieldNames()
 
-            ' The group level settings are cleared before the six per-level saves run, so those
-            ' saves write onto a cleared state.
-            GroupLevelSettingsClear()
             SaveGroupLevel1ByCode()
             SaveGroupLevel2ByCode()
             SaveGroupLevel3ByCode()

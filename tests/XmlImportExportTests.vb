@@ -561,6 +561,42 @@ Public Class XmlImportExportTests
         Assert.All(lSecond.Tasks.TaskList, Sub(t) Assert.Contains(lSecond.Bands.BandList, Function(b) b Is t.Band))
     End Sub
 
+    ''' <summary>
+    ''' Three activity ID sub-fields set in the P3 map dialog, with the third as the activity ID and
+    ''' no grouping by it, give the imported activity the third sub-field as its ID.
+    ''' </summary>
+    <Fact>
+    Public Sub AP3ImportTakesTheActivityIDFromTheThirdSubFieldSetInTheMapDialog()
+        Dim lFile As String = Path.Combine(mFolder, "P3.xml")
+        File.WriteAllText(lFile,
+            "<Activities>" &
+            "<Row><ACT>AB1234</ACT><TITLE>Excavate</TITLE><OD>5</OD><RD>5</RD><ES>2026-03-02</ES><EF>2026-03-06</EF></Row>" &
+            "</Activities>")
+        Dim lMap As cP3ImportMap = NewP3Map()
+        Dim lForm As New frmImportP3Map(lMap)
+        Try
+            lForm.Show()
+            Application.DoEvents()
+            lForm.chkUseActivitySubFields.Checked = True
+            lForm.chkBreakActivityIDInto3SubFields.Checked = True
+            lForm.nudActivityField1Start.Value = 1
+            lForm.nudActivityField1End.Value = 2
+            lForm.nudActivityField2Start.Value = 3
+            lForm.nudActivityField2End.Value = 4
+            lForm.nudActivityField3Start.Value = 5
+            lForm.nudActivityField3End.Value = 6
+            lForm.rbnSubField3ForActivityID.Checked = True
+            lForm.chkIncludeSuccessorRelationships.Checked = False
+            lForm.btnSaveClose.PerformClick()
+        Finally
+            lForm.Dispose()
+        End Try
+
+        Dim lImported As cDalreliaProject = RunImport(Sub() moduleP3Xml.OpenP3XMLFile(lFile, lMap))
+
+        Assert.Equal("34", lImported.Tasks.TaskList.Single().ActivityID)
+    End Sub
+
     <Fact>
     Public Sub AP3RelationshipOfAnUnknownTypeIsSkipped()
         Dim lFile As String = Path.Combine(mFolder, "P3.xml")
