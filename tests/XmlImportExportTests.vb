@@ -362,33 +362,27 @@ Public Class XmlImportExportTests
         lP6v7.UseActivityIDSubFields = True
         lP6v7.GroupByActivityIDSubFields3 = True
         lP6v7.GroupByActivityIDSubFields4 = True
-        Dim lCheck As Action(Of frmImportP6MapGrouping) =
-            Sub(pForm)
-                Try
-                    pForm.Show()
-                    Application.DoEvents()
-                    Assert.True(pForm.nudActivityField4End.Enabled)
-                    Assert.True(pForm.chkBreakActivityIDInto4SubFields.Checked)
-                Finally
-                    pForm.Dispose()
-                End Try
-            End Sub
-        lCheck(New frmImportP6MapGrouping(lP6v2))
-        lCheck(New frmImportP6MapGrouping(lP6v7))
-
         Dim lP3 As cP3ImportMap = NewP3Map()
         lP3.UseActivityIDSubFields = True
         lP3.GroupByActivityIDSubFields3 = True
         lP3.GroupByActivityIDSubFields4 = True
+        ' Shows pForm and asks pFourSubFields whether the fourth range is enabled and its box ticked.
+        Dim lCheck As Action(Of Form, Func(Of Boolean)) =
+            Sub(pForm, pFourSubFields)
+                Try
+                    pForm.Show()
+                    Application.DoEvents()
+                    Assert.True(pFourSubFields())
+                Finally
+                    pForm.Dispose()
+                End Try
+            End Sub
+        Dim lV2Form As New frmImportP6MapGrouping(lP6v2)
+        lCheck(lV2Form, Function() lV2Form.nudActivityField4End.Enabled AndAlso lV2Form.chkBreakActivityIDInto4SubFields.Checked)
+        Dim lV7Form As New frmImportP6MapGrouping(lP6v7)
+        lCheck(lV7Form, Function() lV7Form.nudActivityField4End.Enabled AndAlso lV7Form.chkBreakActivityIDInto4SubFields.Checked)
         Dim lP3Form As New frmImportP3Map(lP3)
-        Try
-            lP3Form.Show()
-            Application.DoEvents()
-            Assert.True(lP3Form.nudActivityField4End.Enabled)
-            Assert.True(lP3Form.chkBreakActivityIDInto4SubFields.Checked)
-        Finally
-            lP3Form.Dispose()
-        End Try
+        lCheck(lP3Form, Function() lP3Form.nudActivityField4End.Enabled AndAlso lP3Form.chkBreakActivityIDInto4SubFields.Checked)
     End Sub
 
     ''' <summary>
