@@ -266,7 +266,7 @@ Partial Public Class cTask
                 .mBandYLoc = Me.mBandYLoc
                 ' The row found above, as Copy stores it.
                 .mChartRow = tskRow
-                .mTaskRow = Me.mTaskRow
+                .mTaskRow = tskRow.ID
                 .mDwgPage = Me.mDwgPage
                 .mDwgBand = Me.mDwgBand
                 .mDwgPageName = Me.mDwgPageName

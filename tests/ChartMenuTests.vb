@@ -574,6 +574,22 @@ Public Class ChartMenuTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' An activity cloned into another project takes the row index of the row it goes on there,
+    ''' also when rows were inserted above it on its own chart.
+    ''' </summary>
+    <Fact>
+    Public Sub AnActivityClonedIntoAnotherProjectTakesTheIndexOfItsRowThere()
+        RightClick(PixelAt(#3/2/2026#, mTaskA.ChartRow))
+        mChart.cmuChartInsertRow2.PerformClick()
+        Dim lOther As New cDalreliaProject(#3/2/2026#, #6/30/2026#)
+
+        Dim lClone As cTask = mTaskA.Clone(lOther)
+
+        Assert.Same(lOther.ChartRows(mTaskA.ChartRow.ID), lClone.ChartRow)
+        Assert.Equal(CInt(lClone.ChartRow.ID), lClone.TaskRow)
+    End Sub
+
     <Fact>
     Public Sub CopyOnTheBandMenuPastesTheBandWithItsActivities()
         RightClick(PixelAt(#3/10/2026#, mBand.ChartRow))
