@@ -71,10 +71,7 @@ Imports System.Runtime.Serialization
     End Function
 
     Public Function Load(pProject As cDalreliaProject, pBF As IO.BinaryReader) As Boolean
-        ' The count restarts while existing entries stay. Loaded entries replace same-name ones
-        ' via Add, so defaults that are not replaced stay in the list without being counted.
-        mWorkDaysPerWeek = 0
-
+        ' Loaded entries replace same-name ones via Add, which keeps the count of the whole list.
         With pBF
             Dim lRecordType As Byte = .ReadByte
             If lRecordType = RecordTypes.NoWorkDays Then
@@ -186,10 +183,14 @@ Imports System.Runtime.Serialization
     End Sub
 
     ''' <summary>
-    ''' An entry with an existing name replaces it. Returns the name, or "" if the insert fails.
+    ''' An entry with an existing name replaces it, and the count drops the old one. Returns the
+    ''' name, or "" if the insert fails.
     ''' </summary>
     Public Function Add(ByRef Value As cNoWorkDay) As String
-        If mNoWorkDays.ContainsKey(Value.Name) Then Remove(Value)
+        If mNoWorkDays.ContainsKey(Value.Name) Then
+            If Not mNoWorkDays(Value.Name).NoWork Then mWorkDaysPerWeek -= 1
+            Remove(Value)
+        End If
         If Value.ID = 0 Then
             mMaxID += 1
             Value.ID = CInt(mMaxID)

@@ -417,6 +417,29 @@ Public Class ModelRulesTests
         End Sub)
     End Sub
 
+    ''' <summary>
+    ''' Re-adding Monday as a working day replaces the old Monday, so the week keeps five working
+    ''' days; a saved set with Saturday worked loads back with six.
+    ''' </summary>
+    <Fact>
+    Public Sub NoWorkDays_ReAddingAWorkingDay_KeepsTheWorkDaysPerWeek()
+        Dim lNoWorkDays As New colNoWorkDays
+        Dim lMonday As New cNoWorkDay
+        lMonday.Name = "Monday"
+        lMonday.NoWork = False
+
+        lNoWorkDays.Add(lMonday)
+        Assert.Equal(5, lNoWorkDays.WorkDaysPerWeek)
+
+        lNoWorkDays("Saturday").NoWork = False
+        Dim lStream As New MemoryStream
+        Assert.True(lNoWorkDays.Save(New BinaryWriter(lStream)))
+        lStream.Position = 0
+        Dim lLoaded As New colNoWorkDays
+        Assert.True(lLoaded.Load(LoadedProject(), New BinaryReader(lStream)))
+        Assert.Equal(6, lLoaded.WorkDaysPerWeek)
+    End Sub
+
 #End Region
 
 End Class
