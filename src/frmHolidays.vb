@@ -248,7 +248,8 @@ ErrHandler:
 
         mListView = CType(sender, System.Windows.Forms.ListView)
 
-        Dim pListItem As System.Windows.Forms.ListViewItem = mListView.SelectedItems(0)
+        Dim pListItem As System.Windows.Forms.ListViewItem = Nothing
+        If mListView.SelectedItems.Count > 0 Then pListItem = mListView.SelectedItems(0)
         If pListItem Is Nothing Then
             btnEditHoliday.Enabled = False
             Exit Sub
@@ -367,7 +368,8 @@ ErrHandler:
     Private Sub cmdEditHoliday_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnEditHoliday.Click
         Dim pListView As frmEditHoliday
         Dim rslt As DialogResult
-        Dim pListItem As System.Windows.Forms.ListViewItem = lvwHolidays.SelectedItems(0)
+        Dim pListItem As System.Windows.Forms.ListViewItem = Nothing
+        If lvwHolidays.SelectedItems.Count > 0 Then pListItem = lvwHolidays.SelectedItems(0)
         If pListItem Is Nothing Then
             btnEditHoliday.Enabled = False
             Exit Sub

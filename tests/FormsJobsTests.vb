@@ -77,6 +77,22 @@ Public Class FormsJobsTests
         Return String.Join(",", pTasks.TaskList.Select(Function(t) t.Name).OrderBy(Function(n) n))
     End Function
 
+    ''' <summary>
+    ''' Shows a dialog the way the program opens it: its Load centres it on the main window, so one
+    ''' stands in while it loads when no main window is open.
+    ''' </summary>
+    Private Function Shown(Of T As Form)(ByVal pForm As T) As T
+        Dim lMainBefore As frmMain = MainModule.ofMain
+        If lMainBefore Is Nothing Then
+            MainModule.ofMain = New frmMain
+            mForms.Add(MainModule.ofMain)
+        End If
+        mForms.Add(pForm)
+        pForm.Show()
+        MainModule.ofMain = lMainBefore
+        Return pForm
+    End Function
+
 #End Region
 
 #Region " Search "
@@ -202,15 +218,7 @@ Public Class FormsJobsTests
         lHolidays.Add(New cHoliday(#1/1/2026#) With {.Name = "New Year"})
         lHolidays.Add(New cHoliday(#5/25/2026#) With {.Name = "Memorial"})
 
-        Dim lMainBefore As frmMain = MainModule.ofMain
-        If lMainBefore Is Nothing Then
-            MainModule.ofMain = New frmMain
-            mForms.Add(MainModule.ofMain)
-        End If
-        Dim lForm As New frmHolidays(lProject, lHolidays)
-        mForms.Add(lForm)
-        lForm.Show()
-        MainModule.ofMain = lMainBefore
+        Dim lForm As frmHolidays = Shown(New frmHolidays(lProject, lHolidays))
         Dim lList As ListView = lForm.lvwHolidays
 
         GetType(ListView).GetMethod("OnColumnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(lList, {New ColumnClickEventArgs(2)})
@@ -773,6 +781,28 @@ Public Class FormsJobsTests
         Finally
             Threading.Thread.CurrentThread.CurrentCulture = lCulture
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' Edit Holidays: a press on a row enables Edit Holiday, and Ctrl takes the row out of the
+    ''' selection. Edit Holiday, or a double-click on the list, then opens no editor and disables
+    ''' Edit Holiday.
+    ''' </summary>
+    <Fact>
+    Public Sub EditingTheHolidayListWithNoRowSelectedOpensNoEditor()
+        Dim lHolidays As New colHolidays
+        lHolidays.Add(New cHoliday(#1/1/2026#) With {.Name = "New Year"})
+        Dim lForm As frmHolidays = Shown(New frmHolidays(NewProject(), lHolidays))
+        Dim lList As ListView = lForm.lvwHolidays
+        Dim lRow As Rectangle = lList.Items(0).Bounds
+        GetType(ListView).GetMethod("OnMouseDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(lList, {New MouseEventArgs(MouseButtons.Left, 1, lRow.X + 2, lRow.Y + 2, 0)})
+        lList.Items(0).Selected = False
+        Assert.True(lForm.btnEditHoliday.Enabled)
+
+        lForm.btnEditHoliday.PerformClick()
+        Assert.False(lForm.btnEditHoliday.Enabled)
+        GetType(ListView).GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(lList, {EventArgs.Empty})
+        Assert.False(lForm.btnEditHoliday.Enabled)
     End Sub
 
 #End Region
