@@ -115,6 +115,7 @@ Public Class frmEditHoliday
             End If
 
         Else
+            If mHoliday Is Nothing Then mHoliday = New cHoliday
             If dtpEndYear.Value.Year > dtpStartYear.Value.Year Then
 
                 sMonth = dtpMonth.Value.Month.ToString + "/" + dtpDay.Value.Day.ToString + "/"

@@ -805,6 +805,23 @@ Public Class FormsJobsTests
         Assert.False(lForm.btnEditHoliday.Enabled)
     End Sub
 
+    ''' <summary>
+    ''' The holiday editor opened with no holiday makes one on Save, from its month, day and year.
+    ''' </summary>
+    <Fact>
+    Public Sub TheHolidayEditorOpenedWithNoHolidaySavesANewOne()
+        Dim lEdit As frmEditHoliday = Shown(New frmEditHoliday(Nothing, New colHolidays))
+        lEdit.dtpMonth.Value = #7/4/2026#
+        lEdit.dtpDay.Value = #7/4/2026#
+        lEdit.dtpStartYear.Value = #7/4/2026#
+        lEdit.dtpEndYear.Value = #7/4/2026#
+        lEdit.txtName.Text = "Independence"
+
+        lEdit.cmdSave.PerformClick()
+        Assert.Equal(#7/4/2026#, lEdit.Holiday.HolidayDate)
+        Assert.Equal("Independence", lEdit.Holiday.Name)
+    End Sub
+
 #End Region
 
 #Region " Chart window "
