@@ -566,7 +566,7 @@ Public Class frmPropertiesName
         Select Case mNote.NoteType
             Case DalreliaGeneral.eNoteType.BandName
                 mNote.PropertiesNote = tPropertiesClass.BandNameDefault
-                tPropertiesName = mProject.Properties.BandNameDefault.Clone
+                tPropertiesName = tPropertiesClass.BandNameDefault.Clone
             Case DalreliaGeneral.eNoteType.TaskName
                 mNote.PropertiesNote = tPropertiesClass.TaskNameDefault
                 tPropertiesName = tPropertiesClass.TaskNameDefault.Clone

@@ -968,6 +968,41 @@ Public Class FormsJobsTests
 
 #End Region
 
+#Region " Image and name properties "
+
+    ''' <summary>
+    ''' Band name properties of a band in a class of its own: Reset to Default, then OK, gives the
+    ''' name its class's default and leaves that default as it was.
+    ''' </summary>
+    <Fact>
+    Public Sub ResettingABandNameTakesTheDefaultOfTheBandsClass()
+        Dim lMainBefore As frmMain = MainModule.ofMain
+        Dim lProjectBefore As cDalreliaProject = MainModule.CasProj
+        Try
+            Dim lProject As cDalreliaProject = NewChartFromFileNew().Project
+            Dim lSteel As cProperties = lProject.Properties.Clone(lProject)
+            lSteel.Name = "Steel"
+            lProject.PropertiesCollection.Add(lSteel)
+            Dim lCaps As Boolean = Not lProject.Properties.BandNameDefault.AllCaps
+            lSteel.BandNameDefault.AllCaps = lCaps
+            Dim lBand As cBand = lProject.Bands.FirstBand
+            lBand.Properties = lSteel
+            Dim lForm As New frmPropertiesName(lBand.BandName, lBand, lProject)
+            mForms.Add(lForm)
+            lForm.Show()
+
+            lForm.btnResetToDefault.PerformClick()
+            lForm.btnOK.PerformClick()
+            Assert.Equal(lCaps, lSteel.BandNameDefault.AllCaps)
+            Assert.Same(lSteel.BandNameDefault, lBand.BandName.PropertiesNote)
+        Finally
+            MainModule.ofMain = lMainBefore
+            MainModule.CasProj = lProjectBefore
+        End Try
+    End Sub
+
+#End Region
+
 #Region " Cost tables "
 
     ''' <summary>
