@@ -50,6 +50,7 @@ Public Class frmPropertiesImage
             ' The list index is used as the numeric line style, so the designer's item order must
             ' match the style values, with Solid as 0.
             cboBorderStyle.SelectedIndex = .ImageBorderLineStyle.LineDashStyle
+            nudBorderLineWidth.Value = CDec(.ImageBorderLineStyle.LineWidthInches)
 
             ' Same rule for size mode: the item order must match the SizeMode values.
             cboSizeMode.SelectedIndex = .ImagePictureBox.SizeMode
@@ -64,6 +65,7 @@ Public Class frmPropertiesImage
         With mImage
             .DisplayBorderLine = chkDisplayBorder.Checked
             .ImageBorderLineStyle.LineDashStyle = cboBorderStyle.SelectedIndex
+            .ImageBorderLineStyle.SetLineWidthInches(CSng(nudBorderLineWidth.Value), sPixelsXPerInch)
 
             ' The picture box and the stored ImageSizeMode take the same index so they stay in
             ' step.

@@ -971,6 +971,33 @@ Public Class FormsJobsTests
 #Region " Image and name properties "
 
     ''' <summary>
+    ''' A picture's Properties show its border line width, and Apply gives the picture the width
+    ''' typed in.
+    ''' </summary>
+    <Fact>
+    Public Sub APicturesBorderWidthIsShownAndKeptByApply()
+        Dim lMainBefore As frmMain = MainModule.ofMain
+        Dim lProjectBefore As cDalreliaProject = MainModule.CasProj
+        Try
+            Dim lProject As cDalreliaProject = NewChartFromFileNew().Project
+            Dim lImage As New cImage(lProject, lProject.ProjSpan.Day(#3/9/2026#), lProject.ChartRows(2))
+            lProject.Images.AddByGUID(lImage)
+            lImage.ImageBorderLineStyle.SetLineWidthInches(0.05, MainModule.sPixelsXPerInch)
+            Dim lForm As New frmPropertiesImage(lProject, lImage)
+            mForms.Add(lForm)
+            lForm.Show()
+            Assert.Equal(0.05D, lForm.nudBorderLineWidth.Value)
+
+            lForm.nudBorderLineWidth.Value = 0.25D
+            lForm.btnApply.PerformClick()
+            Assert.Equal(0.25F, lImage.ImageBorderLineStyle.LineWidthInches)
+        Finally
+            MainModule.ofMain = lMainBefore
+            MainModule.CasProj = lProjectBefore
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' Band name properties of a band in a class of its own: Reset to Default, then OK, gives the
     ''' name its class's default and leaves that default as it was.
     ''' </summary>
