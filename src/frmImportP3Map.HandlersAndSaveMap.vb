@@ -102,6 +102,7 @@ Partial Public Class frmImportP3Map
                 Me.nudActivityField2Start.Enabled = True
                 Me.nudActivityField2End.Enabled = True
                 ' With only two ranges, field 2 runs to the end of the ID.
+                Me.nudActivityField2End.Maximum = tMaxActivityIDChars
                 Me.nudActivityField2End.Value = tMaxActivityIDChars
                 Me.nudActivityField3Start.Enabled = False
                 Me.nudActivityField3End.Enabled = False
@@ -665,6 +666,10 @@ Partial Public Class frmImportP3Map
 
         With mP3ImportMap
 
+            ' The group level settings are cleared before the sub-field save and the six per-level
+            ' saves run, so those saves write onto a cleared state.
+            GroupLevelSettingsClear()
+
             ' Sub-field ranges are written only when sub-fields are on. When they are off, the
             ' stored ranges are not touched here, only the flag.
             If Me.chkUseActivitySubFields.Checked Then
@@ -676,9 +681,6 @@ Partial Public Class frmImportP3Map
 
             SaveXMLFieldNames()
 
-            ' The group level settings are cleared before the six per-level saves run, so those
-            ' saves write onto a cleared state.
-            GroupLevelSettingsClear()
             SaveGroupLevel1ByCode()
             SaveGroupLevel2ByCode()
             SaveGroupLevel3ByCode()

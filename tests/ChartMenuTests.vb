@@ -574,6 +574,22 @@ Public Class ChartMenuTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' An activity cloned into another project takes the row index of the row it goes on there,
+    ''' also when rows were inserted above it on its own chart.
+    ''' </summary>
+    <Fact>
+    Public Sub AnActivityClonedIntoAnotherProjectTakesTheIndexOfItsRowThere()
+        RightClick(PixelAt(#3/2/2026#, mTaskA.ChartRow))
+        mChart.cmuChartInsertRow2.PerformClick()
+        Dim lOther As New cDalreliaProject(#3/2/2026#, #6/30/2026#)
+
+        Dim lClone As cTask = mTaskA.Clone(lOther)
+
+        Assert.Same(lOther.ChartRows(mTaskA.ChartRow.ID), lClone.ChartRow)
+        Assert.Equal(CInt(lClone.ChartRow.ID), lClone.TaskRow)
+    End Sub
+
     <Fact>
     Public Sub CopyOnTheBandMenuPastesTheBandWithItsActivities()
         RightClick(PixelAt(#3/10/2026#, mBand.ChartRow))
@@ -682,6 +698,23 @@ Public Class ChartMenuTests
         Assert.True(mChart.cmuTaskMovementLockTasksWithProgress.Checked)
         Drag(PixelAt(#3/12/2026#, lRow), PixelAt(#3/16/2026#, lRow))
         Assert.Equal(#3/11/2026#, mTaskA.Start.Date)
+    End Sub
+
+    ''' <summary>
+    ''' An undo given only the activities keeps a dragged band's move on the undo list, so Undo on
+    ''' the Edit menu still moves the band back.
+    ''' </summary>
+    <Fact>
+    Public Sub AnUndoGivenOnlyTheActivitiesKeepsABandMoveForUndoOnTheEditMenu()
+        Dim lRow As cChartRow = mBand.ChartRow
+        Drag(PixelAt(#3/10/2026#, lRow), PixelAt(#3/10/2026#, RowBelow(lRow, 3)))
+        Assert.Equal(lRow.ID + 3, mBand.ChartRow.ID)
+
+        mChart.mUndoList.Undo(mProject.Tasks, Nothing)
+        Assert.Equal(1, mChart.mUndoList.Count)
+
+        MainModule.ofMain.mnuEditUndo.PerformClick()
+        Assert.Same(lRow, mBand.ChartRow)
     End Sub
 
     ''' <summary>

@@ -222,6 +222,7 @@ Public Class ExcelP3Tests
         AddRow(lFile, "Categories", "CategoryName, CategoryParent", "Masons", "Trades")
         AddRow(lFile, "Resources", "CategoryName, ResourceName, ResourceType, CostRate, CostInterval, AccountNumber", "Masons", "Bricklayer", "labor", 38.0, "perday", "6200")
         AddRow(lFile, "ActivityAssignments", "ActivityNumber, ResourceName, AssignedQuantity", CDbl(TaskWithActivityID(lProject, "A110").ID), "Bricklayer", 2.0)
+        AddRow(lFile, "BandAssignments", "BandName, ResourceName, AssignedQuantity", "Phase 2", "Bricklayer", 1.0)
 
         Answering(Sub() ReadExcelResourceDataSet(lProject, lFile))
 
@@ -233,6 +234,9 @@ Public Class ExcelP3Tests
         Assert.Equal("6200", lBricklayer.AccountNumber)
         Dim lAssignment As cResourceAssignment = TaskWithActivityID(lProject, "A110").ResourceAssignments.ResourceAssignmentList.Single()
         Assert.Same(lBricklayer, lAssignment.Resource)
+        ' Each assignment carries the resource's account.
+        Assert.Equal("6200", lAssignment.AccountNumber)
+        Assert.Equal("6200", lProject.Bands.ItemWithName("Phase 2").ResourceAssignments.ResourceAssignmentList.Single().AccountNumber)
     End Sub
 
     ''' <summary>
@@ -256,6 +260,28 @@ Public Class ExcelP3Tests
         For Each lActivityID As String In {"A100", "A110", "A120"}
             Assert.Same(lScaffolder, TaskWithActivityID(lProject, lActivityID).ResourceAssignments.ResourceAssignmentList.Single(Function(a) a.Resource.Name = "Scaffolder").Resource)
         Next
+    End Sub
+
+    ''' <summary>
+    ''' On the form, which has no ActivityID column, a row with a blank number finds its activity
+    ''' by ActivityName, and a row with neither makes no activity.
+    ''' </summary>
+    <Fact>
+    Public Sub AssignmentRowWithABlankNumberFindsItsActivityByName()
+        Dim lProject As cDalreliaProject = SampleProject(pWithLinks:=False)
+        ' The bands' spans, as the chart keeps them.
+        lProject.Bands.ResetRootBandsSpanStartEnd()
+        Dim lFile As String = FileIn("AssignmentsByName.xlsx")
+        WriteResourceFormToExcel(lProject, lFile)
+        Dim lColumns As String = "ActivityNumber, ActivityName, ResourceName, AssignedQuantity"
+        AddRow(lFile, "ActivityAssignments", lColumns, CDbl(TaskWithActivityID(lProject, "A110").ID), "Foundations", "Scaffolder", 1.0)
+        AddRow(lFile, "ActivityAssignments", lColumns, DBNull.Value, "Walls", "Scaffolder", 1.0)
+        AddRow(lFile, "ActivityAssignments", lColumns, DBNull.Value, DBNull.Value, "Scaffolder", 1.0)
+
+        Answering(Sub() ReadExcelResourceDataSet(lProject, lFile))
+
+        Assert.Equal(3, lProject.Tasks.TaskList.Count)
+        Assert.Equal("Scaffolder", TaskWithActivityID(lProject, "A120").ResourceAssignments.ResourceAssignmentList.Single().Resource.Name)
     End Sub
 
     <Fact>
@@ -305,16 +331,7 @@ Public Class ExcelP3Tests
         ' An activity drawn on the chart has no activity ID until one is typed: its task ID stands in.
         Dim lWalls As cTask = TaskWithActivityID(lSource, "A120")
         lWalls.ActivityID = Nothing
-        ' The export dialog stores its folder and WBS choice in the settings.
-        For Each lName As String In New String() {"P3ExportDirectory", "P3ExportWbsMethod", "P3ExportWbsSeparator"}
-            SetSetting(lName, MySettingsProperty.Settings(lName))
-        Next
-        Dim lExport As New frmP3ExportFromDalreliaSettings(lSource)
-        lExport.Show()
-        lExport.txtExportDbfFileLocations.Text = mFolder
-        lExport.rbnNoWbsExported.Checked = True
-        Answering(Sub() lExport.btnExport.PerformClick())
-        lExport.Dispose()
+        ExportP3Dbf(lSource)
         Assert.Contains(mMessages, Function(m) m.Contains("The following Files were Exported"))
         For Each lName As String In New String() {"P3ACT.DBF", "P3SUC.DBF", "P3RES.DBF"}
             AssertFileKind(Path.Combine(mFolder, lName), New Byte() {3})
@@ -358,19 +375,51 @@ Public Class ExcelP3Tests
         lSource.Resources.ItemWithResourceName("CREW").QuantityUnits = "W"
         ' The assignment counts its days, as the chart does after an edit.
         lSource.Resources.UpdateAssignments()
+        ExportP3Dbf(lSource)
+
+        Dim lP3Res As DataTable = Query("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & mFolder & ";Extended Properties=dBase III;", "SELECT * FROM P3RES.DBF")
+        Dim lCrew As DataRow = lP3Res.Rows.Cast(Of DataRow)().Single(Function(r) r("RES").ToString.Trim = "CREW")
+        Assert.Equal(1.0, CDbl(lCrew("BQ")))
+    End Sub
+
+    ''' <summary>
+    ''' An activity with a direct cost and two resources has one direct-cost record in P3RES.
+    ''' </summary>
+    <Fact>
+    Public Sub P3DbfExportWritesADirectCostOnceForAnActivityWithTwoResources()
+        Dim lSource As cDalreliaProject = SampleProject()
+        Dim lFoundations As cTask = TaskWithActivityID(lSource, "A110")
+        Dim lHoist As New cResource(lSource)
+        lHoist.Name = "HOIST"
+        lHoist.Category = lSource.ResourceCategories.FirstCategory
+        lSource.Resources.Add(lHoist, 1, "")
+        For Each lResource As cResource In {lSource.Resources.ItemWithResourceName("CREW"), lHoist}
+            Dim lAssignment As New cResourceAssignment(lResource, lFoundations, eWorkType.WorkAmountFromDuration, 0, eFixedWorkAmountUnits.WorkAmountHours, 1)
+            lFoundations.ResourceAssignments.Add(lAssignment)
+            lResource.ResourceAssignments.Add(lAssignment)
+        Next
+        ExportP3Dbf(lSource)
+
+        Dim lP3Res As DataTable = Query("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & mFolder & ";Extended Properties=dBase III;", "SELECT * FROM P3RES.DBF")
+        Dim lA110 As DataRow() = lP3Res.Rows.Cast(Of DataRow)().Where(Function(r) r("ACT").ToString.Trim = "A110").ToArray()
+        Assert.Equal(3, lA110.Length)
+        Assert.Equal(500.0, CDbl(lA110.Single(Function(r) r("RES").ToString.Trim = "")("BC")))
+    End Sub
+
+    ''' <summary>
+    ''' Exports pSource to P3 DBF files in the test's folder through the export dialog.
+    ''' </summary>
+    Private Sub ExportP3Dbf(ByVal pSource As cDalreliaProject)
+        ' The export dialog stores its folder and WBS choice in the settings.
         For Each lName As String In New String() {"P3ExportDirectory", "P3ExportWbsMethod", "P3ExportWbsSeparator"}
             SetSetting(lName, MySettingsProperty.Settings(lName))
         Next
-        Dim lExport As New frmP3ExportFromDalreliaSettings(lSource)
+        Dim lExport As New frmP3ExportFromDalreliaSettings(pSource)
         lExport.Show()
         lExport.txtExportDbfFileLocations.Text = mFolder
         lExport.rbnNoWbsExported.Checked = True
         Answering(Sub() lExport.btnExport.PerformClick())
         lExport.Dispose()
-
-        Dim lP3Res As DataTable = Query("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & mFolder & ";Extended Properties=dBase III;", "SELECT * FROM P3RES.DBF")
-        Dim lCrew As DataRow = lP3Res.Rows.Cast(Of DataRow)().Single(Function(r) r("RES").ToString.Trim = "CREW")
-        Assert.Equal(1.0, CDbl(lCrew("BQ")))
     End Sub
 
     <Fact>
@@ -468,6 +517,31 @@ Public Class ExcelP3Tests
             Assert.Same(TaskWithActivityID(lProject, "1010"), lProject.Tasks.Item(lLink.SuccessorID))
         Next
         Assert.DoesNotContain(mMessages, Function(m) m.Contains("Duplicate Activity ID"))
+    End Sub
+
+    ''' <summary>
+    ''' The links reader takes the links form's Links sheet, and the same columns on a sheet named
+    ''' Relationships.
+    ''' </summary>
+    <Fact>
+    Public Sub P3ExcelLinksFormFilledInLinksTheActivities()
+        Dim lLinksForm As String = FileIn("LinksForm.xls")
+        Dim lRelationships As String = FileIn("Relationships.xls")
+        Dim lSource As cDalreliaProject = SampleProject(pWithLinks:=False)
+        WriteLinksFormToP3Excel(lSource, lLinksForm, lSource.Bands, lSource.Tasks)
+        Execute(lRelationships, "CREATE TABLE Relationships (PredID INTEGER, SuccID INTEGER, LinkType TEXT(2), LagDays INTEGER)")
+        Dim lReader As MethodInfo = GetType(cDalreliaProject).Assembly.GetType("Dalrelia.moduleP3Excel").GetMethod("ReadExcelP3LinksDataSet", BindingFlags.NonPublic Or BindingFlags.Static)
+
+        For Each lFile As String In {lLinksForm, lRelationships}
+            ' The same activities, made in the same order, have the same task IDs.
+            Dim lProject As cDalreliaProject = SampleProject(pWithLinks:=False)
+            Dim lSheet As String = If(lFile = lLinksForm, "Links", "Relationships")
+            AddRow(lFile, lSheet, "PredID, SuccID, LinkType, LagDays", CDbl(TaskWithActivityID(lProject, "A100").ID), CDbl(TaskWithActivityID(lProject, "A110").ID), "FS", 1.0)
+            Answering(Sub() lReader.Invoke(Nothing, New Object() {lProject, lFile, lProject.Bands, lProject.Tasks, lProject.Relationships, lProject.Properties, lProject.ChartRows}))
+            Dim lLink As cRelationship = lProject.Relationships.RelationsList.Single()
+            Assert.Same(TaskWithActivityID(lProject, "A100"), lProject.Tasks.Item(lLink.PredecessorID))
+            Assert.Same(TaskWithActivityID(lProject, "A110"), lProject.Tasks.Item(lLink.SuccessorID))
+        Next
     End Sub
 
     ''' <summary>

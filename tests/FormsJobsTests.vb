@@ -77,6 +77,22 @@ Public Class FormsJobsTests
         Return String.Join(",", pTasks.TaskList.Select(Function(t) t.Name).OrderBy(Function(n) n))
     End Function
 
+    ''' <summary>
+    ''' Shows a dialog the way the program opens it: its Load centres it on the main window, so one
+    ''' stands in while it loads when no main window is open.
+    ''' </summary>
+    Private Function Shown(Of T As Form)(ByVal pForm As T) As T
+        Dim lMainBefore As frmMain = MainModule.ofMain
+        If lMainBefore Is Nothing Then
+            MainModule.ofMain = New frmMain
+            mForms.Add(MainModule.ofMain)
+        End If
+        mForms.Add(pForm)
+        pForm.Show()
+        MainModule.ofMain = lMainBefore
+        Return pForm
+    End Function
+
 #End Region
 
 #Region " Search "
@@ -202,15 +218,7 @@ Public Class FormsJobsTests
         lHolidays.Add(New cHoliday(#1/1/2026#) With {.Name = "New Year"})
         lHolidays.Add(New cHoliday(#5/25/2026#) With {.Name = "Memorial"})
 
-        Dim lMainBefore As frmMain = MainModule.ofMain
-        If lMainBefore Is Nothing Then
-            MainModule.ofMain = New frmMain
-            mForms.Add(MainModule.ofMain)
-        End If
-        Dim lForm As New frmHolidays(lProject, lHolidays)
-        mForms.Add(lForm)
-        lForm.Show()
-        MainModule.ofMain = lMainBefore
+        Dim lForm As frmHolidays = Shown(New frmHolidays(lProject, lHolidays))
         Dim lList As ListView = lForm.lvwHolidays
 
         GetType(ListView).GetMethod("OnColumnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(lList, {New ColumnClickEventArgs(2)})
@@ -775,6 +783,45 @@ Public Class FormsJobsTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Edit Holidays: a press on a row enables Edit Holiday, and Ctrl takes the row out of the
+    ''' selection. Edit Holiday, or a double-click on the list, then opens no editor and disables
+    ''' Edit Holiday.
+    ''' </summary>
+    <Fact>
+    Public Sub EditingTheHolidayListWithNoRowSelectedOpensNoEditor()
+        Dim lHolidays As New colHolidays
+        lHolidays.Add(New cHoliday(#1/1/2026#) With {.Name = "New Year"})
+        Dim lForm As frmHolidays = Shown(New frmHolidays(NewProject(), lHolidays))
+        Dim lList As ListView = lForm.lvwHolidays
+        Dim lRow As Rectangle = lList.Items(0).Bounds
+        GetType(ListView).GetMethod("OnMouseDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(lList, {New MouseEventArgs(MouseButtons.Left, 1, lRow.X + 2, lRow.Y + 2, 0)})
+        lList.Items(0).Selected = False
+        Assert.True(lForm.btnEditHoliday.Enabled)
+
+        lForm.btnEditHoliday.PerformClick()
+        Assert.False(lForm.btnEditHoliday.Enabled)
+        GetType(ListView).GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(lList, {EventArgs.Empty})
+        Assert.False(lForm.btnEditHoliday.Enabled)
+    End Sub
+
+    ''' <summary>
+    ''' The holiday editor opened with no holiday makes one on Save, from its month, day and year.
+    ''' </summary>
+    <Fact>
+    Public Sub TheHolidayEditorOpenedWithNoHolidaySavesANewOne()
+        Dim lEdit As frmEditHoliday = Shown(New frmEditHoliday(Nothing, New colHolidays))
+        lEdit.dtpMonth.Value = #7/4/2026#
+        lEdit.dtpDay.Value = #7/4/2026#
+        lEdit.dtpStartYear.Value = #7/4/2026#
+        lEdit.dtpEndYear.Value = #7/4/2026#
+        lEdit.txtName.Text = "Independence"
+
+        lEdit.cmdSave.PerformClick()
+        Assert.Equal(#7/4/2026#, lEdit.Holiday.HolidayDate)
+        Assert.Equal("Independence", lEdit.Holiday.Name)
+    End Sub
+
 #End Region
 
 #Region " Chart window "
@@ -914,6 +961,68 @@ Public Class FormsJobsTests
             Dalrelia.My.MySettingsProperty.Settings.DalreliaProjectAutoSaveEnabled = lEnabledBefore
             Dalrelia.My.MySettingsProperty.Settings.DalreliaProjectAutoSaveIntervalMinutes = lMinutesBefore
             Dalrelia.My.MySettingsProperty.Settings.DalreLiaProjectAutoSaveInterval = lIntervalBefore
+            MainModule.ofMain = lMainBefore
+            MainModule.CasProj = lProjectBefore
+        End Try
+    End Sub
+
+#End Region
+
+#Region " Image and name properties "
+
+    ''' <summary>
+    ''' A picture's Properties show its border line width, and Apply gives the picture the width
+    ''' typed in.
+    ''' </summary>
+    <Fact>
+    Public Sub APicturesBorderWidthIsShownAndKeptByApply()
+        Dim lMainBefore As frmMain = MainModule.ofMain
+        Dim lProjectBefore As cDalreliaProject = MainModule.CasProj
+        Try
+            Dim lProject As cDalreliaProject = NewChartFromFileNew().Project
+            Dim lImage As New cImage(lProject, lProject.ProjSpan.Day(#3/9/2026#), lProject.ChartRows(2))
+            lProject.Images.AddByGUID(lImage)
+            lImage.ImageBorderLineStyle.SetLineWidthInches(0.05, MainModule.sPixelsXPerInch)
+            Dim lForm As New frmPropertiesImage(lProject, lImage)
+            mForms.Add(lForm)
+            lForm.Show()
+            Assert.Equal(0.05D, lForm.nudBorderLineWidth.Value)
+
+            lForm.nudBorderLineWidth.Value = 0.25D
+            lForm.btnApply.PerformClick()
+            Assert.Equal(0.25F, lImage.ImageBorderLineStyle.LineWidthInches)
+        Finally
+            MainModule.ofMain = lMainBefore
+            MainModule.CasProj = lProjectBefore
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Band name properties of a band in a class of its own: Reset to Default, then OK, gives the
+    ''' name its class's default and leaves that default as it was.
+    ''' </summary>
+    <Fact>
+    Public Sub ResettingABandNameTakesTheDefaultOfTheBandsClass()
+        Dim lMainBefore As frmMain = MainModule.ofMain
+        Dim lProjectBefore As cDalreliaProject = MainModule.CasProj
+        Try
+            Dim lProject As cDalreliaProject = NewChartFromFileNew().Project
+            Dim lSteel As cProperties = lProject.Properties.Clone(lProject)
+            lSteel.Name = "Steel"
+            lProject.PropertiesCollection.Add(lSteel)
+            Dim lCaps As Boolean = Not lProject.Properties.BandNameDefault.AllCaps
+            lSteel.BandNameDefault.AllCaps = lCaps
+            Dim lBand As cBand = lProject.Bands.FirstBand
+            lBand.Properties = lSteel
+            Dim lForm As New frmPropertiesName(lBand.BandName, lBand, lProject)
+            mForms.Add(lForm)
+            lForm.Show()
+
+            lForm.btnResetToDefault.PerformClick()
+            lForm.btnOK.PerformClick()
+            Assert.Equal(lCaps, lSteel.BandNameDefault.AllCaps)
+            Assert.Same(lSteel.BandNameDefault, lBand.BandName.PropertiesNote)
+        Finally
             MainModule.ofMain = lMainBefore
             MainModule.CasProj = lProjectBefore
         End Try

@@ -377,4 +377,69 @@ Public Class ModelRulesTests
 
 #End Region
 
+#Region " Calendar days and no-work days "
+
+    ''' <summary>
+    ''' Stepping display days on a chart without naming a set of hidden days uses the chart's own
+    ''' set: with Saturdays and Sundays hidden, 3 days from Thursday 12 March 2026 is Tuesday.
+    ''' </summary>
+    <Fact>
+    Public Sub DayForDisplayDaysFromDate_WithoutHiddenDays_UsesTheChartsHiddenDays()
+        WithNewProject(
+        Sub(lProject As cDalreliaProject)
+            Dim lSpan As cProjectSpan = lProject.ProjSpan
+            lSpan.ChartHiddenDays.Saturday = True
+            lSpan.ChartHiddenDays.Sunday = True
+
+            Dim lDay As cCalendarDay = lSpan.DayForDisplayDaysFromDate(0, lSpan.Day(#3/12/2026#), 3)
+
+            Assert.Equal(#3/17/2026#, lDay.DayDate)
+        End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' A day added to the work-day list a second time stays a day of the span.
+    ''' </summary>
+    <Fact>
+    Public Sub AddWorkDay_OfADayAlreadyListed_KeepsTheDayInTheSpan()
+        WithNewProject(
+        Sub(lProject As cDalreliaProject)
+            Dim lSpan As cProjectSpan = lProject.ProjSpan
+            Dim lDay As cCalendarDay = lSpan.Day(#3/12/2026#)
+            Dim lCount As Integer = lSpan.Count
+
+            lSpan.AddWorkDay(lDay)
+            lSpan.AddWorkDay(lDay)
+
+            Assert.Same(lDay, lSpan.Day(#3/12/2026#))
+            Assert.Equal(lCount, lSpan.Count)
+            Assert.Same(lDay, lSpan.WorkDays(#3/12/2026#))
+        End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' Re-adding Monday as a working day replaces the old Monday, so the week keeps five working
+    ''' days; a saved set with Saturday worked loads back with six.
+    ''' </summary>
+    <Fact>
+    Public Sub NoWorkDays_ReAddingAWorkingDay_KeepsTheWorkDaysPerWeek()
+        Dim lNoWorkDays As New colNoWorkDays
+        Dim lMonday As New cNoWorkDay
+        lMonday.Name = "Monday"
+        lMonday.NoWork = False
+
+        lNoWorkDays.Add(lMonday)
+        Assert.Equal(5, lNoWorkDays.WorkDaysPerWeek)
+
+        lNoWorkDays("Saturday").NoWork = False
+        Dim lStream As New MemoryStream
+        Assert.True(lNoWorkDays.Save(New BinaryWriter(lStream)))
+        lStream.Position = 0
+        Dim lLoaded As New colNoWorkDays
+        Assert.True(lLoaded.Load(LoadedProject(), New BinaryReader(lStream)))
+        Assert.Equal(6, lLoaded.WorkDaysPerWeek)
+    End Sub
+
+#End Region
+
 End Class

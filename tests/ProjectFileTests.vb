@@ -262,6 +262,27 @@ Public Class ProjectFileTests
         Assert.Null(lProject.mShadowProject)
     End Sub
 
+    ''' <summary>
+    ''' A marker line drawn in a class that was later deleted opens in the shadow project with
+    ''' the first class of the shadow, as it does when the file is opened as the project.
+    ''' </summary>
+    <Fact>
+    Public Sub AMarkerLineOfADeletedClassOpensInTheShadowProject()
+        Dim lFile As String = Path.Combine(mFolder, "Baseline.cdb")
+        Dim lProject As cDalreliaProject = MakeProject(pWithNotes:=False)
+        Dim lSiteClass As cProperties = lProject.DefaultTaskProperties
+        lProject.MarkerLines.Add(New cMarkerLine(lProject, lSiteClass, lProject.ProjSpan.Day(#3/2/2026#)))
+        lProject.DefaultTaskProperties = lProject.Properties
+        lProject.PropertiesCollection.Remove(lSiteClass)
+        Assert.True(lProject.SaveProject(lFile, False))
+
+        Assert.True(lProject.LoadShadowProject(lFile))
+
+        Dim lShadowLine As cMarkerLine = lProject.mShadowProject.MarkerLines.MarkerLineList.Single()
+        Assert.Same(lProject.mShadowProject.PropertiesCollection.FirstPropertySet, lShadowLine.Properties)
+        lProject.CloseShadowProject()
+    End Sub
+
     <Fact>
     Public Sub TheDayNumberOfADateCountsFromTheProjectStartWithoutADayZero()
         Dim lProject As cDalreliaProject = MakeProject()
@@ -273,6 +294,50 @@ Public Class ProjectFileTests
         Assert.Equal(-7, lProject(#1/5/2026#))
         Assert.Equal(0, lProject(#12/31/2025#))
         Assert.Equal(0, lProject(Date.MinValue))
+    End Sub
+
+    ''' <summary>
+    ''' A band asked for by its outline number, as an outline import groups activities, is made
+    ''' once, under the band of the outline above it, and each band keeps its own outline.
+    ''' </summary>
+    <Fact>
+    Public Sub ABandAskedForByOutlineIsMadeOnceUnderTheBandOfItsParentOutline()
+        Dim lProject As cDalreliaProject = MakeProject(pWithNotes:=False)
+
+        Dim lFirst As cBand = lProject.Bands.GetBandForOutlineLevel("4.1")
+        Dim lSecond As cBand = lProject.Bands.GetBandForOutlineLevel("4.2")
+
+        Assert.Same(lFirst, lProject.Bands.GetBandForOutlineLevel("4.1"))
+        Assert.Equal("Band 4.1", lFirst.Name)
+        Assert.Equal("Band 4", lFirst.ParentBand.Name)
+        Assert.Same(lFirst.ParentBand, lSecond.ParentBand)
+        Assert.Equal(2, lFirst.ParentBand.SubBands.Count)
+        Assert.Equal(3, lProject.Bands.Count)
+        Assert.Equal("4.1", lFirst.Outline.OutlineNumberString)
+        Assert.Equal("4.2", lSecond.Outline.OutlineNumberString)
+        Assert.Equal("4", lFirst.ParentBand.Outline.OutlineNumberString)
+    End Sub
+
+    ''' <summary>
+    ''' A resource category copied into another project takes copies of its subcategories, so a
+    ''' subcategory added to the copy stays out of the original.
+    ''' </summary>
+    <Fact>
+    Public Sub ASubcategoryAddedToACopiedResourceCategoryStaysOutOfTheOriginal()
+        Dim lProject As cDalreliaProject = MakeProject(pWithNotes:=False)
+        Dim lTrades As New cResourceCategory(lProject)
+        lTrades.Name = "Trades"
+        lProject.ResourceCategories.Add(lTrades)
+        Dim lCarpentry As New cResourceCategory(lProject)
+        lCarpentry.Name = "Carpentry"
+        lTrades.Add(lCarpentry)
+        Dim lOther As cDalreliaProject = MakeProject(pWithNotes:=False)
+
+        Dim lCopy As cResourceCategory = lTrades.Clone(lOther)
+        lCopy.Add(New cResourceCategory(lOther))
+
+        Assert.Equal(2, lCopy.CategoryCount)
+        Assert.Equal(New String() {"Carpentry"}, lTrades.Categories.CategoryList.Select(Function(c) c.Name).ToArray())
     End Sub
 
     ''' <summary>

@@ -347,6 +347,95 @@ Public Class XmlImportExportTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' The grouping dialog opened on a P6 6.2 or a P6 7 map saved with four activity ID sub-fields,
+    ''' and the P3 map dialog opened on such a P3 map, show the four-sub-field box ticked, as the
+    ''' enabled fourth range says.
+    ''' </summary>
+    <Fact>
+    Public Sub AMapSavedWithFourActivityIDSubFieldsOpensWithTheFourSubFieldBoxTicked()
+        Dim lP6v2 As New cP6v2ImportMap
+        lP6v2.UseActivityIDSubFields = True
+        lP6v2.GroupByActivityIDSubFields3 = True
+        lP6v2.GroupByActivityIDSubFields4 = True
+        Dim lP6v7 As New cP6v7ImportMap
+        lP6v7.UseActivityIDSubFields = True
+        lP6v7.GroupByActivityIDSubFields3 = True
+        lP6v7.GroupByActivityIDSubFields4 = True
+        Dim lP3 As cP3ImportMap = NewP3Map()
+        lP3.UseActivityIDSubFields = True
+        lP3.GroupByActivityIDSubFields3 = True
+        lP3.GroupByActivityIDSubFields4 = True
+        ' Shows pForm and asks pFourSubFields whether the fourth range is enabled and its box ticked.
+        Dim lCheck As Action(Of Form, Func(Of Boolean)) =
+            Sub(pForm, pFourSubFields)
+                Try
+                    pForm.Show()
+                    Application.DoEvents()
+                    Assert.True(pFourSubFields())
+                Finally
+                    pForm.Dispose()
+                End Try
+            End Sub
+        Dim lV2Form As New frmImportP6MapGrouping(lP6v2)
+        lCheck(lV2Form, Function() lV2Form.nudActivityField4End.Enabled AndAlso lV2Form.chkBreakActivityIDInto4SubFields.Checked)
+        Dim lV7Form As New frmImportP6MapGrouping(lP6v7)
+        lCheck(lV7Form, Function() lV7Form.nudActivityField4End.Enabled AndAlso lV7Form.chkBreakActivityIDInto4SubFields.Checked)
+        Dim lP3Form As New frmImportP3Map(lP3)
+        lCheck(lP3Form, Function() lP3Form.nudActivityField4End.Enabled AndAlso lP3Form.chkBreakActivityIDInto4SubFields.Checked)
+    End Sub
+
+    ''' <summary>
+    ''' In the P3 map dialog with sub-fields in use, grouping level 5 by sub-field 1 opens level 6,
+    ''' and grouping level 3 by it opens level 4 alone.
+    ''' </summary>
+    <Fact>
+    Public Sub TheP3MapDialogsSubFieldOneChoiceOpensOnlyTheNextGroupLevel()
+        Dim lMap As cP3ImportMap = NewP3Map()
+        lMap.UseActivityIDSubFields = True
+        Dim lForm As New frmImportP3Map(lMap)
+        Try
+            lForm.Show()
+            Application.DoEvents()
+            lForm.rbnCode1Level1.PerformClick()
+            lForm.rbnCode1Level2.PerformClick()
+            lForm.rbnSub1ActivityIDLevel3.PerformClick()
+            Assert.True(lForm.gbxLevel4.Enabled)
+            Assert.False(lForm.gbxLevel6.Enabled)
+            lForm.rbnCode1Level4.PerformClick()
+            lForm.rbnSub1ActivityIDLevel5.PerformClick()
+            Assert.True(lForm.gbxLevel6.Enabled)
+        Finally
+            lForm.Dispose()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' In the P3 map dialog, sub-fields ticked while three sub-fields are in use, then three
+    ''' sub-fields unticked and sub-fields ticked off and on again give field 2 the whole ID (10
+    ''' characters) again, and the dialog's boxes still answer.
+    ''' </summary>
+    <Fact>
+    Public Sub TheP3MapDialogGivesFieldTwoTheWholeIDAgainAfterThreeSubFieldsAreDropped()
+        Dim lForm As New frmImportP3Map(NewP3Map())
+        Try
+            lForm.Show()
+            Application.DoEvents()
+            lForm.chkUseActivitySubFields.Checked = True
+            lForm.chkBreakActivityIDInto3SubFields.Checked = True
+            lForm.chkUseActivitySubFields.Checked = False
+            lForm.chkUseActivitySubFields.Checked = True
+            lForm.chkBreakActivityIDInto3SubFields.Checked = False
+            lForm.chkUseActivitySubFields.Checked = False
+            lForm.chkUseActivitySubFields.Checked = True
+            Assert.Equal(10D, lForm.nudActivityField2End.Value)
+            lForm.chkUseActivitySubFields.Checked = False
+            Assert.False(lForm.nudActivityField1Start.Enabled)
+        Finally
+            lForm.Dispose()
+        End Try
+    End Sub
+
     <Fact>
     Public Sub AP3XmlFileImportsIntoBandsByCodeWithItsLinks()
         Dim lFile As String = Path.Combine(mFolder, "P3.xml")
@@ -464,6 +553,42 @@ Public Class XmlImportExportTests
         Assert.NotSame(lFirst, lSecond)
         Assert.Equal("Fra", lSecond.Tasks.TaskList.Single(Function(t) t.Name = "Frame").Band.Name)
         Assert.All(lSecond.Tasks.TaskList, Sub(t) Assert.Contains(lSecond.Bands.BandList, Function(b) b Is t.Band))
+    End Sub
+
+    ''' <summary>
+    ''' Three activity ID sub-fields set in the P3 map dialog, with the third as the activity ID and
+    ''' no grouping by it, give the imported activity the third sub-field as its ID.
+    ''' </summary>
+    <Fact>
+    Public Sub AP3ImportTakesTheActivityIDFromTheThirdSubFieldSetInTheMapDialog()
+        Dim lFile As String = Path.Combine(mFolder, "P3.xml")
+        File.WriteAllText(lFile,
+            "<Activities>" &
+            "<Row><ACT>AB1234</ACT><TITLE>Excavate</TITLE><OD>5</OD><RD>5</RD><ES>2026-03-02</ES><EF>2026-03-06</EF></Row>" &
+            "</Activities>")
+        Dim lMap As cP3ImportMap = NewP3Map()
+        Dim lForm As New frmImportP3Map(lMap)
+        Try
+            lForm.Show()
+            Application.DoEvents()
+            lForm.chkUseActivitySubFields.Checked = True
+            lForm.chkBreakActivityIDInto3SubFields.Checked = True
+            lForm.nudActivityField1Start.Value = 1
+            lForm.nudActivityField1End.Value = 2
+            lForm.nudActivityField2Start.Value = 3
+            lForm.nudActivityField2End.Value = 4
+            lForm.nudActivityField3Start.Value = 5
+            lForm.nudActivityField3End.Value = 6
+            lForm.rbnSubField3ForActivityID.Checked = True
+            lForm.chkIncludeSuccessorRelationships.Checked = False
+            lForm.btnSaveClose.PerformClick()
+        Finally
+            lForm.Dispose()
+        End Try
+
+        Dim lImported As cDalreliaProject = RunImport(Sub() moduleP3Xml.OpenP3XMLFile(lFile, lMap))
+
+        Assert.Equal("34", lImported.Tasks.TaskList.Single().ActivityID)
     End Sub
 
     <Fact>
