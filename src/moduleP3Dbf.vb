@@ -2912,7 +2912,7 @@ Module moduleP3Dbf
 
             Dim oTask As cTask = pTasks.Item(lTaskID)
             If Not oTask Is Nothing Then
-               If Not oTask.PlannedTaskValue = 0 AndAlso pTable.Select("AssignmentType = 'Activity' AND TaskID = " & lTaskID)(0) Is pRow Then
+               If Not oTask.PlannedTaskValue = 0 AndAlso pTable.Rows.Cast(Of DataRow)().First(Function(r) CStr(r("AssignmentType")) = "Activity" AndAlso CLng(r("TaskID")) = lTaskID) Is pRow Then
                   WriteActivityDirectCostRecordCommandForDataRow(pCn, pFilename, oTask)
 
                End If
