@@ -305,7 +305,8 @@ Public Class cUndoList
 
     ''' <summary>
     ''' On a match, the task's present dates and row are pushed for redo, then the saved ones
-    ''' are restored. A task missing from pTasks is dropped but still returns True.
+    ''' are restored. A task missing from pTasks is dropped but still returns True. A False result
+    ''' means another move, or no task collection.
     ''' </summary>
     Public Function UndoTask(ByVal pUndoTask As cUndoTask, ByVal pMoveID As Long, ByVal pTasks As colTasks, ByVal pProject As cDalreliaProject) As Boolean
 
@@ -314,7 +315,7 @@ Public Class cUndoList
 
         With pUndoTask
             ' If the action wasn't part of this move - then return
-            If pMoveID = .MoveID Then
+            If pMoveID = .MoveID AndAlso Not pTasks Is Nothing Then
 
                 lTask = pTasks.Item(.TaskID)
 
@@ -338,7 +339,7 @@ Public Class cUndoList
 
     ''' <summary>
     ''' Mirror of UndoTask: present state goes onto the undo stack, then the saved dates and row
-    ''' are applied.
+    ''' are applied. A False result means another move, or no task collection.
     ''' </summary>
     Public Function RedoTask(ByVal pRedoTask As cUndoTask, ByVal pMoveID As Long, ByVal pTasks As colTasks, ByVal pProject As cDalreliaProject) As Boolean
 
@@ -347,7 +348,7 @@ Public Class cUndoList
 
         With pRedoTask
             ' If the action wasn't part of this move - then return
-            If pMoveID = .MoveID Then
+            If pMoveID = .MoveID AndAlso Not pTasks Is Nothing Then
                 lTask = pTasks.Item(.TaskID)
 
                 ' Save the move for the redo list.

@@ -203,6 +203,26 @@ Public Class ChartTests
     End Sub
 
     ''' <summary>
+    ''' Undo and Redo given the bands alone stop at a drag's activity entry and keep it for a call
+    ''' given the activities.
+    ''' </summary>
+    <Fact>
+    Public Sub AnUndoOrRedoGivenOnlyTheBandsKeepsTheActivityEntryOfADrag()
+        Dim lRow As cChartRow = mTaskA.ChartRow
+        Drag(PixelAt(#3/10/2026#, lRow), PixelAt(#3/17/2026#, lRow))
+
+        mChart.mUndoList.Undo(Nothing, mProject.Bands)
+        Assert.Equal(1, mChart.mUndoList.Count)
+        mChart.mUndoList.Undo(mProject.Tasks, mProject.Bands)
+        Assert.Equal(#3/9/2026#, mTaskA.Start.Date)
+
+        mChart.mUndoList.Redo(Nothing, mProject.Bands)
+        Assert.Equal(1, mChart.mUndoList.RedoCount)
+        mChart.mUndoList.Redo(mProject.Tasks, mProject.Bands)
+        Assert.Equal(#3/16/2026#, mTaskA.Start.Date)
+    End Sub
+
+    ''' <summary>
     ''' The calendar strip paints before the chart: zoomed out, it lays its month names out over the
     ''' chart width of the new zoom, not over the width of the last chart paint.
     ''' </summary>
