@@ -5,7 +5,8 @@ Imports System.Collections.Generic
 
 ''' <summary>
 ''' Two stacks of entries, each a cUndoTask or cUndoBand tagged with a move ID. Consecutive
-''' entries that share a move ID form one step, and undo or redo handles them together.
+''' entries that share a move ID form one step, and undo or redo handles them together. Each Add
+''' is a new change, so it clears the redo stack.
 ''' </summary>
 Public Class cUndoList
 
@@ -49,6 +50,7 @@ Public Class cUndoList
 
             ' Add the little chunk to the list of undos.
             mUndos.Push(lUndoTask)
+            mReDos.Clear()
 
         Catch ex As Exception
             Debug.Print("colUndos:Add Task -  ", ex.Message)
@@ -70,6 +72,7 @@ Public Class cUndoList
 
             'Add the little chunk to the list of undos.
             mUndos.Push(lUndoTask)
+            mReDos.Clear()
 
         Catch ex As Exception
             Debug.Print("colUndos:Add Task -  ", ex.Message)
@@ -92,6 +95,7 @@ Public Class cUndoList
 
             ' Add the little chunk to the list of undos.
             mUndos.Push(lUndoBand)
+            mReDos.Clear()
 
         Catch ex As Exception
             Debug.Print("colUndos:Add Band -  ", ex.Message)

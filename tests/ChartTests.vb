@@ -222,6 +222,21 @@ Public Class ChartTests
         Assert.Equal(#3/16/2026#, mTaskA.Start.Date)
     End Sub
 
+    <Fact>
+    Public Sub ADragAfterAnUndoLeavesNothingToRedo()
+        Dim lRow As cChartRow = mTaskA.ChartRow
+        Drag(PixelAt(#3/10/2026#, lRow), PixelAt(#3/17/2026#, lRow))
+        mChart.mUndoList.Undo(mProject.Tasks, mProject.Bands)
+        mChart.RedrawChart()
+
+        Drag(PixelAt(#3/10/2026#, lRow), PixelAt(#3/12/2026#, lRow))
+        Assert.Equal(#3/11/2026#, mTaskA.Start.Date)
+        Assert.Equal(0, mChart.mUndoList.RedoCount)
+
+        mChart.mUndoList.Redo(mProject.Tasks, mProject.Bands)
+        Assert.Equal(#3/11/2026#, mTaskA.Start.Date)
+    End Sub
+
     ''' <summary>
     ''' The calendar strip paints before the chart: zoomed out, it lays its month names out over the
     ''' chart width of the new zoom, not over the width of the last chart paint.
