@@ -1214,21 +1214,21 @@
 #Region "Undo"
 
     ''' <summary>
-    ''' ClonedFromID is used as the GUID key into mBands, so each saved band must carry its source
-    ''' band's GUID there.
+    ''' Each saved band's ClonedFromID names its source band's ID here; a saved band whose source
+    ''' is not in this collection is skipped.
     ''' </summary>
     Public Sub Undo(ByVal pOrigBands As colBands)
 
         For Each lBand As cBand In pOrigBands.BandList
             If Not mBands Is Nothing Then
-                Dim lBandOrig As cBand = mBands.Item(lBand.ClonedFromID)
+                Dim lBandOrig As cBand = Item(lBand.ClonedFromID)
                 If Not lBandOrig Is Nothing Then lBandOrig.Undo(lBand)
             End If
         Next lBand
     End Sub
 
     Public Sub Undo(ByVal pOrigBand As cBand)
-        Dim lBandOrig As cBand = mBands.Item(pOrigBand.ClonedFromID)
+        Dim lBandOrig As cBand = Item(pOrigBand.ClonedFromID)
         If Not lBandOrig Is Nothing Then lBandOrig.Undo(pOrigBand)
 
     End Sub

@@ -524,4 +524,27 @@ Public Class ChartTests
 
 #End Region
 
+#Region " Bands "
+
+    ''' <summary>
+    ''' A saved copy of a band puts its activities' dates back on the band it was copied from, and
+    ''' a collection without that band leaves it alone.
+    ''' </summary>
+    <Fact>
+    Public Sub UndoWithASavedBandCopyRestoresItsSourceBandAndSkipsACollectionWithoutIt()
+        Dim lBand As cBand = mProject.Bands.FirstBand
+        Dim lSaved As cBand = lBand.Copy(mProject)
+        mTaskA.Start = #3/16/2026#
+        mTaskA.Finish = #3/20/2026#
+
+        lBand.SubBands.Undo(lSaved)
+        Assert.Equal(#3/16/2026#, mTaskA.Start.Date)
+
+        mProject.Bands.Undo(lSaved)
+        Assert.Equal(#3/9/2026#, mTaskA.Start.Date)
+        Assert.Equal(#3/13/2026#, mTaskA.Finish.Date)
+    End Sub
+
+#End Region
+
 End Class
