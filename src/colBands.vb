@@ -558,8 +558,7 @@
 
     ''' <summary>
     ''' Must run after every band has loaded, because the parent and properties IDs written by Save
-    ''' are turned back into objects here. The parent is looked up by numeric ID among this
-    ''' collection's own bands.
+    ''' are turned back into objects here. The parent is looked up by numeric ID in pBands.
     ''' </summary>
     Public Sub ResetCollectionsAfterLoad(ByVal pProject As cDalreliaProject, _
                                         ByVal pRows As colChartRows, _
@@ -571,7 +570,7 @@
             lband.ResetCollectionsAfterLoad(pProject, pRows, pBands, pTasks, pColProperties, pUsersForProject)
         Next lband
         If mParentBandID > 0 Then
-            mParentBand = Item(mParentBandID)
+            mParentBand = pBands.Item(mParentBandID)
         Else
             mParentBand = Nothing
         End If
@@ -584,7 +583,8 @@
         End If
     End Sub
     ''' <summary>
-    ''' Same as ResetCollectionsAfterLoad, but each band is tied to the master project's rows.
+    ''' Same as ResetCollectionsAfterLoad, but each band is tied to the master project's rows, and
+    ''' the parent is looked up in the shadow project's bands.
     ''' </summary>
     Public Sub ResetShadowCollectionsAfterLoad(ByVal pMasterProject As cDalreliaProject, _
                                                 ByVal pMasterRows As colChartRows, _
@@ -596,7 +596,7 @@
             lband.ResetShadowCollectionsAfterLoad(pMasterProject, pMasterRows, pBands, pTasks, pColProperties, pUsersForProject)
         Next lband
         If mParentBandID > 0 Then
-            mParentBand = Item(mParentBandID)
+            mParentBand = pMasterProject.mShadowProject.Bands.Item(mParentBandID)
         Else
             mParentBand = Nothing
         End If

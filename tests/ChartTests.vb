@@ -526,6 +526,21 @@ Public Class ChartTests
 
 #Region " Bands "
 
+    <Fact>
+    Public Sub ASubBandCollectionLoadedBackFindsItsParentBandInTheProjectBands()
+        Dim lParent As cBand = mProject.Bands.FirstBand
+        Dim lLoaded As New colBands(mProject, mProject.Properties)
+        Using lStream As New MemoryStream
+            Assert.True(lParent.SubBands.Save(New BinaryWriter(lStream)))
+            lStream.Position = 0
+            Assert.True(lLoaded.Load(mProject, New BinaryReader(lStream)))
+        End Using
+
+        lLoaded.ResetCollectionsAfterLoad(mProject, mProject.ChartRows, mProject.Bands, mProject.Tasks, mProject.PropertiesCollection, mProject.UsersForProject)
+
+        Assert.Same(lParent, lLoaded.ParentBand)
+    End Sub
+
     ''' <summary>
     ''' A saved copy of a band puts its activities' dates back on the band it was copied from, and
     ''' a collection without that band leaves it alone.
