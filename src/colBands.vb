@@ -1792,7 +1792,6 @@
 
         If mProject Is Nothing = False Then
             'Always get new unique number from project instance
-            If mProjectBandCollection Then mProject.sTotalBands += 1
             mMaxID = mProject.sMaxBandID
             mMaxID += 1
             mProject.sMaxBandID = mMaxID

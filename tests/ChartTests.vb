@@ -526,6 +526,19 @@ Public Class ChartTests
 
 #Region " Bands "
 
+    ''' <summary>
+    ''' The first band collection of a project counts its bands into the project's band total.
+    ''' </summary>
+    <Fact>
+    Public Sub ANewBandAddedToTheProjectBandCollectionCountsOnceInTheBandTotal()
+        Dim lProject As New cDalreliaProject
+        Dim lBands As New colBands(lProject, lProject.Properties)
+
+        lBands.Add(New cBand("Second", mProject, mProject.Properties, mProject.ProjSpan.Day(#3/9/2026#)))
+
+        Assert.Equal(1L, lProject.sTotalBands)
+    End Sub
+
     <Fact>
     Public Sub ASubBandCollectionLoadedBackFindsItsParentBandInTheProjectBands()
         Dim lParent As cBand = mProject.Bands.FirstBand
