@@ -722,7 +722,8 @@ Module moduleP3Excel
                     sActivityID = oValue
                     sActivityID = sActivityID.Trim
                 Else
-                    sActivityID = ""
+                    ' A column of purely numeric IDs gives numbers; they are read as their text.
+                    sActivityID = CStr(oValue)
                 End If
 
                 oValue = dr("TITLE")
@@ -1506,14 +1507,14 @@ Module moduleP3Excel
 
                 oValue = dr(sColumn_PredID)
                 If TypeOf oValue Is DBNull Then
-                    ' "0" marks a missing or non-text ID, and such rows are skipped. An ID cell
-                    ' that really contains 0 is skipped as well.
+                    ' "0" marks a missing ID, and such rows are skipped. An ID cell that really
+                    ' contains 0 is skipped as well. A numeric ID is read as its text.
                     sPredID = "0"
                 ElseIf TypeOf oValue Is String Then
                     sPredID = oValue
                     sPredID = sPredID.Trim
                 Else
-                    sPredID = "0"
+                    sPredID = CStr(oValue)
                 End If
 
 
@@ -1526,7 +1527,7 @@ Module moduleP3Excel
                         sSuccID = oValue
                         sSuccID = sSuccID.Trim
                     Else
-                        sSuccID = "0"
+                        sSuccID = CStr(oValue)
                     End If
 
                     If Not sSuccID = "0" Then

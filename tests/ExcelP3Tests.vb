@@ -545,6 +545,29 @@ Public Class ExcelP3Tests
     End Sub
 
     ''' <summary>
+    ''' Activity IDs typed as plain numbers come in as numbers: the activities keep them and the
+    ''' relationships join them.
+    ''' </summary>
+    <Fact>
+    Public Sub P3ExcelImportKeepsNumericActivityIDsAndLinksThem()
+        Dim lFile As String = FileIn("P3Numbers.xls")
+        Execute(lFile, "CREATE TABLE Activities (ACT FLOAT, TITLE TEXT(48), ES DATETIME, EF DATETIME, OD INTEGER, RD INTEGER, PCT REAL)")
+        Execute(lFile, "CREATE TABLE Relationships (ACT FLOAT, SUC FLOAT, REL TEXT(2), LAG INTEGER)")
+        AddRow(lFile, "Activities", "ACT, TITLE, ES, EF, OD, RD, PCT", 1000.0, "Survey", #3/9/2026#, #3/13/2026#, 5.0, 5.0, 0.0)
+        AddRow(lFile, "Activities", "ACT, TITLE, ES, EF, OD, RD, PCT", 1010.0, "Trench", #3/16/2026#, #3/20/2026#, 5.0, 5.0, 0.0)
+        AddRow(lFile, "Relationships", "ACT, SUC, REL, LAG", 1000.0, 1010.0, "FS", 0.0)
+        SetSetting("P3BandGroupMethod", 0)
+
+        Dim lProject As cDalreliaProject = NewProject()
+        Answering(Sub() ReadExcelP3TasksDataSet(lProject, lFile, lProject.Bands, lProject.Tasks, lProject.Relationships, lProject.Properties, lProject.ChartRows))
+
+        Assert.Empty(mMessages)
+        Dim lLink As cRelationship = lProject.Relationships.RelationsList.Single()
+        Assert.Same(TaskWithActivityID(lProject, "1000"), lProject.Tasks.Item(lLink.PredecessorID))
+        Assert.Same(TaskWithActivityID(lProject, "1010"), lProject.Tasks.Item(lLink.SuccessorID))
+    End Sub
+
+    ''' <summary>
     ''' The P3 imports group activities into bands by the code column AREA alone.
     ''' </summary>
     Private Sub GroupP3ByAreaCode()
