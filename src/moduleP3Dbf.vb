@@ -2158,9 +2158,9 @@ Module moduleP3Dbf
    End Sub
 
    ''' <summary>
-   ''' Parses P3 date text with the current culture's rules. If the whole text is not a date, its
-   ''' first seven characters are tried. Failure returns Date.MaxValue, the same marker as a missing
-   ''' date.
+   ''' Parses P3 date text with the current culture's rules. If the whole text is not a date, the
+   ''' text up to its last digit is tried, so a suffix such as " A" is dropped. Failure returns
+   ''' Date.MaxValue, the same marker as a missing date.
    ''' </summary>
    Private Function P3StringToDate(ByVal pStringDate As String) As Date
 
@@ -2170,7 +2170,7 @@ Module moduleP3Dbf
       If IsDate(pStringDate) Then
          P3StringToDate = CType(pStringDate, Date)
       ElseIf pStringDate.Length >= 7 Then
-         sDate = pStringDate.Substring(0, 7)
+         sDate = pStringDate.Substring(0, pStringDate.LastIndexOfAny("0123456789".ToCharArray) + 1)
          If IsDate(sDate) Then
             P3StringToDate = CType(sDate, Date)
          End If

@@ -1383,11 +1383,11 @@ Module moduleP3Excel
         If IsDate(pStringDate) Then
             P3StringToDate = pStringDate
         Else
-            ' When the whole string is not a date, the first seven characters are tried on their
-            ' own. For example, "12/5/15 A" fails as a whole, but "12/5/15" parses. IsDate uses
+            ' When the whole string is not a date, the text up to its last digit is tried on its
+            ' own. For example, "12/15/15 A" fails as a whole, but "12/15/15" parses. IsDate uses
             ' the current culture.
             If pStringDate.Length >= 7 Then
-                sValue = pStringDate.Substring(0, 7)
+                sValue = pStringDate.Substring(0, pStringDate.LastIndexOfAny("0123456789".ToCharArray) + 1)
                 If IsDate(sValue) Then
                     P3StringToDate = sValue
                 End If

@@ -568,6 +568,28 @@ Public Class ExcelP3Tests
     End Sub
 
     ''' <summary>
+    ''' A start typed as text with a two-digit month and day and the actual mark " A" starts the
+    ''' activity on that day, from a P3 Excel sheet and from a P3 DBF file.
+    ''' </summary>
+    <Fact>
+    Public Sub P3ImportsReadATextStartWithAnActualMark()
+        Dim lFile As String = FileIn("P3Text.xls")
+        Execute(lFile, "CREATE TABLE Activities (ACT TEXT(10), TITLE TEXT(48), ES TEXT(12), EF TEXT(12), OD INTEGER, RD INTEGER, PCT REAL)")
+        AddRow(lFile, "Activities", "ACT, TITLE, ES, EF, OD, RD, PCT", "1000", "Survey", "03/16/26 A", "03/20/26 A", 5.0, 0.0, 100.0)
+        Dim lDbf As String = FileIn("P3TEXT.DBF")
+        Execute(lDbf, "CREATE TABLE P3TEXT (ACT TEXT(10), TITLE TEXT(48), ES TEXT(12), EF TEXT(12), OD FLOAT, RD FLOAT, PCT FLOAT)")
+        Execute(lDbf, "INSERT INTO [P3TEXT] (ACT, TITLE, ES, EF, OD, RD, PCT) VALUES (?, ?, ?, ?, ?, ?, ?)", "1000", "Survey", "03/16/26 A", "03/20/26 A", 5.0, 0.0, 100.0)
+        SetSetting("P3BandGroupMethod", 0)
+
+        Dim lProject As cDalreliaProject = NewProject()
+        Answering(Sub() ReadExcelP3TasksDataSet(lProject, lFile, lProject.Bands, lProject.Tasks, lProject.Relationships, lProject.Properties, lProject.ChartRows))
+        Assert.Equal(#3/16/2026#, TaskWithActivityID(lProject, "1000").Start.Date)
+        lProject = NewProject()
+        Answering(Sub() ReadP3DbfTasksDataSet(lProject, New FileInfo(lDbf), lProject.Bands, lProject.Tasks, lProject.Relationships, lProject.Properties, lProject.ChartRows))
+        Assert.Equal(#3/16/2026#, TaskWithActivityID(lProject, "1000").Start.Date)
+    End Sub
+
+    ''' <summary>
     ''' The P3 imports group activities into bands by the code column AREA alone.
     ''' </summary>
     Private Sub GroupP3ByAreaCode()
