@@ -1976,9 +1976,9 @@ Module moduleP3Excel
 
                 'Create the file
                 For Each oTable In pDataSet.Tables
-                    ' Writing stops at the first table that fails. Sheets already written stay in
-                    ' the file.
-                    If Not WriteTableToP3ExcelConnection(cn, oTable) Then Exit For
+                    ' Writing stops at the first table that fails, and the message below names it.
+                    ' Sheets already written stay in the file.
+                    If Not WriteTableToP3ExcelConnection(cn, oTable) Then Throw New Exception("Sheet " & oTable.TableName & " was not written")
                 Next
 
                 MsgBox("File: " & pSaveFileName & vbCrLf & "has been saved")

@@ -100,6 +100,25 @@ Public Class ExcelP3Tests
         AssertSameLinks(lSource, lTarget)
     End Sub
 
+    ''' <summary>
+    ''' Activities exported again into a workbook that holds an Activities sheet are not written,
+    ''' and the message says so instead of saying the file has been saved.
+    ''' </summary>
+    <Fact>
+    Public Sub ActivitiesExportedOverAnEarlierExportSayTheyWereNotWritten()
+        Dim lSource As cDalreliaProject = SampleProject()
+        Dim lFile As String = FileIn("Again.xls")
+        For lExport As Integer = 1 To 2
+            Dim lData As New DataSet("ActivityData")
+            lData.Tables.Add(New cDataTableTasks(lSource.Tasks, "Activities").TableTasks)
+            mMessages.Clear()
+            Answering(Sub() WriteDataSetToExcel(lSource, lFile, lData))
+        Next
+
+        Assert.DoesNotContain(mMessages, Function(m) m.Contains("has been saved"))
+        Assert.Contains(mMessages, Function(m) m.Contains("Cannot Write Tables to Excel") AndAlso m.Contains("Activities"))
+    End Sub
+
     <Fact>
     Public Sub BandsExportedToXlsImportWithTheirNamesAndParents()
         Dim lSource As cDalreliaProject = SampleProject()
