@@ -2186,12 +2186,17 @@ Module moduleP3Excel
         pProject.ProjChart.Cursor = Cursors.WaitCursor
 
         Dim cn As System.Data.Common.DbConnection = NewOleDbConnection(sConnString)
-        cn.Open()
+        Try
+            cn.Open()
 
-        Dim query As String = "CREATE TABLE Activities (ActivityID INTEGER, ActivityName TEXT(50), StartDate DATETIME, DurationDays INTEGER, DaysComplete INTEGER, PercentComplete REAL, BandID INTEGER)"
+            Dim query As String = "CREATE TABLE Activities (ActivityID INTEGER, ActivityName TEXT(50), StartDate DATETIME, DurationDays INTEGER, DaysComplete INTEGER, PercentComplete REAL, BandID INTEGER)"
 
-        Dim command As System.Data.Common.DbCommand = NewOleDbCommand(query, cn)
-        command.ExecuteNonQuery()
+            Dim command As System.Data.Common.DbCommand = NewOleDbCommand(query, cn)
+            command.ExecuteNonQuery()
+        Catch ex As Exception
+            ' A workbook that already holds the sheet, from an earlier export, cannot take it again.
+            MsgBox("Cannot Write Tables to Excel:" & ex.Message, MsgBoxStyle.Information)
+        End Try
         cn.Close()
 
         pProject.ProjChart.Cursor = Cursors.Default
@@ -2230,12 +2235,17 @@ Module moduleP3Excel
         pProject.ProjChart.Cursor = Cursors.WaitCursor
 
         Dim cn As System.Data.Common.DbConnection = NewOleDbConnection(sConnString)
-        cn.Open()
+        Try
+            cn.Open()
 
-        Dim query As String = "CREATE TABLE Bands (BandID INTEGER, BandName TEXT(50), ParentBandID INTEGER)"
+            Dim query As String = "CREATE TABLE Bands (BandID INTEGER, BandName TEXT(50), ParentBandID INTEGER)"
 
-        Dim command As System.Data.Common.DbCommand = NewOleDbCommand(query, cn)
-        command.ExecuteNonQuery()
+            Dim command As System.Data.Common.DbCommand = NewOleDbCommand(query, cn)
+            command.ExecuteNonQuery()
+        Catch ex As Exception
+            ' A workbook that already holds the sheet, from an earlier export, cannot take it again.
+            MsgBox("Cannot Write Tables to Excel:" & ex.Message, MsgBoxStyle.Information)
+        End Try
         cn.Close()
 
         pProject.ProjChart.Cursor = Cursors.Default
@@ -2269,12 +2279,17 @@ Module moduleP3Excel
         pProject.ProjChart.Cursor = Cursors.WaitCursor
 
         Dim cn As System.Data.Common.DbConnection = NewOleDbConnection(sConnString)
-        cn.Open()
+        Try
+            cn.Open()
 
-        Dim query As String = "CREATE TABLE Links (PredID INTEGER, SuccID INTEGER, LinkType TEXT(2), LagDays INTEGER)"
+            Dim query As String = "CREATE TABLE Links (PredID INTEGER, SuccID INTEGER, LinkType TEXT(2), LagDays INTEGER)"
 
-        Dim command As System.Data.Common.DbCommand = NewOleDbCommand(query, cn)
-        command.ExecuteNonQuery()
+            Dim command As System.Data.Common.DbCommand = NewOleDbCommand(query, cn)
+            command.ExecuteNonQuery()
+        Catch ex As Exception
+            ' A workbook that already holds the sheet, from an earlier export, cannot take it again.
+            MsgBox("Cannot Write Tables to Excel:" & ex.Message, MsgBoxStyle.Information)
+        End Try
         cn.Close()
 
         pProject.ProjChart.Cursor = Cursors.Default
@@ -2315,10 +2330,15 @@ Module moduleP3Excel
         Dim commandB As System.Data.Common.DbCommand = NewOleDbCommand(squeryB, cn)
         Dim commandL As System.Data.Common.DbCommand = NewOleDbCommand(squeryL, cn)
 
-        cn.Open()
-        commandA.ExecuteNonQuery()
-        commandB.ExecuteNonQuery()
-        commandL.ExecuteNonQuery()
+        Try
+            cn.Open()
+            commandA.ExecuteNonQuery()
+            commandB.ExecuteNonQuery()
+            commandL.ExecuteNonQuery()
+        Catch ex As Exception
+            ' A workbook that already holds the sheet, from an earlier export, cannot take it again.
+            MsgBox("Cannot Write Tables to Excel:" & ex.Message, MsgBoxStyle.Information)
+        End Try
         cn.Close()
 
         pProject.ProjChart.Cursor = Cursors.Default

@@ -119,6 +119,21 @@ Public Class ExcelP3Tests
         Assert.Contains(mMessages, Function(m) m.Contains("Cannot Write Tables to Excel") AndAlso m.Contains("Activities"))
     End Sub
 
+    ''' <summary>
+    ''' A blank form saved again over the workbook it was saved to before says it cannot write the
+    ''' sheet, and the program goes on.
+    ''' </summary>
+    <Fact>
+    Public Sub BlankFormSavedOverAnEarlierOneSaysItCannotWriteTheSheet()
+        Dim lProject As cDalreliaProject = NewProject()
+        Dim lFile As String = FileIn("FormAgain.xls")
+        WriteActivitiesFormToExcel(lProject, lFile, lProject.Bands, lProject.Tasks)
+
+        Answering(Sub() WriteActivitiesFormToExcel(lProject, lFile, lProject.Bands, lProject.Tasks))
+
+        Assert.Contains(mMessages, Function(m) m.Contains("Cannot Write Tables to Excel"))
+    End Sub
+
     <Fact>
     Public Sub BandsExportedToXlsImportWithTheirNamesAndParents()
         Dim lSource As cDalreliaProject = SampleProject()
