@@ -1502,16 +1502,20 @@ Module moduleExcelResources
     End Function
 
     ''' <summary>
-    ''' Returns a newly created category; the category itself is never looked up. With a parent
-    ''' name, the parent is found by name or created at top level, and the new category is added
-    ''' under it instead of at top level. Without a parent, a non-blank name gives a new top-level
-    ''' category and a blank name gives Nothing.
+    ''' Returns the category of that name, created only when the project has none. With a parent
+    ''' name, the parent is found by name or created at top level, and the category is added under
+    ''' it instead of at top level; one created at top level before, from a row naming it as a
+    ''' parent, moves under it. Without a parent, a non-blank name gives a top-level category and a
+    ''' blank name gives Nothing.
     ''' </summary>
     Private Function AddCategory(ByVal pProject As cDalreliaProject, ByVal pCategoryName As String, _
                                  ByVal pResourceCategories As colResourceCategories, ByVal pParentName As String) As cResourceCategory
 
         Dim parentCategory As cResourceCategory
-        Dim myCategory As cResourceCategory = Nothing
+        Dim myCategory As cResourceCategory = pResourceCategories.ItemWithName(pCategoryName)
+
+        ' A category listed again, or already under a parent, stays as it is.
+        If myCategory IsNot Nothing AndAlso (pParentName = "" OrElse myCategory.Parent IsNot Nothing) Then Return myCategory
 
         If pParentName <> "" Then
 
@@ -1525,8 +1529,12 @@ Module moduleExcelResources
 
             If Not parentCategory Is Nothing Then ' create child
 
-                myCategory = New cResourceCategory(pProject)
-                myCategory.Name = pCategoryName
+                If myCategory Is Nothing Then
+                    myCategory = New cResourceCategory(pProject)
+                    myCategory.Name = pCategoryName
+                Else
+                    pResourceCategories.Remove(myCategory) ' made at top level from a child's row
+                End If
                 myCategory.Parent = parentCategory
                 parentCategory.Add(myCategory)
             End If

@@ -1284,4 +1284,70 @@ Public Class FormsJobsTests
 
 #End Region
 
+#Region " Excel resource import "
+
+    ''' <summary>
+    ''' File > Import > Excel Resources on a workbook with one sheet, pSheet, whose text columns are
+    ''' pColumns, with a line for each of pRows; returns the texts of the message boxes it shows.
+    ''' </summary>
+    Private Shared Function ImportResourceSheet(ByVal pProject As cDalreliaProject, ByVal pSheet As String, ByVal pColumns As String, ByVal ParamArray pRows As Object()()) As List(Of String)
+        Dim lFile As String = IO.Path.Combine(IO.Path.GetTempPath(), "FormsJobs-" & Guid.NewGuid().ToString("N") & ".xlsx")
+        moduleExcel.UseConfiguredOleDbProvider()
+        Dim lFactory As Data.Common.DbProviderFactory = Data.Common.DbProviderFactories.GetFactory("System.Data.OleDb")
+        Try
+            Using lConnection As Data.Common.DbConnection = lFactory.CreateConnection()
+                lConnection.ConnectionString = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & lFile & ";Extended Properties=""Excel 12.0 Xml;HDR=YES;"""
+                lConnection.Open()
+                Using lCommand As Data.Common.DbCommand = lConnection.CreateCommand()
+                    lCommand.CommandText = "CREATE TABLE " & pSheet & " (" & pColumns.Replace(",", " TEXT,") & " TEXT)"
+                    lCommand.ExecuteNonQuery()
+                End Using
+                For Each lRow As Object() In pRows
+                    Using lCommand As Data.Common.DbCommand = lConnection.CreateCommand()
+                        lCommand.CommandText = "INSERT INTO [" & pSheet & "$] (" & pColumns & ") VALUES (" & String.Join(", ", lRow.Select(Function(v) "?")) & ")"
+                        For Each lValue As Object In lRow
+                            Dim lParameter As Data.Common.DbParameter = lCommand.CreateParameter()
+                            lParameter.Value = lValue
+                            lCommand.Parameters.Add(lParameter)
+                        Next
+                        lCommand.ExecuteNonQuery()
+                    End Using
+                Next
+            End Using
+            Return AnsweringMessageBoxes(Sub() ReadExcelResourceDataSet(pProject, lFile))
+        Finally
+            IO.File.Delete(lFile)
+        End Try
+    End Function
+
+    Private Shared Function CategoriesNamed(ByVal pCategories As colResourceCategories, ByVal pName As String) As List(Of cResourceCategory)
+        Dim lFound As New List(Of cResourceCategory)
+        For Each lCategory As cResourceCategory In pCategories.CategoryList
+            If lCategory.Name = pName Then lFound.Add(lCategory)
+            lFound.AddRange(CategoriesNamed(lCategory.Categories, pName))
+        Next
+        Return lFound
+    End Function
+
+    ''' <summary>
+    ''' A Categories sheet that lists each category before its parent's own line, two levels deep,
+    ''' and the same sheet imported again: each category is made once, under its parent.
+    ''' </summary>
+    <Fact>
+    Public Sub ACategoryListedBeforeItsParentIsMadeOnceUnderIt()
+        Dim lProject As cDalreliaProject = NewProject()
+        Dim lRows As Object()() = {New Object() {"Masons", "Trades"}, New Object() {"Trades", "Crafts"}, New Object() {"Crafts", ""}}
+        For lImport As Integer = 1 To 2
+            Assert.Empty(ImportResourceSheet(lProject, "Categories", "CategoryName,CategoryParent", lRows))
+            Dim lCrafts As cResourceCategory = CategoriesNamed(lProject.ResourceCategories, "Crafts").Single()
+            Dim lTrades As cResourceCategory = CategoriesNamed(lProject.ResourceCategories, "Trades").Single()
+            Dim lMasons As cResourceCategory = CategoriesNamed(lProject.ResourceCategories, "Masons").Single()
+            Assert.Same(lCrafts, lProject.ResourceCategories.CategoryList.Single())
+            Assert.Same(lTrades, lCrafts.Categories.CategoryList.Single())
+            Assert.Same(lTrades, lMasons.Parent)
+        Next
+    End Sub
+
+#End Region
+
 End Class
