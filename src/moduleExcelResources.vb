@@ -1104,10 +1104,11 @@ Module moduleExcelResources
                         ' The start is the band's span start. The end is that date plus the
                         ' default duration in calendar days, moved to the next workday if needed.
                         ' A band starting on the 3rd with a 5-day default ends on the 8th, or on
-                        ' the first workday after it.
+                        ' the first workday after it. An end past the project's last day extends
+                        ' the project's span.
                         dateStart = myBand.SpanStart
                         dateEnd = dateStart.AddDays(pProject.PropertiesChart.ChartDefaultTaskDuration.Days)
-                        oStartDay = oSpan.Days(dateEnd)
+                        oStartDay = oSpan.GetDayAddSpanIfNeeded(pProject, dateEnd)
                         If Not oStartDay.Workday(0) Then
                             oStartDay = oSpan.NextWorkDayFromDay(0, oStartDay)
                             dateEnd = oStartDay.DayDate

@@ -1348,6 +1348,24 @@ Public Class FormsJobsTests
         Next
     End Sub
 
+    ''' <summary>
+    ''' With the default activity duration set to 20 days, an ActivityAssignments line that names a
+    ''' new activity on a band starting 15 days before the project's last day: the activity is made
+    ''' with the default duration, past that day, and the line after it is read too.
+    ''' </summary>
+    <Fact>
+    Public Sub AnActivityImportedOnABandNearTheProjectsEndIsMadeAndTheSheetReadOn()
+        Dim lProject As cDalreliaProject = NewProject()
+        lProject.PropertiesChart.ChartDefaultTaskDuration = New cDimensionTime(20, eUnitsTime.Days)
+        AddBand(lProject, "Close-out", 1, #6/15/2026#)
+        Assert.Empty(ImportResourceSheet(lProject, "ActivityAssignments", "ActivityName,ResourceName,BandName", _
+                                         New Object() {"Punch List", "Crew", "Close-out"}, New Object() {"Handover", "Crew", "Close-out"}))
+        Dim lPunchList As cTask = lProject.Tasks.ItemWithName("Punch List")
+        Assert.Equal(#6/15/2026#, lPunchList.Start.Date)
+        Assert.True(lPunchList.Finish.Date > #6/30/2026#)
+        Assert.Equal("Close-out", lProject.Tasks.ItemWithName("Handover").Band.Name)
+    End Sub
+
 #End Region
 
 End Class
