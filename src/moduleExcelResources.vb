@@ -1098,8 +1098,12 @@ Module moduleExcelResources
                         End If
 
                         ' A row without a usable band puts the new activity on the project's first
-                        ' band.
+                        ' band, or on a new band when the project has none.
                         If myBand Is Nothing Then myBand = pProject.Bands.FirstBand
+                        If myBand Is Nothing Then
+                            myBand = pProject.ChartRows.CreateBandOnRowAfterLastOccupiedRow(oNewBandStartDay)
+                            oNewBandStartDay = pProject.ProjSpan.WorkDaysFromDay(0, oNewBandStartDay, pProject.PropertiesChart.ChartDefaultTaskDuration.Days + 1)
+                        End If
 
                         ' The start is the band's span start. The end is that date plus the
                         ' default duration in calendar days, moved to the next workday if needed.

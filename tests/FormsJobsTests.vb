@@ -1366,6 +1366,19 @@ Public Class FormsJobsTests
         Assert.Equal("Close-out", lProject.Tasks.ItemWithName("Handover").Band.Name)
     End Sub
 
+    ''' <summary>
+    ''' An ActivityAssignments line without a band name, imported into a project whose bands were
+    ''' all deleted: the activity goes into a new band.
+    ''' </summary>
+    <Fact>
+    Public Sub AnActivityImportedIntoAProjectWithoutBandsGetsANewBand()
+        Dim lProject As cDalreliaProject = NewProject()
+        Assert.Empty(ImportResourceSheet(lProject, "ActivityAssignments", "ActivityName,ResourceName", New Object() {"Survey", "Crew"}))
+        Dim lSurvey As cTask = lProject.Tasks.ItemWithName("Survey")
+        Assert.NotNull(lSurvey.Band)
+        Assert.Same(lSurvey.Band, lProject.Bands.BandList.Single())
+    End Sub
+
 #End Region
 
 End Class
