@@ -1109,8 +1109,10 @@ Module moduleExcelResources
                         ' default duration in calendar days, moved to the next workday if needed.
                         ' A band starting on the 3rd with a 5-day default ends on the 8th, or on
                         ' the first workday after it. An end past the project's last day extends
-                        ' the project's span.
+                        ' the project's span. A band without a span start yet (Date.MaxValue, as
+                        ' a new project's first band) gives the project's start day instead.
                         dateStart = myBand.SpanStart
+                        If dateStart = Date.MaxValue Then dateStart = pProject.ProjectStartDay.DayDate
                         dateEnd = dateStart.AddDays(pProject.PropertiesChart.ChartDefaultTaskDuration.Days)
                         oStartDay = oSpan.GetDayAddSpanIfNeeded(pProject, dateEnd)
                         If Not oStartDay.Workday(0) Then

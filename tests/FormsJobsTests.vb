@@ -1379,6 +1379,27 @@ Public Class FormsJobsTests
         Assert.Same(lSurvey.Band, lProject.Bands.BandList.Single())
     End Sub
 
+    ''' <summary>
+    ''' File > New, then an ActivityAssignments line without a band name: the activity goes into
+    ''' Band 1, which has no activities yet, starting on the project's first day.
+    ''' </summary>
+    <Fact>
+    Public Sub AnActivityImportedIntoANewProjectGoesIntoItsEmptyFirstBand()
+        Dim lMainBefore As frmMain = MainModule.ofMain
+        Dim lProjectBefore As cDalreliaProject = MainModule.CasProj
+        Dim lChart As frmChart = NewChartFromFileNew()
+        Dim lProject As cDalreliaProject = lChart.Project
+        Try
+            Assert.Empty(ImportResourceSheet(lProject, "ActivityAssignments", "ActivityName,ResourceName", New Object() {"Survey", "Crew"}))
+            Dim lSurvey As cTask = lProject.Tasks.ItemWithName("Survey")
+            Assert.Same(lProject.Bands.FirstBand, lSurvey.Band)
+            Assert.Equal(#3/2/2026#, lSurvey.Start.Date)
+        Finally
+            MainModule.ofMain = lMainBefore
+            MainModule.CasProj = lProjectBefore
+        End Try
+    End Sub
+
 #End Region
 
 End Class
