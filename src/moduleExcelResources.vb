@@ -12,10 +12,11 @@ Module moduleExcelResources
 
     ''' <summary>
     ''' Start day for the next band created during import. ReadBandAssignments resets it every time
-    ''' it runs. ReadTaskAssignments sets it only while it is still Nothing, so bands created from
-    ''' the activity sheet continue after those created from the band sheet. The value is kept
-    ''' between imports. Each new band moves it forward by ChartDefaultTaskDuration.Days + 1
-    ''' workdays, so a 5-day default puts successive new bands 6 workdays apart.
+    ''' it runs. ReadTaskAssignments sets it only while it is still Nothing or a day of another
+    ''' project, so bands created from the activity sheet continue after those created from the
+    ''' band sheet. The value is kept between imports into the same project. Each new band moves it
+    ''' forward by ChartDefaultTaskDuration.Days + 1 workdays, so a 5-day default puts successive
+    ''' new bands 6 workdays apart.
     ''' </summary>
     Private oNewBandStartDay As cCalendarDay = Nothing
 
@@ -878,9 +879,9 @@ Module moduleExcelResources
 
         ' Set Flags Base on Worksheet Column Headers
         Try
-            ' Set only when still Nothing, so it continues from the band sheet or from an earlier
-            ' import.
-            If oNewBandStartDay Is Nothing Then oNewBandStartDay = pProject.ProjSpan.WorkDaysFromDay(0, pProject.ProjectStartDay, pProject.PropertiesChart.ChartDefaultTaskDuration.Days + 1)
+            ' Set only when still Nothing or a day of another project, so it continues from the
+            ' band sheet or from an earlier import into this project.
+            If oNewBandStartDay Is Nothing OrElse Not pProject.ProjSpan.Contains(oNewBandStartDay) Then oNewBandStartDay = pProject.ProjSpan.WorkDaysFromDay(0, pProject.ProjectStartDay, pProject.PropertiesChart.ChartDefaultTaskDuration.Days + 1)
 
             resourceCats = pProject.ResourceCategories
             resources = pProject.Resources

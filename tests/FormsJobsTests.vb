@@ -1400,6 +1400,23 @@ Public Class FormsJobsTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Two projects, each with an ActivityAssignments line naming a new band: the second project's
+    ''' band starts on a day of its own span, not on a day of the first project.
+    ''' </summary>
+    <Fact>
+    Public Sub ANewBandFromASecondProjectsImportStartsInThatProject()
+        Dim lFirst As cDalreliaProject = NewProject()
+        Assert.Empty(ImportResourceSheet(lFirst, "ActivityAssignments", "ActivityName,ResourceName,BandName", New Object() {"Survey", "Crew", "Phase A"}))
+        Dim lSecond As New cDalreliaProject(#9/7/2026#, #12/31/2026#)
+        lSecond.ChartRows.AddRows(12)
+        Assert.Empty(ImportResourceSheet(lSecond, "ActivityAssignments", "ActivityName,ResourceName,BandName", New Object() {"Survey", "Crew", "Phase B"}))
+        Dim lPhaseB As cBand = lSecond.Bands.ItemWithName("Phase B")
+        Assert.True(lSecond.ProjSpan.Contains(lPhaseB.SpanStartDay))
+        Assert.True(lPhaseB.SpanStart >= #9/7/2026#)
+        Assert.Equal(#6/30/2026#, lFirst.ProjSpan.Lastday.DayDate)
+    End Sub
+
 #End Region
 
 End Class
