@@ -394,9 +394,9 @@ Partial Public Class cTask
                         pColendar = pPasteToProject.ProjSpan.Calendars.CopyCalendar(pPasteToProject, Me.mProperties.ClassCalendar, mProject.ProjSpan)
                     End If
                 End If
-                ' This sets the calendar on whichever class was chosen above, including an
-                ' existing class of the target project taken from the mapping.
-                mProperties.ClassCalendar = pColendar
+                ' Only a class copied above takes this calendar. An existing class of the target
+                ' project taken from the mapping keeps its own calendar.
+                If Not mProperties Is pPasteProperties Then mProperties.ClassCalendar = pColendar
 
 
                 pMilePropertiesSet = mPropertiesMileStone.Clone()

@@ -590,6 +590,27 @@ Public Class ChartMenuTests
         Assert.Equal(CInt(lClone.ChartRow.ID), lClone.TaskRow)
     End Sub
 
+    ''' <summary>
+    ''' Pasted to another project with its class mapped to a class of that project, the activity
+    ''' takes that class, whose calendar stays as it was.
+    ''' </summary>
+    <Fact>
+    Public Sub AClassMappedOnPasteToAnotherProjectKeepsItsCalendar()
+        Dim lOther As New cDalreliaProject(#3/2/2026#, #6/30/2026#)
+        Dim lClass As cProperties = lOther.DefaultTaskProperties
+        Dim lCalendar As cCalendar = lClass.ClassCalendar
+        Using lMapping As New frmPasteToDifferentProject(mProject, lOther, mProject.Tasks)
+            lMapping.Show()
+            lMapping.dgvPasteClasses.Rows(0).Cells("ToClass").Value = "Project:" & lOther.ID.ToString & "-" & lClass.Name
+            lMapping.Close()
+
+            Dim lCopy As cTask = mTaskA.Copy(lOther, Nothing, Nothing, 0, lMapping)
+
+            Assert.Same(lClass, lCopy.Properties)
+        End Using
+        Assert.Same(lCalendar, lClass.ClassCalendar)
+    End Sub
+
     <Fact>
     Public Sub CopyOnTheBandMenuPastesTheBandWithItsActivities()
         RightClick(PixelAt(#3/10/2026#, mBand.ChartRow))
