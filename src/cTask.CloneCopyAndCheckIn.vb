@@ -112,6 +112,7 @@ Partial Public Class cTask
                 taskCalendar = pProject.ProjSpan.Calendars.CopyCalendar(pProject, mTaskCalendar, mProject.ProjSpan)
                 taskCalendar.Name = "Project " & mProject.ID.ToString & "-" & taskCalendar.Name
                 Dim pColendar As cCalendar = pProject.ProjSpan.Calendars.CopyCalendar(pProject, Me.mProperties.ClassCalendar, mProject.ProjSpan)
+                mProperties.ClassCalendar = pColendar
                 pMilePropertiesSet = mPropertiesMileStone.Clone()
 
                 If pNewRow Is Nothing Then

@@ -591,6 +591,21 @@ Public Class ChartMenuTests
     End Sub
 
     ''' <summary>
+    ''' An activity cloned into another project has its class there on the class calendar copied
+    ''' into that project.
+    ''' </summary>
+    <Fact>
+    Public Sub AnActivityClonedIntoAnotherProjectHasItsClassOnACalendarOfThatProject()
+        Dim lOther As New cDalreliaProject(#3/2/2026#, #6/30/2026#)
+
+        Dim lClone As cTask = mTaskA.Clone(lOther)
+
+        Dim lCalendar As cCalendar = lOther.ProjSpan.Calendars.ItemGUIDof(mTaskA.Properties.ClassCalendar.gID)
+        Assert.NotNull(lCalendar)
+        Assert.Same(lCalendar, lClone.Properties.ClassCalendar)
+    End Sub
+
+    ''' <summary>
     ''' Pasted to another project with its class mapped to a class of that project, the activity
     ''' takes that class, whose calendar stays as it was.
     ''' </summary>
