@@ -144,8 +144,7 @@ Partial Public Class cTask
                     If lTaskCount < lProjectTaskCount Then
                         Dim lAddMoreRows As Long = lProjectTaskCount - lTaskCount
                         pProject.ChartRows.AddRows(lAddMoreRows + 5)
-                        ' This retry uses the source task's own row number, not lID.
-                        tskRow = pProject.ChartRows.ItemWithRowNumberOf(Me.mChartRow.ID)
+                        tskRow = pProject.ChartRows.ItemWithRowNumberOf(lID)
                         If tskRow Is Nothing Then
                             tskRow = pProject.ChartRows.LastRow
                         End If
@@ -415,7 +414,7 @@ Partial Public Class cTask
                     If lTaskCount < lProjectTaskCount Then
                         Dim lAddMoreRows As Long = lProjectTaskCount - lTaskCount
                         pPasteToProject.ChartRows.AddRows(lAddMoreRows + 5)
-                        tskRow = pPasteToProject.ChartRows.ItemWithRowNumberOf(Me.mChartRow.ID)
+                        tskRow = pPasteToProject.ChartRows.ItemWithRowNumberOf(lID)
                         If tskRow Is Nothing Then
                             tskRow = pPasteToProject.ChartRows.LastRow
                         End If

@@ -606,6 +606,25 @@ Public Class ChartMenuTests
     End Sub
 
     ''' <summary>
+    ''' Copied or cloned to a given row that the other project lacks, the activity goes on that
+    ''' row once the rows are added there.
+    ''' </summary>
+    <Fact>
+    Public Sub AnActivityCopiedToANewRowOfAnotherProjectGoesOnThatRow()
+        Dim lRowNumber As Long = mProject.ChartRows.Count + 3
+        Dim lNewRow As New cChartRow(mProject, mProject.ChartRows) With {.ID = lRowNumber}
+        Dim lOther As New cDalreliaProject(#3/2/2026#, #6/30/2026#)
+        Using lMapping As New frmPasteToDifferentProject(mProject, lOther, mProject.Tasks)
+            Dim lCopy As cTask = mTaskA.Copy(lOther, Nothing, lNewRow, 0, lMapping)
+            Assert.Same(lOther.ChartRows.ItemWithRowNumberOf(lRowNumber), lCopy.ChartRow)
+        End Using
+
+        Dim lCloneTo As New cDalreliaProject(#3/2/2026#, #6/30/2026#)
+        Dim lClone As cTask = mTaskA.Clone(lCloneTo, Nothing, lNewRow, 0)
+        Assert.Same(lCloneTo.ChartRows.ItemWithRowNumberOf(lRowNumber), lClone.ChartRow)
+    End Sub
+
+    ''' <summary>
     ''' Pasted to another project with its class mapped to a class of that project, the activity
     ''' takes that class, whose calendar stays as it was.
     ''' </summary>
