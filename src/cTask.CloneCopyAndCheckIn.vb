@@ -180,8 +180,10 @@ Partial Public Class cTask
 
                 .mTaskName.PropertiesNote = pNote
 
+                ' A clone into another project keeps no band of this project, so putting it in a
+                ' band there takes nothing out of this project's band.
                 If pBand Is Nothing Then
-                    .mBand = Me.mBand
+                    If Not bChangedProjects Then .mBand = Me.mBand
                 Else
                     .mBand = pBand
                 End If

@@ -575,6 +575,32 @@ Public Class ChartMenuTests
     End Sub
 
     ''' <summary>
+    ''' An activity copied in one project and pasted into another stays in its band in the first.
+    ''' </summary>
+    <Fact>
+    Public Sub AnActivityPastedIntoAnotherProjectStaysInItsBand()
+        Click(PixelAt(#3/10/2026#, mTaskA.ChartRow))
+        RightClick(PixelAt(#3/10/2026#, mTaskA.ChartRow))
+        mChart.cmuTaskCopy.PerformClick()
+
+        MainModule.ofMain.CreateNewProject(#3/2/2026#, #6/30/2026#)
+        Application.DoEvents()
+        Dim lOther As frmChart = CType(MainModule.ofMain.ActiveMdiChild, frmChart)
+        Try
+            Dim lRow As cChartRow = lOther.Project.ChartRows.LastRow
+            lOther.pbxChart_MouseDown(Nothing, New MouseEventArgs(MouseButtons.Right, 1, 10, CInt((lRow.DisplayRowTop + 2 - lOther.Project.mChartStartRow.DisplayRowTop) * lOther.ZoomScale), 0))
+            lOther.cmuChartPasteTask.PerformClick()
+
+            Dim lCopy As cTask = lOther.Project.Tasks.TaskList.Single()
+            Assert.Same(lOther.Project.Bands.FirstBand, lCopy.Band)
+            Assert.Contains(lCopy, lCopy.Band.Tasks.TaskList)
+            Assert.Contains(mTaskA, mBand.Tasks.TaskList)
+        Finally
+            lOther.Dispose()
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' An activity cloned into another project takes the row index of the row it goes on there,
     ''' also when rows were inserted above it on its own chart.
     ''' </summary>
