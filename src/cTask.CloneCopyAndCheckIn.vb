@@ -102,6 +102,8 @@ Partial Public Class cTask
             Dim tskRow As cChartRow
             Dim lID As Long
             Dim pMilePropertiesSet As cPropertiesMileStone
+            Dim lStartDay As cCalendarDay = Me.mStartDay
+            Dim lFinishDay As cCalendarDay = Me.mFinishDay
 
             If bChangedProjects Then
                 mProperties = pProject.PropertiesCollection.CopyClassProperties(pProject, Me.mProperties)
@@ -120,17 +122,15 @@ Partial Public Class cTask
                 Else
                     lID = pNewRow.ID
                 End If
-                ' These lines write to this task, not only the clone. The source's day numbers
-                ' are offsets in its own project span. Recomputing them from the dates against
-                ' pProject's span gives the clone day numbers that fit the target, and the
-                ' copy below then reads them from here.
-                Me.mStartDay = pProject.ProjSpan.Day(Me.mStartDay.DayDate)
-                Me.mFinishDay = pProject.ProjSpan.Day(Me.mFinishDay.DayDate)
+                ' The source's day numbers are offsets in its own project span. The clone takes
+                ' the days of the same dates in pProject's span, so its day numbers fit the
+                ' target, while this task keeps its own days.
+                lStartDay = pProject.ProjSpan.Day(Me.mStartDay.DayDate)
+                lFinishDay = pProject.ProjSpan.Day(Me.mFinishDay.DayDate)
 
                 mDisplayStartDay = Me.mStartDay
                 mDisplayFinishDay = Me.mFinishDay
-                ' Runs after the day numbers above are rebuilt, so progress is worked out
-                ' against the target span.
+                ' Progress is worked out against the target span.
                 SetProgressEndDay(pProject, -1)
 
                 ' Looks up the target row by row number. If the target has fewer rows than the
@@ -210,8 +210,8 @@ Partial Public Class cTask
                 .mHovered = Me.mHovered
                 .mHoveredStart = Me.mHoveredStart
                 .mHoveredFinish = Me.mHoveredFinish
-                .mStartDay = Me.mStartDay
-                .mFinishDay = Me.mFinishDay
+                .mStartDay = lStartDay
+                .mFinishDay = lFinishDay
                 .mDuration = Me.mDuration
                 .mDurationDays = Me.mDurationDays
                 .mDurationType = Me.mDurationType

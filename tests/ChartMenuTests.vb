@@ -617,6 +617,22 @@ Public Class ChartMenuTests
     End Sub
 
     ''' <summary>
+    ''' An activity cloned into a project whose span starts earlier takes that project's days, and
+    ''' keeps its own days on its own chart.
+    ''' </summary>
+    <Fact>
+    Public Sub AnActivityClonedIntoAnotherProjectKeepsItsOwnDays()
+        Dim lOther As New cDalreliaProject(#2/2/2026#, #6/30/2026#)
+
+        Dim lClone As cTask = mTaskA.Clone(lOther)
+
+        Assert.Same(lOther.ProjSpan.Day(#3/9/2026#), lClone.StartDay)
+        Assert.Same(lOther.ProjSpan.Day(#3/13/2026#), lClone.FinishDay)
+        Assert.Same(mProject.ProjSpan.Day(#3/9/2026#), mTaskA.StartDay)
+        Assert.Same(mProject.ProjSpan.Day(#3/13/2026#), mTaskA.FinishDay)
+    End Sub
+
+    ''' <summary>
     ''' An activity cloned into another project has its class there on the class calendar copied
     ''' into that project.
     ''' </summary>
