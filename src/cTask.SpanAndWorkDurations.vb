@@ -328,10 +328,8 @@ ErrorHandler:
     End Property
 
     ''' <summary>
-    ''' Pure clock arithmetic with no calendar. pFinish is shifted by pDuration minutes, backward
-    ''' when mFinishDay is later than pFinish and otherwise forward. For example, Friday 12:00 with
-    ''' 120 minutes and a later mFinishDay gives Friday 10:00. If mFinishDay is Nothing, the handler
-    ''' returns the default Date.
+    ''' Pure clock arithmetic with no calendar. pFinish is shifted back by pDuration minutes. For
+    ''' example, Friday 12:00 with 120 minutes gives Friday 10:00.
     ''' </summary>
     Public ReadOnly Property SpanStartDateFromEndDateAndDuration(ByVal pFinish As Date, Optional ByVal pDuration As Long = -1) As Date
         Get
@@ -361,9 +359,7 @@ ErrorHandler:
                 msProjSpan.InsertWorkDays(mProject, mTaskCalendarZid, CInt(DateDiff(DateInterval.Day, pFinish, msProjSpan.SpanStart)))
             End If
 
-            If mFinishDay.DayDate > pFinish Then
-                msDurationRequired *= -1
-            End If
+            msDurationRequired *= -1
 
             SpanStartDateFromEndDateAndDuration = pFinish.AddMinutes(msDurationRequired)
 

@@ -358,6 +358,18 @@ Public Class ModelRulesTests
     End Sub
 
     ''' <summary>
+    ''' The calendar-span start reached back from a finish at noon on the activity's finish day
+    ''' lies the duration before it: two hours back is 10:00.
+    ''' </summary>
+    <Fact>
+    Public Sub SpanStartDateFromEndDateAndDuration_FromNoonOnTheFinishDay_LiesTheDurationBefore()
+        Dim lProject As New cDalreliaProject(#3/2/2026#, #6/30/2026#)
+        Dim lTask As New cTask(lProject, lProject.DefaultTaskProperties, 0, "A", #3/9/2026#, #3/13/2026#, False)
+
+        Assert.Equal(#3/13/2026 10:00:00 AM#, lTask.SpanStartDateFromEndDateAndDuration(#3/13/2026 12:00:00 PM#, 120))
+    End Sub
+
+    ''' <summary>
     ''' Runs pTest on a project made by File > New, with its chart window.
     ''' </summary>
     Private Shared Sub WithNewProject(ByVal pTest As Action(Of cDalreliaProject))
