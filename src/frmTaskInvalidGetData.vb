@@ -256,7 +256,7 @@ Public Class frmTaskInvalidGetData
             e.Handled = True
             ' The text is written and its box focused, then focus goes to the other date box so
             ' the written date is validated and the user carries on with the other date.
-            mMonthCalTextBox.Text = Format(MonthCal.SelectionStart, "MM/dd/yy")
+            mMonthCalTextBox.Text = Format(MonthCal.SelectionStart, "d")
             mMonthCalTextBox.Focus()
             MonthCal.Visible = False
             If bEditingStartDate Then
@@ -292,7 +292,7 @@ Public Class frmTaskInvalidGetData
             Else
                 txtScheduledStart.Focus()
             End If
-            mMonthCalTextBox.Text = Format(MonthCal.SelectionStart, "MM/dd/yy")
+            mMonthCalTextBox.Text = Format(MonthCal.SelectionStart, "d")
             MonthCal.Visible = False
             mMonthCalTextBox = Nothing
         ElseIf e.Button = Windows.Forms.MouseButtons.Left And e.Clicks = 1 Then
@@ -304,7 +304,7 @@ Public Class frmTaskInvalidGetData
                 iTime = Environment.TickCount - iClickTime
                 If iTime < 400 Then
                     bNeedToSave = True
-                    mMonthCalTextBox.Text = Format(MonthCal.SelectionStart, "MM/dd/yy")
+                    mMonthCalTextBox.Text = Format(MonthCal.SelectionStart, "d")
                     mMonthCalTextBox.Focus()
                     MonthCal.Visible = False
                     iClickCount = 0
@@ -342,7 +342,7 @@ Public Class frmTaskInvalidGetData
                     Me.ActiveControl.Focus()
                 End If
 
-                mMonthCalTextBox.Text = Format(MonthCal.SelectionStart, "MM/dd/yy")
+                mMonthCalTextBox.Text = Format(MonthCal.SelectionStart, "d")
                 MonthCal.Visible = False
                 mMonthCalTextBox = Nothing
             ElseIf e.KeyCode = Keys.Escape Then

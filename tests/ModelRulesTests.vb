@@ -370,6 +370,37 @@ Public Class ModelRulesTests
     End Sub
 
     ''' <summary>
+    ''' The invalid-dates dialog under a day-first regional setting: 12 March picked in its
+    ''' calendar (Enter) and OK give the activity a 12 March finish.
+    ''' </summary>
+    <Fact>
+    Public Sub InvalidDatesDialog_DatePickedUnderADayFirstCulture_IsTheActivitysFinish()
+        WithNewProject(
+        Sub(lProject As cDalreliaProject)
+            Dim lTask As New cTask(lProject, lProject.DefaultTaskProperties, 0, "A", #3/9/2026#, #3/13/2026#, False)
+            lProject.Tasks.Add(lTask, False)
+            lProject.Bands.FirstBand.AddTaskToBandAndRow(lTask, lProject.ChartRows, True, 0, False)
+            Dim lCulture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+            Dim lForm As frmTaskInvalidGetData = Nothing
+            Try
+                Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-GB")
+                lForm = New frmTaskInvalidGetData(lProject, lTask)
+                lForm.SelectDate(lForm.txtScheduledFinish)
+                lForm.MonthCal.SetDate(#3/12/2026#)
+                Dim lFlags As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+                GetType(Control).GetMethod("OnKeyUp", lFlags).Invoke(lForm.MonthCal, New Object() {New KeyEventArgs(Keys.Enter)})
+                GetType(Button).GetMethod("OnClick", lFlags).Invoke(lForm.OK_Button, New Object() {EventArgs.Empty})
+
+                Assert.Equal(#3/9/2026#, lTask.Start.Date)
+                Assert.Equal(#3/12/2026#, lTask.Finish.Date)
+            Finally
+                Threading.Thread.CurrentThread.CurrentCulture = lCulture
+                If lForm IsNot Nothing Then lForm.Dispose()
+            End Try
+        End Sub)
+    End Sub
+
+    ''' <summary>
     ''' Runs pTest on a project made by File > New, with its chart window.
     ''' </summary>
     Private Shared Sub WithNewProject(ByVal pTest As Action(Of cDalreliaProject))
