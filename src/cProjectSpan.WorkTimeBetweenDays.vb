@@ -588,14 +588,15 @@ ErrorHandler:
         oEndTime = pTime1
         intDirection = -1
       Else
-        ' When both times fall on one date, the result is that day's whole working time and the
-        ' times of day are not used.
+        ' When both times fall on one date, the result is the work before the second time less the
+        ' work before the first, a first time of midnight being the day's start and a second its end.
+        ' Two midnights give the whole day, and a first time later than the second a negative result.
         oDay = mDays.Item(pTime1.Date)
         If oDay Is Nothing Then
           Debug.Print("Invalid date:" & pTime1.Date)
           Exit Property
         Else
-          Return oDay.TimeWorking(pCalID).TotalSeconds
+          Return oDay.WorkSecondsBeforeEndTime(pCalID, pTime2) - If(pTime1 = pTime1.Date, 0, oDay.WorkSecondsBeforeEndTime(pCalID, pTime1))
         End If
       End If
 

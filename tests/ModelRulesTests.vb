@@ -461,6 +461,22 @@ Public Class ModelRulesTests
     End Sub
 
     ''' <summary>
+    ''' The work between two times of one working day is the work between them: one hour from 9:00
+    ''' to 10:00, less one hour the other way, half an hour from noon past the lunch break to 13:30,
+    ''' and the whole day from midnight to midnight.
+    ''' </summary>
+    <Fact>
+    Public Sub WorkSecondsBetween_TwoTimesOnOneDate_CountsTheWorkBetweenThem()
+        Dim lProject As New cDalreliaProject(#3/2/2026#, #6/30/2026#)
+        Dim lSpan As cProjectSpan = lProject.ProjSpan
+
+        Assert.Equal(3600.0, lSpan.WorkSecondsBetween(0, #3/10/2026 9:00:00 AM#, #3/10/2026 10:00:00 AM#))
+        Assert.Equal(-3600.0, lSpan.WorkSecondsBetween(0, #3/10/2026 10:00:00 AM#, #3/10/2026 9:00:00 AM#))
+        Assert.Equal(1800.0, lSpan.WorkSecondsBetween(0, #3/10/2026 12:00:00 PM#, #3/10/2026 1:30:00 PM#))
+        Assert.Equal(lSpan.Day(#3/10/2026#).SecondsWorking(0), lSpan.WorkSecondsBetween(0, #3/10/2026#, #3/10/2026#))
+    End Sub
+
+    ''' <summary>
     ''' Re-adding Monday as a working day replaces the old Monday, so the week keeps five working
     ''' days; a saved set with Saturday worked loads back with six.
     ''' </summary>
