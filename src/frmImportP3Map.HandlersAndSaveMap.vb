@@ -709,8 +709,8 @@ Partial Public Class frmImportP3Map
         '   DESCRIPTION :   Save Successors map settings.
 
         With mP3ImportMap
-            ' Nothing is written when the box is unchecked, so earlier saved values for the
-            ' successor file and the include flag remain as they were.
+            ' When the box is unchecked only the include flag is cleared; the saved successor
+            ' file stays as it was.
             If Me.chkIncludeSuccessorRelationships.Checked Then
                 ' GetFileInfo throws on an empty or malformed path, and that exception is not
                 ' caught here, so it stops SaveP3Map before SaveSettings runs. The file itself
@@ -721,6 +721,8 @@ Partial Public Class frmImportP3Map
                 .P3SuccessorsLastXMLFileName = myFile.Name
                 .P3SuccessorsLastXMLFileLocation = myFile.DirectoryName
                 .P3SuccessorIncludeRelationships = True
+            Else
+                .P3SuccessorIncludeRelationships = False
             End If
 
         End With

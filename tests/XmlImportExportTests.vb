@@ -436,6 +436,33 @@ Public Class XmlImportExportTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' A P3 map saved with successors included, saved again from its dialog with the box unticked,
+    ''' leaves successors out and opens again with the box unticked.
+    ''' </summary>
+    <Fact>
+    Public Sub AP3MapSavedWithSuccessorsUntickedLeavesThemOut()
+        Dim lMap As cP3ImportMap = NewP3Map()
+        Dim lForm As New frmImportP3Map(lMap)
+        Try
+            lForm.Show()
+            Application.DoEvents()
+            lForm.chkIncludeSuccessorRelationships.Checked = False
+            lForm.btnSaveClose.PerformClick()
+        Finally
+            lForm.Dispose()
+        End Try
+        Assert.False(lMap.P3SuccessorIncludeRelationships)
+        lForm = New frmImportP3Map(New cP3ImportMap)
+        Try
+            lForm.Show()
+            Application.DoEvents()
+            Assert.False(lForm.chkIncludeSuccessorRelationships.Checked)
+        Finally
+            lForm.Dispose()
+        End Try
+    End Sub
+
     <Fact>
     Public Sub AP3XmlFileImportsIntoBandsByCodeWithItsLinks()
         Dim lFile As String = Path.Combine(mFolder, "P3.xml")
