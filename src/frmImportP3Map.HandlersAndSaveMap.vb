@@ -734,8 +734,8 @@ Partial Public Class frmImportP3Map
         '   DESCRIPTION :   Save Codes map settings.
 
         With mP3ImportMap
-            ' Nothing is written when the box is unchecked, so earlier saved values for the codes
-            ' file and the include flag remain as they were.
+            ' When the box is unchecked only the include flag is cleared; the saved codes file
+            ' stays as it was.
             If Me.chkIncludeActivityCodes.Checked Then
                 ' The same path rules as the successor file apply: an empty or malformed path
                 ' throws before the settings are saved.
@@ -744,6 +744,8 @@ Partial Public Class frmImportP3Map
                 .P3CodesLastXMLFileName = myFile.Name
                 .P3CodesLastXMLFileLocation = myFile.DirectoryName
                 .P3CodeIncludeActivityCodes = True
+            Else
+                .P3CodeIncludeActivityCodes = False
             End If
 
         End With

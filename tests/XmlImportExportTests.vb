@@ -463,6 +463,35 @@ Public Class XmlImportExportTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' A P3 map saved with activity codes included, saved again from its dialog with the box
+    ''' unticked, leaves the codes out and opens again with the box unticked.
+    ''' </summary>
+    <Fact>
+    Public Sub AP3MapSavedWithActivityCodesUntickedLeavesThemOut()
+        Dim lMap As cP3ImportMap = NewP3Map()
+        lMap.P3SuccessorIncludeRelationships = False
+        lMap.P3CodeIncludeActivityCodes = True
+        Dim lForm As New frmImportP3Map(lMap)
+        Try
+            lForm.Show()
+            Application.DoEvents()
+            lForm.chkIncludeActivityCodes.Checked = False
+            lForm.btnSaveClose.PerformClick()
+        Finally
+            lForm.Dispose()
+        End Try
+        Assert.False(lMap.P3CodeIncludeActivityCodes)
+        lForm = New frmImportP3Map(New cP3ImportMap)
+        Try
+            lForm.Show()
+            Application.DoEvents()
+            Assert.False(lForm.chkIncludeActivityCodes.Checked)
+        Finally
+            lForm.Dispose()
+        End Try
+    End Sub
+
     <Fact>
     Public Sub AP3XmlFileImportsIntoBandsByCodeWithItsLinks()
         Dim lFile As String = Path.Combine(mFolder, "P3.xml")
