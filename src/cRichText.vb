@@ -520,6 +520,12 @@ Public Class cRichText
 				End Select
 			End If
 		Loop
+		' A last paragraph without a closing "\par" still becomes a line.
+		If mRtfBlockWritingText Then rtfBlockSave()
+		If mRtfLine.RtfBlocks.Count > 0 Then
+			RtfLines.Add(mRtfLine)
+			mRtfLine = New cRichTextLine
+		End If
 		' A nonzero depth at the end of text means the braces did not balance. "{\rtf1 abc"
 		' ends at depth 1 and returns UnmatchedBrace, though lines already built stay in
 		' RtfLines.
@@ -1062,8 +1068,8 @@ Public Class cRichText
 
 			Case DalreliaRTF.eRtfDestinationState.Normal
 				' A line feed closes the current line: pending text becomes a block and the
-				' line joins RtfLines. Text after the last line feed stays in mBlockText and
-				' mRtfLine and does not appear in RtfLines.
+				' line joins RtfLines. Text after the last line feed joins RtfLines when
+				' RtfParse reaches the end of the text.
 				If ch = vbCr Then
 				ElseIf ch = vbLf Then
 					rtfBlockSave()

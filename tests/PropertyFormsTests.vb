@@ -566,6 +566,19 @@ Public Class PropertyFormsTests
         Assert.Equal(lBorder, lDefault.DisplayBorderLine)
     End Sub
 
+    ''' <summary>
+    ''' The text of a rich note whose last paragraph has no closing paragraph mark keeps that
+    ''' paragraph as its last line.
+    ''' </summary>
+    <Fact>
+    Public Sub ARichNoteKeepsALastParagraphWithoutAParagraphMark()
+        Dim lText As New cRichText("{\rtf1 One\par Two}")
+
+        Assert.Equal(2, lText.RtfLines.Count)
+        Dim lLast As cRichTextLine = lText.RtfLines.RichTextLineList.Last()
+        Assert.Equal("Two", String.Concat(lLast.RtfBlocks.Cast(Of DalreliaRTF.rtfBlock)().Select(Function(b) b.Text)))
+    End Sub
+
     <Fact>
     Public Sub AnImageBorderChangedInItsPropertiesIsKeptByOK()
         Dim lImage As New cImage(mProject, mTaskA.StartDay, mTaskA.ChartRow)
