@@ -545,7 +545,8 @@ Public Class ChartMenuTests
     End Sub
 
     ''' <summary>
-    ''' An activity copied on one chart pastes on the chart of another open project.
+    ''' An activity copied on one chart pastes on the chart of another open project, and stays in its
+    ''' band in the first.
     ''' </summary>
     <Fact>
     Public Sub AnActivityCopiedInOneProjectPastesIntoAnother()
@@ -569,31 +570,6 @@ Public Class ChartMenuTests
             Assert.Equal("A", lCopy.Name)
             Assert.Equal(#4/6/2026#, lCopy.Start.Date)
             Assert.Equal(#3/9/2026#, mTaskA.Start.Date)
-        Finally
-            lOther.Dispose()
-        End Try
-    End Sub
-
-    ''' <summary>
-    ''' An activity copied in one project and pasted into another stays in its band in the first.
-    ''' </summary>
-    <Fact>
-    Public Sub AnActivityPastedIntoAnotherProjectStaysInItsBand()
-        Click(PixelAt(#3/10/2026#, mTaskA.ChartRow))
-        RightClick(PixelAt(#3/10/2026#, mTaskA.ChartRow))
-        mChart.cmuTaskCopy.PerformClick()
-
-        MainModule.ofMain.CreateNewProject(#3/2/2026#, #6/30/2026#)
-        Application.DoEvents()
-        Dim lOther As frmChart = CType(MainModule.ofMain.ActiveMdiChild, frmChart)
-        Try
-            Dim lRow As cChartRow = lOther.Project.ChartRows.LastRow
-            lOther.pbxChart_MouseDown(Nothing, New MouseEventArgs(MouseButtons.Right, 1, 10, CInt((lRow.DisplayRowTop + 2 - lOther.Project.mChartStartRow.DisplayRowTop) * lOther.ZoomScale), 0))
-            lOther.cmuChartPasteTask.PerformClick()
-
-            Dim lCopy As cTask = lOther.Project.Tasks.TaskList.Single()
-            Assert.Same(lOther.Project.Bands.FirstBand, lCopy.Band)
-            Assert.Contains(lCopy, lCopy.Band.Tasks.TaskList)
             Assert.Contains(mTaskA, mBand.Tasks.TaskList)
         Finally
             lOther.Dispose()

@@ -437,55 +437,30 @@ Public Class XmlImportExportTests
     End Sub
 
     ''' <summary>
-    ''' A P3 map saved with successors included, saved again from its dialog with the box unticked,
-    ''' leaves successors out and opens again with the box unticked.
+    ''' A P3 map saved with successors and activity codes included, saved again from its dialog with
+    ''' both boxes unticked, leaves both out and opens again with both boxes unticked.
     ''' </summary>
     <Fact>
-    Public Sub AP3MapSavedWithSuccessorsUntickedLeavesThemOut()
+    Public Sub AP3MapSavedWithSuccessorsAndActivityCodesUntickedLeavesThemOut()
         Dim lMap As cP3ImportMap = NewP3Map()
-        Dim lForm As New frmImportP3Map(lMap)
-        Try
-            lForm.Show()
-            Application.DoEvents()
-            lForm.chkIncludeSuccessorRelationships.Checked = False
-            lForm.btnSaveClose.PerformClick()
-        Finally
-            lForm.Dispose()
-        End Try
-        Assert.False(lMap.P3SuccessorIncludeRelationships)
-        lForm = New frmImportP3Map(New cP3ImportMap)
-        Try
-            lForm.Show()
-            Application.DoEvents()
-            Assert.False(lForm.chkIncludeSuccessorRelationships.Checked)
-        Finally
-            lForm.Dispose()
-        End Try
-    End Sub
-
-    ''' <summary>
-    ''' A P3 map saved with activity codes included, saved again from its dialog with the box
-    ''' unticked, leaves the codes out and opens again with the box unticked.
-    ''' </summary>
-    <Fact>
-    Public Sub AP3MapSavedWithActivityCodesUntickedLeavesThemOut()
-        Dim lMap As cP3ImportMap = NewP3Map()
-        lMap.P3SuccessorIncludeRelationships = False
         lMap.P3CodeIncludeActivityCodes = True
         Dim lForm As New frmImportP3Map(lMap)
         Try
             lForm.Show()
             Application.DoEvents()
+            lForm.chkIncludeSuccessorRelationships.Checked = False
             lForm.chkIncludeActivityCodes.Checked = False
             lForm.btnSaveClose.PerformClick()
         Finally
             lForm.Dispose()
         End Try
+        Assert.False(lMap.P3SuccessorIncludeRelationships)
         Assert.False(lMap.P3CodeIncludeActivityCodes)
         lForm = New frmImportP3Map(New cP3ImportMap)
         Try
             lForm.Show()
             Application.DoEvents()
+            Assert.False(lForm.chkIncludeSuccessorRelationships.Checked)
             Assert.False(lForm.chkIncludeActivityCodes.Checked)
         Finally
             lForm.Dispose()
